@@ -1,0 +1,449 @@
+Imports System.Data.OleDb
+Public Class frmDown
+
+    Dim RT As Boolean = False
+    Dim cntD As Integer = 0
+    Dim cntC As Integer = 0
+    Dim IDty As String
+    Dim IntraV As String
+    Dim DPIntra As String
+    Dim CPIntra As String
+    Dim TCIntra As String
+    Dim cprocdone As Boolean = False
+
+
+    '--------------------------------------------------------------------------------
+    Private Sub NotifyIcon1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NotifyIcon1.Click
+        Me.Show()
+        Me.WindowState = FormWindowState.Normal
+        Me.BringToFront()
+    End Sub
+
+    Private Sub frmDown_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        Dim _MSG As MsgBoxResult = MsgBox("Do you really want to exit ?" + vbCrLf + "", MsgBoxStyle.Information + MsgBoxStyle.YesNo)
+        If _MSG = MsgBoxResult.No Then
+            e.Cancel = True
+        End If
+    End Sub
+
+    Private Sub frmDown_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+        If Me.WindowState = FormWindowState.Minimized Then
+            Me.Hide()
+        End If
+    End Sub
+
+    Private Sub frmDown_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If cv.State <> ConnectionState.Open Then
+            cv.Close()
+            cv.Open()
+            cu.Connection = cv
+        End If
+        cntD = Val(crk("Drararia", "DnInt")) * 60
+        txtMin.Text = crk("Drararia", "DnInt")
+        dtpFrom.Value = crk("frmDown", Today & " dtpFrom")
+        dtpTo.Value = crk("frmDown", Today & " dtpTo")
+        FillComboBoxWithSelect(cmbCNam, Connection, "Itype", False, False)
+        cmbCNam.Items.Insert(0, "All")
+        cmbCNam.SelectedIndex = 0
+        cmbDtSrc.SelectedIndex = 0
+        If CheckInTime() = 0 Then
+            Lst_Insert("Out Market Hours .")
+            tmrMain.Enabled = False
+            RT = True
+            btnFUp.Enabled = False
+        End If
+    End Sub
+
+    Private Sub btnStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
+        If RT = True Then
+            btnStart.Text = " Start"
+            btnStart.Image = ImageResources._14
+            btnStart.ForeColor = Color.DarkGreen
+            tmrMain.Enabled = False
+            Exit Sub
+        End If
+        Try
+
+            If btnStart.Text = " Start" Then
+                btnStart.Text = " Stop"
+                btnStart.Image = ImageResources._44
+                btnStart.ForeColor = Color.DarkRed
+                lblCntDn.Text = "Download Running"
+                cntC = 0
+                Cursor = Cursors.WaitCursor
+                If MsgBox("+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++" + vbCrLf + _
+                  "Do You want to update symbol list and application update on " + Format(Date.Today, "dd-MMM-yyyy") + " ? ", MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                    Lst_Insert("Closing Database Connection .")
+                    cv.Close()
+                    cr.Close()
+                    My.Computer.Network.DownloadFile(cn & "/SP_Apps.exe", ck & "/SP_Apps.exe", String.Empty, String.Empty, False, 50000, True)
+                    ProgBarMax(1)
+                    System.IO.File.Copy(ck & "/upd_Apps.exe", ck & "/ProfitM.exe", True)
+                    pInc(ck & "/ProfitM.exe", 1000, 1000)
+                    ProgBarMax(2)
+                    cr.Open()
+                    cq.Connection = cr
+                    cv.Open()
+                    cu.Connection = cv
+                    WriteLog("Database Connection is Opened .")
+                    WriteLog("Update strSysSymbol in frmMain()")
+                    WriteLog("Update fillsym strSysSymbol in frmMain()")
+                    WriteLog("Update procDown strSysSymbol in frmMain()")
+                    WriteLog("Update fillsym strSysSymbol in frmintraM()")
+                Else
+                    Try
+                        WriteLog("Application Version " + Format(Date.Today, "dd-MMM-yyyy") + " ]")
+                    Catch ex As Exception
+                        WriteLog("Database Connection is Opened .")
+                    End Try
+                End If
+                Try
+                    Lst_Insert("Downloading Symbol URL .")
+
+                    Dim stSymSV As String = dpURL("SymbolsVar")
+                    If stSymSV = "DONE" Then
+                        Lst_Insert("Update Symbol List")
+                        dProcDone = True
+                        ProgBarMax(2)
+                        cprocdone = False
+                        DO_DProc()
+                        Exit Try
+                    Else
+                        Throw New Exception(stSymSV)
+                    End If
+
+                Catch ex As Exception
+                    tmrMain.Enabled = False
+                    RT = True
+                    dProcDone = False
+                    Lst_Insert(ex.Message)
+                    btnFUp.Enabled = False
+                End Try
+            Else
+                btnStart.Text = " Start"
+                btnStart.Image = ImageResources._14
+                btnStart.ForeColor = Color.DarkGreen
+                tmrMain.Enabled = False
+                cprocdone = False
+            End If
+        Catch ex As Exception
+            btnStart.Text = " Start"
+            dProcDone = False
+            btnStart.Image = ImageResources._14
+            btnStart.ForeColor = Color.DarkGreen
+            tmrMain.Enabled = False
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            cprocdone = False
+        End Try
+        Cursor = Cursors.Default
+    End Sub
+
+    Private Sub BWD_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BWD.DoWork
+        DPIntra = String.Empty
+        Dim DP As New dProc.dProc
+        DPIntra = DP.ProcDp("Pro")
+        Do
+            If DP.uPdt = True Then Exit Do
+        Loop
+        DP = Nothing
+    End Sub
+
+    Private Sub BWC_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BWC.DoWork
+        If Not cprocdone Then
+            CPIntra = String.Empty
+            Dim DP As New dProc.dProc
+            CPIntra = DP.ProcCP("Pro")
+            Do
+                If DP.uPdt = True Then Exit Do
+            Loop
+            DP = Nothing
+            cprocdone = True
+        Else
+            cprocdone = False
+        End If
+    End Sub
+
+    Private Sub BWI_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BWI.DoWork
+        TCIntra = String.Empty
+        Dim DP As New dProc.dProc
+        TCIntra = DP.ReturnXIndex("Pro")
+        Do
+            If DP.uPdt = True Then Exit Do
+        Loop
+        DP = Nothing
+    End Sub
+
+    Private Sub tmrMain_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrMain.Tick
+        cntC = cntC + 1
+        lblCntDn.Text = "CntDn " & cntD - cntC & " Sec"
+        If cntC >= cntD Then
+            tmrMain.Enabled = False
+            cntC = 0
+            DO_DProc()
+        End If
+    End Sub
+
+    Private Sub txtMin_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtMin.KeyPress
+        OnlyNumeric(e)
+    End Sub
+
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        If Val(txtMin.Text) < 1 Then
+            txtMin.Text = 1
+        End If
+        crS("Drararia", Val(txtMin.Text))
+        cntD = Val(txtMin.Text) * 60
+        crS("frmDown", Format(dtpFrom.Value, "dd/MM/yyyy"))
+        crS("frmDown", Format(dtpTo.Value, "dd/MM/yyyy"))
+    End Sub
+
+
+    Private Sub btnHide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHide.Click
+        Me.Hide()
+    End Sub
+
+    Function CheckInTime() As Integer
+        Dim DayNm As String
+        Dim frInstmno As Date
+        Dim ToInstmno As Date
+        frInstmno = TimeSerial(dtpFrom.Value.Hour, dtpFrom.Value.Minute, 0)
+        ToInstmno = TimeSerial(dtpTo.Value.Hour, dtpTo.Value.Minute, 0)
+        Select Case TimeOfDay
+            Case frInstmno To ToInstmno
+                CheckInTime = 1
+            Case Else
+                CheckInTime = 0
+        End Select
+        DayNm = Format(Date.Today, "dddd")
+        If DayNm.IndexOf("Sunday") >= 0 Or DayNm.IndexOf("Saturday") >= 0 Then
+            CheckInTime = 0
+        End If
+    End Function
+
+
+    Private Sub btnFUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFUp.Click
+        lblCntDn.Text = "Download Running"
+        tmrMain.Enabled = False
+        cntC = 0
+        DO_DProc()
+    End Sub
+
+    Private Sub DO_DProc()
+        If RT = True Then Exit Sub
+        Lst_Insert("Start Downloading .")
+        If CheckInTime() = 0 Then
+            Lst_Insert("Out Market Hours .")
+            tmrMain.Enabled = False
+            btnFUp.Enabled = False
+            RT = True
+            Exit Sub
+        End If
+        Dim ITime As String
+        Dim IDt As String = Format(Date.Today, "dd-MMM-yyyy")
+        ITime = Format(Date.Now, "HH:mm:ss")
+        Cursor = Cursors.WaitCursor
+        btnStart.Enabled = False
+        btnFUp.Enabled = False
+        Try
+
+
+            Do While BWD.IsBusy = True
+                Application.DoEvents()
+            Loop
+
+            Do While BWC.IsBusy = True
+                Application.DoEvents()
+            Loop
+
+            Do While BWI.IsBusy = True
+                Application.DoEvents()
+            Loop
+            BWD.RunWorkerAsync()
+            BWC.RunWorkerAsync()
+            BWI.RunWorkerAsync()
+
+            Do While BWD.IsBusy = True
+                Application.DoEvents()
+            Loop
+
+            Do While BWC.IsBusy = True
+                Application.DoEvents()
+            Loop
+
+            Do While BWI.IsBusy = True
+                Application.DoEvents()
+            Loop
+            DPIntra = ProgBar(DPIntra, 0, "Data" & Separator, "Saving", String.Empty, False, False, False)
+            If DPIntra.Length < 30 Then
+                Throw New Exception("Download Error Please try again")
+            End If
+            WriteLog("DP Cand. Downloaded Successfully  [ " & IDt & " ]")
+            WriteLog("CP Downloaded Successfully  [ " & IDt & " ]")
+            WriteLog("Index Downloaded Successfully  [ " & IDt & " ]")
+            WriteLog("Volume  Downloaded Successfully  [ " & IDt & " ]")
+            WriteLog("Uploading")
+            Dim x() As String = DPIntra.Split(",")
+            RowCount = x.Length - 1
+            For RowIndex = 0 To RowCount Step 7
+                WriteLog("( '" & Val(x(RowIndex + 1).Trim) & "','" & Val(x(RowIndex + 2).Trim) & "','" & Val(x(RowIndex + 3).Trim) & "','" & Val(x(RowIndex + 4).Trim) & "','" & Val(x(RowIndex + 5).Trim) & "','" & Val(x(RowIndex + 6).Trim) & "','" & x(RowIndex).Trim & "' ),")
+            Next
+            CPIntra = ProgBar(CPIntra, 0, "CP" & Separator, "Saving", String.Empty, False, False, False)
+            Try
+                x = CPIntra.Split(",")
+                RowCount = x.Length - 1
+                For RowIndex = 0 To RowCount Step 7
+                    WriteLog("( '" & Val(x(RowIndex + 1)) & "','" & Val(x(RowIndex + 2)) & "','" & Val(x(RowIndex + 3)) & "','" & Val(x(RowIndex + 4)) & "','" & Val(x(RowIndex + 5)) & "','" & Val(x(RowIndex + 6)) & "','" & x(RowIndex) & "' ),")
+                Next
+            Catch ex As Exception
+
+            End Try
+            WriteLog("Database Updated Successfully  [ " & IDt & " ]")
+            WriteLog("Intraday Data Updated  [ " & IDt & " ]")
+            WriteLog("Updating Time  [ " & ITime & " ]")
+
+
+            Dim VolPre As String = String.Empty
+            Dim VolTbl As String = "VolumeT"
+            Dim VolFld As String = "S"
+            Dim VolCnd As String = "0"
+            Dim UptAt As Date = Date.Today
+
+            Dim Vol As Long = Val(VolPre & LookupValue(VolTbl, VolFld, VolCnd & Format(UptAt.AddDays(-1), "dd-MMM-yyyy") & " ]"))
+            Dim DBstr1 As String = "SELECT  * FROM [TSS_INTRA_V_DATA]"
+            Dim da As New OleDbDataAdapter(DBstr1, cm)
+            Dim dt As New DataTable()
+            da.Fill(dt)
+            For Each dr As DataRow In dt.Rows
+                WriteLog("( '" & IDt & "','" & dr("Itime") & "','" & Val(dr("Base")) & "','" & Val(dr("vBase")) & "' )")
+            Next
+            IndexData = ProgBar(TCIntra, 0, "IX", "Saving", String.Empty, False, False, False)
+            SaveValue("IX", IndexData)
+            Dim IntDB() As String = IndexData.Split(",")
+            Dim IntraVX As String = ProgBar(TCIntra, 0, "IXX", "Saving", String.Empty, False, False, False)
+            Dim IntDBX() As String = IntraVX.Split(",")
+            strY = IntDBX(4) + "," + Format(Val(IntDBX(4)) - Val(IntDBX(1)), "0.00") + "," + IntDB(8) + ","
+
+
+            WriteLog("( '" & IDt & "','" & Val(IntDBX(4)) & "','" & Val(IntDBX(2)) & "','" & Val(IntDBX(3)) & "','" & Val(IntDBX(1)) & "','" & Val(IntDBX(5)) & "' )")
+            WriteLog("( '" & IDt & "','" & Val(IntDBX(4)) & "','" & Val(IntDBX(2)) & "','" & Val(IntDBX(3)) & "','" & Val(IntDBX(1)) & "','" & Val(IntDBX(5)) & "' )")
+            Vol = Val(IntDBX(5)) - Vol
+            If Vol < 0 Then
+                Vol = 0
+            End If
+            WriteLog("( '" & ITime & "','" & Val(IntDBX(4)) & "','" & Vol & "' )")
+
+            Dim Omn As String = "NSE"
+            Dim SymX As String = "NIFTY"
+
+            crl("Update Tss_Intra_I_Data set Upd=1 where IDate=#" & IDt & "# and Itype='Open' and Exch='" & Omn & "'")
+            crl("Update Tss_Intra_I_Data set Upd=1 where IDate=#" & IDt & "# and Itype='Open' and Sym='" & SymX & "'")
+            crl("Update Tss_Intra_I_Data set Upd=1 where IDate=#" & IDt & "# and Itype='High' and Exch='" & Omn & "'")
+            crl("Update Tss_Intra_I_Data set Upd=1 where IDate=#" & IDt & "# and Itype='High' and Sym='" & SymX & "'")
+            crl("Update Tss_Intra_I_Data set Upd=1 where IDate=#" & IDt & "# and Itype='Low' and Exch='" & Omn & "'")
+            crl("Update Tss_Intra_I_Data set Upd=1 where IDate=#" & IDt & "# and Itype='Low' and Sym='" & SymX & "'")
+            crl("Update Tss_Intra_I_Data set Upd=1 where IDate=#" & IDt & "# and Itype='Close' and Exch='" & Omn & "'")
+            crl("Update Tss_Intra_I_Data set Upd=1 where IDate=#" & IDt & "# and Itype='Close' and Sym='" & SymX & "'")
+            Lst_Insert("Updating Time  [ " + ITime)
+            procDone()
+
+        Catch ex As Exception
+            Lst_Insert("Updating Time  [ " + ITime)
+        End Try
+
+        Cursor = Cursors.Default
+        btnFUp.Enabled = True
+        tmrMain.Enabled = True
+        btnStart.Enabled = True
+    End Sub
+
+    Private Sub procDone()
+
+        Cursor = Cursors.WaitCursor
+        On Error Resume Next
+        If frmMn.Chk1.SelectedIndex = 1 Then
+            ProgBarMax(1)
+            If frmintraM.IsMdiChild Then frmintraM.procIntraM()
+            If frmintraS.IsMdiChild Then frmintraS.procIntraS()
+            If frmintraC.IsMdiChild Then frmintraC.procIntraC()
+            If frmintraP.IsMdiChild Then frmintraP.procIntraP()
+            If AlarmIntraLst.IsMdiChild Then AlarmIntraLst.procIntraAlarm()
+            If frmIntraTickM.Visible Then frmIntraTickM.procIntraTick()
+            If frmMinChart.Visible Then frmMinChart.procIMinChart()
+            If frmIntraAB.IsMdiChild Then frmIntraAB.procIntraAB()
+        End If
+        Cursor = Cursors.Default
+    End Sub
+
+    Private Sub BWIA_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BWIA.DoWork
+        Dim DP As New dProc.dProc
+        IntraV = String.Empty
+        IntraV = DP.ReturnIntraV("Pro", IDty)
+        Do
+            If DP.uPdt = True Then Exit Do
+        Loop
+        DP = Nothing
+    End Sub
+
+    Private Sub btnDnAll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDnAll.Click
+        btnDnAll.Enabled = False
+        IDty = cmbCNam.Text
+        If cmbCNam.SelectedIndex = 0 Then
+            IDty = "All"
+        End If
+        Dim x() As String
+        Try
+            Do While BWIA.IsBusy = True
+                Application.DoEvents()
+            Loop
+            BWIA.RunWorkerAsync()
+            Do While BWIA.IsBusy = True
+                Application.DoEvents()
+            Loop
+            IntraV = ProgBar(IntraV, 0, "ID", "Saving", String.Empty, False, False, False)
+            If IntraV.Length < 5 Then
+                Throw New Exception
+            End If
+            WriteLog("Uploading " & IDty & "' ),")
+            x = IntraV.Split("|")
+            RowCount = x.Length - 1
+            For RowIndex = 0 To RowCount Step 4
+                WriteLog("( '" & x(RowIndex) & "','" & x(RowIndex + 1) & "','" & Val(x(RowIndex + 2)) & "','" & Val(x(RowIndex + 3)) & "' )")
+            Next
+            MsgBox(cmbCNam.Text + " Updating Completed . ", MsgBoxStyle.Information)
+            If frmMinChart.Visible Then frmMinChart.procIMinChart()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+        btnDnAll.Enabled = True
+    End Sub
+
+    Private Sub cmbDtSrc_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbDtSrc.SelectedIndexChanged
+        If cmbDtSrc.SelectedIndex = 0 Then
+            cn = "http://www.quotefeed.example/SP"
+        Else
+            cn = "http://www.quotefeed.example/SP2"
+        End If
+
+    End Sub
+
+
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Lst_Insert(ByVal st As String)
+        LstLast = st
+        Lst.Items.Insert(0, st)
+        Lst.Refresh()
+        If frmMn.Chk1.SelectedIndex = 1 Then
+            If strY.Length > 2 Then
+                frmMn.Text = "Intra Download " + LstLast + " " + strY
+            Else
+                frmMn.Text = "Intra Download " + LstLast + String.Empty
+            End If
+        End If
+        SaveValue("Message", LstLast)
+    End Sub
+
+
+End Class

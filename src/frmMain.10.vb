@@ -1,0 +1,517 @@
+Imports System.IO
+
+Partial Public Class frmMain
+    Inherits Form
+
+    ''' <summary>
+    ''' The form Name doubles as a single-instance key. If a child with this name exists, it is
+    ''' brought forward instead of opening a second one. HandleFormClosing and
+    ''' RunPendingAnalysis match the same names, so all three must stay in step.
+    ''' </summary>
+    Private Sub OpenChildOne(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        For Each chl As Form In My.Forms.frmMDI.MdiChildren
+            If chl.Name = "novA" Then
+                chl.BringToFront()
+                Exit Sub
+            End If
+        Next
+        Me.Cursor = Cursors.WaitCursor
+        Dim frm As New frmMain
+        frm.MdiParent = My.Forms.frmMDI
+        frm.Name = "novA"
+        frm.Text = "novA"
+        frm.SessionButton1.BackColor = System.Drawing.Color.Blue
+        frm.SessionButton1.ForeColor = System.Drawing.Color.White
+        frm.EditButton.BackColor = System.Drawing.Color.Black
+        frm.Show()
+        frm.BringToFront()
+        frm.RefreshTimer.Enabled = True
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub OpenChildTwo(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        For Each chl As Form In My.Forms.frmMDI.MdiChildren
+            If chl.Name = "dvA" Then
+                chl.BringToFront()
+                Exit Sub
+            End If
+        Next
+        Me.Cursor = Cursors.WaitCursor
+        Dim frm As New frmMain
+        frm.MdiParent = My.Forms.frmMDI
+        frm.Name = "dvA"
+        frm.Text = "dvA"
+        frm.SessionButton2.BackColor = System.Drawing.Color.Blue
+        frm.SessionButton2.ForeColor = System.Drawing.Color.White
+        frm.EditButton.BackColor = System.Drawing.Color.Black
+        frm.Show()
+        frm.BringToFront()
+        frm.RefreshTimer.Enabled = True
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub OpenChildThree(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        For Each chl As Form In My.Forms.frmMDI.MdiChildren
+            If chl.Name = "omv" Then
+                chl.BringToFront()
+                Exit Sub
+            End If
+        Next
+        Me.Cursor = Cursors.WaitCursor
+        Dim frm As New frmMain
+        frm.MdiParent = My.Forms.frmMDI
+        frm.Name = "omv"
+        frm.Text = "omv"
+        frm.CancelButton2.BackColor = System.Drawing.Color.Blue
+        frm.CancelButton2.ForeColor = System.Drawing.Color.White
+        frm.EditButton.BackColor = System.Drawing.Color.Black
+        frm.Show()
+        frm.BringToFront()
+        frm.RefreshTimer.Enabled = True
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub OpenChildFour(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        For Each chl As Form In My.Forms.frmMDI.MdiChildren
+            If chl.Name = "piva" Then
+                chl.BringToFront()
+                Exit Sub
+            End If
+        Next
+        Me.Cursor = Cursors.WaitCursor
+        Dim frm As New frmMain
+        frm.MdiParent = My.Forms.frmMDI
+        frm.Name = "piva"
+        frm.Text = "piva"
+        frm.SessionButton4.BackColor = System.Drawing.Color.Blue
+        frm.SessionButton4.ForeColor = System.Drawing.Color.White
+        frm.EditButton.BackColor = System.Drawing.Color.Black
+        frm.Show()
+        frm.BringToFront()
+        frm.RefreshTimer.Enabled = True
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub OpenChildFive(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        For Each chl As Form In My.Forms.frmMDI.MdiChildren
+            If chl.Name = "zlJs" Then
+                chl.BringToFront()
+                Exit Sub
+            End If
+        Next
+        Me.Cursor = Cursors.WaitCursor
+        Dim frm As New frmMain
+        frm.MdiParent = My.Forms.frmMDI
+        frm.Name = "zlJs"
+        frm.Text = "zlJs"
+        frm.GetHoverButton.BackColor = System.Drawing.Color.Blue
+        frm.GetHoverButton.ForeColor = System.Drawing.Color.White
+        frm.EditButton.BackColor = System.Drawing.Color.Black
+        frm.Show()
+        frm.BringToFront()
+        frm.RefreshTimer.Enabled = True
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    ''' <summary>
+    ''' Every window saves the six button captions joined with c1 when it closes. Only the
+    ''' "novA" window also saves FifthSelectorBox and closes the other analysis windows.
+    ''' </summary>
+    Private Sub HandleFormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        Database.WriteParam("Captions", Database.ButtonCaptions(0) & c1 & Database.ButtonCaptions(1) & c1 & Database.ButtonCaptions(2) & c1 & _
+                            Database.ButtonCaptions(3) & c1 & Database.ButtonCaptions(4) & c1 & Database.ButtonCaptions(5))
+
+        Dim frm As Form
+        If Me.Name = "novA" Then
+            Database.WriteParam("DoUmb", FifthSelectorBox.SelectedIndex)
+            ' MdiChildren returns a new array, so closing forms inside this loop does not
+            ' change the collection being iterated.
+            For Each frm In My.Forms.frmMDI.MdiChildren
+                If frm.Name = "novA" Or frm.Name = "dvA" Or frm.Name = "omv" Or _
+                frm.Name = "piva" Or frm.Name = "zlJs" Then
+                    frm.Close()
+                End If
+            Next
+        End If
+
+        GetStatusInfo.ResetDefaults()
+    End Sub
+
+    ''' <summary>
+    ''' Each window consumes only the flag that belongs to its Name and clears it after one run.
+    ''' While FileMenuItem is unchecked the flags stay set, so the analysis runs on the first
+    ''' call after it is checked.
+    ''' </summary>
+    Private Sub RunPendingAnalysis(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Not FileMenuItem.Checked Then Exit Sub
+        If Me.Name = "novA" And Database.DoAnalize Then DoAnalysis() : Database.DoAnalize = False
+        If Me.Name = "dvA" And Database.DoAnalize1 Then DoAnalysis() : Database.DoAnalize1 = False
+        If Me.Name = "omv" And Database.DoAnalize2 Then DoAnalysis() : Database.DoAnalize2 = False
+        If Me.Name = "piva" And Database.DoAnalize3 Then DoAnalysis() : Database.DoAnalize3 = False
+        If Me.Name = "zlJs" And Database.DoAnalize4 Then DoAnalysis() : Database.DoAnalize4 = False
+    End Sub
+
+    Private Sub ShowDropDownMenu(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        ' The point is in this form's client coordinates, just below GroupPanel and at
+        ' DragButton's horizontal offset.
+        Dim p As New Point(Me.GroupPanel.Left + DragButton.Left, Me.GroupPanel.Top + Me.GroupPanel.Height)
+        GroupMenu.Show(Me, p)
+    End Sub
+
+    Private Sub ShowInfoPanel(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SidebarPanel.Parent = Me
+        SidebarPanel.Left = GroupPanel.Left
+        SidebarPanel.Top = GroupPanel.Top + GroupPanel.Height
+        Try
+            SymbolBox.Text = ReportName
+        Catch ex As Exception
+
+        End Try
+        SidebarPanel.Visible = True
+        SidebarPanel.BringToFront()
+        GroupTree.Focus()
+    End Sub
+
+    Private Sub AddTreeNode(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            ' With nothing selected, SelectedNode is Nothing and this line throws; the Catch
+            ' shows the same message.
+            If GroupTree.SelectedNode.Index < 0 Then
+                MsgBox("News selected.", MsgBoxStyle.Information)
+                Exit Sub
+            End If
+            If GroupTree.Nodes.Count = 0 Then
+                MsgBox("No Groups to delete.", MsgBoxStyle.Information)
+                Exit Sub
+            End If
+            EditTreeNode(0, Me.GroupTree.SelectedNode)
+        Catch ex As Exception
+            MsgBox("News selected.", MsgBoxStyle.Information)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Mode 0 adds SymbolBox.Text as a stock under the selected group, or under the selected
+    ''' stock's group, and skips a name that is already there. Any other mode removes the given
+    ''' stock node. Both then store the group's full stock list as a new tblGroups row and
+    ''' refresh _lookupMap.
+    ''' </summary>
+    Private Sub EditTreeNode(ByVal mode As Byte, ByVal node As TreeNode)
+        Dim grCene As String
+        Dim Roditelj As TreeNode
+        Dim PrevNode As TreeNode
+        Dim UDP As String
+        If mode = 0 Then
+            ' Za dodavanje nove grupe
+            If node.Level = 1 Then
+                Roditelj = node.Parent
+            Else
+                Roditelj = node
+            End If
+            For Each nd As TreeNode In Roditelj.Nodes
+                If nd.Text = SymbolBox.Text Then Exit Sub
+            Next
+
+            Roditelj.Nodes.Add(SymbolBox.Text, SymbolBox.Text)
+            PrevNode = Roditelj.LastNode
+        Else
+            ' Parent and PrevNode are read before Remove, because a removed node no longer has
+            ' a parent. Selection later falls back to the previous sibling, which is Nothing
+            ' for the first stock.
+            PrevNode = node.PrevNode
+            Roditelj = node.Parent
+            node.Remove()
+        End If
+
+        grCene = String.Empty
+        If Roditelj.Nodes.Count > 0 Then
+            ' Database.RowIndex is shared state, and this loop leaves it equal to the group's
+            ' node count.
+            For Database.RowIndex = 0 To Roditelj.Nodes.Count - 1
+                grCene &= c2 & Roditelj.Nodes.Item(Database.RowIndex).Text
+            Next
+            ' For stocks A and B the loop builds c2 & "A" & c2 & "B", and Substring(1) drops
+            ' the leading separator. When the group has no stocks left, the list stays empty
+            ' and an empty GroupSet is stored.
+            grCene = grCene.Substring(1)
+            ' A joined list over 254 characters is not stored, which matches the 254 cap in
+            ' LoadFromDatabase.
+            If grCene.Length > 254 Then
+                MsgBox("++ Too many stocks in group.", MsgBoxStyle.Information)
+                Exit Sub
+            End If
+        End If
+        Database.TableInsert("insert into tblGroups (GroupSet, [Group]) values('" & _
+                    grCene.Replace("'", "''") & "', '" & Roditelj.Text.Replace("'", "''") & "')")
+        Try
+            GroupTree.SelectedNode = PrevNode
+            GroupTree.Focus()
+
+            ' The map value is the same list with c5 in place of c2, wrapped in single quotes.
+            ' The indexer adds the key or replaces its value.
+            UDP = "'" & grCene.Replace(c2, c5) & "'"
+            _lookupMap(Roditelj.Text) = UDP
+
+        Catch exx As Exception
+        End Try
+    End Sub
+
+    Private Sub DeleteSelectedNode(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            If GroupTree.SelectedNode.Index < 0 Then
+                MsgBox("News selected.", MsgBoxStyle.Information)
+                Exit Sub
+            End If
+
+            ' A group node deletes every tblGroups row with that group name. A stock node is
+            ' removed through EditTreeNode, and its group is rewritten.
+            If GroupTree.SelectedNode.Level = 0 Then
+                If MsgBox("Delete Group " & GroupTree.SelectedNode.Text & " ??", MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                    Database.TableInsert("delete from tblGroups where [group] ='" & GroupTree.SelectedNode.Text.Replace("'", "''") & "'")
+                    MsgBox("Group removed.", MsgBoxStyle.Information)
+                    ReloadCatalog()
+                    If GroupTree.Nodes.Count > 0 Then GroupTree.SelectedNode = GroupTree.Nodes(0)
+                    Exit Sub
+                End If
+            Else
+                EditTreeNode(1, Me.GroupTree.SelectedNode)
+            End If
+        Catch ex As Exception
+            MsgBox("Please select Group to delete.", MsgBoxStyle.Information)
+        End Try
+    End Sub
+
+    Private Sub FindNodeByInput(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim DiaTitle As String = "Insert new Group Name"
+        Dim DiaPromt As String = "Insert new Group Name"
+        Dim DiaText As String = String.Empty
+        Dim newData As String = InputBox(DiaPromt, DiaTitle, DiaText)
+
+        If newData = "" Then
+            MsgBox(newData & " is not a Name.", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+
+        ' One-character names are dropped without a message.
+        If newData.Length < 2 Then Exit Sub
+        ' Separator characters are removed so the name cannot split the c1/c2 lists. Single
+        ' quotes are removed because the insert below places newData in the SQL literal
+        ' without doubling them. The length check above runs on the text before stripping.
+        newData = newData.Replace(c1, String.Empty).Replace(c2, String.Empty).Replace(c3, String.Empty).Replace("'", String.Empty).Replace(c6, String.Empty)
+        Try
+            Database.TableInsert("insert into tblGroups ([Group], GroupSet) values('" & newData & "', '')")
+            Database.SetConnectionMode(1)
+            ReloadCatalog()
+            Try
+                GroupTree.SelectedNode = GroupTree.Nodes(newData)
+                GroupTree.Focus()
+                Exit Sub
+            Catch exx As Exception
+                Exit Sub
+            End Try
+
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Merges the stock lists of all rows into one c2-joined list. It then replaces the whole
+    ''' table with a single row whose group name is empty and selects that node by the empty
+    ''' key.
+    ''' </summary>
+    Private Sub LoadFromDatabase(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.Cursor = Cursors.WaitCursor
+        Try
+            Database.Reader = Database.OpenReader("select * from tblGroups")
+            If Database.Reader.HasRows Then
+                Dim containerNewGroupSet As String
+                Try
+                    Database.TableInsert("delete * from tblGroups")
+                    Database.SetConnectionMode(1)
+                Catch cas As Exception
+                End Try
+
+                containerNewGroupSet = String.Empty
+                While Database.Reader.Read
+                    containerNewGroupSet &= c2 & Database.Reader.Item("cGroupSet")
+                End While
+                containerNewGroupSet = containerNewGroupSet.Substring(1)
+                ' Truncation keeps whole symbols. After cutting at 254, LastIndexOf(c2) cuts
+                ' back to the last separator, so a symbol split at position 254 is dropped. If
+                ' the first 254 characters hold no c2, LastIndexOf returns -1 and Substring
+                ' throws into the outer Catch.
+                If containerNewGroupSet.Length > 254 Then
+                    containerNewGroupSet = containerNewGroupSet.Substring(0, 254)
+                    Database.RowIndex = containerNewGroupSet.LastIndexOf(c2)
+                    containerNewGroupSet = containerNewGroupSet.Substring(0, Database.RowIndex)
+                End If
+                Database.TableInsert("insert into tblGroups (GroupSet, [Group]) values('" & containerNewGroupSet & "', '')")
+                Database.SetConnectionMode(1)
+                ReloadCatalog()
+                Try
+                    GroupTree.SelectedNode = GroupTree.Nodes("")
+                    GroupTree.Focus()
+                Catch cas As Exception
+                End Try
+            Else
+                MsgBox("No Groups to delete.", MsgBoxStyle.Information)
+            End If
+
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+        End Try
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub ShowSettingsPanel(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.Cursor = Cursors.WaitCursor
+        Me.ResetButton.Enabled = False
+        Me.FooterPanel.Parent = Me.Panel2
+        Me.FooterPanel.Width = Me.HeaderPanel.Width
+        ' Right-aligns the panel: with Panel2 800 wide and HeaderPanel 300 wide, Left is 500.
+        ' Top 1 and Height minus 2 leave a one-pixel margin above and below.
+        Me.FooterPanel.Left = Me.Panel2.Width - Me.FooterPanel.Width
+        Me.FooterPanel.Top = 1
+        Me.FooterPanel.Height = Me.Panel2.Height - 2
+        Me.FooterPanel.Visible = True
+        Me.FooterPanel.BringToFront()
+
+        MinValueBox.Text = 0
+        TextBox8.Text = 30000
+        FirstSelectorBox.SelectedIndex = 0
+        PeriodBox2.SelectedIndex = 0
+        GetFilterComboBox.SelectedIndex = 0
+        ThirteenthSelectorBox.SelectedIndex = 0
+        TenthSelectorBox.SelectedIndex = 0
+        StrikeBox2.SelectedIndex = 0
+        ModeSelectorBox.SelectedIndex = 0
+        SecondSelectorBox.SelectedIndex = 0
+        FourthSelectorBox.SelectedIndex = 0
+        ComboBox3.Text = Me.ResetButton.Tag
+        ' Runs synchronously with the defaults set above, and ResetButton stays disabled until
+        ' it returns.
+        SecondButton.PerformClick()
+        Me.Cursor = Cursors.Default
+        Me.ResetButton.Enabled = True
+    End Sub
+
+    Private Sub ExportToFile(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.Cursor = Cursors.WaitCursor
+        Me.ImportButton.Enabled = False
+        Database.SetCaption(Me.ImportButton, "Reading...")
+        Try
+            Dim oiDA As New OleDb.OleDbDataAdapter("select * from tblGroups", Database.Connection)
+            Dim dtDataTable As New DataTable
+            oiDA.Fill(dtDataTable)
+
+            Database.CommandText = String.Empty
+            For Each Database.CurrentRow In dtDataTable.Rows
+                Database.CommandText &= c1 & Database.CurrentRow("GroupSet") & c1 & Database.CurrentRow("Group")
+            Next
+            oiDA.Dispose()
+            dtDataTable.Dispose()
+            ' With no rows, CommandText is empty and Substring(1) throws into the outer Catch.
+            Database.CommandText = Database.CommandText.Substring(1)
+
+            ' For rows (S1, G1) and (S2, G2) the text becomes "[GroupSet]S1" & c1 & "G1" & c1
+            ' & "S2" & c1 & "G2[End]".
+            Database.CommandText = "[GroupSet]" & Database.CommandText & "[End]"
+            Database.SetCaption(Me.ImportButton, "tempCreat")
+            Dim NazSprem As String = Database.ExportName & ".txt"
+            File.WriteAllText(Database.DataFolder & NazSprem, Database.CommandText)
+
+            Try
+                Dim dwTekst As String = Database.GetConfigValue("GroupSet")
+                ' Any config reply other than "OK" becomes the error message shown below.
+                If dwTekst <> "OK" Then
+                    Throw New Exception(dwTekst)
+                End If
+                Database.SetCaption(Me.ImportButton, "Creating...")
+                Database.TransferFile(NazSprem)
+                Database.SetCaption(Me.ImportButton, "Tranfering...")
+                Database.SetConnectionMode(4)
+                Dim df As String = Database.ExecuteCommand("exec ReadUDP_txt " & Database.ExportName, String.Empty, True, String.Empty, True)
+                ' The transfer counts as done only when the reply contains "UDP_RECEIVED".
+                If df.IndexOf("UDP_RECEIVED") = -1 Then Throw New Exception("UDPstring was not received by IB." & Database.Separator & "Check port and IP address.")
+
+                MsgBox("GroupSet data successfuly received in IB.", MsgBoxStyle.Information)
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
+            End Try
+
+            ' Reached both after success and after errors caught by the inner Catch.
+            Me.Cursor = Cursors.Default
+            Me.ImportButton.Enabled = True
+            Database.SetCaption(Me.ImportButton, "Create" & Database.Separator & "Group")
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+        End Try
+    End Sub
+
+    Private Sub UpdateSelectionInfo(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs)
+        If e.Node.Level = 0 Then
+            Me.BrowseButton.Text = c3 & Database.Separator & e.Node.Text
+            Me.ResetButton.Text = c4 & Database.Separator & e.Node.Text
+            ' Tag holds the group name whether a group or one of its stocks is selected;
+            ' ShowSettingsPanel copies it into ComboBox3.
+            Me.ResetButton.Tag = e.Node.Text
+            Me.CountLabel.Text = "Group: " & e.Node.Text & " (" & e.Node.Nodes.Count & ") stocks"
+        ElseIf e.Node.Level = 1 Then
+            Me.BrowseButton.Text = c3 & Database.Separator & e.Node.Text
+            Me.CountLabel.Text = "Group: " & e.Node.Parent.Text & " (" & e.Node.Parent.Nodes.Count & ") stocks"
+            Me.ResetButton.Text = c4 & Database.Separator & e.Node.Parent.Text
+            Me.ResetButton.Tag = e.Node.Parent.Text
+        End If
+    End Sub
+
+    Private Sub HideInfoPanel(ByVal sender As Object, ByVal e As System.EventArgs)
+        Me.SidebarPanel.Visible = False
+    End Sub
+
+    Private Sub ToggleTooltipMode(ByVal sender As Object, ByVal e As System.EventArgs)
+        If Not EnableCheck.Checked Then
+            ' Unchecking moves the panel off-screen; checking does not bring it back here.
+            Panel2.Left = -600
+        End If
+        If EnableCheck.Checked Then
+            EnableCheck.Text = "Hide"
+            HintToolTip.SetToolTip(CType(sender, Control), "Hide the group panel")
+        Else
+            EnableCheck.Text = "Show"
+            HintToolTip.SetToolTip(CType(sender, Control), "Show the group panel")
+        End If
+    End Sub
+
+    Private Sub ShowTipAboveControl(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' Centres the label over the sender. For example, GroupPanel.Left 10, sender.Left 40,
+        ' sender.Width 30 and label width 60 give 10 + 40 + 15 - 30 = 35. sender is
+        ' late-bound, so it must expose Left and Width.
+        GetPrimaryLabel.Left = CInt(GroupPanel.Left + sender.Left + sender.Width / 2 - GetPrimaryLabel.Width / 2)
+        GetPrimaryLabel.Top = GroupPanel.Top - GetPrimaryLabel.Height
+        ' Caption indexes 0 to 5 follow the same order as the captions saved in
+        ' HandleFormClosing.
+        If sender Is EditButton Then
+            GetPrimaryLabel.Text = Database.ButtonCaptions(0)
+        ElseIf sender Is SessionButton1 Then
+            GetPrimaryLabel.Text = Database.ButtonCaptions(1)
+        ElseIf sender Is SessionButton2 Then
+            GetPrimaryLabel.Text = Database.ButtonCaptions(2)
+        ElseIf sender Is CancelButton2 Then
+            GetPrimaryLabel.Text = Database.ButtonCaptions(3)
+        ElseIf sender Is SessionButton4 Then
+            GetPrimaryLabel.Text = Database.ButtonCaptions(4)
+        ElseIf sender Is GetHoverButton Then
+            GetPrimaryLabel.Text = Database.ButtonCaptions(5)
+        End If
+        GetPrimaryLabel.Visible = True
+    End Sub
+
+    Private Sub HideTipLabel(ByVal sender As Object, ByVal e As System.EventArgs)
+        GetPrimaryLabel.Visible = False
+    End Sub
+
+    Private Sub OpenLinkInBrowser(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        Process.Start("http://www.stockviewer.example/viewer/" & Me.GetHelpLinkLabel.Text)
+    End Sub
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents c25Button As System.Windows.Forms.Button
+    Friend WithEvents c24Button As System.Windows.Forms.Button
+    Friend WithEvents c23Button As System.Windows.Forms.Button
+    Friend WithEvents c16Button As System.Windows.Forms.Button
+    Friend WithEvents c3Button As System.Windows.Forms.Button
+    Friend WithEvents optionButton As System.Windows.Forms.Button
+    Friend WithEvents contextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents normalMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents gridMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents chartMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents separator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents colSeqMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents separator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents fontMainMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents separator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents printMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fontDialog As System.Windows.Forms.FontDialog
+    Friend WithEvents fontDefaultMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smallMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fontMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents column21 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents column20 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents sortMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents separator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tgPriceMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tgVolMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tlPriceMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tlVolMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents clickSortMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents moreButton As System.Windows.Forms.Button
+    Friend WithEvents scripOption As System.Windows.Forms.RadioButton
+    Friend WithEvents panel1 As System.Windows.Forms.Panel
+    Friend WithEvents lclNameColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lclDateColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lclLtpColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lclHighColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lclLowColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lclVolColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lclTradeColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lclCVolColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lclCTradeColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lclTotVolColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lclTotTradeColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents intraOption As System.Windows.Forms.RadioButton
+    Friend WithEvents tickBox As System.Windows.Forms.ComboBox
+    Friend WithEvents c0Button As System.Windows.Forms.Button
+    Friend WithEvents c12Button As System.Windows.Forms.Button
+    Friend WithEvents c7Button As System.Windows.Forms.Button
+    Friend WithEvents c6Button As System.Windows.Forms.Button
+    Friend WithEvents c26Button As System.Windows.Forms.Button
+End Class

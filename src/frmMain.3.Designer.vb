@@ -1,0 +1,53 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents a5Button As System.Windows.Forms.Button
+    Friend WithEvents a4Button As System.Windows.Forms.Button
+    Friend WithEvents a3Button As System.Windows.Forms.Button
+    Friend WithEvents a2Button As System.Windows.Forms.Button
+    Friend WithEvents a1Button As System.Windows.Forms.Button
+    Friend WithEvents irefTimer As System.Windows.Forms.Timer
+    Friend WithEvents dTextLabel As System.Windows.Forms.Label
+    Friend WithEvents hScroll As System.Windows.Forms.HScrollBar
+    Friend WithEvents chErrLabel As System.Windows.Forms.Label
+    Friend WithEvents printGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents column9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents column10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents column11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents column12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents column13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents searchButton As System.Windows.Forms.Button
+    Friend WithEvents newsButton As System.Windows.Forms.Button
+    Friend WithEvents fundButton As System.Windows.Forms.Button
+    Friend WithEvents fundPanel As System.Windows.Forms.Panel
+    Friend WithEvents findPanel As System.Windows.Forms.Panel
+    Friend WithEvents intraRefMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents c2Button As System.Windows.Forms.Button
+    Friend WithEvents newsPanel As System.Windows.Forms.Panel
+    Friend WithEvents newsGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents column14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents postDateColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents recordLink As System.Windows.Forms.LinkLabel
+    Friend WithEvents agmLink As System.Windows.Forms.LinkLabel
+    Friend WithEvents favButton As System.Windows.Forms.Button
+    Friend WithEvents favPanel As System.Windows.Forms.Panel
+    Friend WithEvents favTree As System.Windows.Forms.TreeView
+    Friend WithEvents syncButton As System.Windows.Forms.Button
+    Friend WithEvents addButton As System.Windows.Forms.Button
+    Friend WithEvents removeButton As System.Windows.Forms.Button
+    Friend WithEvents groupLabel As System.Windows.Forms.Label
+    Friend WithEvents newButton As System.Windows.Forms.Button
+    Friend WithEvents applyButton As System.Windows.Forms.Button
+    Friend WithEvents hideButton As System.Windows.Forms.Button
+    Friend WithEvents portButton As System.Windows.Forms.Button
+    Friend WithEvents c18Button As System.Windows.Forms.Button
+    Friend WithEvents c17Button As System.Windows.Forms.Button
+    Friend WithEvents c19Button As System.Windows.Forms.Button
+    Friend WithEvents toolPanel As System.Windows.Forms.Panel
+    Friend WithEvents adjustPanel As System.Windows.Forms.Panel
+    Friend WithEvents adjustOption As System.Windows.Forms.RadioButton
+    Friend WithEvents actualOption As System.Windows.Forms.RadioButton
+    Friend WithEvents eodPanel As System.Windows.Forms.Panel
+    Friend WithEvents eodOption As System.Windows.Forms.RadioButton
+    Friend WithEvents openCheck As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,57 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MainResultsGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents MainTabs As System.Windows.Forms.TabControl
+    Friend WithEvents SecondaryGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents FirstLinkLabel As System.Windows.Forms.LinkLabel
+    Friend WithEvents SecondLinkLabel As System.Windows.Forms.LinkLabel
+    Friend WithEvents ThirdLinkLabel As System.Windows.Forms.LinkLabel
+    Friend WithEvents FirstInputBox As System.Windows.Forms.TextBox
+    Friend WithEvents FirstCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents SecondInputBox As System.Windows.Forms.TextBox
+    Friend WithEvents FirstSelectorBox As System.Windows.Forms.ComboBox
+    Friend WithEvents ThirdInputBox As System.Windows.Forms.TextBox
+    Friend WithEvents SecondCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents ThirdCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents FourthCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents SecondSelectorBox As System.Windows.Forms.ComboBox
+    Friend WithEvents ThirdSelectorBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents FourthSelectorBox As System.Windows.Forms.ComboBox
+    Friend WithEvents SixthCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents SeventhCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents FourthInputBox As System.Windows.Forms.TextBox
+    Friend WithEvents FifthSelectorBox As System.Windows.Forms.ComboBox
+    Friend WithEvents ThirdGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents EighthCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents FirstTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents FifthInputBox As System.Windows.Forms.TextBox
+    Friend WithEvents SixthInputBox As System.Windows.Forms.TextBox
+    Friend WithEvents SixthSelectorBox As System.Windows.Forms.ComboBox
+    Friend WithEvents SeventhSelectorBox As System.Windows.Forms.ComboBox
+    Friend WithEvents EighthSelectorBox As System.Windows.Forms.ComboBox
+    Friend WithEvents NinthCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents TenthCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents PriceBandLabel As System.Windows.Forms.Label
+    Friend WithEvents ChartTypeLabel As System.Windows.Forms.Label
+    Friend WithEvents MainCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents FirstRadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents SecondRadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents ThirdRadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents SecondTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents NinthSelectorBox As System.Windows.Forms.ComboBox
+    Friend WithEvents TenthSelectorBox As System.Windows.Forms.ComboBox
+    Friend WithEvents EleventhSelectorBox As System.Windows.Forms.ComboBox
+    Friend WithEvents ThirteenthCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents TwelfthSelectorBox As System.Windows.Forms.ComboBox
+    Friend WithEvents FourteenthCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents ThirteenthSelectorBox As System.Windows.Forms.ComboBox
+    Friend WithEvents FourteenthSelectorBox As System.Windows.Forms.ComboBox
+    Friend WithEvents MaxLotBox As System.Windows.Forms.ComboBox
+    Friend WithEvents FourthRadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents FirstButton As System.Windows.Forms.Button
+    Friend WithEvents SecondButton As System.Windows.Forms.Button
+    Friend WithEvents ThirdButton As System.Windows.Forms.Button
+    Friend WithEvents ExitButton As System.Windows.Forms.Button
+End Class
