@@ -26,6 +26,64 @@ Partial Public NotInheritable Class DataGridPrinter
         printFont = dg.Font
     End Sub
 
+    Private titleText As String = String.Empty
+    Private showPageNumbers As Boolean = False
+
+    Public Sub SetTitleColor(ByVal value As Color)
+        printColor = value
+    End Sub
+
+    Public Sub SetTitleFont(ByVal value As Font)
+        printFont = value
+    End Sub
+
+    ''' <summary>
+    ''' Columns share the page width in proportion to their widths on screen.
+    ''' </summary>
+    Public Sub UseProportionalColumns()
+        fitToPageWidth = True
+    End Sub
+
+    Public Sub SetTitle(ByVal value As String)
+        titleText = value
+    End Sub
+
+    ''' <summary>
+    ''' The line printed at the foot of each page.
+    ''' </summary>
+    Public Sub SetSubtitle(ByVal value As String)
+        footerText = value
+    End Sub
+
+    Public Sub SetPageNumbers(ByVal value As Boolean)
+        showPageNumbers = value
+    End Sub
+
+    ''' <summary>
+    ''' Lays the grid out and prints it, to the preview or the printer as the action says.
+    ''' </summary>
+    Public Sub Print(ByVal action As PrintAction)
+        mDoc = New PrintDocument()
+        mDoc.DocumentName = titleText
+        printState = New GridPrintState(grid, mDoc, fitToPageWidth, fitAllRowsOnPage, footerText, printFont, printColor, showColumnHeaders, useColumnHeadersColor, If(showPageNumbers, pageText, Nothing))
+        printState.Title = titleText
+        If action = PrintAction.PrintToPreview Then
+            previewDialog = New PrintPreviewDialog()
+            previewDialog.Document = mDoc
+            previewDialog.ShowDialog()
+        Else
+            mDoc.Print()
+        End If
+    End Sub
+
+    Private Sub mDoc_BeginPrint(ByVal sender As Object, ByVal e As PrintEventArgs) Handles mDoc.BeginPrint
+        printState.Restart()
+    End Sub
+
+    Private Sub mDoc_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles mDoc.PrintPage
+        e.HasMorePages = printState.DrawPage(e.Graphics)
+    End Sub
+
     Partial Public NotInheritable Class GridPrintState
         Private dataGrid As DataGridView
         Private printDoc As PrintDocument
@@ -103,5 +161,116 @@ Partial Public NotInheritable Class DataGridPrinter
             rowIndex = 0
             PrepareLayout()
         End Sub
+
+        Public Title As String = String.Empty
+
+        ''' <summary>
+        ''' Measures the columns and splits them into groups that fit the page width; with fitWidth
+        ''' the columns are scaled to the width and form one group.
+        ''' </summary>
+        Private Sub PrepareLayout()
+            Dim g As Graphics = dataGrid.CreateGraphics()
+            Dim available As Single = pageWidth - leftMargin - rightMargin
+            headerHeight = 0
+            rowHeight = textFont.GetHeight(g) + 4
+            totalWidth = 0
+            columnWidths.Clear()
+            For Each col As DataGridViewColumn In dataGrid.Columns
+                Dim w As Single = 0
+                If col.Visible Then
+                    w = Math.Max(col.Width, g.MeasureString(col.HeaderText, textFont).Width + 4)
+                    headerHeight = Math.Max(headerHeight, g.MeasureString(col.HeaderText, textFont, CInt(w)).Height + 4)
+                End If
+                columnWidths.Add(w)
+                totalWidth += w
+            Next
+            g.Dispose()
+            If fitWidth AndAlso totalWidth > 0 Then
+                For i As Integer = 0 To columnWidths.Count - 1
+                    columnWidths(i) *= available / totalWidth
+                Next
+                totalWidth = available
+            End If
+            columnGroups.Clear()
+            groupWidths.Clear()
+            Dim group As New List(Of Integer)
+            Dim width As Single = 0
+            For i As Integer = 0 To columnWidths.Count - 1
+                If columnWidths(i) = 0 Then Continue For
+                If group.Count > 0 AndAlso width + columnWidths(i) > available + 0.5 Then
+                    columnGroups.Add(group.ToArray())
+                    groupWidths.Add(width)
+                    group.Clear()
+                    width = 0
+                End If
+                group.Add(i)
+                width += columnWidths(i)
+            Next
+            columnGroups.Add(group.ToArray())
+            groupWidths.Add(width)
+            Restart()
+        End Sub
+
+        Public Sub Restart()
+            rowIndex = 0
+            pageNumber = 0
+            groupIndex = 0
+            firstPage = True
+        End Sub
+
+        ''' <summary>
+        ''' Draws one page: the title on the first page, the column headers, the rows that fit and
+        ''' the footer with the page label. Each column group prints all rows before the next group
+        ''' starts. Returns whether more pages follow.
+        ''' </summary>
+        Public Function DrawPage(ByVal g As Graphics) As Boolean
+            pageNumber += 1
+            Dim y As Single = topMargin
+            Dim brush As New SolidBrush(textColor)
+            If firstPage AndAlso Title <> String.Empty Then
+                g.DrawString(Title, textFont, brush, leftMargin, y)
+                y += g.MeasureString(Title, textFont).Height + 4
+            End If
+            firstPage = False
+            Dim columns() As Integer = columnGroups(groupIndex)
+            Dim x As Single
+            If showHeaders Then
+                x = leftMargin
+                For Each c As Integer In columns
+                    If useHeaderColor Then g.FillRectangle(New SolidBrush(dataGrid.ColumnHeadersDefaultCellStyle.BackColor), x, y, columnWidths(c), headerHeight)
+                    g.DrawRectangle(Pens.Black, x, y, columnWidths(c), headerHeight)
+                    g.DrawString(dataGrid.Columns(c).HeaderText, textFont, brush, New RectangleF(x, y, columnWidths(c), headerHeight))
+                    x += columnWidths(c)
+                Next
+                y += headerHeight
+            End If
+            Dim bottom As Single = pageHeight - bottomMargin - rowHeight
+            Dim printed As Integer = 0
+            While rowIndex < dataGrid.Rows.Count
+                Dim row As DataGridViewRow = dataGrid.Rows(rowIndex)
+                If Not row.IsNewRow Then
+                    If y + rowHeight > bottom AndAlso printed > 0 AndAlso Not fitAllRows Then Exit While
+                    x = leftMargin
+                    For Each c As Integer In columns
+                        g.DrawRectangle(Pens.Black, x, y, columnWidths(c), rowHeight)
+                        g.DrawString(CStr(String.Empty & row.Cells(c).FormattedValue), textFont, brush, New RectangleF(x, y, columnWidths(c), rowHeight))
+                        x += columnWidths(c)
+                    Next
+                    y += rowHeight
+                    printed += 1
+                End If
+                rowIndex += 1
+            End While
+            Dim foot As String = footerText
+            If pageLabel IsNot Nothing Then foot = Trim(foot & "  " & pageLabel & " " & pageNumber)
+            g.DrawString(foot, textFont, brush, leftMargin, pageHeight - bottomMargin)
+            If rowIndex < dataGrid.Rows.Count Then Return True
+            If groupIndex < columnGroups.Count - 1 Then
+                groupIndex += 1
+                rowIndex = 0
+                Return True
+            End If
+            Return False
+        End Function
     End Class
 End Class

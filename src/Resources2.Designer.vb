@@ -1,9 +1,11 @@
+Namespace Global
+
 '''<summary>
 '''  A strongly-typed resource class.
 '''</summary>
 <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
  Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "2.0.0.0")> _
-Public NotInheritable Class Resources2
+Public NotInheritable Class ImageResources
 
     Private Shared resourceMan As Global.System.Resources.ResourceManager
 
@@ -13,3 +15,5 @@ Public NotInheritable Class Resources2
         MyBase.New()
     End Sub
 End Class
+
+End Namespace

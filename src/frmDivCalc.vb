@@ -193,8 +193,8 @@ Public Class frmDivCalc
     End Sub
 
     Private Sub frmDivCalc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Database.GetData(cmbCNam, Database.Connection, "cname", False, False)
-        txtCom.Text = Val("" & Database.GetData("rate", "commission", "where id=1"))
+        Database.FillComboBox(cmbCNam, Database.Connection, "cname", False, False)
+        txtCom.Text = Val("" & Database.FtchRcd("rate", "commission", "where id=1"))
         ' This fires cmbCNam_SelectedIndexChanged, which fills lblFV, txtLTP and miDay. An empty
         ' list throws here.
         cmbCNam.SelectedIndex = 0
@@ -202,8 +202,8 @@ Public Class frmDivCalc
 
     Private Sub cmbCNam_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCNam.SelectedIndexChanged
         ' Apostrophes are doubled so a name containing one stays inside the SQL string literal.
-        lblFV.Text = Database.GetData("FV", "company", "where cname='" & cmbCNam.Text.Replace("'", "''") & "'")
-        txtLTP.Text = Format(Val(Database.GetData("ltp", "syreren", "where cname='" & cmbCNam.Text.Replace("'", "''") & _
+        lblFV.Text = Database.FtchRcd("FV", "company", "where cname='" & cmbCNam.Text.Replace("'", "''") & "'")
+        txtLTP.Text = Format(Val(Database.FtchRcd("ltp", "syreren", "where cname='" & cmbCNam.Text.Replace("'", "''") & _
                                  "' And Date=(select max(date) from syreren where cname='" & cmbCNam.Text.Replace("'", "''") & "')")), "#,##0.00")
         txtAmount.Text = String.Empty
         txtRate.Text = String.Empty
@@ -254,7 +254,7 @@ Public Class frmDivCalc
     End Sub
 
     Private Sub txtAmount_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAmount.KeyPress
-        Database.IntegerKey(e)
+        Database.NumbersOnly(e)
     End Sub
 
     Private Sub TextBox_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtRate.KeyPress, txtCash.KeyPress, txtStock.KeyPress, txtURt.KeyPress, txtLRt.KeyPress, txtTax.KeyPress, txtPrem.KeyPress, txtLTP.KeyPress, txtCom.KeyPress

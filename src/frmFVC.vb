@@ -27,29 +27,29 @@ Public Class frmFVC
         Scrip4ComboBox.Items.Clear()
 
         ' All four lists get the same PSN names, sorted by NNam.
-        cs = dy(CS1 & msql & "Select NNam from PSN ORDER BY NNam" & CS2)
+        Reader = dy(CS1 & msql & "Select NNam from PSN ORDER BY NNam" & CS2)
 
-        While cs.Read()
-            ScripComboBox.Items.Add(cs(0))
-            Scrip2ComboBox.Items.Add(cs(0))
-            Scrip3ComboBox.Items.Add(cs(0))
-            Scrip4ComboBox.Items.Add(cs(0))
+        While Reader.Read()
+            ScripComboBox.Items.Add(Reader(0))
+            Scrip2ComboBox.Items.Add(Reader(0))
+            Scrip3ComboBox.Items.Add(Reader(0))
+            Scrip4ComboBox.Items.Add(Reader(0))
         End While
 
-        ' cs is shared with the other handlers, so it is closed before any of them opens it again.
-        cs.Close()
+        ' Reader is shared with the other handlers, so it is closed before any of them opens it again.
+        Reader.Close()
         goLoadInProgress = False
         EntryDatePicker.Value = Today
     End Sub
     Private Sub ScripComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScripComboBox.SelectedIndexChanged
         ' Ignores selection changes raised while Load is filling the lists.
         If goLoadInProgress = True Then Exit Sub
-        cs = dy(CS1 & msql & "Select FV From PFV Where Scrip_Name=('" & SqlText(ScripComboBox.Text) & "')" & CS2)
-        cs.Read()
+        Reader = dy(CS1 & msql & "Select FV From PFV Where Scrip_Name=('" & SqlText(ScripComboBox.Text) & "')" & CS2)
+        Reader.Read()
         CurrentFileValueBox.Text = 100
-        MonthlyLimitBox.Text = cs("FV")
+        MonthlyLimitBox.Text = Reader("FV")
 
-        cs.Close()
+        Reader.Close()
     End Sub
 
     Private Sub ExitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitButton.Click
@@ -87,7 +87,7 @@ Public Class frmFVC
         If MsgBox("Are you sure to add/update this scheme to FaceValue for quantity:" & Separator & Separator & "Apply this Scheme?" & dt, MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.No Then
             Exit Sub
         Else
-            crl("Insert Into PFV(Scrip_Name,FV,ML) VALUES('" & Val(NewFileValueBox.Text) & "','" & Val(MonthlyLimitBox.Text) & "','" & SqlText(ScripComboBox.Text) & "')" & CS2)
+            crl("Insert Into PFV(FV,ML,Scrip_Name) VALUES('" & Val(NewFileValueBox.Text) & "','" & Val(MonthlyLimitBox.Text) & "','" & SqlText(ScripComboBox.Text) & "')" & CS2)
             crl("Insert Into PDL(Old,New_,Rate,ChngDate,Scrip_Name,Type) VALUES('" & dFRate & "" & dFRate & "" & dFRate & "" & dFRate & "" & dFRate & "" & dFRate & "','" & SqlText(ScripComboBox.Text) & "" & Format(EntryDatePicker.Value, "dd-MMM-yyyy") & "")
 
             crl("Insert Into PChng(Old,New_,Rate,FVC,ChngDate,Scrip_Name) VALUES('" & dFRate & "" & dFRate & "" & dFRate & "" & dFRate & "" & dFRate & "','" & SqlText(ScripComboBox.Text) & "" & Format(EntryDatePicker.Value, "dd-MMM-yyyy") & "")
@@ -102,7 +102,7 @@ Public Class frmFVC
     ''' One handler serves all three numeric boxes.
     ''' </summary>
     Private Sub CurrentFileValueBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CurrentFileValueBox.KeyPress, NewFileValueBox.KeyPress, MonthlyLimitBox.KeyPress
-        dz(e)
+        NumbersOnly(e)
     End Sub
 
     Private Sub NameChangeButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NameChangeButton.Click

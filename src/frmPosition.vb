@@ -4,17 +4,17 @@ Public Class frmPosition
         ' Suppresses the lookup while the list fills; index 0 is set after the flag clears so the
         ' first scrip's price loads.
         BlockEvent = True
-        Database.FillCombo(ScripComboBox, Database.Connection, "SCRIP_NAME ", False, False)
+        Database.FillComboBox(ScripComboBox, Database.Connection, "SCRIP_NAME ", False, False)
         BlockEvent = False
         If ScripComboBox.Items.Count > 0 Then ScripComboBox.SelectedIndex = 0
     End Sub
 
     Private Sub ScripComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScripComboBox.SelectedIndexChanged
         If BlockEvent = True Then Exit Sub
-        Database.dr = Database.FillReader("SELECT LOT FROM TB_SCRIP WHERE SCRIP_NAME = '" & Replace(ScripComboBox.Text, "'", "''") & "' ")
-        Database.dr.Read()
-        PriceTextBox.Text = Database.dr("LOT")
-        Database.dr.Close()
+        Database.Reader = Database.dy("SELECT LOT FROM TB_SCRIP WHERE SCRIP_NAME = '" & Replace(ScripComboBox.Text, "'", "''") & "' ")
+        Database.Reader.Read()
+        PriceTextBox.Text = Database.Reader("LOT")
+        Database.Reader.Close()
     End Sub
 
     Private Sub ExitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitButton.Click
@@ -56,6 +56,6 @@ Public Class frmPosition
     End Sub
 
     Private Sub Txt_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles PriceTextBox.KeyPress, TakeProfitTextBox.KeyPress, StopTextBox.KeyPress, RiskTextBox.KeyPress
-        Database.ValAppendText(e)
+        Database.NumberKey(e)
     End Sub
 End Class

@@ -3,16 +3,16 @@ Public Class frmTCalc
     Dim DTPrice As New DataTable
 
     Private Sub VC(ByVal sender As Object, ByVal e As System.EventArgs) Handles SellRateBox.GotFocus, BuyRateBox.GotFocus, BuyQuantityBox.GotFocus, InvestmentBox.GotFocus, LastTradePriceBox.GotFocus, LotBox.GotFocus, SecondValueBox.GotFocus, FirstValueBox.GotFocus, SellQuantityBox.GotFocus
-        ' The sender is typed as Object, so this call is resolved at run time.
-        sender.ResetForm_GotFocus()
+        ' Entering a box selects its text, so typing replaces it.
+        sender.SelectAll()
     End Sub
 
     Private Sub VC(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SellRateBox.KeyPress, BuyRateBox.KeyPress, CommissionBox.KeyPress, LastTradePriceBox.KeyPress, SecondValueBox.KeyPress, FirstValueBox.KeyPress
-        Database.ValidateNumeric(e)
+        Database.NumberKey(e)
     End Sub
 
     Private Sub VND(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles BuyQuantityBox.KeyPress, InvestmentBox.KeyPress, LotBox.KeyPress, SellQuantityBox.KeyPress
-        Database.ValidateNumeric_Decimal(e)
+        Database.NumbersOnly(e)
     End Sub
 
     ''' <summary>
@@ -25,8 +25,8 @@ Public Class frmTCalc
         Dim LTP As Double
 
         AmntInv = Val(InvestmentBox.Text)
-        BuyBalanceBox.Text = Format(AmntInv - Val(BuyTotalBox.Text), "N2")
-        SellBalanceBox.Text = Format(AmntInv + Val(ProfitBox.Text), "N2")
+        BuyBalanceBox.Text = Format(AmntInv - Val(BuyTotalBox.Text), "F2")
+        SellBalanceBox.Text = Format(AmntInv + Val(ProfitBox.Text), "F2")
 
         ' A blank or non-numeric commission is written back as "0", so later reads of the box
         ' always parse to a number.
@@ -77,9 +77,9 @@ Public Class frmTCalc
                     AmntLots += AmntComm
 
                     LastQuantityBox.Text = NoOfLots
-                    LastKeyBox.Text = Format(AmntLots, "N2")
-                    LastBrokerageBox.Text = Format(AmntComm, "N2")
-                    LastBalanceBox.Text = Format(AmntInv - AmntLots, "N2")
+                    LastKeyBox.Text = Format(AmntLots, "F2")
+                    LastBrokerageBox.Text = Format(AmntComm, "F2")
+                    LastBalanceBox.Text = Format(AmntInv - AmntLots, "F2")
 
                 End If
             End If
@@ -150,7 +150,7 @@ Public Class frmTCalc
             ResultBox.Text = Val(FirstValueBox.Text) * Val(SecondValueBox.Text)
         ElseIf sender Is DivideButton Then
             ' Double division by zero does not throw, so it yields infinity or NaN.
-            ResultBox.Text = Format(Val(FirstValueBox.Text) / Val(SecondValueBox.Text), "N2")
+            ResultBox.Text = Format(Val(FirstValueBox.Text) / Val(SecondValueBox.Text), "F2")
         End If
     End Sub
 
@@ -216,32 +216,32 @@ Public Class frmTCalc
         ' 150 = 11.00.
         NQt = (Val(BuyQuantityBox.Text) * Val(BuyRateBox.Text) + Val(TotalBoughtBox.Text) * Val(BoughtAverageBox.Text)) / (Val(BuyQuantityBox.Text) + Val(TotalBoughtBox.Text))
         TotalBoughtBox.Text = Val(TotalBoughtBox.Text) + Val(BuyQuantityBox.Text)
-        BoughtAverageBox.Text = Format(NQt, "N2")
+        BoughtAverageBox.Text = Format(NQt, "F2")
 
         ' When the box is checked, brokerage is set to zero and the average rate equals the plain
         ' average.
         If BrokerageOneCheck.Checked Then
 
             BuyBrokerageBox.Text = 0
-            BuyTotalBox.Text = Format(Val(TotalBoughtBox.Text) * Val(BoughtAverageBox.Text), "N2")
-            AvgBuyRateBox.Text = Format(Val(BoughtAverageBox.Text), "N2")
+            BuyTotalBox.Text = Format(Val(TotalBoughtBox.Text) * Val(BoughtAverageBox.Text), "F2")
+            AvgBuyRateBox.Text = Format(Val(BoughtAverageBox.Text), "F2")
 
         Else
 
-            BuyBrokerageBox.Text = Format(Val(TotalBoughtBox.Text) * Val(BoughtAverageBox.Text) * PerR, "N2")
-            BuyTotalBox.Text = Format(Val(TotalBoughtBox.Text) * Val(BoughtAverageBox.Text) + Val(BuyBrokerageBox.Text), "N2")
+            BuyBrokerageBox.Text = Format(Val(TotalBoughtBox.Text) * Val(BoughtAverageBox.Text) * PerR, "F2")
+            BuyTotalBox.Text = Format(Val(TotalBoughtBox.Text) * Val(BoughtAverageBox.Text) + Val(BuyBrokerageBox.Text), "F2")
             ' For example, 150 shares at 11.00 with 1% commission costs 1650 + 16.50 = 1666.50,
             ' which is 11.11 per share.
-            AvgBuyRateBox.Text = Format(Val(BuyTotalBox.Text) / Val(TotalBoughtBox.Text), "N2")
+            AvgBuyRateBox.Text = Format(Val(BuyTotalBox.Text) / Val(TotalBoughtBox.Text), "F2")
 
         End If
 
         ' The commission is added again on top of an average that already includes the buy
         ' commission. For example, 100.50 at 0.5% gives 101.00.
-        BuyBreakEvenBox.Text = Format(Val(AvgBuyRateBox.Text) + Val(AvgBuyRateBox.Text) * PerR, "N2")
-        BuyBalanceBox.Text = Format(AmntA - Val(BuyTotalBox.Text), "N2")
-        ProfitBox.Text = Format(Val(SellTotalBox.Text) - Val(BuyTotalBox.Text), "N2")
-        SellBalanceBox.Text = Format(AmntA + Val(ProfitBox.Text), "N2")
+        BuyBreakEvenBox.Text = Format(Val(AvgBuyRateBox.Text) + Val(AvgBuyRateBox.Text) * PerR, "F2")
+        BuyBalanceBox.Text = Format(AmntA - Val(BuyTotalBox.Text), "F2")
+        ProfitBox.Text = Format(Val(SellTotalBox.Text) - Val(BuyTotalBox.Text), "F2")
+        SellBalanceBox.Text = Format(AmntA + Val(ProfitBox.Text), "F2")
 
         If Val(ProfitBox.Text) >= 0 Then
             ProfitBox.BackColor = Color.Green
@@ -284,25 +284,25 @@ Public Class frmTCalc
         ' them.
         SRate = (Val(SellQuantityBox.Text) * Val(SellRateBox.Text) + Val(TotalSoldBox.Text) * Val(SoldAverageBox.Text)) / (Val(SellQuantityBox.Text) + Val(TotalSoldBox.Text))
         TotalSoldBox.Text = Val(TotalSoldBox.Text) + Val(SellQuantityBox.Text)
-        SoldAverageBox.Text = Format(SRate, "N2")
+        SoldAverageBox.Text = Format(SRate, "F2")
 
         If BrokerageTwoCheck.Checked Then
 
             SellBrokerageBox.Text = 0
-            SellTotalBox.Text = Format(Val(TotalSoldBox.Text) * Val(SoldAverageBox.Text), "N2")
-            AvgSellRateBox.Text = Format(Val(SoldAverageBox.Text), "N2")
+            SellTotalBox.Text = Format(Val(TotalSoldBox.Text) * Val(SoldAverageBox.Text), "F2")
+            AvgSellRateBox.Text = Format(Val(SoldAverageBox.Text), "F2")
 
         Else
 
-            SellBrokerageBox.Text = Format(Val(TotalSoldBox.Text) * Val(SoldAverageBox.Text) * PerR, "N2")
+            SellBrokerageBox.Text = Format(Val(TotalSoldBox.Text) * Val(SoldAverageBox.Text) * PerR, "F2")
             ' The sell total is net of commission, so the profit on 1423 is net on both sides.
-            SellTotalBox.Text = Format(Val(TotalSoldBox.Text) * Val(SoldAverageBox.Text) - Val(SellBrokerageBox.Text), "N2")
-            AvgSellRateBox.Text = Format(Val(SellTotalBox.Text) / Val(TotalSoldBox.Text), "N2")
+            SellTotalBox.Text = Format(Val(TotalSoldBox.Text) * Val(SoldAverageBox.Text) - Val(SellBrokerageBox.Text), "F2")
+            AvgSellRateBox.Text = Format(Val(SellTotalBox.Text) / Val(TotalSoldBox.Text), "F2")
 
         End If
 
-        ProfitBox.Text = Format(Val(SellTotalBox.Text) - Val(BuyTotalBox.Text), "N2")
-        SellBalanceBox.Text = Format(AmntA + Val(ProfitBox.Text), "N2")
+        ProfitBox.Text = Format(Val(SellTotalBox.Text) - Val(BuyTotalBox.Text), "F2")
+        SellBalanceBox.Text = Format(AmntA + Val(ProfitBox.Text), "F2")
 
         If Val(ProfitBox.Text) >= 0 Then
             ProfitBox.BackColor = Color.Green

@@ -1,0 +1,275 @@
+Imports System.Data.OleDb
+Imports System.IO
+
+''' <summary>
+''' The shared connection, the scratch fields every window uses, the settings kept in the data
+''' files, and one helper of each kind the windows call.
+''' </summary>
+Public Module Database
+
+    ''' <summary>
+    ''' The program's folder, ending in the separator; the data files lie here.
+    ''' </summary>
+    Public AppPath As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar
+    Public cLoc As String = AppPath
+    Public sysAppFolder As String = AppPath
+    Public DataFolder As String = AppPath
+    Public WorkFolder As String = AppPath
+    Public db_dir As String = AppPath
+    Public ck As String = AppPath
+
+    ''' <summary>
+    ''' The shared connection on D.pdat (offline) or its online copy.
+    ''' </summary>
+    Public Connection As New OleDbConnection(JetConnection("D.pdat"))
+    Public SecondConnection As New OleDbConnection(JetConnection("D.pdat"))
+    Public MktCapCon As New OleDbConnection(JetConnection("D.pdat"))
+    Public IntradayConnection As New OleDbConnection(JetConnection("D.pdat"))
+    Public DbCommand As New OleDbCommand(String.Empty, Connection)
+
+    ' Scratch fields.
+    Public CommandText As String = String.Empty
+    Public CurrentRow As DataRow
+    Public RowIndex As Integer
+    Public RowCount As Integer
+    Public Reader As OleDbDataReader
+    Public Separator As String = vbCrLf
+
+    ' Hidden SQL and message parts; the first commit has no table behind them.
+    Public CS1 As String = String.Empty
+    Public CS2 As String = String.Empty
+    Public msql As String = String.Empty
+    Public dt As String = String.Empty
+
+    ''' <summary>
+    ''' A Jet connection string for a data file in the program's folder.
+    ''' </summary>
+    Public Function JetConnection(ByVal fileName As String) As String
+        Return "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & AppPath & fileName
+    End Function
+
+    Private Sub OpenShared()
+        If Connection.State <> ConnectionState.Open Then Connection.Open()
+    End Sub
+
+    ''' <summary>
+    ''' Runs a statement on the shared connection.
+    ''' </summary>
+    Public Sub crl(ByVal sql As String)
+        OpenShared()
+        Using cmd As New OleDbCommand(sql, Connection)
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Opens a reader on the shared connection; the caller closes it.
+    ''' </summary>
+    Public Function dy(ByVal sql As String) As OleDbDataReader
+        OpenShared()
+        Dim cmd As New OleDbCommand(sql, Connection)
+        Return cmd.ExecuteReader()
+    End Function
+
+    ''' <summary>
+    ''' The first row's value of a field, or Nothing. The condition may start with WHERE or not.
+    ''' </summary>
+    Public Function FtchRcd(ByVal field As String, ByVal table As String, ByVal condition As String) As Object
+        condition = Trim(condition)
+        If condition <> String.Empty AndAlso Not condition.StartsWith("where ", StringComparison.OrdinalIgnoreCase) Then condition = "WHERE " & condition
+        Using r As OleDbDataReader = dy("SELECT " & field & " FROM " & table & " " & condition)
+            If r.Read() AndAlso Not IsDBNull(r(0)) Then Return r(0)
+        End Using
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Fills a combo from a query's first column. A bare name stands for that table's first column
+    ''' or, where no table has the name, for the column of the first table that holds it under that
+    ''' spelling. addAll puts "All" first.
+    ''' </summary>
+    Public Sub FillComboBox(ByVal combo As ComboBox, ByVal conn As OleDbConnection, ByVal sqlOrField As String, ByVal addAll As Boolean, ByVal unused As Boolean)
+        Dim sql As String = Trim(sqlOrField)
+        If sql.IndexOf(" "c) < 0 Then sql = BareNameQuery(conn, sql)
+        Dim table As New DataTable
+        Using adapter As New OleDbDataAdapter(sql, conn)
+            adapter.Fill(table)
+        End Using
+        combo.Items.Clear()
+        If addAll Then combo.Items.Add("All")
+        For Each row As DataRow In table.Rows
+            If Not IsDBNull(row(0)) Then combo.Items.Add(row(0))
+        Next
+    End Sub
+
+    Private Function BareNameQuery(ByVal conn As OleDbConnection, ByVal name As String) As String
+        Dim tables As New DataTable
+        Using adapter As New OleDbDataAdapter("SELECT name FROM sqlite_master WHERE type='table' ORDER BY name", conn)
+            adapter.Fill(tables)
+        End Using
+        For Each t As DataRow In tables.Rows
+            If String.Equals(CStr(t(0)), name, StringComparison.OrdinalIgnoreCase) Then Return "SELECT * FROM [" & name & "]"
+        Next
+        For Each t As DataRow In tables.Rows
+            Dim columns As New DataTable
+            Using adapter As New OleDbDataAdapter("SELECT * FROM [" & CStr(t(0)) & "] WHERE 0", conn)
+                adapter.Fill(columns)
+            End Using
+            If columns.Columns.Cast(Of DataColumn)().Any(Function(c) c.ColumnName = name) Then Return "SELECT DISTINCT [" & name & "] FROM [" & CStr(t(0)) & "] ORDER BY [" & name & "]"
+        Next
+        Return "SELECT [" & name & "]"
+    End Function
+
+    ''' <summary>
+    ''' The text between two markers, searched from start; an empty open marker means from start,
+    ''' an empty close marker means to the end. keepMarkers keeps the markers in the result. A
+    ''' marker that is not found gives the default.
+    ''' </summary>
+    Public Function getdBlock(ByVal text As String, ByVal start As Integer, ByVal openMark As String, ByVal closeMark As String, ByVal defaultValue As String, ByVal keepMarkers As Boolean, ByVal unused1 As Boolean, ByVal unused2 As Boolean) As String
+        If text Is Nothing Then Return defaultValue
+        Dim first As Integer = start
+        If openMark <> String.Empty Then
+            first = text.IndexOf(openMark, start, StringComparison.Ordinal)
+            If first < 0 Then Return defaultValue
+            If Not keepMarkers Then first += openMark.Length
+        End If
+        Dim last As Integer = text.Length
+        If closeMark <> String.Empty Then
+            last = text.IndexOf(closeMark, first + If(keepMarkers, openMark.Length, 0), StringComparison.Ordinal)
+            If last < 0 Then Return defaultValue
+            If keepMarkers Then last += closeMark.Length
+        End If
+        Return text.Substring(first, last - first)
+    End Function
+
+    ''' <summary>
+    ''' A setting kept in D.pcfg, or the default where none is stored.
+    ''' </summary>
+    Public Function ReadSetting(ByVal key As String, ByVal defaultValue As String) As String
+        Using conn As New OleDbConnection(JetConnection("D.pcfg")), cmd As New OleDbCommand("SELECT sValue FROM tSettings WHERE sKey = ?", conn)
+            cmd.Parameters.AddWithValue("?", key)
+            conn.Open()
+            Using r As OleDbDataReader = cmd.ExecuteReader()
+                If r.Read() AndAlso Not IsDBNull(r(0)) Then Return CStr(r(0))
+            End Using
+        End Using
+        Return defaultValue
+    End Function
+
+    ''' <summary>
+    ''' Stores a setting in D.pcfg.
+    ''' </summary>
+    Public Sub SaveSetting(ByVal key As String, ByVal value As Object)
+        Using conn As New OleDbConnection(JetConnection("D.pcfg")), cmd As New OleDbCommand("INSERT OR REPLACE INTO tSettings (sKey, sValue) VALUES (?, ?)", conn)
+            cmd.Parameters.AddWithValue("?", key)
+            cmd.Parameters.AddWithValue("?", CStr(value))
+            conn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A setting read as a flag: True for "True", "1" or any non-zero number.
+    ''' </summary>
+    Public Function getFlag(ByVal key As String, ByVal unused1 As String, ByVal unused2 As String) As Boolean
+        Dim value As String = ReadSetting(key, String.Empty)
+        Return value.Equals("True", StringComparison.OrdinalIgnoreCase) OrElse Val(value) <> 0
+    End Function
+
+    ''' <summary>
+    ''' Key filter for whole numbers: digits and control keys only.
+    ''' </summary>
+    Public Sub NumbersOnly(ByVal e As KeyPressEventArgs)
+        If Not Char.IsDigit(e.KeyChar) AndAlso Not Char.IsControl(e.KeyChar) Then e.Handled = True
+    End Sub
+
+    ''' <summary>
+    ''' Key filter for decimals: digits, the point and control keys.
+    ''' </summary>
+    Public Sub NumberKey(ByVal e As KeyPressEventArgs)
+        If Char.IsDigit(e.KeyChar) OrElse Char.IsControl(e.KeyChar) OrElse e.KeyChar = "."c Then Exit Sub
+        e.Handled = True
+    End Sub
+
+    ''' <summary>
+    ''' Enter moves to the next control as Tab does.
+    ''' </summary>
+    Public Sub KeyTab(ByVal e As KeyPressEventArgs)
+        If e.KeyChar = ChrW(Keys.Enter) Then
+            e.Handled = True
+            SendKeys.Send("{TAB}")
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Shows a step's caption on a control at once, while the work goes on.
+    ''' </summary>
+    Public Sub SetCaption(ByVal target As Control, ByVal text As String)
+        target.Text = text
+        target.Refresh()
+    End Sub
+
+    ''' <summary>
+    ''' Waits until the file exists, checking every stepMs, for at most timeoutMs.
+    ''' </summary>
+    Public Function Timeout(ByVal fileName As String, ByVal timeoutMs As Integer, ByVal stepMs As Integer) As Boolean
+        Dim waited As Integer = 0
+        While Not File.Exists(fileName) AndAlso waited < timeoutMs
+            Threading.Thread.Sleep(stepMs)
+            waited += stepMs
+        End While
+        Return File.Exists(fileName)
+    End Function
+
+    ''' <summary>
+    ''' The database mode around closing and writing: 3 before the shared connection closes lets go
+    ''' of the data files, 2 after it opens the shared connection again, 1 after writes has nothing
+    ''' to do, since SQLite writes through.
+    ''' </summary>
+    Public Sub UpdLDR(ByVal mode As Integer)
+        Select Case mode
+            Case 3
+                For Each conn As OleDbConnection In {Connection, SecondConnection, MktCapCon, IntradayConnection}
+                    If conn.State = ConnectionState.Open Then conn.Close()
+                Next
+            Case 2
+                If Connection.State <> ConnectionState.Open AndAlso Connection.ConnectionString <> String.Empty Then Connection.Open()
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Adds a dated line to Syreren.log in the program's folder.
+    ''' </summary>
+    Public Sub WriteLog(ByVal message As String)
+        File.AppendAllText(AppPath & "Syreren.log", Format(Now, "yyyy-MM-dd HH:mm:ss") & " " & message & Environment.NewLine)
+    End Sub
+
+    ''' <summary>
+    ''' Exports a grid as an HTML table to "title.html" in the program's folder and opens it.
+    ''' </summary>
+    Public Function PrintGrid(ByVal grid As DataGridView, ByVal title As String) As String
+        Dim html As New Text.StringBuilder("<html><head><title>" & Net.WebUtility.HtmlEncode(title) & "</title></head><body><h3>" & Net.WebUtility.HtmlEncode(title) & "</h3><table border=""1""><tr>")
+        For Each col As DataGridViewColumn In grid.Columns
+            If col.Visible Then html.Append("<th>" & Net.WebUtility.HtmlEncode(col.HeaderText) & "</th>")
+        Next
+        html.Append("</tr>")
+        For Each row As DataGridViewRow In grid.Rows
+            If row.IsNewRow Then Continue For
+            html.Append("<tr>")
+            For Each col As DataGridViewColumn In grid.Columns
+                If col.Visible Then html.Append("<td>" & Net.WebUtility.HtmlEncode(CStr(String.Empty & row.Cells(col.Index).FormattedValue)) & "</td>")
+            Next
+            html.Append("</tr>")
+        Next
+        html.Append("</table></body></html>")
+        Dim fileName As String = AppPath & If(title = String.Empty, "Export", title) & ".html"
+        File.WriteAllText(fileName, html.ToString())
+        Try
+            Process.Start(fileName)
+        Catch ex As ComponentModel.Win32Exception
+            ' No viewer for HTML on this machine: the file stays for the user to open.
+        End Try
+        Return fileName
+    End Function
+
+End Module
