@@ -272,4 +272,21 @@ Public Module Database
         Return fileName
     End Function
 
+    ''' <summary>
+    ''' Sends a request to the vendor's server and returns its answer. The server's address is the
+    ''' "Server" setting; a query that is a whole URL goes there as it is. Data, where given, is
+    ''' posted.
+    ''' </summary>
+    Public Function getdFromWebS(ByVal query As String, Optional ByVal data As String = "", Optional ByVal unused1 As Boolean = True, Optional ByVal unused2 As String = "", Optional ByVal unused3 As Boolean = True) As String
+        Dim url As String = query
+        If Not query.StartsWith("http://", StringComparison.OrdinalIgnoreCase) AndAlso Not query.StartsWith("https://", StringComparison.OrdinalIgnoreCase) Then
+            url = ReadSetting("Server", "http://127.0.0.1:8085").TrimEnd("/"c) & "/" & Uri.EscapeDataString(query)
+        End If
+        Using client As New Net.WebClient()
+            client.Encoding = Text.Encoding.UTF8
+            If data = String.Empty Then Return client.DownloadString(url)
+            Return client.UploadString(url, data)
+        End Using
+    End Function
+
 End Module
