@@ -53,9 +53,10 @@ Public Module Database
     End Sub
 
     ''' <summary>
-    ''' Runs a statement on the shared connection.
+    ''' Runs a statement on the shared connection; an empty one (a hidden statement) runs nothing.
     ''' </summary>
     Public Sub crl(ByVal sql As String)
+        If sql = String.Empty Then Exit Sub
         OpenShared()
         Using cmd As New OleDbCommand(sql, Connection)
             cmd.ExecuteNonQuery()
@@ -288,5 +289,56 @@ Public Module Database
             Return client.UploadString(url, data)
         End Using
     End Function
+
+    ' The start and the main window.
+    Public cMachine As String = String.Empty
+    Public cr_Title As String = String.Empty
+    Public ShowDOSplit As Boolean
+    Public DOSplitArr(5) As String
+    Public myPath As String = AppPath.TrimEnd(Path.DirectorySeparatorChar)
+
+    Public Function AppTitle() As String
+        Return My.Application.Info.Title
+    End Function
+
+    ''' <summary>
+    ''' The host of the vendor's server, which the online pages name.
+    ''' </summary>
+    Public Function GetMachine() As String
+        Return New Uri(ReadSetting("Server", "http://127.0.0.1:8085")).Authority
+    End Function
+
+    ''' <summary>
+    ''' The first value a query gives on the shared connection, or the default. The source names the
+    ''' server procedure that ran it online; here the local data file answers.
+    ''' </summary>
+    Public Function GetScalar(ByVal sql As String, ByVal source As String, ByVal defaultValue As Object) As Object
+        Using r As OleDbDataReader = dy(sql)
+            If r.Read() AndAlso Not IsDBNull(r(0)) Then Return r(0)
+        End Using
+        Return defaultValue
+    End Function
+
+    ''' <summary>
+    ''' The 25-day cycle's step: the data file is copied to D.pbak before the program asks for a
+    ''' restart.
+    ''' </summary>
+    Public Sub CBC()
+        File.Copy(AppPath & "D.pdat", AppPath & "D.pbak", True)
+    End Sub
+
+    ''' <summary>
+    ''' Maintenance step one: the shared connection is opened again.
+    ''' </summary>
+    Public Sub conConnected()
+        OpenShared()
+    End Sub
+
+    ''' <summary>
+    ''' Maintenance step three: SQLite checks the data file's records and indexes.
+    ''' </summary>
+    Public Sub conssSearching()
+        crl("PRAGMA integrity_check")
+    End Sub
 
 End Module

@@ -22,3 +22,6 @@ CREATE TABLE PSR (Scrip_Name TEXT);
 CREATE TABLE PSP (Scrip_Name TEXT);
 CREATE TABLE PTD (Scrip_Name TEXT);
 CREATE TABLE PBn (Scrip_Name TEXT);
+
+-- Main window: the latest trading day
+CREATE TABLE ICIW_EDPLspt (DayNum DATETIME);

@@ -133,7 +133,7 @@ Public Class frmMDI
         For Each ch As Form In MdiChildren
             ch.Close()
         Next
-        frmConfigureDatabase.ShowDialog()
+        frmUpdate.ShowDialog()
     End Sub
 
     Private Sub tlbUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateToolButton.Click, AnalysisToolButton.Click, _
@@ -184,15 +184,15 @@ Public Class frmMDI
 
         Me.Cursor = Cursors.WaitCursor
 
-        Database.cu_updateLog()
+        Database.WriteLog("Log out")
 
         Database.UpdLDR(3)
 
-        Database.DbConn.Close()
+        Database.Connection.Close()
 
         Database.UpdLDR(2)
 
-        Database.DbConn.Dispose()
+        Database.Connection.Dispose()
 
         Me.Cursor = Cursors.Default
         frmSplash.Show()
@@ -237,23 +237,23 @@ Public Class frmMDI
         ElseIf sender Is mnPay Then
             Try
                 Dim UHtml, MHtml, fContent As String
-                Dim fTicker As String = Database.readResource("SyrerenTicker.ptlive", String.Empty, True)
-                fContent = Database.readResource("Update.html" & Database.cMachine, String.Empty, True, String.Empty, True)
+                Dim fTicker As String = Database.getdFromWebS("SyrerenTicker.ptlive", String.Empty, True)
+                fContent = Database.getdFromWebS("Update.html" & Database.cMachine, String.Empty, True, String.Empty, True)
 
                 ' Update content without the ">x<" marker is rejected. The message box in the
                 ' catch reports it and no page is opened.
                 If fContent.IndexOf(">x<") = -1 Then
                     Throw New Exception("Update.WR.a30f61b00452a75d03de4a1df12f5f06" & Database.Separator & " Post support@mail.example for update")
                 End If
-                MHtml = Database.SubStr(fContent, 0, "{mobile}", "{update}", String.Empty, False, False, False)
-                UHtml = Database.SubStr(fContent, 0, "{update}", "{mobile}", String.Empty, False, False, False)
+                MHtml = Database.getdBlock(fContent, 0, "{mobile}", "{update}", String.Empty, False, False, False)
+                UHtml = Database.getdBlock(fContent, 0, "{update}", "{mobile}", String.Empty, False, False, False)
 
                 fTicker = fTicker.Replace("x.yahooapis.com", Database.cMachine)
                 fTicker = fTicker.Replace("JUSTQUOTE", MHtml)
                 fTicker = fTicker.Replace("updates.example/version.html", UHtml)
                 ' The generated page is cut to start at "<html", written under cLoc, waited on,
                 ' then opened.
-                fTicker = Database.SubStr(fTicker, 0, "<html", String.Empty, String.Empty, True, False, False)
+                fTicker = Database.getdBlock(fTicker, 0, "<html", String.Empty, String.Empty, True, False, False)
                 System.IO.File.WriteAllText(Database.cLoc + "SyrerenM.html", fTicker)
                 Database.Timeout(Database.cLoc + "SyrerenM.html", 500, 100)
                 Process.Start(Database.cLoc + "SyrerenM.html")
@@ -268,22 +268,22 @@ Public Class frmMDI
     End Sub
 
     Private Sub mnArchive_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TradeCalculatorMenuItem.Click
-        frmTickerModeEdit.Show()
-        frmTickerModeEdit.BringToFront()
+        frmTCalc.Show()
+        frmTCalc.BringToFront()
     End Sub
 
     Private Sub tbNews_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BonusMenuItem.Click, PositionMenuItem.Click, _
             IntradayMenuItem.Click, OfferMenuItem.Click, MinuteMenuItem.Click, TickerMenuItem.Click, mnSMS.Click, OmoMenuItem.Click
         If sender Is BonusMenuItem Then
-            If Not frmTSMS.Visible Then
+            If Not frmDown.Visible Then
                 ' Switching to index 1 raises SelectedIndexChanged, which closes all children and
                 ' reconnects online before the form opens. Selecting the index it already has
                 ' raises no event, so an online session is not reconnected.
                 mnDataSrc.SelectedIndex = 1
                 Database.UpdLDR(1)
-                frmTSMS.Show()
+                frmDown.Show()
             Else
-                frmTSMS.BringToFront()
+                frmDown.BringToFront()
             End If
         ElseIf sender Is IntradayMenuItem Then
             mnDataSrc.SelectedIndex = 1
@@ -291,20 +291,20 @@ Public Class frmMDI
             frmAlarm.BringToFront()
         ElseIf sender Is OfferMenuItem Then
             mnDataSrc.SelectedIndex = 1
-            frmTQG.Show()
-            frmTQG.BringToFront()
+            frmTickTable.Show()
+            frmTickTable.BringToFront()
         ElseIf sender Is TickerMenuItem Then
             mnDataSrc.SelectedIndex = 1
-            FrmShow(frmIE)
+            FrmShow(frmAlarm)
         ElseIf sender Is PositionMenuItem Then
-            frmSummary.Show()
-            frmSummary.BringToFront()
+            frmOffBrowse.Show()
+            frmOffBrowse.BringToFront()
         ElseIf sender Is MinuteMenuItem Then
-            FrmShow(frmSettings)
+            FrmShow(tNews)
         ElseIf sender Is mnSMS Then
-            FrmShow(frmSmsAlert)
+            FrmShow(frmSMS)
         ElseIf sender Is OmoMenuItem Then
-            FrmShow(frmOmo)
+            FrmShow(frmMChart)
         End If
     End Sub
 
@@ -313,25 +313,25 @@ Public Class frmMDI
             PatternMenuItem.Click, MainMenuItem.Click, FutureValueMenuItem.Click, InboxMenuItem.Click, CombinedMenuItem.Click, mnSector.Click, _
             IpoMenuItem.Click, SpareMenuItemOne.Click, mnPosition.Click, ForumMenuItem.Click
         If sender Is PatternMenuItem Then
-            frmNLater.Show()
-            frmNLater.WindowState = FormWindowState.Normal
-            frmNLater.BringToFront()
+            frmScans.Show()
+            frmScans.WindowState = FormWindowState.Normal
+            frmScans.BringToFront()
         ElseIf sender Is PasswordMenuItem Then
             FrmShow(frmChangePass)
         ElseIf sender Is PortfolioSummaryMenuItem Then
-            FrmShow(frmPortfolioSummary)
+            FrmShow(frmPFSum)
         ElseIf sender Is AddressBookMenuItem Then
-            FrmShow(frmABEntry)
+            FrmShow(AbExportForm)
         ElseIf sender Is MainMenuItem Then
-            FrmShow(frmAnalysis)
+            FrmShow(frmMain)
         ElseIf sender Is PortfolioMenu Then
-            FrmShow(frmPortfolio)
+            FrmShow(frmPF)
         ElseIf sender Is mnPFSet Then
-            FrmShow(frmPortfolioSettings)
+            FrmShow(frmPFSett)
         ElseIf sender Is mnPFEntry Then
-            FrmShow(frmPortfolioEntry)
+            FrmShow(frmPFEntry)
         ElseIf sender Is DividendCalculatorMenuItem Then
-            FrmShow(frmDividendCalculator)
+            FrmShow(frmDivCalc)
         ElseIf sender Is SpareMenuItemOne Then
             FrmShow(frmBonus)
         ElseIf sender Is mnPosition Then
@@ -343,7 +343,7 @@ Public Class frmMDI
                 Database.UpdLDR(1)
             End If
 
-            FrmShow(frmCapacityG)
+            FrmShow(frmReg)
         ElseIf sender Is mnSector Then
             FrmShow(frmSector)
         ElseIf sender Is IpoMenuItem Then
@@ -351,9 +351,9 @@ Public Class frmMDI
         ElseIf sender Is CombinedMenuItem Then
             FrmShow(frmCombined)
         ElseIf sender Is InboxMenuItem Then
-            FrmShow(frmInbox)
+            FrmShow(frmNotice)
         ElseIf sender Is FutureValueMenuItem Then
-            FrmShow(frmFutureValue)
+            FrmShow(frmFVC)
         ElseIf sender Is mnNews Then
             FrmShow(frmNews)
         End If
@@ -386,12 +386,12 @@ Public Class frmMDI
             ch.Close()
         Next
 
-        If Database.DbConn.State = ConnectionState.Open Then
-            Database.DbConn.Close()
+        If Database.Connection.State = ConnectionState.Open Then
+            Database.Connection.Close()
         End If
 
         If mnDataSrc.SelectedIndex = 0 Then
-            Database.Connection = "xxlocal"
+            Database.Connection.ConnectionString = Database.JetConnection("D.pdat")
         Else
             ' The copy is made only once, when the target is absent. Timeout then waits on the new
             ' file.
@@ -401,13 +401,12 @@ Public Class frmMDI
             End If
 
             Database.UpdLDR(1)
-            Database.Connection = "localsmal"
+            Database.Connection.ConnectionString = Database.JetConnection("ICICI - PEER COMPARISON.msap1")
         End If
 
         Try
-            Database.DbConn.ConnectionString = Database.Connection
-            Database.DbConn.Open()
-            Database.DbCommand.Connection = Database.DbConn
+            Database.Connection.Open()
+            Database.DbCommand.Connection = Database.Connection
 
             ' cMachine is read after the connection is open and before either branch uses the
             ' title.
@@ -575,6 +574,18 @@ Public Class frmMDI
         Catch ex As Exception
             mrt.Insert(0, e.ClickedItem.Text.Substring(3))
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Paints the start picture in the middle of the empty MDI area and keeps its top-left corner,
+    ''' in screen coordinates, in mSVal1 for the two link hotspots. The picture is a blank
+    ''' placeholder of the hotspots' extent.
+    ''' </summary>
+    Private Sub PaintSplash(ByVal g As Graphics)
+        Dim picture As New Bitmap(320, 400)
+        Dim corner As New Point((mClient.ClientSize.Width - picture.Width) \ 2, (mClient.ClientSize.Height - picture.Height) \ 2)
+        g.DrawImage(picture, corner)
+        mSVal1 = mClient.PointToScreen(corner)
     End Sub
 
 End Class

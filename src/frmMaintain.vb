@@ -38,8 +38,8 @@ Public Class frmMaintain
 
     Private Sub frmMaintain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Makes sure step 0 starts from a closed connection.
-        If cnEST.State <> ConnectionState.Closed Then
-            cnEST.Close()
+        If Connection.State <> ConnectionState.Closed Then
+            Connection.Close()
         End If
         Me.Text = "M ..."
         MainLabel.Text = vbTab & "Connecting to the dB program ..."

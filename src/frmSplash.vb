@@ -12,11 +12,11 @@ Public Class frmSplash
             MsgBox("No Database Found!", MsgBoxStyle.Critical)
             End
         End If
-        sysDBLog = getDBLogin("SELECT * FROM [tAdmins]")
+        Reader = dy("SELECT * FROM [tAdmins]")
         ' Only the first row of tAdmins supplies the password.
-        sysDBLog.Read()
-        vPwd = String.Empty & Decrypt(CStr(String.Empty & sysDBLog("pPass")))
-        sysDBLog.Close()
+        Reader.Read()
+        vPwd = String.Empty & Decrypt(CStr(String.Empty & Reader("pPass")))
+        Reader.Close()
         ' An empty password keeps the password controls hidden, and the Shown handler opens
         ' frmAdmin directly.
         If vPwd.Length > 0 Then
@@ -31,7 +31,7 @@ Public Class frmSplash
     Private Sub btnGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoButton.Click
 
         If PassBox.Text = vPwd Then
-            My.Forms.frmAdmin.Show()
+            My.Forms.frmMDI.Show()
             Me.Close()
         Else
             MsgBox("Invalid Password", MsgBoxStyle.Critical)
@@ -41,59 +41,59 @@ Public Class frmSplash
     End Sub
     Private Sub frmSplash_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
 
-        Dim strCov As String = getSetting("CovDate", String.Empty)
+        Dim strCov As String = ReadSetting("CovDate", String.Empty)
 
         ' On first run no CovDate exists, so today is stored and the day count below starts at
         ' zero.
         If strCov = String.Empty Then
-            CreateDBSet("")
-            setSetting("CovDate", Format(Today(), "yyyy-MM-dd"))
+            crl("")
+            SaveSetting("CovDate", Format(Today(), "yyyy-MM-dd"))
             strCov = Format(Today(), "yyyy-MM-dd")
         End If
         ' This runs on every start for as long as the arch flag stays set.
         If getFlag("arch", String.Empty, String.Empty) = True Then
-            CreateDBSet("")
-            CreateDBSet("_2")
-            CreateDBSet("")
+            crl("")
+            crl("_2")
+            crl("")
             CleanDB()
         End If
         If getFlag("pCertify", String.Empty, String.Empty) = True Then
-            CreateDBSet("_cert")
+            crl("_cert")
         End If
 
         ' Fires once 25 or more days have passed since CovDate, e.g. a CovDate 30 days back gives
         ' 30 >= 25. CovDate is then reset to today, so this runs at most once per 25 days.
         If DateDiff(DateInterval.Day, CDate(strCov), Today()) >= 25 Then
             CBC()
-            setSetting("CovDate", Format(Today(), "yyyy-MM-dd"))
+            SaveSetting("CovDate", Format(Today(), "yyyy-MM-dd"))
             MsgBox("You’ve chosen convenience! Your Database will be free for the table " & vbNewLine & "volatility during this sesion.", MsgBoxStyle.Information)
-            sysCONN.Connection = Nothing
-            sysCONN.Dispose()
-            sysDBLink.Close()
-            getDBLogin(3)
-            sysDBLink.Dispose()
+            DbCommand.Connection = Nothing
+            DbCommand.Dispose()
+            Connection.Close()
+            UpdLDR(3)
+            Connection.Dispose()
             MsgBox("Please Restart Syreren: www.vendor.example" & vbNewLine & "Register Tool Available", MsgBoxStyle.Information)
-            getDBLogin(2)
-            My.Forms.frmCont.Show()
+            UpdLDR(2)
+            My.Forms.frmMaintain.Show()
             Me.Close()
-            getDBLogin(2)
+            UpdLDR(2)
             Exit Sub
         End If
         ' With a password set, the form stays open and frmAdmin opens only from btnGo_Click after
         ' a matching entry.
         If vPwd.Length > 0 Then Exit Sub
-        My.Forms.frmAdmin.Show()
+        My.Forms.frmMDI.Show()
         Me.Close()
     End Sub
     Private Sub CleanDB()
         MsgBox("", MsgBoxStyle.Information)
         Me.Cursor = Cursors.WaitCursor
-        CreateDBSet("")
-        CreateDBSet("")
-        getDBLogin(3)
-        CreateDBSet("")
-        getDBLogin(2)
-        CreateDBSet("")
+        crl("")
+        crl("")
+        UpdLDR(3)
+        crl("")
+        UpdLDR(2)
+        crl("")
         MsgBox("", MsgBoxStyle.Information)
         CommandText = ""
         Dim adapter As New OleDbDataAdapter(CommandText, Connection)
@@ -129,20 +129,20 @@ Public Class frmSplash
                 prevKey = CurrentRow("")
             End If
         Next
-        sysDBLog = getDBLogin("")
-        If sysDBLog.HasRows Then
-            While sysDBLog.Read()
-                balances(sysDBLog("")) = balances(sysDBLog("")) + sysDBLog("")
+        Reader = dy("")
+        If Reader.HasRows Then
+            While Reader.Read()
+                balances(Reader("")) = balances(Reader("")) + Reader("")
                 ' The carried-forward entry is dated one day before lastDate.
-                CreateDBSet("" & Format(lastDate.AddDays(-1), "yyyy-MM-dd") & "" & balances(sysDBLog("")) & "" & balances(sysDBLog("")) & "" & balances(sysDBLog("")) & "" & sysDBLog("") & "")
+                crl("" & Format(lastDate.AddDays(-1), "yyyy-MM-dd") & "" & balances(Reader("")) & "" & balances(Reader("")) & "" & balances(Reader("")) & "" & Reader("") & "")
             End While
         End If
-        sysDBLog.Close()
+        Reader.Close()
         For Each CurrentRow In table.Rows
             balances(CurrentRow("")) = balances(CurrentRow("")) - CurrentRow("")
-            CreateDBSet("" & CurrentRow("") & "" & CurrentRow("") & "" & CurrentRow("") & "" & CurrentRow("") & "" & CurrentRow("") & "" & CurrentRow("") & "" & CurrentRow("") & "" & CurrentRow("") & "" & balances(CurrentRow("")) & "" & CurrentRow("") & "" & CurrentRow("") & "" & CurrentRow("") & "")
+            crl("" & CurrentRow("") & "" & CurrentRow("") & "" & CurrentRow("") & "" & CurrentRow("") & "" & CurrentRow("") & "" & CurrentRow("") & "" & CurrentRow("") & "" & CurrentRow("") & "" & balances(CurrentRow("")) & "" & CurrentRow("") & "" & CurrentRow("") & "" & CurrentRow("") & "")
         Next
-        CreateDBSet("")
+        crl("")
         Me.Cursor = Cursors.Default
         MsgBox("", MsgBoxStyle.Information)
     End Sub
