@@ -6,12 +6,12 @@ Public Class ChartEditorControl
     Dim rndc As Long = 0
     Dim cpl As Integer
     Dim wkbchrt As Object
-    Private tempc As String = My.Computer.FileSystem.SpecialDirectories.Temp & "zzchart"
+    Private tempc As String = My.Computer.FileSystem.SpecialDirectories.Temp & IO.Path.DirectorySeparatorChar & "zzchart"
     Public CurrentPath As String = String.Empty
     Public CurrentDays As Integer
 
     Public Sub LoadSourceText()
-        txtLay.Text = Database.ReadValue("Document files", "*.aflProject|*.aflProject|All files|*.*") 'Layout esextensão
+        txtLay.Text = Database.ReadSetting("Document files", "*.aflProject|*.aflProject|All files|*.*") 'Layout esextensão
         If File.Exists(txtLay.Text) Then
             layb = IO.File.ReadAllText(txtLay.Text)
             cpl = layb.IndexOf(Database.Separator)
@@ -27,7 +27,7 @@ Public Class ChartEditorControl
     End Sub
 
     Public Sub SaveSourceText()
-        Database.WriteValue("Document files", txtLay.Text)
+        Database.SaveSetting("Document files", txtLay.Text)
     End Sub
 
     Public Sub RenderChart(ByVal syms As String, ByVal per As Integer) 'Mostra o chart
@@ -36,7 +36,7 @@ Public Class ChartEditorControl
         If txtLay.Text = String.Empty Then Exit Sub
         If Not File.Exists(txtLay.Text) Then MsgBox("Layout projet file not found", MsgBoxStyle.Information, vbNullString) : Exit Sub
 
-        If Database.Misc(False, False) = 9 Then Exit Sub
+        If Database.crrConDialog(False, False) = 9 Then Exit Sub
         If CurrentPath <> syms Then
 
             ' cps and cpe are set by LoadSourceText, so it must run before the first render; the
@@ -44,7 +44,7 @@ Public Class ChartEditorControl
             Dim n As String = layb.Substring(0, cps) & syms & layb.Substring(cpe)
 
             System.IO.File.WriteAllText(txtLay.Text, n)
-            Database.Misc(txtLay.Text, 500, 100)
+            Database.Timeout(txtLay.Text, 500, 100)
             Database.ChartEngine.openlayout(txtLay.Text)
             Database.ChartEngine.Refresh()
 
@@ -75,7 +75,7 @@ Public Class ChartEditorControl
         wkbchrt.Worksheets(0).Chart.SetPeriod(Format(Today.AddDays(per), "dd-MMM-yyyy"), Format(Today, "dd-MMM-yyyy"))
         wkbchrt.Worksheets(0).Chart.PictureAlt3D(tempc & CStr(rndc) & ".png", picChart.Width, picChart.Height)
 
-        Database.Misc(tempc & CStr(rndc) & ".png", 500, 100)
+        Database.Timeout(tempc & CStr(rndc) & ".png", 500, 100)
 
         Try
             picChart.Image = Image.FromFile(tempc & CStr(rndc) & ".png")
@@ -109,8 +109,8 @@ Public Class ChartEditorControl
     End Sub
 
     Private Sub btnAFL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAFL.Click
-        My.Forms.sfl.Show() : My.Forms.sfl.BringToFront()
-        My.Forms.sfl.ftabs.SelectedIndex = 3
+        My.Forms.frmScans.Show() : My.Forms.frmScans.BringToFront()
+        My.Forms.frmScans.ScanTabControl.SelectedIndex = 3
     End Sub
 
 End Class

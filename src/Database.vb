@@ -289,4 +289,31 @@ Public Module Database
         End Using
     End Function
 
+    ' ---- OHLC analysis (frmMChart, StockIndicatorPanel, ChartEditorControl) ----
+
+    ''' <summary>
+    ''' The name the chart window shows in its caption.
+    ''' </summary>
+    Public dbVName As String = String.Empty
+
+    ''' <summary>
+    ''' The external charting program (AmiBroker), reached late-bound through COM.
+    ''' </summary>
+    Public ChartEngine As Object
+
+    ''' <summary>
+    ''' Connects to the external charting program on first use; 9 when it cannot be had, and the
+    ''' caller stops.
+    ''' </summary>
+    Public Function crrConDialog(ByVal unused1 As Boolean, ByVal unused2 As Boolean) As Integer
+        If ChartEngine Is Nothing Then
+            Try
+                ChartEngine = CreateObject("Broker.Application")
+            Catch ex As Exception
+                Return 9
+            End Try
+        End If
+        Return 0
+    End Function
+
 End Module

@@ -22,3 +22,8 @@ CREATE TABLE PSR (Scrip_Name TEXT);
 CREATE TABLE PSP (Scrip_Name TEXT);
 CREATE TABLE PTD (Scrip_Name TEXT);
 CREATE TABLE PBn (Scrip_Name TEXT);
+
+-- OHLC analysis: the scrip list (each entry names a scrip's table) and the benchmark's table;
+-- a scrip's table has the same columns as BSE_SENSEX, read by position.
+CREATE TABLE MarketCode (MarketCode TEXT);
+CREATE TABLE BSE_SENSEX (Dates DATETIME, High DOUBLE, Low DOUBLE, Open DOUBLE, [Close] DOUBLE, Volume DOUBLE, Scrip TEXT);

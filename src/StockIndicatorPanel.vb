@@ -42,7 +42,7 @@ Public NotInheritable Class StockIndicatorPanel
     Public Sub PopulateOptions()
 
         MU_Load = True
-        Call Database.FillCombo(ScripCombo, Database.Connection, "MarketCode", False, True)
+        Call Database.FillComboBox(ScripCombo, Database.Connection, "MarketCode", False, True)
         ' Needs at least one item from FillCombo, otherwise inserting at position 1 throws.
         ScripCombo.Items.Insert(1, "Benchmark")
         ScripCombo.SelectedIndex = 0
@@ -181,13 +181,13 @@ Public NotInheritable Class StockIndicatorPanel
     Protected Sub AddIndicator(ByVal sender As Object, ByVal baseChart As FinanceChart, ByVal chartHeight As Integer)
 
         ' The indicator number is looked up from the selected text.
-        Dim i As Integer = CInt(Database.LookupValue((sender.Text), 0, "", "IndicatorNo", "", False, False, False))
+        Dim i As Integer = CInt(Database.getdBlock((sender.Text), 0, "", "IndicatorNo", "", False, False, False))
 
         ' The parameters are looked up as a comma separated list; invalid ones are ignored.
         Dim param1 As Integer
         Dim param2 As Integer
         Dim param3 As Integer
-        Dim sParam As String = Database.LookupValue((sender.Text), 0, "Indicators", "Parameters", "", False, False, False)
+        Dim sParam As String = Database.getdBlock((sender.Text), 0, "Indicators", "Parameters", "", False, False, False)
         Dim sParamArray() As String
         ' Parsing stops at the first missing or non-numeric value, so "14" sets param1 = 14 and
         ' leaves param2 and param3 at 0. A null string leaves all three at 0.
@@ -348,7 +348,7 @@ Public NotInheritable Class StockIndicatorPanel
                         Dim dHigh, dLow As Double
                         Dim dVol As Integer
                         Dim dClsd As Double
-                        row.Item("Dates") = Database.CurrentRow.Item("Close")
+                        row.Item("Dates") = Database.CurrentRow.Item("Dates")
                         dHigh = Database.CurrentRow.Item("Close")
                         dLow = Database.CurrentRow.Item("Close")
                         dVol = Database.CurrentRow.Item("Volume")
