@@ -181,7 +181,7 @@ Public NotInheritable Class StockIndicatorPanel
     Protected Sub AddIndicator(ByVal sender As Object, ByVal baseChart As FinanceChart, ByVal chartHeight As Integer)
 
         ' The indicator number is looked up from the selected text.
-        Dim i As Integer = CInt(Database.getdBlock((sender.Text), 0, "", "IndicatorNo", "", False, False, False))
+        Dim i As Integer = Val(Database.getdBlock((sender.Text), 0, "", "IndicatorNo", "", False, False, False))
 
         ' The parameters are looked up as a comma separated list; invalid ones are ignored.
         Dim param1 As Integer
@@ -347,7 +347,7 @@ Public NotInheritable Class StockIndicatorPanel
                         row = dtn.NewRow
                         Dim dHigh, dLow As Double
                         Dim dVol As Integer
-                        Dim dClsd As Double
+                        Dim dClsd As Double = Database.CurrentRow.Item("Close")
                         row.Item("Dates") = Database.CurrentRow.Item("Dates")
                         dHigh = Database.CurrentRow.Item("Close")
                         dLow = Database.CurrentRow.Item("Close")

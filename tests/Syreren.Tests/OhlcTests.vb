@@ -1,0 +1,107 @@
+Imports ChartDirector
+
+''' <summary>
+''' The OHLC analysis window (frmMChart), its four chart panels and the AFL chart control.
+''' </summary>
+Public Class OhlcTests
+
+    ''' <summary>
+    ''' MarketCode lists FIRST and ACME; ACME's table gets one row a day for each close, the first
+    ''' one daysAgo days back, High/Low one above/below the close, volume 100.
+    ''' </summary>
+    Private Shared Sub ScripRows(ByVal daysAgo As Integer, ByVal ParamArray closes() As Double)
+        Dim sql As New List(Of String) From {
+            "INSERT INTO MarketCode (MarketCode) VALUES ('FIRST')", "INSERT INTO MarketCode (MarketCode) VALUES ('ACME')",
+            "DROP TABLE IF EXISTS ACME",
+            "CREATE TABLE ACME (Dates DATETIME, High DOUBLE, Low DOUBLE, Open DOUBLE, [Close] DOUBLE, Volume DOUBLE, Scrip TEXT)"}
+        For k As Integer = 0 To closes.Length - 1
+            sql.Add(String.Format("INSERT INTO ACME VALUES ('{0:yyyy-MM-dd} 00:00:00', {1}, {2}, {3}, {3}, 100, 'ACME')", Today.AddDays(k - daysAgo), closes(k) + 1, closes(k) - 1, closes(k)))
+        Next
+        Fresh("MarketCode,BSE_SENSEX", sql.ToArray())
+    End Sub
+
+    Private Shared Function MainPane(ByVal p As StockIndicatorPanel) As XYChart
+        Return CType(CType(p.ChartViewer.Chart, FinanceChart).getChart(0), XYChart)
+    End Function
+
+    ''' <summary>
+    ''' The values of a data set on the main pane, up to the first missing one.
+    ''' </summary>
+    Private Shared Function Series(ByVal p As StockIndicatorPanel, ByVal layer As Integer, ByVal dataSet As Integer) As Double()
+        Dim ds As DataSet = MainPane(p).getLayerByZ(layer).getDataSet(dataSet)
+        Return Enumerable.Range(0, 100).Select(Function(i) ds.getValue(i)).TakeWhile(Function(v) v <> Chart.NoValue).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub WindowListsTheScripsAndChartsTheChosenOnesCloses()
+        ScripRows(40, 10, 12, 9)
+        Dim f = Opened(Of frmMChart)()
+        Dim p = f.FirstChart
+        Assert.Equal({"FIRST", "Benchmark", "ACME"}, p.ScripCombo.Items.Cast(Of Object)().Select(Function(o) CStr(o)))
+        Assert.Equal(New Point(f.FirstChart.Width + 7, 2), f.SecondChart.Location)
+        Assert.Equal(New Point(5, f.FirstChart.Height + 7), f.ThirdChart.Location)
+        Assert.Equal(New Point(f.SecondChart.Left, f.ThirdChart.Top), f.FourthChart.Location)
+        p.ScripCombo.SelectedIndex = 2
+        Assert.Equal({10.0, 12, 9}, Series(p, 0, 0))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CandlesticksMergeAllRowsFiveAtATime()
+        ScripRows(40, 10, 12, 9, 11, 13, 14)
+        Dim f = Opened(Of frmMChart)()
+        Dim p = f.FirstChart
+        p.ScripCombo.SelectedIndex = 2
+        p.TypeCombo.SelectedIndex = 0
+        Assert.True(p.IndicatorCombo.Visible)
+        Assert.Equal({13.0, 14}, Series(p, 0, 0))
+        Assert.Equal({9.0, 14}, Series(p, 0, 1))
+        Assert.Equal({13.0, 14}, Series(p, 0, 3))
+        Assert.Equal(Format(Today.AddDays(-35), "yyyy-MM-dd"), MainPane(p).xAxis().getFormattedLabel(1, "yyyy-mm-dd"))
+        Dim volume = Enumerable.Range(0, 3).Select(Function(k) Series(p, 2, k)).ToList()
+        Assert.Equal({500.0, 100}, Enumerable.Range(0, 2).Select(Function(i) volume.Sum(Function(s) s(i))))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DatedRangeKeepsTheLastThirtyDays()
+        ScripRows(35, 20, 21, 22, 23, 24, 25, 26, 27)
+        Dim f = Opened(Of frmMChart)()
+        Dim p = f.FirstChart
+        p.ScripCombo.SelectedIndex = 2
+        p.IntraCombo.SelectedIndex = 0
+        Assert.True(p.RangeCombo.Visible)
+        Assert.Equal({25.0, 26, 27}, Series(p, 0, 0))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub IntradayRefreshReloadsTheBenchmark()
+        ScripRows(40, 10)
+        Database.crl("INSERT INTO BSE_SENSEX VALUES ('2026-01-05 00:00:00', 101, 99, 100, 100, 5, 'SENSEX')")
+        Dim f = Opened(Of frmMChart)()
+        f.ThirdChart.ScripCombo.SelectedIndex = 1
+        Assert.Equal({100.0}, Series(f.ThirdChart, 0, 0))
+        Database.crl("INSERT INTO BSE_SENSEX VALUES ('2026-01-06 00:00:00', 111, 109, 110, 110, 5, 'SENSEX')")
+        f.procIMinChart()
+        Assert.Equal({100.0, 110}, Series(f.ThirdChart, 0, 0))
+        Assert.Equal("Chart :: ", f.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ChartControlKeepsItsLayoutFile()
+        Dim layout As String = IO.Path.Combine(IO.Path.GetTempPath(), "ohlc-test.aflProject")
+        IO.File.WriteAllText(layout, String.Join(vbCrLf, {"<project>", "<symbol>", "OLD", "</symbol>", "<chart>", "</project>"}))
+        Dim c As New ChartEditorControl()
+        c.txtLay.Text = layout
+        c.SaveSourceText()
+        Dim later As New ChartEditorControl()
+        later.LoadSourceText()
+        Assert.Equal(layout, later.txtLay.Text)
+        IO.File.Delete(layout)
+        Dim said = Answering(DialogResult.OK, Sub() later.RenderChart("ACME", -30))
+        Assert.Contains(said, Function(m) m.Contains("Layout projet file not found"))
+    End Sub
+
+End Class
