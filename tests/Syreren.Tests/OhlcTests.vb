@@ -1,5 +1,3 @@
-Imports ChartDirector
-
 ''' <summary>
 ''' The OHLC analysis window (frmMChart), its four chart panels and the AFL chart control.
 ''' </summary>
@@ -20,16 +18,16 @@ Public Class OhlcTests
         Fresh("MarketCode,BSE_SENSEX", sql.ToArray())
     End Sub
 
-    Private Shared Function MainPane(ByVal p As StockIndicatorPanel) As XYChart
-        Return CType(CType(p.ChartViewer.Chart, FinanceChart).getChart(0), XYChart)
+    Private Shared Function MainPane(ByVal p As StockIndicatorPanel) As ChartDirector.XYChart
+        Return CType(CType(p.ChartViewer.Chart, ChartDirector.FinanceChart).getChart(0), ChartDirector.XYChart)
     End Function
 
     ''' <summary>
     ''' The values of a data set on the main pane, up to the first missing one.
     ''' </summary>
     Private Shared Function Series(ByVal p As StockIndicatorPanel, ByVal layer As Integer, ByVal dataSet As Integer) As Double()
-        Dim ds As DataSet = MainPane(p).getLayerByZ(layer).getDataSet(dataSet)
-        Return Enumerable.Range(0, 100).Select(Function(i) ds.getValue(i)).TakeWhile(Function(v) v <> Chart.NoValue).ToArray()
+        Dim ds As ChartDirector.DataSet = MainPane(p).getLayerByZ(layer).getDataSet(dataSet)
+        Return Enumerable.Range(0, 100).Select(Function(i) ds.getValue(i)).TakeWhile(Function(v) v <> ChartDirector.Chart.NoValue).ToArray()
     End Function
 
     <Fact>
