@@ -25,3 +25,7 @@ CREATE TABLE PBn (Scrip_Name TEXT);
 
 -- Main window: the latest trading day
 CREATE TABLE ICIW_EDPLspt (DayNum DATETIME);
+-- OHLC analysis: the scrip list (each entry names a scrip's table) and the benchmark's table;
+-- a scrip's table has the same columns as BSE_SENSEX, read by position.
+CREATE TABLE MarketCode (MarketCode TEXT);
+CREATE TABLE BSE_SENSEX (Dates DATETIME, High DOUBLE, Low DOUBLE, Open DOUBLE, [Close] DOUBLE, Volume DOUBLE, Scrip TEXT);
