@@ -289,4 +289,27 @@ Public Module Database
         End Using
     End Function
 
+    ' Portfolio windows.
+
+    ''' <summary>
+    ''' The client's number on the vendor's server, written into each portfolio backup.
+    ''' </summary>
+    Public FileNumber As Integer
+
+    ''' <summary>
+    ''' The client's code on the vendor's server; uploads and alerts are sent under it.
+    ''' </summary>
+    Public ClientCode As String = String.Empty
+
+    ' Message parts of the tariff window (frmPFSett); the first commit holds no text for them.
+    Public VarMsgIn1 As String = String.Empty
+    Public VarMsgIn2 As String = String.Empty
+    Public VarMsgIn3 As String = String.Empty
+    Public VarMsgIn4 As String = String.Empty
+    Public VarMsgIn7 As String = String.Empty
+    Public VarMsgIn9 As String = String.Empty
+    Public VarMsgIn10 As String = String.Empty
+    Public VarMsgIn14 As String = String.Empty
+    Public VarMsgIn15 As String = String.Empty
+
 End Module

@@ -29,6 +29,7 @@ Namespace Global
     Public Shared ReadOnly Property DeleteImage As Bitmap = Blank()
     Public Shared ReadOnly Property dll_smile As Bitmap = Blank()
     Public Shared ReadOnly Property edit As Bitmap = Blank()
+    Public Shared ReadOnly Property [exit] As Bitmap = Blank()
     Public Shared ReadOnly Property Find As Bitmap = Blank()
     Public Shared ReadOnly Property FindHS As Bitmap = Blank()
     Public Shared ReadOnly Property flecha_abajo As Bitmap = Blank()

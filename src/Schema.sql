@@ -22,3 +22,22 @@ CREATE TABLE PSR (Scrip_Name TEXT);
 CREATE TABLE PSP (Scrip_Name TEXT);
 CREATE TABLE PTD (Scrip_Name TEXT);
 CREATE TABLE PBn (Scrip_Name TEXT);
+
+-- Portfolio: commission tariffs, accounts and their brokerage, scrips, lot sizes, the entries
+CREATE TABLE tblPF (gcName TEXT PRIMARY KEY, clCom DOUBLE);
+CREATE TABLE Setting (BOID TEXT PRIMARY KEY, Brok DOUBLE);
+-- The backup writes and restores Scriplst's 18 fields by position; its SQL names only C_Nam.
+CREATE TABLE Scriplst (ID DOUBLE, F1 DATETIME, C_Nam TEXT, F3 TEXT, F4 DOUBLE, F5 DOUBLE, F6 DOUBLE, F7 DOUBLE, F8 DOUBLE, F9 DOUBLE, F10 DOUBLE, F11 DOUBLE, F12 DOUBLE, F13 DOUBLE, F14 DOUBLE, F15 DOUBLE, F16 TEXT, F17 TEXT);
+CREATE TABLE BSENSELIST (C_NAM TEXT PRIMARY KEY, Lot DOUBLE);
+-- Number fields default to 0, as Access's do: the entries leave out the amounts they do not use.
+CREATE TABLE Account (Trd_Dt DATETIME, Trd_ID DOUBLE DEFAULT 0, ID INTEGER PRIMARY KEY, C_Nam TEXT, BSD TEXT, Qt DOUBLE DEFAULT 0, Pr DOUBLE DEFAULT 0, Cr DOUBLE DEFAULT 0, Rate DOUBLE DEFAULT 0, oRate DOUBLE DEFAULT 0, Brok DOUBLE DEFAULT 0, Tk DOUBLE DEFAULT 0, ComT DOUBLE DEFAULT 0, BalQt DOUBLE DEFAULT 0, XQt DOUBLE DEFAULT 0, Pft DOUBLE DEFAULT 0, Profit DOUBLE DEFAULT 0, S_NO DOUBLE DEFAULT 0, SET_DT DATETIME, BOID TEXT, Remark TEXT);
+-- Portfolio summary
+CREATE TABLE EQData (ClaimNo TEXT, Portfolio_No TEXT, [Transaction] TEXT, Margin DOUBLE, Balance DOUBLE, Number_Of_Shares DOUBLE, Paid_Rec DOUBLE, Nominal DOUBLE, Comissions DOUBLE, Total_Nominal DOUBLE, Last_Transaction_Price DOUBLE);
+-- Portfolio window: the profit rate, the holdings query's tables and the day list
+CREATE TABLE PF (AV_BPF DOUBLE);
+CREATE TABLE L (KodeBarang TEXT PRIMARY KEY, NamaBarang TEXT, HargaBeli DOUBLE, HargaJual DOUBLE, Satuan TEXT, StockAwal DOUBLE, Golongan1 TEXT);
+CREATE TABLE DJ (NoFaktur TEXT, KodeBarang TEXT, Qty DOUBLE);
+CREATE TABLE J (NoFaktur TEXT PRIMARY KEY, TanggalTransaksi DATETIME);
+CREATE TABLE CSP (KodeBarang TEXT, StockAwal DOUBLE);
+CREATE TABLE BM (KodeBarang TEXT, Qty DOUBLE);
+CREATE TABLE P (JenisPromosi TEXT, KodeBarang TEXT, ProgramPromosi TEXT, Tanggal DATETIME);

@@ -10,25 +10,25 @@ Partial Public Class frmPF
         LoadDateRange()
         '''CBo management'''''
 
-        Database.dy(CategoryBox, Database.Connection, StringTable.om(-339691403), False, False)
-        Database.dy(cmbBuyer, Database.Connection, StringTable.om(-339738267), True, False)
+        Database.FillComboBox(cmbAccount, Database.Connection, StringTable.om(-339691403), False, False)
+        Database.FillComboBox(cmbScrip, Database.Connection, StringTable.om(-339738267), True, False)
 
         ' "All" at index 0 makes SelectedIndex 0 mean no company filter in RefreshPF.
-        CategoryBox.Items.Insert(0, "All")
-        ShareBox.Text = Database.crk("EGS", StringTable.om(-339730053))
-        CostBox.Text = Database.crk("AVG", StringTable.om(-339709859))
+        cmbAccount.Items.Insert(0, "All")
+        txtPTarget.Text = Database.ReadSetting("EGS", StringTable.om(-339730053))
+        txtTrail.Text = Database.ReadSetting("AVG", StringTable.om(-339709859))
         ' Val of an empty or non-numeric setting gives 0, which selects the first unit.
-        UnitBox.SelectedIndex = CInt(Val(Database.crk("pCP", StringTable.om(-339728707))))
+        cmbStep.SelectedIndex = CInt(Val(Database.ReadSetting("pCP", StringTable.om(-339728707))))
         cmbPrint.SelectedIndex = 0
         ' _isInitialized is True only while these defaults are assigned. It is cleared before the
         ' explicit refresh calls below.
         _isInitialized = True
-        FromDatePicker.Value = Today.AddDays(-365)
-        ToDatePicker.Value = Today
-        CategoryBox.SelectedIndex = 0
-        cmbBuyer.SelectedIndex = 0
+        dtpFrom.Value = Today.AddDays(-365)
+        dtpTo.Value = Today
+        cmbAccount.SelectedIndex = 0
+        cmbScrip.SelectedIndex = 0
         ' Index 4 maps to "Sold", the only status for which RefreshPF computes the profit columns.
-        cmbtype.SelectedIndex = 4
+        cmbShow.SelectedIndex = 4
         _isInitialized = False
         RefreshCSP()
         RefreshPF()
@@ -42,12 +42,12 @@ Partial Public Class frmPF
         If b = "All" Then
             ' The stored rate is a percent kept as a fraction. For example, 2.5 becomes 0.025 and
             ' shows as "2.50%". A missing value gives 0.
-            _commissionRate = Val(String.Empty & Database.dy("AV_BPF", "PF", String.Empty)) / 100
+            _commissionRate = Val(String.Empty & Database.FtchRcd("AV_BPF", "PF", String.Empty)) / 100
         Else
             ' Quotes in the name are doubled so the quoted literal stays intact.
-            _commissionRate = Val(String.Empty & Database.dy(StringTable.om(-339691125), "PF", StringTable.om(-339691120) & Replace(b, """", """""") & """")) / 100
+            _commissionRate = Val(String.Empty & Database.FtchRcd(StringTable.om(-339691125), "PF", StringTable.om(-339691120) & Replace(b, """", """""") & """")) / 100
         End If
-        RevenueLabel.Text = Format(_commissionRate * 100, "#0.00") & "%"
+        lblCommissionR.Text = Format(_commissionRate * 100, "#0.00") & "%"
     End Sub
     Public Sub RefreshPF()
         Dim cdl As String = String.Empty
@@ -64,7 +64,7 @@ Partial Public Class frmPF
         Loop While Database.RowIndex <= 3
 
         ' Index 0 leaves the status filter empty, so every status is listed.
-        Select Case cmbtype.SelectedIndex
+        Select Case cmbShow.SelectedIndex
             Case 0
                 b(0) = String.Empty
             Case 1
@@ -82,20 +82,20 @@ Partial Public Class frmPF
         Dim p As Integer = 1
         ' Dates are written as MM/dd/yyyy between # marks, so the literal reads month first
         ' whatever the machine's culture is.
-        Dim cts() As String = {StringTable.om(-339689834), Format(FromDatePicker.Value, "MM/dd/yyyy"), StringTable.om(-339689749), _
-                               Format(ToDatePicker.Value, "MM/dd/yyyy"), "# And Active<>False"}
+        Dim cts() As String = {StringTable.om(-339689834), Format(dtpFrom.Value, "MM/dd/yyyy"), StringTable.om(-339689749), _
+                               Format(dtpTo.Value, "MM/dd/yyyy"), "# And Active<>False"}
         s(p) = String.Concat(cts)
 
-        If CategoryBox.SelectedIndex = 0 Then
+        If cmbAccount.SelectedIndex = 0 Then
             b(2) = String.Empty
         Else
-            b(2) = StringTable.om(-339689739) & Replace(CategoryBox.Text, """", """""") & """"
+            b(2) = StringTable.om(-339689739) & Replace(cmbAccount.Text, """", """""") & """"
         End If
 
-        If cmbBuyer.Text = "All Buyer" Then
+        If cmbScrip.Text = "All Buyer" Then
             b(3) = String.Empty
         Else
-            b(3) = StringTable.om(-339689792) & Replace(cmbBuyer.Text, """", """""") & """"
+            b(3) = StringTable.om(-339689792) & Replace(cmbScrip.Text, """", """""") & """"
         End If
 
         For Database.RowIndex = 0 To 3
@@ -119,8 +119,8 @@ Partial Public Class frmPF
             ' other status, or when there are no rows, they stay null.
             dt.Columns.Add(New System.Data.DataColumn("Current_Profit", System.Type.GetType(StringTable.om(-339735689))))
             dt.Columns.Add(New System.Data.DataColumn("Profit_Balance", System.Type.GetType(StringTable.om(-339735689))))
-            If cmbtype.SelectedIndex = 4 And dt.Rows.Count > 0 Then ApplyDiscount(dt, "Current_Profit", "Profit_Balance")
-            MainGrid.DataSource = dt
+            If cmbShow.SelectedIndex = 4 And dt.Rows.Count > 0 Then ApplyDiscount(dt, "Current_Profit", "Profit_Balance")
+            dgvCart.DataSource = dt
 
             da.Dispose()
             dt.Dispose()

@@ -2,12 +2,12 @@ Partial Public Class frmPF
     Inherits System.Windows.Forms.Form
 
     Public Sub RefreshCSP()
-        ApplyProfitRate(CategoryBox.Text)
+        ApplyProfitRate(cmbAccount.Text)
 
         Dim salesTotal, costTotal As Double
-        ' UnitBox index 0 compares against the selling price; any other index compares against the
+        ' cmbStep index 0 compares against the selling price; any other index compares against the
         ' purchase price.
-        Dim priceField As String = IIf(UnitBox.SelectedIndex = 0, "<=L.HargaJual", "<=L.HargaBeli")
+        Dim priceField As String = IIf(cmbStep.SelectedIndex = 0, "<=L.HargaJual", "<=L.HargaBeli")
 
         Dim dayDiff, orderTotal, pendingTotal, soldQty As Double
         Dim DAs As OleDb.OleDbDataAdapter
@@ -17,7 +17,7 @@ Partial Public Class frmPF
         Dim groupName As String
 
         Try
-            If CategoryBox.SelectedIndex = 0 Then
+            If cmbAccount.SelectedIndex = 0 Then
                 Database.CommandText = "SELECT " & _
                         "L.NamaBarang as [Nama Barang] " & _
                         ",L.KodeBarang as [Kode Barang] " & _
@@ -25,7 +25,7 @@ Partial Public Class frmPF
                         ",L.HargaJual as [Harga Jual] " & _
                         ",L.Satuan as [Satuan] " & _
                         ",Sum(DJ.Qty) as [Jual] " & _
-                        ",if(" & Val(ShareBox.Text) & "-(IfNul(CSP.StockAwal,0)+Sum(IfNul(BM.Qty,0))-Sum(IfNul(DJ.Qty,0))" & _
+                        ",if(" & Val(txtPTarget.Text) & "-(IfNul(CSP.StockAwal,0)+Sum(IfNul(BM.Qty,0))-Sum(IfNul(DJ.Qty,0))" & _
                         ")>0," & _commissionRate & "-(IfNul(CSP.StockAwal,0)+Sum(IfNul(BM.Qty,0))-Sum(IfNul(DJ.Qty,0))" & _
                         "),0) as [Pesan] " & _
                         "FROM L " & _
@@ -51,7 +51,7 @@ Partial Public Class frmPF
                         ",L.HargaJual as [Harga Jual] " & _
                         ",L.Satuan as [Satuan] " & _
                         ",Sum(DJ.Qty) as [Jual] " & _
-                        ",if(" & Val(ShareBox.Text) & "-(IfNul(CSP.StockAwal,0)+Sum(IfNul(BM.Qty,0))-Sum(IfNul(DJ.Qty,0))" & _
+                        ",if(" & Val(txtPTarget.Text) & "-(IfNul(CSP.StockAwal,0)+Sum(IfNul(BM.Qty,0))-Sum(IfNul(DJ.Qty,0))" & _
                         ")>0," & _commissionRate & "-(IfNul(CSP.StockAwal,0)+Sum(IfNul(BM.Qty,0))-Sum(IfNul(DJ.Qty,0))" & _
                         "),0) as [Pesan] " & _
                         "FROM L " & _
@@ -75,8 +75,8 @@ Partial Public Class frmPF
             DAs = New OleDb.OleDbDataAdapter(Database.CommandText, Database.Connection)
             ' Only the second query text holds the ? placeholder, so the parameter is added only
             ' for that branch; the two must stay in step.
-            If CategoryBox.SelectedIndex <> 0 Then
-                DAs.SelectCommand.Parameters.AddWithValue("?", CategoryBox.Text)
+            If cmbAccount.SelectedIndex <> 0 Then
+                DAs.SelectCommand.Parameters.AddWithValue("?", cmbAccount.Text)
             End If
             Dtb = New DataTable
             DAs.Fill(Dtb)
@@ -93,7 +93,7 @@ Partial Public Class frmPF
                 SubtractPeriodSales(Dtb)
             End If
 
-            DetailGrid.DataSource = Dtb
+            dgvHoldings.DataSource = Dtb
 
             ' Any total not reached before a Compute failure keeps its earlier value, which is 0
             ' unless it was already computed.
@@ -103,65 +103,65 @@ Partial Public Class frmPF
                 orderTotal = Dtb.Compute("Sum([Pesan])", String.Empty)
                 pendingTotal = Dtb.Compute("Sum([SYS_Pesan])", String.Empty) 'Belum datang
 
-                ProfitTotalLabel.Text = Dtb.Compute("Sum([SYS_Laba]*[Jual])", String.Empty)
+                lblTotalPurchase.Text = Dtb.Compute("Sum([SYS_Laba]*[Jual])", String.Empty)
             Catch ex As Exception
 
             End Try
 
-            SearchBox.Text = Format(salesTotal, String.Empty)
-            CostTotalBox.Text = Format(costTotal, String.Empty)
-            OrderTotalBox.Text = Format(orderTotal, String.Empty)
-            QuantityBox.Text = Format(pendingTotal, String.Empty)
+            txtTotalCurrentValue.Text = Format(salesTotal, String.Empty)
+            txtTotalBuy.Text = Format(costTotal, String.Empty)
+            txtTotalRealised.Text = Format(orderTotal, String.Empty)
+            txtTotalUnrealised.Text = Format(pendingTotal, String.Empty)
 
             ' The displayed order figure includes pending stock: 12 ordered plus 3 pending shows
             ' 15, coloured green because it is above 0.
             orderTotal = orderTotal + pendingTotal
-            PriceBox.Text = Format(orderTotal, String.Empty)
+            txtTotResult.Text = Format(orderTotal, String.Empty)
             If orderTotal > 0 Then
-                PriceBox.BackColor = Color.LightGreen
+                txtTotResult.BackColor = Color.LightGreen
             Else
-                PriceBox.BackColor = Color.OrangeRed
+                txtTotResult.BackColor = Color.OrangeRed
             End If
 
             soldQty = 0
-            If CategoryBox.SelectedIndex = 0 Then
+            If cmbAccount.SelectedIndex = 0 Then
                 ' Index 0 selects the first query branch, so the sum covers only the other items.
-                For index = 1 To CategoryBox.Items.Count - 1
-                    groupName = CategoryBox.Items.Item(index).ToString
+                For index = 1 To cmbAccount.Items.Count - 1
+                    groupName = cmbAccount.Items.Item(index).ToString
                     ' Doubling single quotes keeps a group name containing an apostrophe from
                     ' ending the SQL literal.
-                    soldQty = soldQty + Val(Database.Lookup("sum(DJ.Qty)", "L", _
+                    soldQty = soldQty + Val(Database.FtchRcd("sum(DJ.Qty)", "L", _
                                                            "L.Golongan1='" & groupName.Replace("'", "''") & "' or DJ.KodeBarang='" & groupName.Replace("'", "''") & "' and (DJ.Qty>0 or DJ.Qty<=0)"))
                 Next
-                dayDiff = CLng(Val(Database.Lookup("min(J.TanggalTransaksi)", "L", String.Empty))) - _
-                          CLng(Val(Database.Lookup("min(J.TanggalTransaksi)", "L", String.Empty)))
+                dayDiff = CLng(Val(Database.FtchRcd("min(J.TanggalTransaksi)", "L", String.Empty))) - _
+                          CLng(Val(Database.FtchRcd("min(J.TanggalTransaksi)", "L", String.Empty)))
             Else
-                soldQty = Val(Database.Lookup("sum(DJ.Qty)", "L", _
-                                              "L.Golongan1='" & CategoryBox.Text.Replace("'", "''") & "' or DJ.KodeBarang='" & CategoryBox.Text.Replace("'", "''") & "' and (DJ.Qty>0 or DJ.Qty<=0)"))
-                dayDiff = CLng(Val(Database.Lookup("min(J.TanggalTransaksi)", "L", String.Empty & CategoryBox.Text.Replace("'", "''") & "'"))) - _
-                          CLng(Val(Database.Lookup("min(J.TanggalTransaksi)", "L", String.Empty & CategoryBox.Text.Replace("'", "''") & "'")))
+                soldQty = Val(Database.FtchRcd("sum(DJ.Qty)", "L", _
+                                              "L.Golongan1='" & cmbAccount.Text.Replace("'", "''") & "' or DJ.KodeBarang='" & cmbAccount.Text.Replace("'", "''") & "' and (DJ.Qty>0 or DJ.Qty<=0)"))
+                dayDiff = CLng(Val(Database.FtchRcd("min(J.TanggalTransaksi)", "L", String.Empty & cmbAccount.Text.Replace("'", "''") & "'"))) - _
+                          CLng(Val(Database.FtchRcd("min(J.TanggalTransaksi)", "L", String.Empty & cmbAccount.Text.Replace("'", "''") & "'")))
             End If
 
-            SoldQtyLabel.Text = Format(soldQty, "Rp#,###,#00") & " pcs"
+            lblCredit.Text = Format(soldQty, "Rp#,###,#00") & " pcs"
 
-            targetQty = Database.GetSetting(String.Empty & CategoryBox.Text, 0)
+            targetQty = Database.ReadSetting(String.Empty & cmbAccount.Text, 0)
 
             ' The stored target only rises. With 100 stored and 80 sold plus 40 cost, 120 is
             ' saved. A smaller sum leaves the stored value as it is.
             If targetQty < soldQty + costTotal Then
                 targetQty = soldQty + costTotal
-                Database.SaveSetting(String.Empty & CategoryBox.Text, targetQty)
+                Database.SaveSetting(String.Empty & cmbAccount.Text, targetQty)
             End If
 
-            ' The CostBox percent reduces the shown target only; the saved value keeps the full
+            ' The txtTrail percent reduces the shown target only; the saved value keeps the full
             ' amount. For example, 120 with 10 shows 108.
-            targetQty = targetQty - (targetQty * Val(CostBox.Text) / 100)
-            FooterLabel.Text = Format(targetQty, "Rp#,###,#00") & " pcs"
+            targetQty = targetQty - (targetQty * Val(txtTrail.Text) / 100)
+            lblAsStop.Text = Format(targetQty, "Rp#,###,#00") & " pcs"
 
-            TotalLabel.Text = Format(soldQty + costTotal, "Rp#,###,#00") & " pcs"
-            StatusLabel.Text = Format(dayDiff, "Rp#,###,#00") & " pcs"
+            lblGrandTotal.Text = Format(soldQty + costTotal, "Rp#,###,#00") & " pcs"
+            lblInvested.Text = Format(dayDiff, "Rp#,###,#00") & " pcs"
             ' The order total is shown as a percent of sales: 15 over 300 gives 5.
-            NoteBox.Text = Format(Val(PriceBox.Text) / Val(SearchBox.Text) * 100, String.Empty)
+            txtTotalProfit.Text = Format(Val(txtTotResult.Text) / Val(txtTotalCurrentValue.Text) * 100, String.Empty)
 
             DAs.Dispose()
             Dtb.Dispose()
@@ -178,8 +178,8 @@ Partial Public Class frmPF
     End Sub
 
     Private Sub ApplyDiscount(ByVal table As DataTable, ByVal targetColumn As String, ByVal orderColumn As String)
-        Dim discount As Double = Val(CostBox.Text)
-        Dim share As Double = Val(ShareBox.Text)
+        Dim discount As Double = Val(txtTrail.Text)
+        Dim share As Double = Val(txtPTarget.Text)
         Dim dSQL As OleDb.OleDbDataAdapter
         Dim firstDate As Date
         Dim qty As Double
@@ -221,7 +221,7 @@ Partial Public Class frmPF
                 "KodeBarang='" & Database.CurrentRow("Kode Barang") & "' and " & _
                 "TanggalTransaksi>=#" & Format(Database.CurrentRow("Tanggal Transaksi"), "MM-dd-yyyy") & "#"))
 
-            ' A positive quantity is cut by the CostBox percent: 50 with 10 gives 45. Zero,
+            ' A positive quantity is cut by the txtTrail percent: 50 with 10 gives 45. Zero,
             ' negative or missing quantities store 0.
             If qty > 0 Then
                 Database.CurrentRow(targetColumn) = qty - (qty * discount / 100)
@@ -230,7 +230,7 @@ Partial Public Class frmPF
             End If
 
             ' RefreshCSP passes an empty orderColumn, so it skips this step. Otherwise SYS_Pesan
-            ' is raised by the ShareBox percent: 20 with 50 gives 30.
+            ' is raised by the txtPTarget percent: 20 with 50 gives 30.
             If orderColumn <> String.Empty Then
                 Database.CurrentRow(orderColumn) = Database.CurrentRow("SYS_Pesan") + Database.CurrentRow("SYS_Pesan") * share / 100
             End If
@@ -243,7 +243,7 @@ Partial Public Class frmPF
         Dim currentDay As Date
         Dim text As String = "SELECT * FROM P WHERE JenisPromosi='HQP' and KodeBarang is null"
 
-        Database.Reader = Database.ExecuteReader(text)
+        Database.Reader = Database.dy(text)
 
         Dim found, offset As Integer
         Dim parts As String()
@@ -355,17 +355,17 @@ Partial Public Class frmPF
     ''' Red marks Pesan above SYS_Laba, green marks Pesan below it, and blue marks the two equal.
     ''' The text colour is blue in every case.
     ''' </summary>
-    Private Sub ColorRowByComparison(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs)
-        If DetailGrid("Pesan", e.RowIndex).Value > _
-            DetailGrid("SYS_Laba", e.RowIndex).Value Then
+    Private Sub ColorRowByComparison(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dgvHoldings.CellFormatting
+        If dgvHoldings("Pesan", e.RowIndex).Value > _
+            dgvHoldings("SYS_Laba", e.RowIndex).Value Then
             e.CellStyle.BackColor = Color.FromArgb(255, 192, 192)
             e.CellStyle.SelectionBackColor = Color.FromArgb(255, 230, 230)
-        ElseIf DetailGrid("Pesan", e.RowIndex).Value < _
-             DetailGrid("SYS_Laba", e.RowIndex).Value Then
+        ElseIf dgvHoldings("Pesan", e.RowIndex).Value < _
+             dgvHoldings("SYS_Laba", e.RowIndex).Value Then
             e.CellStyle.BackColor = Color.FromArgb(192, 255, 192)
             e.CellStyle.SelectionBackColor = Color.FromArgb(230, 255, 230)
-        ElseIf DetailGrid("Pesan", e.RowIndex).Value = _
-             DetailGrid("SYS_Laba", e.RowIndex).Value Then
+        ElseIf dgvHoldings("Pesan", e.RowIndex).Value = _
+             dgvHoldings("SYS_Laba", e.RowIndex).Value Then
             e.CellStyle.BackColor = Color.FromArgb(192, 192, 255)
             e.CellStyle.SelectionBackColor = Color.FromArgb(230, 230, 255)
         End If
@@ -374,7 +374,7 @@ Partial Public Class frmPF
 
     End Sub
 
-    Private Sub HandleRefresh(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HandleRefresh(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbScrip.SelectedIndexChanged, cmbShow.SelectedIndexChanged, dtpFrom.ValueChanged, dtpTo.ValueChanged
         ' While _isInitialized is set, this handler does nothing.
         If _isInitialized Then
             Exit Sub
@@ -382,45 +382,46 @@ Partial Public Class frmPF
         Me.RefreshPF()
     End Sub
 
-    Private Sub OnResetClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnResetClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbAccount.SelectedIndexChanged
         ' While _isInitialized is set, reset is ignored too.
         If _isInitialized Then
             Exit Sub
         End If
         ' Fields are cleared first, so a refresh that fails silently leaves 0 or kosong rather
         ' than stale figures.
-        SearchBox.Text = 0
-        CostTotalBox.Text = 0
-        OrderTotalBox.Text = 0
-        QuantityBox.Text = 0
-        PriceBox.Text = 0
-        StatusLabel.Text = "kosong"
-        SoldQtyLabel.Text = "kosong"
-        TotalLabel.Text = "kosong"
+        txtTotalCurrentValue.Text = 0
+        txtTotalBuy.Text = 0
+        txtTotalRealised.Text = 0
+        txtTotalUnrealised.Text = 0
+        txtTotResult.Text = 0
+        lblInvested.Text = "kosong"
+        lblCredit.Text = "kosong"
+        lblGrandTotal.Text = "kosong"
         Me.RefreshCSP()
         Me.RefreshPF()
         Me.LoadMonthlyTotals()
         Me.LoadYearlyTotals()
     End Sub
 
-    Private Sub CopyRowToPanel(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub CopyRowToPanel(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgvHoldings.CellMouseClick
         Try
-            ItemCodeBox.Text = DetailGrid(0, e.RowIndex).Value
+            txtSyreRenmount.Text = dgvHoldings(0, e.RowIndex).Value
 
-            If My.Forms.CalculatorForm.Visible Then
+            If My.Forms.frmTCalc.Visible Then
                 Dim amountText As String
                 ' The label is formatted with Rp and thousands commas. Removing both lets Val read
                 ' the number, stopping at the pcs suffix: Rp1,250 pcs gives 1250.
-                amountText = SoldQtyLabel.Text.Replace("Rp", String.Empty)
+                amountText = lblCredit.Text.Replace("Rp", String.Empty)
                 amountText = amountText.Replace(",", String.Empty)
-                My.Forms.CalculatorForm.AmountOption.Checked = True
-                My.Forms.CalculatorForm.RateOption.Checked = True
-                My.Forms.CalculatorForm.AmountBox.Text = Val(amountText)
+                ' frmTCalc has no amount and rate options: its investment panel always computes.
+                'My.Forms.CalculatorForm.AmountOption.Checked = True
+                'My.Forms.CalculatorForm.RateOption.Checked = True
+                My.Forms.frmTCalc.InvestmentBox.Text = Val(amountText)
                 ' The rate is held as a fraction and shown as a percent: 0.05 shows 5.
-                My.Forms.CalculatorForm.RateBox.Text = _commissionRate * 100
-                My.Forms.CalculatorForm.UnitPriceBox.Text = DetailGrid("Harga Jual", e.RowIndex).Value
-                My.Forms.CalculatorForm.OrderQtyBox.Text = Format(DetailGrid("Pesan", e.RowIndex).Value, String.Empty)
-                My.Forms.CalculatorForm.BringToFront()
+                My.Forms.frmTCalc.CommissionBox.Text = _commissionRate * 100
+                My.Forms.frmTCalc.LastTradePriceBox.Text = dgvHoldings("Harga Jual", e.RowIndex).Value
+                My.Forms.frmTCalc.BuyQuantityBox.Text = Format(dgvHoldings("Pesan", e.RowIndex).Value, String.Empty)
+                My.Forms.frmTCalc.BringToFront()
             End If
 
         Catch ex As Exception
@@ -429,22 +430,23 @@ Partial Public Class frmPF
 
     End Sub
 
-    Private Sub CopyPositiveRowToPanel(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub CopyPositiveRowToPanel(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgvCart.CellMouseClick
         Try
             ' And evaluates both sides, so the HQP cell is read even when the calculator is
             ' hidden; any error from that is swallowed below.
-            If My.Forms.CalculatorForm.Visible And _
-                MainGrid("HQP", e.RowIndex).Value > 0 Then
+            If My.Forms.frmTCalc.Visible And _
+                dgvCart("HQP", e.RowIndex).Value > 0 Then
                 Dim amountText As String
-                amountText = SoldQtyLabel.Text.Replace("Rp", String.Empty)
+                amountText = lblCredit.Text.Replace("Rp", String.Empty)
                 amountText = amountText.Replace(",", String.Empty)
-                My.Forms.CalculatorForm.AmountOption.Checked = True
-                My.Forms.CalculatorForm.RateOption.Checked = True
-                My.Forms.CalculatorForm.AmountBox.Text = Val(amountText)
-                My.Forms.CalculatorForm.RateBox.Text = _commissionRate * 100
-                My.Forms.CalculatorForm.UnitPriceBox.Text = MainGrid("Harga Jual", e.RowIndex).Value
-                My.Forms.CalculatorForm.OrderQtyBox.Text = Format(MainGrid("HQP", e.RowIndex).Value, String.Empty)
-                My.Forms.CalculatorForm.BringToFront()
+                ' frmTCalc has no amount and rate options: its investment panel always computes.
+                'My.Forms.CalculatorForm.AmountOption.Checked = True
+                'My.Forms.CalculatorForm.RateOption.Checked = True
+                My.Forms.frmTCalc.InvestmentBox.Text = Val(amountText)
+                My.Forms.frmTCalc.CommissionBox.Text = _commissionRate * 100
+                My.Forms.frmTCalc.LastTradePriceBox.Text = dgvCart("Harga Jual", e.RowIndex).Value
+                My.Forms.frmTCalc.BuyQuantityBox.Text = Format(dgvCart("HQP", e.RowIndex).Value, String.Empty)
+                My.Forms.frmTCalc.BringToFront()
             End If
 
         Catch ex As Exception
@@ -453,52 +455,52 @@ Partial Public Class frmPF
 
     End Sub
 
-    Private Sub PrintPreview(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PrintPreview(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click, btnPrint2.Click
         Dim grid As DataGridView = Nothing
 
         ' An index outside 0 to 3 leaves grid as Nothing.
-        Select Case GetPrintComboBox.SelectedIndex
-            Case 0 : grid = DetailGrid
-            Case 1 : grid = MainGrid
-            Case 2 : grid = ReportGrid
-            Case 3 : grid = SummaryGrid
+        Select Case cmbPrint.SelectedIndex
+            Case 0 : grid = dgvHoldings
+            Case 1 : grid = dgvCart
+            Case 2 : grid = dgvMain2
+            Case 3 : grid = dgvYearly
         End Select
 
         Dim printer As New DataGridPrinter(grid)
         With printer
             .SetTitleColor(Color.Red)
             .SetTitleFont(New Font("Tahoma", 12, FontStyle.Bold, GraphicsUnit.Point))
-            .ResetLayout()
-            .SetTitle(GetPrintComboBox.Text)
-            .SetFooter("Syreren Menu")
+            .UseProportionalColumns()
+            .SetTitle(cmbPrint.Text)
+            .SetSubtitle("Syreren Menu")
             .SetPageNumbers(True)
             .Print(System.Drawing.Printing.PrintAction.PrintToPreview)
         End With
     End Sub
 
-    Private Sub ExitForm(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExitForm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Me.Close()
         Me.Dispose()
     End Sub
 
-    Private Sub SaveAndRefresh(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SaveAndRefresh(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefresh.Click
         ' Both percentages must be positive before anything is saved or recomputed.
-        If Val(CostBox.Text) <= 0 Then
+        If Val(txtTrail.Text) <= 0 Then
             MsgBox("Isi % Cadangan", MsgBoxStyle.OkOnly)
-            CostBox.Focus()
+            txtTrail.Focus()
             Exit Sub
         End If
-        If Val(ShareBox.Text) <= 0 Then
+        If Val(txtPTarget.Text) <= 0 Then
             MsgBox("Isi Stok", MsgBoxStyle.OkOnly)
-            ShareBox.Focus()
+            txtPTarget.Focus()
             Exit Sub
         End If
 
         ' Settings are written before the refresh, so the new values are stored even if the
         ' recompute fails.
-        Database.SaveSetting(String.Empty, ShareBox.Text)
-        Database.SaveSetting(String.Empty, CostBox.Text)
-        Database.SaveSetting(String.Empty, UnitBox.SelectedIndex)
+        Database.SaveSetting(String.Empty, txtPTarget.Text)
+        Database.SaveSetting(String.Empty, txtTrail.Text)
+        Database.SaveSetting(String.Empty, cmbStep.SelectedIndex)
 
         ' The wait cursor covers both refreshes. Errors are caught inside them, so the cursor is
         ' restored afterwards.
@@ -511,12 +513,12 @@ Partial Public Class frmPF
 
     End Sub
 
-    Private Sub HandleKeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        Database.NumericOnly(e)
+    Private Sub HandleKeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtTrail.KeyPress, txtPTarget.KeyPress
+        Database.NumberKey(e)
     End Sub
 
-    Private Sub ShowMainWindow(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        My.Forms.CalculatorForm.Show()
-        My.Forms.CalculatorForm.BringToFront()
+    Private Sub ShowMainWindow(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTradeCheck.Click
+        My.Forms.frmTCalc.Show()
+        My.Forms.frmTCalc.BringToFront()
     End Sub
 End Class

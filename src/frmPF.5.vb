@@ -66,7 +66,7 @@ Partial Public Class frmPF
     Private Function BuildSummaryReport(ByVal Period As String) As String
         ApplyProfitRate(Period)
 
-        Dim unitFilter As String = IIf(UnitBox.SelectedIndex = 0, StringTable.Lookup(-339689966), StringTable.Lookup(-339689960))
+        Dim unitFilter As String = IIf(cmbStep.SelectedIndex = 0, StringTable.Lookup(-339689966), StringTable.Lookup(-339689960))
         Dim allQ As String = String.Empty
         Dim total As Double
         Dim dadt As OleDbDataAdapter
@@ -74,12 +74,12 @@ Partial Public Class frmPF
 
         Try
             If Period = StringTable.Lookup(-339691428) Then
-                ' Val keeps only the leading number of ShareBox, so "12abc" gives 12 and text with
+                ' Val keeps only the leading number of txtPTarget, so "12abc" gives 12 and text with
                 ' no number gives 0. Only digits reach the query.
-                Database.CommandText = StringTable.Lookup(-339689882) & Val(ShareBox.Text) & StringTable.Lookup(-339689684) & _commissionRate _
+                Database.CommandText = StringTable.Lookup(-339689882) & Val(txtPTarget.Text) & StringTable.Lookup(-339689684) & _commissionRate _
                     & StringTable.Lookup(-339689637) & _commissionRate & StringTable.Lookup(-339690259) & unitFilter & StringTable.Lookup(-339690458)
             Else
-                Database.CommandText = StringTable.Lookup(-339689882) & Val(ShareBox.Text) & StringTable.Lookup(-339689684) & _commissionRate _
+                Database.CommandText = StringTable.Lookup(-339689882) & Val(txtPTarget.Text) & StringTable.Lookup(-339689684) & _commissionRate _
                     & StringTable.Lookup(-339689637) & _commissionRate & StringTable.Lookup(-339690259) & unitFilter _
                     & StringTable.Lookup(-339687452) & Period.Replace("'", "''") & StringTable.Lookup(-339687608)
             End If
@@ -99,12 +99,12 @@ Partial Public Class frmPF
             If Period = StringTable.Lookup(-339691428) Then
                 ' Starts at 1, so item 0 is not added to the total. LoadMonthlyTotals treats item
                 ' 0 as the unfiltered choice.
-                For i As Integer = 1 To CategoryBox.Items.Count - 1
-                    Dim itemName As String = CategoryBox.Items(i).ToString
-                    total += Val(Database.LookupValue(StringTable.Lookup(-339693266), StringTable.Lookup(-339688491), StringTable.Lookup(-339688484) & itemName.Replace("'", "''") & StringTable.Lookup(-339688390)))
+                For i As Integer = 1 To cmbAccount.Items.Count - 1
+                    Dim itemName As String = cmbAccount.Items(i).ToString
+                    total += Val(Database.FtchRcd(StringTable.Lookup(-339693266), StringTable.Lookup(-339688491), StringTable.Lookup(-339688484) & itemName.Replace("'", "''") & StringTable.Lookup(-339688390)))
                 Next
             Else
-                total = Val(Database.LookupValue(StringTable.Lookup(-339693266), StringTable.Lookup(-339688491), StringTable.Lookup(-339688484) & Period.Replace("'", "''") & StringTable.Lookup(-339688390)))
+                total = Val(Database.FtchRcd(StringTable.Lookup(-339693266), StringTable.Lookup(-339688491), StringTable.Lookup(-339688484) & Period.Replace("'", "''") & StringTable.Lookup(-339688390)))
             End If
 
             For Each drpf As DataRow In dt.Rows
@@ -131,41 +131,41 @@ Partial Public Class frmPF
 
     End Function
 
-    Private Sub ExportReportsClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExportReportsClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpload.Click
 
         Me.Cursor = Cursors.WaitCursor
-        PrintButton.Enabled = False
+        btnUpload.Enabled = False
         Dim allQueries As String = String.Empty
 
-        Database.ShowProgress(PrintButton, StringTable.Lookup(-339701536))
+        Database.SetCaption(btnUpload, StringTable.Lookup(-339701536))
         ' The file is a header, all summary lines, a marker, all detail lines, then a closing
         ' marker. Summaries must come before details.
         allQueries = StringTable.Lookup(-339688448)
         ' Database.CommandText carries each period into the builder. The builders overwrite it,
         ' but Period is passed ByVal, so the copy they hold is not affected.
-        For Database.RowIndex = 0 To CategoryBox.Items.Count - 1
-            Database.CommandText = CategoryBox.Items(Database.RowIndex).ToString
+        For Database.RowIndex = 0 To cmbAccount.Items.Count - 1
+            Database.CommandText = cmbAccount.Items(Database.RowIndex).ToString
             allQueries &= BuildSummaryReport(Database.CommandText)
         Next
         allQueries &= StringTable.Lookup(-339688435)
 
-        Database.ShowProgress(PrintButton, StringTable.Lookup(-339701711))
-        For Database.RowIndex = 0 To CategoryBox.Items.Count - 1
-            Database.CommandText = CategoryBox.Items(Database.RowIndex).ToString
+        Database.SetCaption(btnUpload, StringTable.Lookup(-339701711))
+        For Database.RowIndex = 0 To cmbAccount.Items.Count - 1
+            Database.CommandText = cmbAccount.Items(Database.RowIndex).ToString
             allQueries &= BuildDetailReport(Database.CommandText)
         Next
         allQueries &= StringTable.Lookup(-339688420)
 
-        Database.ShowProgress(PrintButton, StringTable.Lookup(-339701747))
+        Database.SetCaption(btnUpload, StringTable.Lookup(-339701747))
 
-        Dim FileImport As String = Database.CurrentName & StringTable.Lookup(-339688337)
+        Dim FileImport As String = Database.ClientCode & StringTable.Lookup(-339688337)
 
         ' WriteAllText creates the file or replaces an existing one of the same name.
         System.IO.File.WriteAllText(Database.WorkFolder & FileImport, allQueries)
 
         Try
 
-            Dim L As String = Database.CheckImport(StringTable.Lookup(-339688491))
+            Dim L As String = Database.getdFromWebS(StringTable.Lookup(-339688491))
 
             ' Any answer other than the expected one is shown as the error, and the import does
             ' not run.
@@ -173,16 +173,16 @@ Partial Public Class frmPF
                 Throw New Exception(L)
             End If
 
-            Database.ShowProgress(PrintButton, StringTable.Lookup(-339701736))
+            Database.SetCaption(btnUpload, StringTable.Lookup(-339701736))
 
-            Database.ImportFile(FileImport)
+            Database.getdFromWebS(FileImport, System.IO.File.ReadAllText(Database.WorkFolder & FileImport))
 
-            Database.ShowProgress(PrintButton, StringTable.Lookup(-339688321))
+            Database.SetCaption(btnUpload, StringTable.Lookup(-339688321))
 
             ' Runs between the import and the remote command. Keep it before RunCommand.
-            Database.Wait(3)
+            Database.Timeout(Database.WorkFolder & FileImport, 3000, 100)
 
-            Dim res As String = Database.RunCommand(StringTable.Lookup(-339688374) & Database.CurrentName, String.Empty, True, String.Empty, True)
+            Dim res As String = Database.getdFromWebS(StringTable.Lookup(-339688374) & Database.ClientCode, String.Empty, True, String.Empty, True)
 
             ' Success only needs the marker to appear somewhere in the reply.
             If res.IndexOf(StringTable.Lookup(-339701337)) = -1 Then
@@ -201,9 +201,9 @@ Partial Public Class frmPF
         ' Runs after success and after a caught failure alike, because the catch only shows a
         ' message.
         Me.Cursor = Cursors.Default
-        PrintButton.Enabled = True
-        PrintButton.Text = StringTable.Lookup(-339690949)
-        PrintButton.Refresh()
+        btnUpload.Enabled = True
+        btnUpload.Text = StringTable.Lookup(-339690949)
+        btnUpload.Refresh()
 
     End Sub
 
@@ -216,10 +216,10 @@ Partial Public Class frmPF
 
     Private Sub LoadMonthlyTotals()
 
-        If CategoryBox.SelectedIndex = 0 Then
+        If cmbAccount.SelectedIndex = 0 Then
             Database.CommandText = StringTable.Lookup(-339687975)
         Else
-            Database.CommandText = StringTable.Lookup(-339688130) & CategoryBox.Text.Replace("'", "''") & StringTable.Lookup(-339737477)
+            Database.CommandText = StringTable.Lookup(-339688130) & cmbAccount.Text.Replace("'", "''") & StringTable.Lookup(-339737477)
         End If
 
         Dim dr As DataRow
@@ -300,7 +300,7 @@ Partial Public Class frmPF
             dt.Rows.Add(dr)
             PnbSaatIniPlusNonPeriode = 0 : PnbSaatInNonPeriode = 0
 
-            ReportGrid.DataSource = dt
+            dgvMain2.DataSource = dt
 
             dadt.Dispose()
             dtSrc.Dispose()
@@ -316,10 +316,10 @@ Partial Public Class frmPF
 
     Private Sub LoadYearlyTotals()
 
-        If CategoryBox.SelectedIndex = 0 Then
+        If cmbAccount.SelectedIndex = 0 Then
             Database.CommandText = StringTable.Lookup(-339687975)
         Else
-            Database.CommandText = StringTable.Lookup(-339688130) & CategoryBox.Text.Replace("'", "''") & StringTable.Lookup(-339737477)
+            Database.CommandText = StringTable.Lookup(-339688130) & cmbAccount.Text.Replace("'", "''") & StringTable.Lookup(-339737477)
         End If
 
         Dim easy As Double
@@ -343,7 +343,7 @@ Partial Public Class frmPF
 
             Dim idx As Integer = dt.Rows.Count - 1
 
-            ' An empty result throws here. The empty catch swallows it and leaves SummaryGrid
+            ' An empty result throws here. The empty catch swallows it and leaves dgvYearly
             ' unchanged.
             Database.CurrentRow = dt.Rows(0)
             Dim firstyear As String = CDate(Database.CurrentRow(StringTable.Lookup(-339737147))).Year
@@ -391,7 +391,7 @@ Partial Public Class frmPF
             easy = 0
             ' The sort is set on the view before binding, so the grid shows the sorted order.
             dtvy.DefaultView.Sort = StringTable.Lookup(-339688067)
-            SummaryGrid.DataSource = dtvy
+            dgvYearly.DataSource = dtvy
 
             dadt.Dispose()
             dt.Dispose()
@@ -404,39 +404,39 @@ Partial Public Class frmPF
 
 #End Region
 
-    Private Sub SelectTabGrid(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SelectTabGrid(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExportHtml.Click
         ' Indices outside 0 to 3 print nothing.
-        Select Case GetPrintComboBox.SelectedIndex
+        Select Case cmbPrint.SelectedIndex
             Case 0
-                Database.PrintGrid(DetailGrid, StringTable.Lookup(-339688113))
+                Database.PrintGrid(dgvHoldings, StringTable.Lookup(-339688113))
             Case 1
-                Database.PrintGrid(MainGrid, StringTable.Lookup(-339691340))
+                Database.PrintGrid(dgvCart, StringTable.Lookup(-339691340))
             Case 2
-                Database.PrintGrid(ReportGrid, StringTable.Lookup(-339688098))
+                Database.PrintGrid(dgvMain2, StringTable.Lookup(-339688098))
             Case 3
-                Database.PrintGrid(SummaryGrid, StringTable.Lookup(-339686721))
+                Database.PrintGrid(dgvYearly, StringTable.Lookup(-339686721))
         End Select
 
     End Sub
 
-    Private Sub ConfirmResetCounter(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub ConfirmResetCounter(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkReset.LinkClicked
 
-        If MsgBox(StringTable.Lookup(-339686759) & CategoryBox.Text & StringTable.Lookup(-339686716) & Database.Separator & StringTable.Lookup(-339686690) & Database.Separator & StringTable.Lookup(-339686831), MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+        If MsgBox(StringTable.Lookup(-339686759) & cmbAccount.Text & StringTable.Lookup(-339686716) & Database.Separator & StringTable.Lookup(-339686690) & Database.Separator & StringTable.Lookup(-339686831), MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
             ' The key includes the category text, so each category has its own stored value. Only
             ' the shown category is cleared.
-            Database.SetValue(StringTable.Lookup(-339689259) & CategoryBox.Text, 0)
+            Database.SaveSetting(StringTable.Lookup(-339689259) & cmbAccount.Text, 0)
 
-            FooterLabel.Text = StringTable.Lookup(-339687697)
+            lblAsStop.Text = StringTable.Lookup(-339687697)
         End If
 
     End Sub
 
-    Private Sub SubmitRecord(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SubmitRecord(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSms.Click
 
-        Dim namaPA As String = DetailGrid(StringTable.Lookup(-339691762), DetailGrid.CurrentRow.Index).Value
-        Dim nVal As Double = Val(DetailGrid(StringTable.Lookup(-339692146), DetailGrid.CurrentRow.Index).Value)
-        Dim lVal As Double = Val(DetailGrid(StringTable.Lookup(-339692060), DetailGrid.CurrentRow.Index).Value)
+        Dim namaPA As String = dgvHoldings(StringTable.Lookup(-339691762), dgvHoldings.CurrentRow.Index).Value
+        Dim nVal As Double = Val(dgvHoldings(StringTable.Lookup(-339692146), dgvHoldings.CurrentRow.Index).Value)
+        Dim lVal As Double = Val(dgvHoldings(StringTable.Lookup(-339692060), dgvHoldings.CurrentRow.Index).Value)
 
         ' Val gives 0 for blank or non-numeric cells too, so those are rejected here.
         If nVal = 0 Then
@@ -453,7 +453,7 @@ Partial Public Class frmPF
 
         ' Concatenating with String.Empty turns Nothing into "", so a missing name is caught as
         ' well.
-        If String.Empty & Database.CurrentName = String.Empty Then
+        If String.Empty & Database.ClientCode = String.Empty Then
             MsgBox(StringTable.Lookup(-339686403), MsgBoxStyle.Information)
             Exit Sub
 
@@ -473,10 +473,10 @@ Partial Public Class frmPF
 
             ' The fields go in this order: current name, timestamp, row name, nVal, lVal. The
             ' confirmation above shows lVal before nVal.
-            Dim q As String = Database.CurrentName & StringTable.Lookup(-339718697) & Format(Now, StringTable.Lookup(-339704733)) & StringTable.Lookup(-339718697) & namaPA & StringTable.Lookup(-339718697) & _
+            Dim q As String = Database.ClientCode & StringTable.Lookup(-339718697) & Format(Now, StringTable.Lookup(-339704733)) & StringTable.Lookup(-339718697) & namaPA & StringTable.Lookup(-339718697) & _
                 Format(nVal, StringTable.Lookup(-339736699)) & StringTable.Lookup(-339718697) & Format(lVal, StringTable.Lookup(-339736699)) & StringTable.Lookup(-339686634)
 
-            Dim newmembership As String = Database.RunCommand(StringTable.Lookup(-339686552) & q, String.Empty, True, String.Empty, True)
+            Dim newmembership As String = Database.getdFromWebS(StringTable.Lookup(-339686552) & q, String.Empty, True, String.Empty, True)
 
             If newmembership.IndexOf(StringTable.Lookup(-339701337)) = -1 Then
                 Throw New Exception(StringTable.Lookup(-339701332) & Database.Separator & StringTable.Lookup(-339701362))
@@ -494,10 +494,10 @@ Partial Public Class frmPF
 
     End Sub
 
-    Private Sub ShowCellValue(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub ShowCellValue(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvHoldings.CellClick
         On Error Resume Next
         ' Header clicks give RowIndex -1. The error is ignored and the box keeps its old text.
-        CellValueBox.Text = DetailGrid(0, e.RowIndex).Value
+        txtSyreRenmount.Text = dgvHoldings(0, e.RowIndex).Value
     End Sub
 
 End Class

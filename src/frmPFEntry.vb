@@ -4,7 +4,7 @@ Public Class frmPFEntry
 
 #Region "Validate Data entry"
     Private Sub GetBroker()
-        GetBrok = Val(String.Empty & FtchRcd("Setting", "Brok", "BOID = '" & SqlText(cmbAcc.Text) & "'"))
+        GetBrok = Val(String.Empty & FtchRcd("Brok", "Setting", "BOID = '" & SqlText(cmbAcc.Text) & "'"))
         GetBrok = GetBrok / 100
     End Sub
 
@@ -14,8 +14,8 @@ Public Class frmPFEntry
 
     Private Sub frmFnZgEntryMntl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.Dock = DockStyle.Fill
-        FtchCmb(cmbCNam, Connection, "SELECT C_Nam FROM Scriplst", False, False)
-        FtchCmb(cmbAcc, Connection, "SELECT BOID FROM Setting", False, False)
+        FillComboBox(cmbCNam, Connection, "SELECT C_Nam FROM Scriplst", False, False)
+        FillComboBox(cmbAcc, Connection, "SELECT BOID FROM Setting", False, False)
         NoEvent = True
         cmbBS.SelectedIndex = 0
         cmbCNam.SelectedIndex = 0
@@ -31,7 +31,7 @@ Public Class frmPFEntry
             NoEvent = True
             Dim dt As New DataTable
             dt.Rows.Clear()
-            Dim daDG As New OleDb.OleDbDataAdapter("SELECT * FROM " & cmbAcc.Text & " Order By Trd_DT, Trd_ID", Connection)
+            Dim daDG As New OleDb.OleDbDataAdapter("SELECT * FROM Account WHERE BOID = '" & SqlText(cmbAcc.Text) & "' Order By Trd_DT, Trd_ID", Connection)
             daDG.Fill(dt)
             DGV.DataSource = dt
             NoEvent = False
@@ -47,12 +47,12 @@ Public Class frmPFEntry
     End Sub
 
     Private Sub Default_Inputs(ByVal e As Object, ByVal ea As System.Windows.Forms.KeyPressEventArgs) Handles txtRate.KeyPress
-        DeclineSpaceForInput(ea)
+        NumberKey(ea)
     End Sub
 
     Private Sub txtQt_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) _
 Handles txtQt.KeyPress
-        DeclineSpaceForNegativeNumber(e)
+        NumbersOnly(e)
     End Sub
 
     Private Sub Default_Inputs(ByVal sender As Object, ByVal ea As System.EventArgs) Handles txtQt.GotFocus, txtRate.GotFocus
@@ -66,7 +66,7 @@ Handles txtQt.KeyPress
 
     Private Function SqlDate(ByVal s As String) As String
         Dim d As Date = Date.ParseExact(s, "dd/MM/yyyy", Globalization.CultureInfo.CurrentCulture)
-        Return d.ToString("dd/MM/yyyy", Globalization.CultureInfo.CurrentCulture)
+        Return d.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture)
     End Function
 
 #End Region
@@ -128,7 +128,7 @@ Handles txtQt.KeyPress
                 Return False
             End If
 
-            Dim lotsize As Long = CInt(FtchRcd("BSENSELIST", "Lot", "C_NAM = '" & SqlText(AccName) & "'"))
+            Dim lotsize As Long = CInt(FtchRcd("Lot", "BSENSELIST", "C_NAM = '" & SqlText(AccName) & "'"))
 
             If Qty Mod lotsize <> 0 Then
                 If MsgBox("          " & Separator & "In this Scrip - ( " & AccName & " ) Usual Lot Size is Multiple of : " & _
@@ -359,7 +359,7 @@ Handles txtQt.KeyPress
                         dtSell.Dispose()
                         Me.Cursor = Cursors.Default
                         MsgBox("Holdings Adjusted for the Sale", MsgBoxStyle.Information)
-                        Crl(1)
+                        UpdLDR(1)
                         Crl(vbTab & vbTab _
                             & "INSERT INTO Account (Trd_ID, Trd_Dt, C_Nam, BSD, Qt, Rate, oRate, Brok, Cr, Tk, ComT, Profit, BOID, Remark) VALUES (" & _
                             TrdId & ", #" & DT & "#, '" & SqlText(CNam) & "', 'S', " & _
@@ -380,7 +380,7 @@ Handles txtQt.KeyPress
             '--------------------------------------------------------
 
             Me.Cursor = Cursors.WaitCursor
-            Crl(1)
+            UpdLDR(1)
             ShowDG()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
@@ -391,7 +391,7 @@ Handles txtQt.KeyPress
     'Accumulating Ledger Transaction
     Private Sub RecalculateLedger(ByVal Bo As String, ByVal Dt As String)
         Me.Cursor = Cursors.WaitCursor
-        Crl(1)
+        UpdLDR(1)
         Dim daT As OleDb.OleDbDataAdapter
         Dim iMAX As Integer
         Dim dts As DataTable
@@ -399,10 +399,10 @@ Handles txtQt.KeyPress
         Dim Fr As Double = FindRate(Bo, Dt)
         If Fr = 0 Then
             CommandText = "SELECT ID, Trd_ID, Trd_Dt, BSD, Pr, Cr, ComT FROM " & _
-            Bo & " ORDER BY Trd_DT, Trd_ID"
+            "Account WHERE BOID = '" & SqlText(Bo) & "' ORDER BY Trd_DT, Trd_ID"
         Else
             CommandText = "SELECT ID, Trd_ID, Trd_Dt, BSD, Pr, Cr, ComT FROM " & _
-                Bo & " WHERE Trd_DT >= #" & Dt & "# ORDER BY Trd_DT, Trd_ID"
+                "Account WHERE BOID = '" & SqlText(Bo) & "' AND Trd_DT >= #" & Dt & "# ORDER BY Trd_DT, Trd_ID"
         End If
 
         dts = New DataTable
@@ -434,7 +434,7 @@ Handles txtQt.KeyPress
 
     Private Sub RecalculateHoldings(ByVal Bo As String, ByVal Dt As String, ByVal Scrip As String)
         Me.Cursor = Cursors.WaitCursor
-        Crl(1)
+        UpdLDR(1)
         Dim ln As Integer = Val(FtchRcd("MAX(Trd_ID)", "Account", "C_NAM = '" & SqlText(Scrip) & "' AND Trd_Dt <= #" & Dt & "#"))
         Dim iMax As Integer
         Dim j As Double
@@ -530,7 +530,7 @@ Handles txtQt.KeyPress
             TrdNo = DGV("clTrdID", DGV.CurrentRow.Index).Value
             dt = DGV("clDt", DGV.CurrentRow.Index).Value
             Dte = Format(dt, "dd/MMM/yyyy")
-            CName = DGV("clCNam", DGV.CurrentRow.Index).Value
+            CName = String.Empty & DGV("clCNam", DGV.CurrentRow.Index).Value
             BSD = DGV("clBSD", DGV.CurrentRow.Index).Value
             BOID = DGV("clBOID", DGV.CurrentRow.Index).Value
             CQty = DGV("clQt", DGV.CurrentRow.Index).Value
@@ -636,7 +636,7 @@ Handles txtQt.KeyPress
     Private Sub btnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExport.Click
         If dlgFolder.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
         Dim FOLDER As String = dlgFolder.SelectedPath
-        If Not FOLDER.EndsWith("\") Then FOLDER = FOLDER & "\"
+        If Not FOLDER.EndsWith(IO.Path.DirectorySeparatorChar) Then FOLDER = FOLDER & IO.Path.DirectorySeparatorChar
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim daSCR As New OleDb.OleDbDataAdapter("SELECT TOP 19 * FROM Scriplst", Connection)
@@ -647,8 +647,8 @@ Handles txtQt.KeyPress
             If dtSCR.Rows.Count = 0 Then Throw New Exception("No Entry in Scriplst")
 
             For Each dr As DataRow In dtSCR.Rows
-                For i As Integer = 1 To 18
-                    If i = 2 Then
+                For i As Integer = 0 To 17
+                    If i = 1 Then
                         SCRTXT = SCRTXT & Format(dr(i), "dd/MM/yyyy") & ","
                     Else
                         SCRTXT = SCRTXT & dr(i) & ","
@@ -699,9 +699,9 @@ Handles txtQt.KeyPress
             Crl("DELETE * FROM Scriplst")
             Crl("DELETE * FROM Account")
             Dim AllText As String = System.IO.File.ReadAllText(FOLDER)
-            Dim CNT As String = String.Empty & Dec(AllText, 0, "CNt<>", ":Scriplst", String.Empty, False, False, False)
-            Dim ScrpTXT As String = Dec(AllText, 0, "Scriplst<>", ":Account", String.Empty, False, False, False)
-            Dim AccTXT As String = Dec(AllText, 0, "Account<>", ":", String.Empty, False, False, False)
+            Dim CNT As String = String.Empty & getdBlock(AllText, 0, "CNt<>", ":Scriplst", String.Empty, False, False, False)
+            Dim ScrpTXT As String = getdBlock(AllText, 0, "Scriplst<>", ":Account", String.Empty, False, False, False)
+            Dim AccTXT As String = getdBlock(AllText, 0, "Account<>", ":", String.Empty, False, False, False)
             Dim ScrpPart() As String = ScrpTXT.Split(","c)
             For RowIndex = 0 To ScrpPart.Length - 1 Step 18
                 CommandText = "INSERT INTO Scriplst VALUES (" & Val(ScrpPart(RowIndex)) _
@@ -729,7 +729,7 @@ Handles txtQt.KeyPress
                 For RowIndex = 0 To AccPart.Length - 1 Step 2
                     If AccPart(RowIndex + 0) <> "Trd_Dt" Then
                         CommandText = "INSERT INTO Account ([Trd_Dt], [Trd_ID]) " & _
-                            "VALUES ('" & SqlText(AccPart(RowIndex + 0)) & "', " & Val(AccPart(RowIndex + 1)) & ")"
+                            "VALUES (#" & SqlText(AccPart(RowIndex + 0)) & "#, " & Val(AccPart(RowIndex + 1)) & ")"
                         Crl(CommandText)
                     End If
                 Next
@@ -742,7 +742,7 @@ Handles txtQt.KeyPress
         Me.Cursor = Cursors.Default
         MsgBox("Data Base is Empty for Scriplst and Account", MsgBoxStyle.Information)
         NoEvent = True
-        FtchCmb(cmbAcc, Connection, "SELECT BOID FROM Setting", False, False)
+        FillComboBox(cmbAcc, Connection, "SELECT BOID FROM Setting", False, False)
         cmbAcc.SelectedIndex = 0
         NoEvent = False
         ShowDG()
@@ -758,28 +758,28 @@ Handles txtQt.KeyPress
 
 #Region "Print Data"
     Private Sub btnPrint1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint1.Click
-        Dim DoPrint As New GridPrinter(DGV)
+        Dim DoPrint As New DataGridPrinter(DGV)
         With DoPrint
-            .SetHeadFont(System.Drawing.Color.Red)
+            .SetTitleColor(System.Drawing.Color.Red)
             .SetTitleFont(New Font("Comic Sans MS", 12, FontStyle.Bold, GraphicsUnit.Point))
-            .SetHeadLines()
+            .UseProportionalColumns()
             .SetTitle("Data Entries")
-            .SetFooter("Syreren")
-            .ShowLogo(True)
-            .SetPrintAction(System.Drawing.Printing.PrintAction.PrintToPreview)
+            .SetSubtitle("Syreren")
+            .SetPageNumbers(True)
+            .Print(System.Drawing.Printing.PrintAction.PrintToPreview)
         End With
     End Sub
 #End Region
 
 #Region "Export Grid"
     Private Sub btnExHTML_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExHTML.Click
-        ExPORTGRID(DGV, "Data Entries")
+        PrintGrid(DGV, "Data Entries")
     End Sub
 #End Region
 
     Private Sub btnSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSet.Click
-        Settings.Show()
-        Settings.BringToFront()
+        frmPFSett.Show()
+        frmPFSett.BringToFront()
     End Sub
 
     Private Sub DGV_CellDoubleClick(ByVal sender As Object, ByVal E As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV.CellDoubleClick

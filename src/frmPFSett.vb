@@ -27,7 +27,7 @@ Public Class frmPFSett
         col = tb.Columns("gcName")
         ' A duplicate name throws on Add or Edit and is shown by the Catch below.
         col.Unique = True
-        Database.CrLog("وارد بخش مديريت تعرفه ها شده است")
+        Database.WriteLog("وارد بخش مديريت تعرفه ها شده است")
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
@@ -86,7 +86,7 @@ Public Class frmPFSett
                     ' read.
                     Dim tarifas As String = drw("gcName")
                     drw.Delete() : da.Update(tb)
-                    Database.CrLog("تعرفه ي " & tarifas & VarMsgIn14)
+                    Database.WriteLog("تعرفه ي " & tarifas & VarMsgIn14)
                 End If
 
             ElseIf sender Is btnEdit Then
@@ -96,7 +96,7 @@ Public Class frmPFSett
                 If drw("gcName") <> VarMsgIn3 Then drw("gcName") = txtNam.Text
                 drw("clCom") = txtCom.Text
                 da.Update(tb)
-                Database.CrLog("تعرفه ي " & drw("gcName") & VarMsgIn15 & tarifas & VarMsgIn14)
+                Database.WriteLog("تعرفه ي " & drw("gcName") & VarMsgIn15 & tarifas & VarMsgIn14)
             End If
             FillData()
         Catch ex As Exception

@@ -6,13 +6,13 @@ Public Class frmPFSum
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintButton.Click
         Dim iPrintDataGrid As New DataGridPrinter(Me.SummaryGrid)
         With iPrintDataGrid
-            .PrintColor = Color.Red
-            .PrintFont = New Font("Tahoma", 12, FontStyle.Bold, GraphicsUnit.Point)
-            .ResetLayout()
-            .PrintText = "Portfolio Summary"
-            .PrintSubText = ""
-            .PrintLandscape = True
-            .PrintAction = System.Drawing.Printing.PrintAction.PrintToPreview
+            .SetTitleColor(Color.Red)
+            .SetTitleFont(New Font("Tahoma", 12, FontStyle.Bold, GraphicsUnit.Point))
+            .UseProportionalColumns()
+            .SetTitle("Portfolio Summary")
+            .SetSubtitle("")
+            .SetPageNumbers(True)
+            .Print(System.Drawing.Printing.PrintAction.PrintToPreview)
         End With
     End Sub
     ''' <summary>
@@ -54,7 +54,7 @@ Public Class frmPFSum
         Dim ex As Exception
         Try
             ' Only claims with a positive balance appear, one row each, in ClaimNo order.
-            rs = Database.SelIns("Select ClaimNo,sum(Margin) as Margin from EQData" & _
+            rs = Database.dy("Select ClaimNo,sum(Margin) as Margin from EQData" & _
               " where Balance>0 group by ClaimNo order by ClaimNo")
             While rs.Read
                 BN = 0
@@ -65,7 +65,7 @@ Public Class frmPFSum
                 NOS = CSng((rs("Margin") / 100))
                 Database.CurrentRow = tbl.NewRow
                 PNout = CStr(rs("ClaimNo"))
-                Database.CommandText = "Select Transaction, Number_Of_Shares, Paid_Rec, " _
+                Database.CommandText = "Select Transaction, Number_Of_Shares, Paid_Rec, Nominal, Comissions, Total_Nominal, " _
                 & "Portfolio_No from EQData" _
                 & " WHERE Margin = " & NOS & " and Margin = " & NOS _
                 & " and Transaction='Buy' and Portfolio_No=?"
@@ -85,9 +85,9 @@ Public Class frmPFSum
                 Catch ex
                 End Try
                 ' Apostrophes are doubled so the claim number can sit inside a quoted SQL literal.
-                rx = Val(Database.DLookup("Number_Of_Shares", "EQData", "ClaimNo = '" & PNout.Replace("'", "''") & "' and Portfolio_No = '" & PNout.Replace("'", "''") & "'"))
-                VB = Val(Database.DLookup("Last_Transaction_Price", "EQData", " WHERE Transaction = 'Sell' AND ClaimNo ='" & PNout.Replace("'", "''") & "'"))
-                CP = Val(Database.DLookup("Last_Transaction_Price", "EQData", " WHERE Transaction = 'Competetion' AND ClaimNo ='" & PNout.Replace("'", "''") & "'"))
+                rx = Val(Database.FtchRcd("Number_Of_Shares", "EQData", "ClaimNo = '" & PNout.Replace("'", "''") & "' and Portfolio_No = '" & PNout.Replace("'", "''") & "'"))
+                VB = Val(Database.FtchRcd("Last_Transaction_Price", "EQData", " WHERE Transaction = 'Sell' AND ClaimNo ='" & PNout.Replace("'", "''") & "'"))
+                CP = Val(Database.FtchRcd("Last_Transaction_Price", "EQData", " WHERE Transaction = 'Competetion' AND ClaimNo ='" & PNout.Replace("'", "''") & "'"))
                 Database.CurrentRow("ClaimNo") = PNout
                 Database.CurrentRow("Bank_Nominal") = BN
                 Database.CurrentRow("Competiton_Nominal") = BC
@@ -133,6 +133,6 @@ Public Class frmPFSum
         Me.Close()
     End Sub
     Private Sub btnExHTML_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportHtmlButton.Click
-        Database.daoarray(Me.SummaryGrid, "Portfolio Summary")
+        Database.PrintGrid(Me.SummaryGrid, "Portfolio Summary")
     End Sub
 End Class

@@ -1,8 +1,8 @@
 ' A stand-in for the Jet/OleDb provider (System.Data.OleDb), which Mono does not implement: the
 ' classes the program uses, under the same names, handing on to SQLite through Mono.Data.Sqlite.
 ' SQLite does the real work; only the Jet and T-SQL syntax that the program's SQL uses is rewritten
-' (#date# literals, TOP n, & concatenation) or added as SQLite functions (Mid, Month, Year, Day,
-' Asc, DateAdd, DateDiff, DatePart, GetDate).
+' (#date# literals, TOP n, & concatenation, DELETE *, Transaction as a field name) or added as
+' SQLite functions (Mid, Month, Year, Day, Asc, DateAdd, DateDiff, DatePart, GetDate).
 ' Dates are stored as text the way Mono.Data.Sqlite writes a DateTime: "yyyy-MM-dd HH:mm:ss",
 ' followed by the fraction of a second only when there is one.
 Imports System.Data.Common
@@ -633,6 +633,8 @@ Namespace Global.System.Data.OleDb
         ''' </summary>
         Public Shared Function Rewrite(ByVal sql As String) As String
             Dim limit As String = String.Empty
+            ' Jet's DELETE * FROM t is SQLite's DELETE FROM t.
+            sql = Regex.Replace(sql, "^\s*DELETE\s+\*\s+FROM\s", "DELETE FROM ", RegexOptions.IgnoreCase)
             Dim top As Match = Regex.Match(sql, "^\s*SELECT\s+(DISTINCT\s+)?TOP\s+(\d+)\s", RegexOptions.IgnoreCase)
             If top.Success Then
                 sql = "SELECT " & top.Groups(1).Value & sql.Substring(top.Length)
@@ -666,6 +668,8 @@ Namespace Global.System.Data.OleDb
 
         Private Shared Function Code(ByVal part As String) As String
             part = part.Replace("&", "||")
+            ' Jet takes Transaction as a field name; SQLite only when it is quoted.
+            part = Regex.Replace(part, "\bTransaction\b", "[Transaction]", RegexOptions.IgnoreCase)
             Return Regex.Replace(part, "\b(DateAdd|DateDiff|DatePart)(\s*\(\s*)([A-Za-z]+)(\s*,)", "$1$2'$3'$4", RegexOptions.IgnoreCase)
         End Function
 
