@@ -292,7 +292,7 @@ Public Module Database
     ' Portfolio windows.
 
     ''' <summary>
-    ''' The client's number on the vendor's server, written into each portfolio backup.
+    ''' The copy's file number: registration sends it, and each portfolio backup carries it (CNt).
     ''' </summary>
     Public FileNumber As Integer
 
