@@ -1089,4 +1089,751 @@ Partial Public Class ConfigurationPanel
         Me.ResumeLayout(False)
 
     End Sub
+
+    ' The controls InitializeComponent creates, under the names the code uses, and the accessors it
+    ' creates and reads them through. Label1 to Label13 and ToolTip1 are declared in
+    ' ConfigurationPanel.Designer.vb.
+    Friend WithEvents TextBox12 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox10 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button12 As System.Windows.Forms.Button
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents DataGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents TextColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn16 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn17 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn18 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn19 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn20 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn21 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn22 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn23 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn24 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn25 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn26 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn27 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn28 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn29 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn30 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn31 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn32 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn33 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn34 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn35 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextBox52 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox12 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox4 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox6 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox72 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox52 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox6 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox7 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox82 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox92 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox22 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox32 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox11 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents TextBox42 As System.Windows.Forms.TextBox
+    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
+    Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
+    Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents TextBox62 As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents TextBox7 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox42 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox5 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox62 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox8 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox9 As System.Windows.Forms.TextBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents ComboBox15 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox22 As System.Windows.Forms.ComboBox
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents ComboBox3 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox4 As System.Windows.Forms.ComboBox
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents ComboBox5 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox6 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox7 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox8 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox9 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox10 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox11 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox12 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox13 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox14 As System.Windows.Forms.ComboBox
+
+    Friend Function GetTextBox12() As System.Windows.Forms.TextBox
+        Return TextBox12
+    End Function
+    Private Sub SetTextBox12(ByVal value As System.Windows.Forms.TextBox)
+        TextBox12 = value
+    End Sub
+    Friend Function GetTextBox2() As System.Windows.Forms.TextBox
+        Return TextBox2
+    End Function
+    Private Sub SetTextBox2(ByVal value As System.Windows.Forms.TextBox)
+        TextBox2 = value
+    End Sub
+    Friend Function GetTextBox10() As System.Windows.Forms.TextBox
+        Return TextBox10
+    End Function
+    Private Sub SetTextBox10(ByVal value As System.Windows.Forms.TextBox)
+        TextBox10 = value
+    End Sub
+    Friend Function GetCheckBox1() As System.Windows.Forms.CheckBox
+        Return CheckBox1
+    End Function
+    Private Sub SetCheckBox1(ByVal value As System.Windows.Forms.CheckBox)
+        CheckBox1 = value
+    End Sub
+    Friend Function GetCheckBox2() As System.Windows.Forms.CheckBox
+        Return CheckBox2
+    End Function
+    Private Sub SetCheckBox2(ByVal value As System.Windows.Forms.CheckBox)
+        CheckBox2 = value
+    End Sub
+    Friend Function GetButton12() As System.Windows.Forms.Button
+        Return Button12
+    End Function
+    Private Sub SetButton12(ByVal value As System.Windows.Forms.Button)
+        Button12 = value
+    End Sub
+    Friend Function GetComboBox1() As System.Windows.Forms.ComboBox
+        Return ComboBox1
+    End Function
+    Private Sub SetComboBox1(ByVal value As System.Windows.Forms.ComboBox)
+        ComboBox1 = value
+    End Sub
+    Friend Function GetComboBox2() As System.Windows.Forms.ComboBox
+        Return ComboBox2
+    End Function
+    Private Sub SetComboBox2(ByVal value As System.Windows.Forms.ComboBox)
+        ComboBox2 = value
+    End Sub
+    Friend Function GetTextBox4() As System.Windows.Forms.TextBox
+        Return TextBox4
+    End Function
+    Private Sub SetTextBox4(ByVal value As System.Windows.Forms.TextBox)
+        TextBox4 = value
+    End Sub
+    Friend Function GetLabel1() As System.Windows.Forms.Label
+        Return Label1
+    End Function
+    Private Sub SetLabel1(ByVal value As System.Windows.Forms.Label)
+        Label1 = value
+    End Sub
+    Friend Function GetLabel2() As System.Windows.Forms.Label
+        Return Label2
+    End Function
+    Private Sub SetLabel2(ByVal value As System.Windows.Forms.Label)
+        Label2 = value
+    End Sub
+    Friend Function GetDataGrid() As System.Windows.Forms.DataGridView
+        Return DataGrid
+    End Function
+    Private Sub SetDataGrid(ByVal value As System.Windows.Forms.DataGridView)
+        DataGrid = value
+    End Sub
+    Friend Function GetTextColumn1() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn1
+    End Function
+    Private Sub SetTextColumn1(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn1 = value
+    End Sub
+    Friend Function GetTextColumn2() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn2
+    End Function
+    Private Sub SetTextColumn2(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn2 = value
+    End Sub
+    Friend Function GetTextColumn3() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn3
+    End Function
+    Private Sub SetTextColumn3(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn3 = value
+    End Sub
+    Friend Function GetTextColumn4() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn4
+    End Function
+    Private Sub SetTextColumn4(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn4 = value
+    End Sub
+    Friend Function GetTextColumn5() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn5
+    End Function
+    Private Sub SetTextColumn5(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn5 = value
+    End Sub
+    Friend Function GetTextColumn6() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn6
+    End Function
+    Private Sub SetTextColumn6(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn6 = value
+    End Sub
+    Friend Function GetTextColumn7() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn7
+    End Function
+    Private Sub SetTextColumn7(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn7 = value
+    End Sub
+    Friend Function GetTextColumn8() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn8
+    End Function
+    Private Sub SetTextColumn8(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn8 = value
+    End Sub
+    Friend Function GetTextColumn9() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn9
+    End Function
+    Private Sub SetTextColumn9(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn9 = value
+    End Sub
+    Friend Function GetTextColumn10() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn10
+    End Function
+    Private Sub SetTextColumn10(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn10 = value
+    End Sub
+    Friend Function GetTextColumn11() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn11
+    End Function
+    Private Sub SetTextColumn11(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn11 = value
+    End Sub
+    Friend Function GetTextColumn12() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn12
+    End Function
+    Private Sub SetTextColumn12(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn12 = value
+    End Sub
+    Friend Function GetTextColumn13() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn13
+    End Function
+    Private Sub SetTextColumn13(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn13 = value
+    End Sub
+    Friend Function GetTextColumn14() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn14
+    End Function
+    Private Sub SetTextColumn14(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn14 = value
+    End Sub
+    Friend Function GetTextColumn15() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn15
+    End Function
+    Private Sub SetTextColumn15(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn15 = value
+    End Sub
+    Friend Function GetTextColumn16() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn16
+    End Function
+    Private Sub SetTextColumn16(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn16 = value
+    End Sub
+    Friend Function GetTextColumn17() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn17
+    End Function
+    Private Sub SetTextColumn17(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn17 = value
+    End Sub
+    Friend Function GetTextColumn18() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn18
+    End Function
+    Private Sub SetTextColumn18(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn18 = value
+    End Sub
+    Friend Function GetTextColumn19() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn19
+    End Function
+    Private Sub SetTextColumn19(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn19 = value
+    End Sub
+    Friend Function GetTextColumn20() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn20
+    End Function
+    Private Sub SetTextColumn20(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn20 = value
+    End Sub
+    Friend Function GetTextColumn21() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn21
+    End Function
+    Private Sub SetTextColumn21(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn21 = value
+    End Sub
+    Friend Function GetTextColumn22() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn22
+    End Function
+    Private Sub SetTextColumn22(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn22 = value
+    End Sub
+    Friend Function GetTextColumn23() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn23
+    End Function
+    Private Sub SetTextColumn23(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn23 = value
+    End Sub
+    Friend Function GetTextColumn24() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn24
+    End Function
+    Private Sub SetTextColumn24(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn24 = value
+    End Sub
+    Friend Function GetTextColumn25() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn25
+    End Function
+    Private Sub SetTextColumn25(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn25 = value
+    End Sub
+    Friend Function GetTextColumn26() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn26
+    End Function
+    Private Sub SetTextColumn26(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn26 = value
+    End Sub
+    Friend Function GetTextColumn27() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn27
+    End Function
+    Private Sub SetTextColumn27(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn27 = value
+    End Sub
+    Friend Function GetTextColumn28() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn28
+    End Function
+    Private Sub SetTextColumn28(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn28 = value
+    End Sub
+    Friend Function GetTextColumn29() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn29
+    End Function
+    Private Sub SetTextColumn29(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn29 = value
+    End Sub
+    Friend Function GetTextColumn30() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn30
+    End Function
+    Private Sub SetTextColumn30(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn30 = value
+    End Sub
+    Friend Function GetTextColumn31() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn31
+    End Function
+    Private Sub SetTextColumn31(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn31 = value
+    End Sub
+    Friend Function GetTextColumn32() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn32
+    End Function
+    Private Sub SetTextColumn32(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn32 = value
+    End Sub
+    Friend Function GetTextColumn33() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn33
+    End Function
+    Private Sub SetTextColumn33(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn33 = value
+    End Sub
+    Friend Function GetTextColumn34() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn34
+    End Function
+    Private Sub SetTextColumn34(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn34 = value
+    End Sub
+    Friend Function GetTextColumn35() As System.Windows.Forms.DataGridViewTextBoxColumn
+        Return TextColumn35
+    End Function
+    Private Sub SetTextColumn35(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+        TextColumn35 = value
+    End Sub
+    Friend Function GetTextBox52() As System.Windows.Forms.TextBox
+        Return TextBox52
+    End Function
+    Private Sub SetTextBox52(ByVal value As System.Windows.Forms.TextBox)
+        TextBox52 = value
+    End Sub
+    Friend Function GetCheckBox12() As System.Windows.Forms.CheckBox
+        Return CheckBox12
+    End Function
+    Private Sub SetCheckBox12(ByVal value As System.Windows.Forms.CheckBox)
+        CheckBox12 = value
+    End Sub
+    Friend Function GetCheckBox4() As System.Windows.Forms.CheckBox
+        Return CheckBox4
+    End Function
+    Private Sub SetCheckBox4(ByVal value As System.Windows.Forms.CheckBox)
+        CheckBox4 = value
+    End Sub
+    Friend Function GetTextBox6() As System.Windows.Forms.TextBox
+        Return TextBox6
+    End Function
+    Private Sub SetTextBox6(ByVal value As System.Windows.Forms.TextBox)
+        TextBox6 = value
+    End Sub
+    Friend Function GetTextBox72() As System.Windows.Forms.TextBox
+        Return TextBox72
+    End Function
+    Private Sub SetTextBox72(ByVal value As System.Windows.Forms.TextBox)
+        TextBox72 = value
+    End Sub
+    Friend Function GetCheckBox52() As System.Windows.Forms.CheckBox
+        Return CheckBox52
+    End Function
+    Private Sub SetCheckBox52(ByVal value As System.Windows.Forms.CheckBox)
+        CheckBox52 = value
+    End Sub
+    Friend Function GetCheckBox6() As System.Windows.Forms.CheckBox
+        Return CheckBox6
+    End Function
+    Private Sub SetCheckBox6(ByVal value As System.Windows.Forms.CheckBox)
+        CheckBox6 = value
+    End Sub
+    Friend Function GetCheckBox7() As System.Windows.Forms.CheckBox
+        Return CheckBox7
+    End Function
+    Private Sub SetCheckBox7(ByVal value As System.Windows.Forms.CheckBox)
+        CheckBox7 = value
+    End Sub
+    Friend Function GetTextBox82() As System.Windows.Forms.TextBox
+        Return TextBox82
+    End Function
+    Private Sub SetTextBox82(ByVal value As System.Windows.Forms.TextBox)
+        TextBox82 = value
+    End Sub
+    Friend Function GetTextBox92() As System.Windows.Forms.TextBox
+        Return TextBox92
+    End Function
+    Private Sub SetTextBox92(ByVal value As System.Windows.Forms.TextBox)
+        TextBox92 = value
+    End Sub
+    Friend Function GetCheckBox22() As System.Windows.Forms.CheckBox
+        Return CheckBox22
+    End Function
+    Private Sub SetCheckBox22(ByVal value As System.Windows.Forms.CheckBox)
+        CheckBox22 = value
+    End Sub
+    Friend Function GetTextBox1() As System.Windows.Forms.TextBox
+        Return TextBox1
+    End Function
+    Private Sub SetTextBox1(ByVal value As System.Windows.Forms.TextBox)
+        TextBox1 = value
+    End Sub
+    Friend Function GetCheckBox32() As System.Windows.Forms.CheckBox
+        Return CheckBox32
+    End Function
+    Private Sub SetCheckBox32(ByVal value As System.Windows.Forms.CheckBox)
+        CheckBox32 = value
+    End Sub
+    Friend Function GetTextBox11() As System.Windows.Forms.TextBox
+        Return TextBox11
+    End Function
+    Private Sub SetTextBox11(ByVal value As System.Windows.Forms.TextBox)
+        TextBox11 = value
+    End Sub
+    Friend Function GetTextBox3() As System.Windows.Forms.TextBox
+        Return TextBox3
+    End Function
+    Private Sub SetTextBox3(ByVal value As System.Windows.Forms.TextBox)
+        TextBox3 = value
+    End Sub
+    Friend Function GetButton1() As System.Windows.Forms.Button
+        Return Button1
+    End Function
+    Private Sub SetButton1(ByVal value As System.Windows.Forms.Button)
+        Button1 = value
+    End Sub
+    Friend Function GetCheckBox3() As System.Windows.Forms.CheckBox
+        Return CheckBox3
+    End Function
+    Private Sub SetCheckBox3(ByVal value As System.Windows.Forms.CheckBox)
+        CheckBox3 = value
+    End Sub
+    Friend Function GetButton2() As System.Windows.Forms.Button
+        Return Button2
+    End Function
+    Private Sub SetButton2(ByVal value As System.Windows.Forms.Button)
+        Button2 = value
+    End Sub
+    Friend Function GetToolTip1() As System.Windows.Forms.ToolTip
+        Return ToolTip1
+    End Function
+    Private Sub SetToolTip1(ByVal value As System.Windows.Forms.ToolTip)
+        ToolTip1 = value
+    End Sub
+    Friend Function GetRadioButton1() As System.Windows.Forms.RadioButton
+        Return RadioButton1
+    End Function
+    Private Sub SetRadioButton1(ByVal value As System.Windows.Forms.RadioButton)
+        RadioButton1 = value
+    End Sub
+    Friend Function GetTextBox42() As System.Windows.Forms.TextBox
+        Return TextBox42
+    End Function
+    Private Sub SetTextBox42(ByVal value As System.Windows.Forms.TextBox)
+        TextBox42 = value
+    End Sub
+    Friend Function GetRadioButton2() As System.Windows.Forms.RadioButton
+        Return RadioButton2
+    End Function
+    Private Sub SetRadioButton2(ByVal value As System.Windows.Forms.RadioButton)
+        RadioButton2 = value
+    End Sub
+    Friend Function GetTextBox5() As System.Windows.Forms.TextBox
+        Return TextBox5
+    End Function
+    Private Sub SetTextBox5(ByVal value As System.Windows.Forms.TextBox)
+        TextBox5 = value
+    End Sub
+    Friend Function GetDateTimePicker1() As System.Windows.Forms.DateTimePicker
+        Return DateTimePicker1
+    End Function
+    Private Sub SetDateTimePicker1(ByVal value As System.Windows.Forms.DateTimePicker)
+        DateTimePicker1 = value
+    End Sub
+    Friend Function GetPanel1() As System.Windows.Forms.Panel
+        Return Panel1
+    End Function
+    Private Sub SetPanel1(ByVal value As System.Windows.Forms.Panel)
+        Panel1 = value
+    End Sub
+    Friend Function GetLabel13() As System.Windows.Forms.Label
+        Return Label13
+    End Function
+    Private Sub SetLabel13(ByVal value As System.Windows.Forms.Label)
+        Label13 = value
+    End Sub
+    Friend Function GetTextBox62() As System.Windows.Forms.TextBox
+        Return TextBox62
+    End Function
+    Private Sub SetTextBox62(ByVal value As System.Windows.Forms.TextBox)
+        TextBox62 = value
+    End Sub
+    Friend Function GetLabel22() As System.Windows.Forms.Label
+        Return Label22
+    End Function
+    Private Sub SetLabel22(ByVal value As System.Windows.Forms.Label)
+        Label22 = value
+    End Sub
+    Friend Function GetTextBox7() As System.Windows.Forms.TextBox
+        Return TextBox7
+    End Function
+    Private Sub SetTextBox7(ByVal value As System.Windows.Forms.TextBox)
+        TextBox7 = value
+    End Sub
+    Friend Function GetCheckBox42() As System.Windows.Forms.CheckBox
+        Return CheckBox42
+    End Function
+    Private Sub SetCheckBox42(ByVal value As System.Windows.Forms.CheckBox)
+        CheckBox42 = value
+    End Sub
+    Friend Function GetCheckBox5() As System.Windows.Forms.CheckBox
+        Return CheckBox5
+    End Function
+    Private Sub SetCheckBox5(ByVal value As System.Windows.Forms.CheckBox)
+        CheckBox5 = value
+    End Sub
+    Friend Function GetCheckBox62() As System.Windows.Forms.CheckBox
+        Return CheckBox62
+    End Function
+    Private Sub SetCheckBox62(ByVal value As System.Windows.Forms.CheckBox)
+        CheckBox62 = value
+    End Sub
+    Friend Function GetTextBox8() As System.Windows.Forms.TextBox
+        Return TextBox8
+    End Function
+    Private Sub SetTextBox8(ByVal value As System.Windows.Forms.TextBox)
+        TextBox8 = value
+    End Sub
+    Friend Function GetTextBox9() As System.Windows.Forms.TextBox
+        Return TextBox9
+    End Function
+    Private Sub SetTextBox9(ByVal value As System.Windows.Forms.TextBox)
+        TextBox9 = value
+    End Sub
+    Friend Function GetLabel3() As System.Windows.Forms.Label
+        Return Label3
+    End Function
+    Private Sub SetLabel3(ByVal value As System.Windows.Forms.Label)
+        Label3 = value
+    End Sub
+    Friend Function GetPanel2() As System.Windows.Forms.Panel
+        Return Panel2
+    End Function
+    Private Sub SetPanel2(ByVal value As System.Windows.Forms.Panel)
+        Panel2 = value
+    End Sub
+    Friend Function GetComboBox15() As System.Windows.Forms.ComboBox
+        Return ComboBox15
+    End Function
+    Private Sub SetComboBox15(ByVal value As System.Windows.Forms.ComboBox)
+        ComboBox15 = value
+    End Sub
+    Friend Function GetComboBox22() As System.Windows.Forms.ComboBox
+        Return ComboBox22
+    End Function
+    Private Sub SetComboBox22(ByVal value As System.Windows.Forms.ComboBox)
+        ComboBox22 = value
+    End Sub
+    Friend Function GetButton3() As System.Windows.Forms.Button
+        Return Button3
+    End Function
+    Private Sub SetButton3(ByVal value As System.Windows.Forms.Button)
+        Button3 = value
+    End Sub
+    Friend Function GetComboBox3() As System.Windows.Forms.ComboBox
+        Return ComboBox3
+    End Function
+    Private Sub SetComboBox3(ByVal value As System.Windows.Forms.ComboBox)
+        ComboBox3 = value
+    End Sub
+    Friend Function GetLabel4() As System.Windows.Forms.Label
+        Return Label4
+    End Function
+    Private Sub SetLabel4(ByVal value As System.Windows.Forms.Label)
+        Label4 = value
+    End Sub
+    Friend Function GetComboBox4() As System.Windows.Forms.ComboBox
+        Return ComboBox4
+    End Function
+    Private Sub SetComboBox4(ByVal value As System.Windows.Forms.ComboBox)
+        ComboBox4 = value
+    End Sub
+    Friend Function GetButton4() As System.Windows.Forms.Button
+        Return Button4
+    End Function
+    Private Sub SetButton4(ByVal value As System.Windows.Forms.Button)
+        Button4 = value
+    End Sub
+    Friend Function GetComboBox5() As System.Windows.Forms.ComboBox
+        Return ComboBox5
+    End Function
+    Private Sub SetComboBox5(ByVal value As System.Windows.Forms.ComboBox)
+        ComboBox5 = value
+    End Sub
+    Friend Function GetComboBox6() As System.Windows.Forms.ComboBox
+        Return ComboBox6
+    End Function
+    Private Sub SetComboBox6(ByVal value As System.Windows.Forms.ComboBox)
+        ComboBox6 = value
+    End Sub
+    Friend Function GetComboBox7() As System.Windows.Forms.ComboBox
+        Return ComboBox7
+    End Function
+    Private Sub SetComboBox7(ByVal value As System.Windows.Forms.ComboBox)
+        ComboBox7 = value
+    End Sub
+    Friend Function GetComboBox8() As System.Windows.Forms.ComboBox
+        Return ComboBox8
+    End Function
+    Private Sub SetComboBox8(ByVal value As System.Windows.Forms.ComboBox)
+        ComboBox8 = value
+    End Sub
+    Friend Function GetComboBox9() As System.Windows.Forms.ComboBox
+        Return ComboBox9
+    End Function
+    Private Sub SetComboBox9(ByVal value As System.Windows.Forms.ComboBox)
+        ComboBox9 = value
+    End Sub
+    Friend Function GetLabel5() As System.Windows.Forms.Label
+        Return Label5
+    End Function
+    Private Sub SetLabel5(ByVal value As System.Windows.Forms.Label)
+        Label5 = value
+    End Sub
+    Friend Function GetLabel6() As System.Windows.Forms.Label
+        Return Label6
+    End Function
+    Private Sub SetLabel6(ByVal value As System.Windows.Forms.Label)
+        Label6 = value
+    End Sub
+    Friend Function GetComboBox10() As System.Windows.Forms.ComboBox
+        Return ComboBox10
+    End Function
+    Private Sub SetComboBox10(ByVal value As System.Windows.Forms.ComboBox)
+        ComboBox10 = value
+    End Sub
+    Friend Function GetLabel7() As System.Windows.Forms.Label
+        Return Label7
+    End Function
+    Private Sub SetLabel7(ByVal value As System.Windows.Forms.Label)
+        Label7 = value
+    End Sub
+    Friend Function GetComboBox11() As System.Windows.Forms.ComboBox
+        Return ComboBox11
+    End Function
+    Private Sub SetComboBox11(ByVal value As System.Windows.Forms.ComboBox)
+        ComboBox11 = value
+    End Sub
+    Friend Function GetLabel8() As System.Windows.Forms.Label
+        Return Label8
+    End Function
+    Private Sub SetLabel8(ByVal value As System.Windows.Forms.Label)
+        Label8 = value
+    End Sub
+    Friend Function GetLabel9() As System.Windows.Forms.Label
+        Return Label9
+    End Function
+    Private Sub SetLabel9(ByVal value As System.Windows.Forms.Label)
+        Label9 = value
+    End Sub
+    Friend Function GetLabel10() As System.Windows.Forms.Label
+        Return Label10
+    End Function
+    Private Sub SetLabel10(ByVal value As System.Windows.Forms.Label)
+        Label10 = value
+    End Sub
+    Friend Function GetComboBox12() As System.Windows.Forms.ComboBox
+        Return ComboBox12
+    End Function
+    Private Sub SetComboBox12(ByVal value As System.Windows.Forms.ComboBox)
+        ComboBox12 = value
+    End Sub
+    Friend Function GetLabel11() As System.Windows.Forms.Label
+        Return Label11
+    End Function
+    Private Sub SetLabel11(ByVal value As System.Windows.Forms.Label)
+        Label11 = value
+    End Sub
+    Friend Function GetComboBox13() As System.Windows.Forms.ComboBox
+        Return ComboBox13
+    End Function
+    Private Sub SetComboBox13(ByVal value As System.Windows.Forms.ComboBox)
+        ComboBox13 = value
+    End Sub
+    Friend Function GetComboBox14() As System.Windows.Forms.ComboBox
+        Return ComboBox14
+    End Function
+    Private Sub SetComboBox14(ByVal value As System.Windows.Forms.ComboBox)
+        ComboBox14 = value
+    End Sub
+    Friend Function GetLabel12() As System.Windows.Forms.Label
+        Return Label12
+    End Function
+    Private Sub SetLabel12(ByVal value As System.Windows.Forms.Label)
+        Label12 = value
+    End Sub
 End Class

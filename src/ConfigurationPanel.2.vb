@@ -295,9 +295,9 @@ Partial Public NotInheritable Class ConfigurationPanel
         Dim alpha() As Double
         Try
             ' get number of days
-            Period = CInt(Val(TextBox22.Text))
+            Period = CInt(Val(TextBox3.Text))
             MediumPeriod = CInt(Val(TextBox42.Text))
-            LongPeriod = CInt(Val(TextBox32.Text))
+            LongPeriod = CInt(Val(TextBox11.Text))
 
             alpha = New Double(2) {}
             ' The smoothing factor is 2/(N+1). For example, N = 9 gives 0.2.
@@ -486,7 +486,7 @@ Partial Public NotInheritable Class ConfigurationPanel
 
         If CheckBox2.Checked = True Then ComputeSmoothing(symbDesc)
 
-        If CheckBox8.Checked = True Then CalculateMovingAverages(symbDesc)
+        If CheckBox62.Checked = True Then CalculateMovingAverages(symbDesc)
 
         If CheckBox1.Checked = True Then CalculateRatios(symbDesc)
 
@@ -511,7 +511,7 @@ Partial Public NotInheritable Class ConfigurationPanel
 
     End Sub
 
-    Private Sub OnCellClicked(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
+    Private Sub OnCellClicked(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DataGrid.CellClick
         Try
             SelectedValue = CStr(DataGrid("Symbol", e.RowIndex).Value)
         Catch ex As Exception
@@ -519,11 +519,7 @@ Partial Public NotInheritable Class ConfigurationPanel
             ' empty string.
             SelectedValue = String.Empty
         End Try
-        ' The handler is copied to a local first, so the check and the call use the same delegate.
-        Dim callback As ScanResults = _results
-        If callback IsNot Nothing Then
-            callback.Invoke(SelectedValue)
-        End If
+        RaiseEvent ValueChanged(SelectedValue)
     End Sub
 
 #End Region

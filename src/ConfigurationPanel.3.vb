@@ -13,7 +13,7 @@ Partial Public NotInheritable Class ConfigurationPanel
     ''' larger, light green when it is smaller, and light blue when they are equal. Selected cells
     ''' use paler shades of the same tint.
     ''' </summary>
-    Private Sub ColorCellsByComparison(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs)
+    Private Sub ColorCellsByComparison(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs) Handles DataGrid.CellFormatting
         If GetDataGrid().Columns(e.ColumnIndex).Name = StringTable.om(-339663767) Then
             If GetDataGrid().Item(StringTable.om(-339663811), e.RowIndex).Value > GetDataGrid().Item(StringTable.om(-339663767), e.RowIndex).Value Then
                 e.CellStyle.BackColor = Color.FromArgb(&HFF, CByte(192), CByte(192))
@@ -159,8 +159,8 @@ Partial Public NotInheritable Class ConfigurationPanel
             Case 3 : conditionsList(3) = "RUEDA2NEUTRALALLTIMEVIDA >= 1"
         End Select
         ' Index 0 means no symbol is excluded.
-        If GetExcludedSymbolComboBox().SelectedIndex > 0 Then
-            conditionsList(4) = "NOT SYMBOL = " & GetExcludedSymbolComboBox().Text & ""
+        If GetComboBox3().SelectedIndex > 0 Then
+            conditionsList(4) = "NOT SYMBOL = " & GetComboBox3().Text & ""
         End If
         Select Case GetComboBox8().SelectedIndex
             Case 1 : conditionsList(5) = "BUYPRICEBOVEDABAJALOWCIRCLE1 = true"
@@ -180,7 +180,7 @@ Partial Public NotInheritable Class ConfigurationPanel
             Case 1 : conditionsList(8) = "SARCONTADOR >= 1"
             Case 2 : conditionsList(8) = "SARCONTADOR <= -1"
         End Select
-        Select Case GetTrendStatusComboBox().SelectedIndex
+        Select Case GetComboBox9().SelectedIndex
             Case 1 : conditionsList(9) = "ISHIDOTZSTATUS = 1 OR ISHIDOTZSTATUS = -1"
             Case 2 : conditionsList(9) = "ISHIDOTZSTATUS = 1"
             Case 3 : conditionsList(9) = "ISHIDOTZSTATUS = -1"

@@ -321,7 +321,7 @@ Partial Public NotInheritable Class ConfigurationPanel
     End Sub
 #End Region
 
-    Private Sub ResetFilters(ByVal e As Object, ByVal m As EventArgs)
+    Private Sub ResetFilters(ByVal e As Object, ByVal m As EventArgs) Handles Button4.Click
         GetComboBox11().SelectedIndex = 0
         GetComboBox13().SelectedIndex = 0
         GetComboBox4().SelectedIndex = 0
@@ -340,34 +340,32 @@ Partial Public NotInheritable Class ConfigurationPanel
         ResultTable.DefaultView.RowFilter = String.Empty
     End Sub
 
-    Private Sub OnDataRefresh(ByVal e As Object, ByVal m As EventArgs)
-        If _completedCallback IsNot Nothing Then
-            _completedCallback.Invoke()
-        End If
+    Private Sub OnDataRefresh(ByVal e As Object, ByVal m As EventArgs) Handles Button3.Click
+        RaiseEvent SelectionChanged()
         ApplyRowFilter()
         ' Set after ApplyRowFilter, so it shows the grid's row count at that point.
-        GetPeriodLabel().Text = "Total record : " & CStr(GetDataGrid().RowCount) & StringTable.GetString(-339660771)
+        GetLabel3().Text = "Total record : " & CStr(GetDataGrid().RowCount) & StringTable.GetString(-339660771)
     End Sub
 
-    Private Sub ToggleOverlay(ByVal e As Object, ByVal m As EventArgs)
+    Private Sub ToggleOverlay(ByVal e As Object, ByVal m As EventArgs) Handles Button2.Click, Button12.Click
         ' Compares the sender by reference. Any other sender leaves visibility unchanged but still
         ' moves Panel1 to 0.
         If e Is GetButton2() Then
-            GetMiniMap().Visible = True
-            GetMiniMap().BringToFront()
+            GetPanel2().Visible = True
+            GetPanel2().BringToFront()
         ElseIf e Is GetButton12() Then
-            GetMiniMap().Visible = False
+            GetPanel2().Visible = False
         End If
         GetPanel1().Left = 0
     End Sub
 
-    Private Sub PositionOverlay(ByVal e As Object, ByVal m As EventArgs)
+    Private Sub PositionOverlay(ByVal e As Object, ByVal m As EventArgs) Handles DataGrid.MouseEnter, Label3.MouseEnter
         ' Restores the position saved in OriginalLeft.
         GetPanel1().Left = OriginalLeft
     End Sub
 
-    Private Sub HandleKeyPress(ByVal e As Object, ByVal m As System.Windows.Forms.KeyPressEventArgs)
-        Database.requestCharLength(m)
+    Private Sub HandleKeyPress(ByVal e As Object, ByVal m As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress, TextBox2.KeyPress, TextBox3.KeyPress, TextBox4.KeyPress, TextBox5.KeyPress, TextBox6.KeyPress, TextBox7.KeyPress, TextBox8.KeyPress, TextBox9.KeyPress, TextBox10.KeyPress, TextBox11.KeyPress, TextBox12.KeyPress, TextBox42.KeyPress, TextBox52.KeyPress, TextBox62.KeyPress, TextBox72.KeyPress, TextBox82.KeyPress, TextBox92.KeyPress
+        Database.NumbersOnly(m)
     End Sub
 
 End Class

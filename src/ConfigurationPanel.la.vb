@@ -15,16 +15,13 @@ Partial Public NotInheritable Class ConfigurationPanel
     Friend WithEvents _searchButton As System.Windows.Forms.Button
     Friend WithEvents _emaCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents _filterButtonAlt As System.Windows.Forms.Button
-    Friend WithEvents _toolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents _adjustRadioButton As System.Windows.Forms.RadioButton
     Friend WithEvents _ema2TextBox As System.Windows.Forms.TextBox
     Friend WithEvents _actualRadioButton As System.Windows.Forms.RadioButton
     Friend WithEvents _fiboRTextBox As System.Windows.Forms.TextBox
     Friend WithEvents _datePicker As System.Windows.Forms.DateTimePicker
     Friend WithEvents _findPanel As System.Windows.Forms.Panel
-    Friend WithEvents _label12 As System.Windows.Forms.Label
     Friend WithEvents _fiboETextBox As System.Windows.Forms.TextBox
-    Friend WithEvents _label13 As System.Windows.Forms.Label
     Friend WithEvents _stoRsiTextBox As System.Windows.Forms.TextBox
     Friend WithEvents _fiboRCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents _stoRsiCheckBox As System.Windows.Forms.CheckBox
@@ -37,7 +34,6 @@ Partial Public NotInheritable Class ConfigurationPanel
     Friend WithEvents _maCritComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents _filterButton As System.Windows.Forms.Button
     Friend WithEvents _candleCritComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents _label11 As System.Windows.Forms.Label
     Friend WithEvents _wilCritComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents _clearButton As System.Windows.Forms.Button
     Friend WithEvents _cmfDirComboBox As System.Windows.Forms.ComboBox
@@ -45,19 +41,11 @@ Partial Public NotInheritable Class ConfigurationPanel
     Friend WithEvents _stoDirComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents _cciCritComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents _stoCritComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents _label8 As System.Windows.Forms.Label
-    Friend WithEvents _label10 As System.Windows.Forms.Label
     Friend WithEvents _cciDirComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents _label5 As System.Windows.Forms.Label
     Friend WithEvents _rsiCritComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents _label6 As System.Windows.Forms.Label
-    Friend WithEvents _label7 As System.Windows.Forms.Label
-    Friend WithEvents _label2 As System.Windows.Forms.Label
     Friend WithEvents _maDirComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents _label9 As System.Windows.Forms.Label
     Friend WithEvents _rsiDirComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents _sectorComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents _label1 As System.Windows.Forms.Label
 
     ''' <summary>
     ''' Handlers must match the RefreshCallback delegate's signature. RaiseEvent with no subscribers

@@ -11,11 +11,11 @@ Partial Public NotInheritable Class ConfigurationPanel
    Public Sub InitializeGrid()
       ' Ausgangsbasis
       Panel1.Left = OriginalLeft
-      OverlayGrid.Parent = Panel1
-      OverlayGrid.Left = 0
-      OverlayGrid.Top = 0
-      OverlayGrid.Width = Panel1.Width
-      OverlayGrid.Visible = False
+      Panel2.Parent = Panel1
+      Panel2.Left = 0
+      Panel2.Top = 0
+      Panel2.Width = Panel1.Width
+      Panel2.Visible = False
 
       ' Default Dropdown item selection
       Database.FillComboBox(ComboBox14, Database.Connection, StringTable.GetString(-339738320), True, False)
@@ -31,8 +31,8 @@ Partial Public NotInheritable Class ConfigurationPanel
       ' Fewer than 31 comma-separated fields cannot fill the 31 controls restored below, so the
       ' stored list is replaced before it is read again.
       If arr.Length < 31 Then
-         Database.WriteSetting(StringTable.GetString(-339660191), StringTable.GetString(-339659789))
-         Database.ShowInfo(2L)
+         Database.SaveSetting(StringTable.GetString(-339660191), StringTable.GetString(-339659789))
+         Database.UpdLDR(2L)
       End If
 
       ' Gespeicherte Einstellungen anzeigen
@@ -47,7 +47,7 @@ Partial Public NotInheritable Class ConfigurationPanel
       CheckBox2.Checked = arr(4)
       CheckBox42.Checked = arr(5)
       CheckBox3.Checked = arr(6)
-      CheckBox8.Checked = arr(7)
+      CheckBox62.Checked = arr(7)
       CheckBox32.Checked = arr(8)
       CheckBox52.Checked = arr(9)
       CheckBox5.Checked = arr(10)
@@ -69,7 +69,7 @@ Partial Public NotInheritable Class ConfigurationPanel
       TextBox62.Text = arr(26)
       TextBox11.Text = arr(27)
       TextBox42.Text = arr(28)
-      TextBox13.Text = arr(29)
+      TextBox3.Text = arr(29)
       TextBox1.Text = arr(30)
 
       Button4.PerformClick()
@@ -118,7 +118,7 @@ Partial Public NotInheritable Class ConfigurationPanel
       sglist = CheckBox7.Checked & StringTable.GetString(-339736643) & CheckBox12.Checked & StringTable.GetString(-339736643) & _
                CheckBox6.Checked & StringTable.GetString(-339736643) & CheckBox1.Checked & StringTable.GetString(-339736643) & _
                CheckBox2.Checked & StringTable.GetString(-339736643) & CheckBox42.Checked & StringTable.GetString(-339736643) & _
-               CheckBox3.Checked & StringTable.GetString(-339736643) & CheckBox8.Checked & StringTable.GetString(-339736643) & _
+               CheckBox3.Checked & StringTable.GetString(-339736643) & CheckBox62.Checked & StringTable.GetString(-339736643) & _
                CheckBox32.Checked & StringTable.GetString(-339736643) & CheckBox52.Checked & StringTable.GetString(-339736643) & _
                CheckBox5.Checked & StringTable.GetString(-339736643) & CheckBox4.Checked & StringTable.GetString(-339736643) & _
                CheckBox22.Checked & StringTable.GetString(-339736643) & TextBox9.Text & StringTable.GetString(-339736643) & _
@@ -129,16 +129,16 @@ Partial Public NotInheritable Class ConfigurationPanel
                TextBox8.Text & StringTable.GetString(-339736643) & TextBox12.Text & StringTable.GetString(-339736643) & _
                TextBox7.Text & StringTable.GetString(-339736643) & TextBox52.Text & StringTable.GetString(-339736643) & _
                TextBox62.Text & StringTable.GetString(-339736643) & TextBox11.Text & StringTable.GetString(-339736643) & _
-               TextBox42.Text & StringTable.GetString(-339736643) & TextBox13.Text & StringTable.GetString(-339736643) & _
+               TextBox42.Text & StringTable.GetString(-339736643) & TextBox3.Text & StringTable.GetString(-339736643) & _
                TextBox1.Text
       ' This is the same key that InitializeGrid reads, so the next start restores these values.
-      Database.WriteSetting(StringTable.GetString(-339660191), sglist)
+      Database.SaveSetting(StringTable.GetString(-339660191), sglist)
    End Sub
    Public Sub ResetLayout()
       Panel1.Left = OriginalLeft
-      OverlayGrid.Visible = False
+      Panel2.Visible = False
    End Sub
-   Private Sub OnRefreshClick(ByVal sender As Object, ByVal e As EventArgs)
+   Private Sub OnRefreshClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button1.Click
       ' Datensätze durchsuchen, Werte berechnen, Auswahl ausführen
 
       Dim strOption As String
@@ -148,8 +148,8 @@ Partial Public NotInheritable Class ConfigurationPanel
 
       RaiseEvent SelectionChanged()        ' PostProcessing
 
-      StatusLabel.Text = StringTable.GetString(-339660008) ' Anzeige des Programmstand
-      StatusLabel.Refresh()
+      Label3.Text = StringTable.GetString(-339660008) ' Anzeige des Programmstand
+      Label3.Refresh()
       Me.Cursor = System.Windows.Forms.Cursors.WaitCursor                ' Wartecursor anzeigen
 
       ' Both buttons stay disabled until every security has been processed and the grid is bound.
@@ -170,7 +170,7 @@ Partial Public NotInheritable Class ConfigurationPanel
       aDataAdapter.Fill(aDataTable)
 
       ' Header
-      Database.Reader = Database.ExecuteReader(StringTable.GetString(-339660613))
+      Database.Reader = Database.dy(StringTable.GetString(-339660613))
       Database.Reader.Read()
       ' Rows.Add appends this row, so the loop below also runs the calculations for it, as the
       ' last entry.
@@ -240,8 +240,8 @@ Partial Public NotInheritable Class ConfigurationPanel
       DataGrid.Columns(StringTable.GetString(-339662234)).Visible = CheckBox1.Checked
       DataGrid.Columns(StringTable.GetString(-339663557)).Visible = CheckBox2.Checked
       DataGrid.Columns(StringTable.GetString(-339660738)).Visible = CheckBox2.Checked
-      DataGrid.Columns(StringTable.GetString(-339662106)).Visible = CheckBox8.Checked
-      DataGrid.Columns(StringTable.GetString(-339662127)).Visible = CheckBox8.Checked
+      DataGrid.Columns(StringTable.GetString(-339662106)).Visible = CheckBox62.Checked
+      DataGrid.Columns(StringTable.GetString(-339662127)).Visible = CheckBox62.Checked
       DataGrid.Columns(StringTable.GetString(-339661922)).Visible = CheckBox5.Checked
       DataGrid.Columns(StringTable.GetString(-339662035)).Visible = CheckBox4.Checked
       DataGrid.Columns(StringTable.GetString(-339662059)).Visible = CheckBox4.Checked
@@ -268,14 +268,14 @@ Partial Public NotInheritable Class ConfigurationPanel
       ComboBox12.Enabled = CheckBox2.Checked
       ComboBox1.Enabled = CheckBox1.Checked
       ComboBox5.Enabled = CheckBox1.Checked
-      ComboBox3.Enabled = CheckBox8.Checked
-      ComboBox7.Enabled = CheckBox8.Checked
+      ComboBox3.Enabled = CheckBox62.Checked
+      ComboBox7.Enabled = CheckBox62.Checked
       ComboBox9.Enabled = CheckBox12.Checked
 
       ' Table based loop
       For Database.RowIndex = 0 To aDataTable.Rows.Count - 1
          ' Infos für Suchlauf - Anzeige aktualisieren
-         Database.WriteStatus(StatusLabel, StringTable.GetString(-339660792) & aDataTable.Rows(Database.RowIndex).Item(0))
+         Database.SetCaption(Label3, StringTable.GetString(-339660792) & aDataTable.Rows(Database.RowIndex).Item(0))
          ' The calculations run before NewRow so that the fields copied below hold this security's
          ' values.
          RunCalculations(aDataTable.Rows(Database.RowIndex).Item(0))
@@ -326,7 +326,7 @@ Partial Public NotInheritable Class ConfigurationPanel
 
       ' The grid is bound only after all rows are added.
       DataGrid.DataSource = ResultTable
-      StatusLabel.Text = StringTable.GetString(-339694196) & DataGrid.RowCount & StringTable.GetString(-339660771)   ' Anzeige des Programmstand
+      Label3.Text = StringTable.GetString(-339694196) & DataGrid.RowCount & StringTable.GetString(-339660771)   ' Anzeige des Programmstand
       Me.Cursor = System.Windows.Forms.Cursors.Default
 
       Button1.Enabled = True                                            ' Ein-/Auschalten relevanter Knöpfe

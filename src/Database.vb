@@ -86,15 +86,17 @@ Public Module Database
     ''' <summary>
     ''' Fills a combo from a query's first column. A bare name stands for that table's first column
     ''' or, where no table has the name, for the column of the first table that holds it under that
-    ''' spelling. addAll puts "All" first.
+    ''' spelling. addAll puts "All" first. An empty query (a hidden one) gives no rows.
     ''' </summary>
     Public Sub FillComboBox(ByVal combo As ComboBox, ByVal conn As OleDbConnection, ByVal sqlOrField As String, ByVal addAll As Boolean, ByVal unused As Boolean)
         Dim sql As String = Trim(sqlOrField)
-        If sql.IndexOf(" "c) < 0 Then sql = BareNameQuery(conn, sql)
+        If sql <> String.Empty AndAlso sql.IndexOf(" "c) < 0 Then sql = BareNameQuery(conn, sql)
         Dim table As New DataTable
-        Using adapter As New OleDbDataAdapter(sql, conn)
-            adapter.Fill(table)
-        End Using
+        If sql <> String.Empty Then
+            Using adapter As New OleDbDataAdapter(sql, conn)
+                adapter.Fill(table)
+            End Using
+        End If
         combo.Items.Clear()
         If addAll Then combo.Items.Add("All")
         For Each row As DataRow In table.Rows
@@ -288,5 +290,53 @@ Public Module Database
             Return client.UploadString(url, data)
         End Using
     End Function
+
+    ' Scan window (frmScans) and its scan controls.
+
+    ''' <summary>
+    ''' The line breaks a text file may use, longest first, for splitting it into lines.
+    ''' </summary>
+    Public LineSeparators As String() = {vbCrLf, vbLf, vbCr}
+
+    ''' <summary>
+    ''' The external charting program (AmiBroker) once crrConDialog has started it.
+    ''' </summary>
+    Public ChartEngine As Object
+
+    ''' <summary>
+    ''' Starts the external charting program through COM the first time. Returns 9 (abort) when it
+    ''' cannot be started, after telling the user why, else 0.
+    ''' </summary>
+    Public Function crrConDialog(ByVal unused1 As Boolean, ByVal unused2 As Boolean) As Integer
+        If ChartEngine Is Nothing Then
+            Try
+                ChartEngine = CreateObject("Broker.Application")
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Information)
+                Return 9
+            End Try
+        End If
+        Return 0
+    End Function
+
+    ''' <summary>
+    ''' The windows of a process by handle and title, and closing the process behind a window.
+    ''' </summary>
+    Public Class ProcessHandles
+
+        Public Function GetAllScreens(ByVal processId As Integer) As IDictionary(Of IntPtr, String)
+            Dim screens As New Dictionary(Of IntPtr, String)
+            Dim p As Process = Process.GetProcessById(processId)
+            If p.MainWindowHandle <> IntPtr.Zero Then screens.Add(p.MainWindowHandle, p.MainWindowTitle)
+            Return screens
+        End Function
+
+        Public Sub KILLP(ByVal handle As Long)
+            For Each p As Process In Process.GetProcesses()
+                If p.MainWindowHandle.ToInt64() = handle Then p.Kill()
+            Next
+        End Sub
+
+    End Class
 
 End Module

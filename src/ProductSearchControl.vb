@@ -110,7 +110,7 @@ Public NotInheritable Class ProductSearchControl
         Dim __org As String
         For RowIndex = 0 To dtbX.Rows.Count - 1
             __org = dtbX.Rows(RowIndex).Item(0)
-            StatusCallBack(StatusLabel, "Checking for Matched Records " + __org)
+            SetCaption(StatusLabel, "Checking for Matched Records " + __org)
 
             Dim f1_ As String = String.Empty
             Dim f2_ As String = String.Empty

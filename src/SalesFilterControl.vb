@@ -65,8 +65,8 @@ Public NotInheritable Class SalesFilterControl
                        & "Sum([CostHundred2]) as [FP3], " _
                        & "Sum([CostHundred3]) as [FP4] FROM " _
                        & "(SELECT * FROM (SELECT [Sales].*, " _
-                       & "Weighted([Agents].[Name]) AS [Name], " _
-                       & "Weighted([Agents].[Amount]) AS [Amount], " _
+                       & "[Agents].[Name] AS [Name], " _
+                       & "[Agents].[Amount] AS [Amount], " _
                        & "IIf([Name1]='', [Amount]*[Ratio1], iif([Amount]>0,[Amount]/100, [Amount])) as [CostHundred1], " _
                        & "IIf([Name2]='', [Amount]*[Ratio2], iif([Amount]>0,[Amount]/100, [Amount])) as [CostHundred2], " _
                        & "IIf([Name3]='', [Amount]*[Ratio3], iif([Amount]>0,[Amount]/100, [Amount])) as [CostHundred3] " _
@@ -74,13 +74,13 @@ Public NotInheritable Class SalesFilterControl
                        & "ON Agents.ID = Sales.LabelName) " _
                        & "INNER JOIN Costvalue " _
                        & "ON Sales.Code = Costvalue.Code)" & SQ _
-                       & ") WHERE month(Date)='" & DT(0).Month & "' And year(Date)='" & DT(0).Year _
-                       & "' Or month(Date)='" & DT(1).Month & "' And year(Date)='" & DT(1).Year _
-                       & "' UNION Select *, '****Net', 0, 0, 0" _
-                       & " FROM NetSales WHERE month(Date)='" & DT(0).Month & "' And year(Date)='" & DT(0).Year - 1 _
-                       & "' OR Month(date)='" & DT(1).Month & "' And year(Date)='" & DT(1).Year - 1 _
-                       & "' OR month(Date)='" & DT(0).Month & "' And year(Date)='" & DT(0).Year - 2 _
-                       & "' OR month(date)='" & DT(1).Month & "' And year(Date)='" & DT(1).Year - 2 & "') " _
+                       & ") WHERE month(Date)=" & DT(0).Month & " And year(Date)=" & DT(0).Year _
+                       & " Or month(Date)=" & DT(1).Month & " And year(Date)=" & DT(1).Year _
+                       & " UNION Select *, '****Net', 0, 0, 0, 0" _
+                       & " FROM NetSales WHERE month(Date)=" & DT(0).Month & " And year(Date)=" & DT(0).Year - 1 _
+                       & " OR Month(date)=" & DT(1).Month & " And year(Date)=" & DT(1).Year - 1 _
+                       & " OR month(Date)=" & DT(0).Month & " And year(Date)=" & DT(0).Year - 2 _
+                       & " OR month(date)=" & DT(1).Month & " And year(Date)=" & DT(1).Year - 2 & ") " _
                        & "GROUP BY [Name] ORDER BY [Name];"
         Else
             ' CostHundredN is Amount*RatioN when NameN is empty. Otherwise a positive Amount is
@@ -89,8 +89,8 @@ Public NotInheritable Class SalesFilterControl
                         & "Sum([CostHundred1]) as [FP2]," _
                         & "Sum([CostHundred2]) as [FP3]," _
                         & "Sum([CostHundred3]) as [FP4] FROM (SELECT * FROM (SELECT [Sales].*, " _
-                        & "Weighted([Agents].[Name]) AS [Name], " _
-                        & "Weighted([Agents].[Amount]) AS [Amount], " _
+                        & "[Agents].[Name] AS [Name], " _
+                        & "[Agents].[Amount] AS [Amount], " _
                         & "IIf([Name1]='', [Amount]*[Ratio1], iif([Amount]>0,[Amount]/100, [Amount])) as [CostHundred1], " _
                         & "IIf([Name2]='', [Amount]*[Ratio2], iif([Amount]>0,[Amount]/100, [Amount])) as [CostHundred2], " _
                         & "IIf([Name3]='', [Amount]*[Ratio3], iif([Amount]>0,[Amount]/100, [Amount])) as [CostHundred3] " _
@@ -98,16 +98,16 @@ Public NotInheritable Class SalesFilterControl
                         & "ON Agents.ID = Sales.LabelName) " _
                         & "INNER JOIN Costvalue " _
                         & "ON Sales.Code=Costvalue.Code)" & SQ _
-                        & ") WHERE month(Date)='" & DT(0).Month & "' And year(Date)='" & DT(0).Year _
-                        & "' Or month(Date)='" & DT(1).Month & "' And year(Date)='" & DT(1).Year _
-                        & "' Or month(Sales.Date)='" & DT(2).Month & "' And year(Date)='" & DT(2).Year _
-                        & "' UNION Select *, '****Net', 0, 0, 0" _
-                        & " FROM NetSales WHERE month(Date)='" & DT(0).Month & "' And year(Date)='" & DT(0).Year - 1 _
-                        & "' OR month(Date)='" & DT(1).Month & "' And year(Date)='" & DT(1).Year - 1 _
-                        & "' OR month(date)='" & DT(2).Month & "' And year(Date)='" & DT(2).Year - 1 _
-                        & "' OR month(date) = '" & DT(0).Month & "' And year(Date)='" & DT(0).Year - 2 _
-                        & "' OR month([date])='" & DT(1).Month & "' And year(Date)='" & DT(1).Year - 2 _
-                        & "' OR month([Date])='" & DT(2).Month & "' And year(Date)='" & DT(2).Year - 2 & "') " _
+                        & ") WHERE month(Date)=" & DT(0).Month & " And year(Date)=" & DT(0).Year _
+                        & " Or month(Date)=" & DT(1).Month & " And year(Date)=" & DT(1).Year _
+                        & " Or month(Date)=" & DT(2).Month & " And year(Date)=" & DT(2).Year _
+                        & " UNION Select *, '****Net', 0, 0, 0, 0" _
+                        & " FROM NetSales WHERE month(Date)=" & DT(0).Month & " And year(Date)=" & DT(0).Year - 1 _
+                        & " OR month(Date)=" & DT(1).Month & " And year(Date)=" & DT(1).Year - 1 _
+                        & " OR month(date)=" & DT(2).Month & " And year(Date)=" & DT(2).Year - 1 _
+                        & " OR month(date) = " & DT(0).Month & " And year(Date)=" & DT(0).Year - 2 _
+                        & " OR month([date])=" & DT(1).Month & " And year(Date)=" & DT(1).Year - 2 _
+                        & " OR month([Date])=" & DT(2).Month & " And year(Date)=" & DT(2).Year - 2 & ") " _
                         & "GROUP BY [Name] ORDER BY [Name]"
         End If
         Dim ads As New OleDbDataAdapter(Database.CommandText, Database.Connection)
@@ -265,7 +265,7 @@ Public NotInheritable Class SalesFilterControl
     End Sub 'Generate FQ chunk: Field Filter. For use in DataGridView
 
     Private Sub CC(ByVal Sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Gain1Combo.KeyPress, Gain2Combo.KeyPress, Gain3Combo.KeyPress, Gain4Combo.KeyPress
-        Database.PressEnter(e)
+        Database.KeyTab(e)
     End Sub
 
     ''' <summary>

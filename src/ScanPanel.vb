@@ -11,7 +11,7 @@ Public NotInheritable Class ScanPanel
 
     Private dtaa As New DataTable
 
-    Private tmp As String = My.Computer.FileSystem.SpecialDirectories.Temp + "\"
+    Private tmp As String = My.Computer.FileSystem.SpecialDirectories.Temp + IO.Path.DirectorySeparatorChar
 
     Public SelectedValue As String = String.Empty
 
@@ -32,7 +32,7 @@ Public NotInheritable Class ScanPanel
         '''''''''''''''''
         'Check Folder or List of Collumn
         colls.Clear()
-        Reader = GetReader("select * from list")
+        Reader = dy("select * from list")
         Do While Reader.Read()
             ' Dictionary.Add throws on a duplicate key, so every title in the list table must be
             ' unique and differ from the fixed entry added below.
@@ -73,7 +73,7 @@ Public NotInheritable Class ScanPanel
 
         ' This is the "path,days" format that LoadSettings splits on the comma.
         Dim sg As String = AflTextBox.Text + "," + DayTextBox.Text
-        WriteSetting("afFolder", sg)
+        SaveSetting("afFolder", sg)
 
     End Sub
 
@@ -191,25 +191,25 @@ Public NotInheritable Class ScanPanel
 
         ''''''''''''''''''
         'Run
-        If CheckBroker(False, False) = 9 Then Me.Cursor = Cursors.Default : Exit Sub
+        If crrConDialog(False, False) = 9 Then Me.Cursor = Cursors.Default : Exit Sub
 
         ''''''''''''''''''
         ''Run AFL via AB
 
-        Dim AB As Object = Broker.Translator
+        Dim AB As Object = ChartEngine.Translator
         AB.FullName(AflTextBox.Text)
         AB.Reset()
         AB.pStartDate = 0
         AB.pTimeFrame = 2
         AB.pDataDayLen = Val(DayTextBox.Text)
-        Broker.pOnlySaveWarning = False
+        ChartEngine.pOnlySaveWarning = False
         AB.Run()
         AB.ExportTo(tmp + "__rslt.csv")
 
         '''''''''''''''''
         'Import to ResultGrid
 
-        WaitForFile(tmp + "__rslt.csv", 500, 100)
+        Timeout(tmp + "__rslt.csv", 500, 100)
 
         ' If the export never appears, the grid binds to the cleared table and shows no rows.
         If File.Exists(tmp + "__rslt.csv") Then

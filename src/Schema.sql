@@ -22,3 +22,15 @@ CREATE TABLE PSR (Scrip_Name TEXT);
 CREATE TABLE PSP (Scrip_Name TEXT);
 CREATE TABLE PTD (Scrip_Name TEXT);
 CREATE TABLE PBn (Scrip_Name TEXT);
+
+-- Scan window: Month Gaps (sales, their agents and cost values, net sales)
+CREATE TABLE Sales (LabelName TEXT, Code TEXT, [Date] DATETIME, Cost DOUBLE);
+CREATE TABLE NetSales (LabelName TEXT, Code TEXT, [Date] DATETIME, Cost DOUBLE);
+CREATE TABLE Agents (ID TEXT, Name TEXT, Amount DOUBLE);
+CREATE TABLE Costvalue (Code TEXT, Setting DOUBLE, Name1 TEXT, Name2 TEXT, Name3 TEXT, Ratio1 DOUBLE, Ratio2 DOUBLE, Ratio3 DOUBLE);
+-- Top NAV
+CREATE TABLE webA (code TEXT, mE TEXT, bot DATETIME, [day] DOUBLE, feb DOUBLE, mar DOUBLE, ChPrDif DOUBLE, v DOUBLE, t DOUBLE);
+-- NAV History
+CREATE TABLE ART (CNam TEXT, DLTP DOUBLE, LPE DOUBLE, YPE DOUBLE, F2011 DOUBLE, F2012 DOUBLE, F2013 DOUBLE, F2014 DOUBLE, F2015 DOUBLE, F15 DOUBLE, Amount DOUBLE);
+-- AFL Folio: the watch-listed titles
+CREATE TABLE list (Title TEXT);

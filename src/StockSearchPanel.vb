@@ -19,11 +19,11 @@ Public NotInheritable Class StockSearchPanel
         cmbCrit.SelectedIndex = 0
         cmbEx.SelectedIndex = 0
 
-        Database.cs = Database.dy("select bot from webA;")
+        Database.Reader = Database.dy("select bot from webA;")
         cmbDate.Items.Clear()
-        If Database.cs.HasRows Then
-            While Database.cs.Read()
-                cmbDate.Items.Add(Format(CDate(Database.cs.Item("bot")), "dd-MMM-yy"))
+        If Database.Reader.HasRows Then
+            While Database.Reader.Read()
+                cmbDate.Items.Add(Format(CDate(Database.Reader.Item("bot")), "dd-MMM-yy"))
             End While
         End If
         If cmbDate.Items.Count > 0 Then cmbDate.SelectedIndex = 0
@@ -54,7 +54,7 @@ Public NotInheritable Class StockSearchPanel
         End If
         ' The date text, in the dd-MMM-yy form from ReloadDates, goes inside a #...# date literal.
         Database.CommandText = "Select * from webA WHERE ((MID(mE,1,1)='" & cA & "') or (MID(mE,2,1)='" & cA & "')) and " &
-            "(mar > " & cOrd & ") " & " AND bot = #" & cmbDate.Text & "# " & csOrd & csExcl
+            "(mar > " & cOrd & ") " & " AND bot = #" & cmbDate.Text & "# " & csExcl & csOrd
         Dim da As New OleDb.OleDbDataAdapter(Database.CommandText, Database.Connection)
         Dim dt As New DataTable : da.Fill(dt)
         Me.DGA.DataSource = dt

@@ -24,13 +24,13 @@ Public Class StockTrendSearch
         Me.panFind.Left = intStartLeft
         Me.panFind.Top = 0
 
-        Call Database.dy(Me.cmbSector, Database.Connection, StringTable.om(-339738320), True, False)
+        Call Database.FillComboBox(Me.cmbSector, Database.Connection, StringTable.om(-339738320), True, False)
         ' Index 5 needs all six designer items in cmbCat. Index 0 on cmbSector needs dy to have
         ' loaded at least one entry.
         Me.cmbCat.SelectedIndex = 5
         Me.cmbSector.SelectedIndex = 0
 
-        Dim myCrit As String = Val(Database.crk(StringTable.om(-339650204), StringTable.om(-339716510)))
+        Dim myCrit As String = Val(Database.ReadSetting(StringTable.om(-339650204), StringTable.om(-339716510)))
         ' SaveSettings writes 0, 1 or 2. Checking an option here also sets intTimeframe through
         ' optShort_CheckedChanged. If nothing matches, no horizon is checked.
         Select Case myCrit
@@ -50,7 +50,7 @@ Public Class StockTrendSearch
         Else
             strVal = CStr(2)
         End If
-        Database.dz(StringTable.om(-339650204), strVal)
+        Database.SaveSetting(StringTable.om(-339650204), strVal)
     End Sub
 
 
@@ -62,7 +62,7 @@ Public Class StockTrendSearch
         RaiseEvent SearchStarted()
 
         Try
-            Database.dy(Me.lblstat, StringTable.om(-339650185))
+            Database.SetCaption(Me.lblstat, StringTable.om(-339650185))
             Me.Cursor = Cursors.WaitCursor
             btnFind.Enabled = False
 
@@ -118,7 +118,7 @@ Public Class StockTrendSearch
             dtChpr.Rows.Clear()
             adtrend.Fill(dtChpr)
             For Database.RowIndex = 0 To dtFromTable.Rows.Count - 1
-                Database.dy(Me.lblstat, StringTable.om(-339660792) & dtFromTable.Rows(Database.RowIndex).Item(0))
+                Database.SetCaption(Me.lblstat, StringTable.om(-339660792) & dtFromTable.Rows(Database.RowIndex).Item(0))
 
                 getVals(dtFromTable.Rows(Database.RowIndex).Item(StringTable.om(-339737096)))
                 dtFromTable.Rows(Database.RowIndex).Item(StringTable.om(-339650148)) = dblChPr
@@ -277,8 +277,8 @@ Public Class StockTrendSearch
 
     End Sub
 
-    Private Sub DGA_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        Database.dz(e)
+    Private Sub DGA_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DGA.KeyPress
+        Database.KeyTab(e)
     End Sub
 
 

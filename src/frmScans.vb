@@ -13,30 +13,30 @@ Public Class frmScans
             Case 1
                 dg = MScanView.GetDataGrid
             Case 2
-                dg = MonthGapView.dgFill
+                dg = MonthGapView.ResultsGrid
             Case 3
                 dg = AflView.ResultGrid
             Case 4
                 dg = WeekView.PriceGrid
             Case 5
-                dg = TopView.GetResultsGrid
+                dg = TopView.DGA
             Case 6
                 dg = HScanView.ResultsGrid
             Case 7
-                dg = SupResView.GetResultsGrid
+                dg = SupResView.DGA
         End Select
 
-        Dim pv As GridPrinter
+        Dim pv As DataGridPrinter
         Try
-            pv = New GridPrinter(dg)
+            pv = New DataGridPrinter(dg)
             With pv
-                .AddHDColor = Color.Red
-                .AddHDFont = New Font("Comic Sans MS", 12, FontStyle.Bold Or FontStyle.Underline)
-                .PrintSubHeader()
-                .AddTitle = "OneClick Application"
-                .AddSubHeader = "   "
-                .ShowHeader = True
-                .OutputType = PrintAction.PrintToPreview
+                .SetTitleColor(Color.Red)
+                .SetTitleFont(New Font("Comic Sans MS", 12, FontStyle.Bold Or FontStyle.Underline))
+                .UseProportionalColumns()
+                .SetTitle("OneClick Application")
+                .SetSubtitle("   ")
+                .SetPageNumbers(True)
+                .Print(PrintAction.PrintToPreview)
             End With
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -46,19 +46,19 @@ Public Class frmScans
 #End Region
 
 #Region "Process Updates instantly"
-    Private Sub SyncUpdate(ByVal sData As String) Handles PScan1.CellSelected, MScanView.ValueChanged, MonthGapView.RowSelected, WeekView.Value, AflView.ValueSelected, TopView.NameSelected, HScanView.RecordSelected, SupResView.SymbolSelected
+    Private Sub SyncUpdate(ByVal sData As String) Handles PScan1.CellSelected, MScanView.ValueChanged, MonthGapView.CCE, WeekView.Clicked, AflView.ValueSelected, TopView.NameSelected, HScanView.RecordSelected, SupResView.SymbolSelected
         On Error Resume Next
         If SyncCheckBox.Checked Then
-            ' The call is late bound. The active MDI child must expose fgUpdate taking a string.
+            ' The call is late bound. The active MDI child must expose FindComps taking a string.
             ' On Error Resume Next drops the error when no child is open or it has no such member.
-            Dim wnd As Object = frmEnvios.ActiveMdiChild
-            wnd.fgUpdate(sData)
+            Dim wnd As Object = frmMDI.ActiveMdiChild
+            wnd.FindComps(sData)
         End If
     End Sub
 #End Region
 
 #Region "Loads Objects"
-    Private Sub ScanRefresh() Handles PScan1.Completed, MScanView.SelectionChanged, MonthGapView.Refresh, WeekView.Refresh, AflView.ScanStarting, TopView.Searching, HScanView.SearchStarted, SupResView.SearchStarted
+    Private Sub ScanRefresh() Handles PScan1.Completed, MScanView.SelectionChanged, MonthGapView.StartSearch, WeekView.Searching, AflView.ScanStarting, TopView.Searching, HScanView.SearchStarted, SupResView.SearchStarted
         ' Starting any scan or search clears Sync, so later picks reach the chart only after the
         ' user checks it again.
         SyncCheckBox.Checked = False
