@@ -19,15 +19,15 @@ Public Class AbExportForm
     End Sub
 
     Private Sub frmAB_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Database.FillComboWithDB(cmbBCat, Database.Connection, "Select * From TblScripVal", False, False)
-        Database.FillComboWithDB(cmbCNam, Database.Connection, "Select * From TblScripVal", False, False)
-        Database.FillComboWithDB(cmbECNam, Database.Connection, "Select * From TblScripVal", False, False)
+        Database.FillComboBox(cmbBCat, Database.Connection, "Select * From TblScripVal", False, False)
+        Database.FillComboBox(cmbCNam, Database.Connection, "Select * From TblScripVal", False, False)
+        Database.FillComboBox(cmbECNam, Database.Connection, "Select * From TblScripVal", False, False)
         ' Inserted after the fill so that index 0 is always the "All" entry. frmAB_Load selects
         ' index 0 below.
         cmbCNam.Items.Insert(0, "<All Script>")
         cmbECNam.Items.Insert(0, "<All Script>")
         Try
-            dtpFrom.Value = CDate(Database.GetSetting("dtpFrom", Today))
+            dtpFrom.Value = CDate(Database.ReadSetting("dtpFrom", Today))
         Catch ex As Exception
             dtpFrom.Value = Today
         End Try
@@ -36,10 +36,10 @@ Public Class AbExportForm
         cmbCNam.SelectedIndex = 0
         cmbECNam.SelectedIndex = 0
 
-        chkSector.Checked = CBool(Database.GetSetting("chkSector", "False"))
+        chkSector.Checked = CBool(Database.ReadSetting("chkSector", "False"))
 
         ' The intraday controls stay disabled unless the home form's source has index 1.
-        If frmHome.cboSource.SelectedIndex = 1 Then
+        If frmMDI.mnDataSrc.SelectedIndex = 1 Then
             chkABAuto.Enabled = True
             btnExAll.Enabled = True
             cmbCNam.Enabled = True

@@ -289,4 +289,85 @@ Public Module Database
         End Using
     End Function
 
+    ' ---- Intraday download, feeds, offers, SMS alerts and AmiBroker exports ----
+
+    ''' <summary>
+    ''' A command on SecondConnection, handed on with it when frmDown reopens the connections.
+    ''' </summary>
+    Public cq As New OleDbCommand(String.Empty, SecondConnection)
+
+    ''' <summary>
+    ''' The quote feed's host, set by frmDown's source list.
+    ''' </summary>
+    Public cn As String = String.Empty
+    Public dProcDone As Boolean
+    Public IndexData As String = String.Empty
+    Public strY As String = String.Empty
+    Public LstLast As String = String.Empty
+    Public gsCaller As String = String.Empty
+    Public Segment As String = String.Empty
+    Public StatusText As String = String.Empty
+    Public ClientCode As String = String.Empty
+    Public OffersLoaded As Boolean
+
+    ''' <summary>
+    ''' The external charting program (AmiBroker) once crrConDialog has reached it.
+    ''' </summary>
+    Public Broker As Object
+
+    ' The AmiBroker export: field delimiter, date, time and value formats, the CSV's first line,
+    ' and the queries for a day's quotes (gSQL2) and sectors (gSQL1), the quote tables as they
+    ' stand (gSQL4) and adjusted for capital changes (gSQL5), and today's intraday rows (gSQL7).
+    Public gDC As String = ","
+    Public gDTFRM As String = "dd-MMM-yyyy"
+    Public gTMF As String = "HH:mm"
+    Public gMfVal As String = "0.00"
+    Public gCRRVALDes As String = "Ticker,Date,Open,High,Low,Close,Volume"
+    Public gSQL1 As String = "SELECT * FROM ABSector WHERE Format([Date], 'dd-MMM-yyyy') = '"
+    Public gSQL2 As String = "SELECT * FROM ABData WHERE Format([Date], 'dd-MMM-yyyy') = '"
+    Public gSQL4 As String = "ABData"
+    Public gSQL5 As String = "ABDataAdj"
+    Public gSQL7 As String = "SELECT * FROM [Intraday<ALL SCRIPT>2012] Order by Date Desc,ID Desc"
+
+    ''' <summary>
+    ''' Loads the offers the query selects: "1" when they load, else the reason they do not.
+    ''' </summary>
+    Public Function LoadOffers(ByVal sql As String) As String
+        Try
+            Using r As OleDbDataReader = dy(sql)
+                While r.Read()
+                End While
+            End Using
+            Return "1"
+        Catch ex As Exception
+            Return ex.Message
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Reaches the external charting program (AmiBroker, ProgId Broker.Application) and keeps it
+    ''' in Broker: 9 when it cannot be had, and the export is abandoned; 1 otherwise.
+    ''' </summary>
+    Public Function crrConDialog(ByVal unused1 As Boolean, Optional ByVal unused2 As Boolean = True) As Integer
+        Try
+            If Broker Is Nothing Then Broker = CreateObject("Broker.Application")
+            Return 1
+        Catch ex As Exception
+            Return 9
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Writes an export as Temp/key.csv in the program's folder; direct hands the file on to
+    ''' AmiBroker's importer.
+    ''' </summary>
+    Public Sub crrSqlCsv(ByVal data As String, ByVal key As String, ByVal direct As Boolean)
+        Dim fileName As String = AppPath & "Temp" & Path.DirectorySeparatorChar & key & ".csv"
+        File.WriteAllText(fileName, data)
+        If direct Then
+            Broker.Import(0, fileName, String.Empty)
+            Broker.RefreshAll()
+        End If
+    End Sub
+
 End Module

@@ -11,7 +11,7 @@ Public NotInheritable Class OfferMonitorPanel
     ''' through its change handler. Duration index 1 gives a two-minute interval.
     ''' </summary>
     Public Sub ResetInputs()
-        Database.dy(ScripComboBox, Database.Connection, StringTable.om(-339738267), False, False)
+        Database.FillComboBox(ScripComboBox, Database.Connection, StringTable.om(-339738267), False, False)
         ScripComboBox.SelectedIndex = 0
 
         DurationComboBox.SelectedIndex = 1
@@ -84,8 +84,8 @@ Public NotInheritable Class OfferMonitorPanel
                 Dim cs As String
 
                 Try
-                    cs = Database.dy(_DStr, 0, StringTable.om(-339727335) + Database.Separator, StringTable.om(-339727259), String.Empty, False, False, False)
-                    ds = Database.dy(_DStr, 0, StringTable.om(-339649580), StringTable.om(-339688420), String.Empty, False, False, False)
+                    cs = Database.getdBlock(_DStr, 0, StringTable.om(-339727335) + Database.Separator, StringTable.om(-339727259), String.Empty, False, False, False)
+                    ds = Database.getdBlock(_DStr, 0, StringTable.om(-339649580), StringTable.om(-339688420), String.Empty, False, False, False)
                     ' This exchange's quote fields are comma-separated. The other exchange's are
                     ' pipe-separated.
                     Dim ary() As String = cs.Split(","c)
@@ -168,8 +168,8 @@ Public NotInheritable Class OfferMonitorPanel
                 Try
                     Dim ds As String
                     Dim cs As String
-                    cs = Database.dy(_CStr, 0, StringTable.om(-339725663), StringTable.om(-339650395), String.Empty, False, False, False)
-                    ds = Database.dy(_CStr, 0, StringTable.om(-339649580), StringTable.om(-339688420), String.Empty, False, False, False)
+                    cs = Database.getdBlock(_CStr, 0, StringTable.om(-339725663), StringTable.om(-339650395), String.Empty, False, False, False)
+                    ds = Database.getdBlock(_CStr, 0, StringTable.om(-339649580), StringTable.om(-339688420), String.Empty, False, False, False)
 
 
                     Dim ary() As String = cs.Split("|"c)

@@ -64,7 +64,7 @@ Public Class frmAlarm
 
             DICAlarm.Clear()
             ' CLOSE is bracketed so it is read as a column name.
-            Dim DTAScrip As New OleDbDataAdapter("SELECT SCRIP,[CLOSE] FROM NSECM", DTB)
+            Dim DTAScrip As New OleDbDataAdapter("SELECT SCRIP,[CLOSE] FROM NSECM", Connection)
             Dim DTACommon As New DataTable
             DTACommon.Rows.Clear()
             DTAScrip.Fill(DTACommon)
@@ -196,7 +196,7 @@ Public Class frmAlarm
     End Sub
 
     Private Sub KeyChk(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles MinTextBox.KeyPress, MaxTextBox.KeyPress
-        CheckKey(e)
+        NumberKey(e)
     End Sub
 
 End Class

@@ -33,16 +33,16 @@ Public Class frmDown
     End Sub
 
     Private Sub frmDown_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        If cv.State <> ConnectionState.Open Then
-            cv.Close()
-            cv.Open()
-            cu.Connection = cv
+        If Connection.State <> ConnectionState.Open Then
+            Connection.Close()
+            Connection.Open()
+            DbCommand.Connection = Connection
         End If
-        cntD = Val(crk("Drararia", "DnInt")) * 60
-        txtMin.Text = crk("Drararia", "DnInt")
-        dtpFrom.Value = crk("frmDown", Today & " dtpFrom")
-        dtpTo.Value = crk("frmDown", Today & " dtpTo")
-        FillComboBoxWithSelect(cmbCNam, Connection, "Itype", False, False)
+        cntD = Val(ReadSetting("Drararia", "DnInt")) * 60
+        txtMin.Text = ReadSetting("Drararia", "DnInt")
+        dtpFrom.Value = ReadSetting("frmDown dtpFrom", Today)
+        dtpTo.Value = ReadSetting("frmDown dtpTo", Today)
+        FillComboBox(cmbCNam, Connection, "Itype", False, False)
         cmbCNam.Items.Insert(0, "All")
         cmbCNam.SelectedIndex = 0
         cmbDtSrc.SelectedIndex = 0
@@ -74,17 +74,17 @@ Public Class frmDown
                 If MsgBox("+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++" + vbCrLf + _
                   "Do You want to update symbol list and application update on " + Format(Date.Today, "dd-MMM-yyyy") + " ? ", MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     Lst_Insert("Closing Database Connection .")
-                    cv.Close()
-                    cr.Close()
+                    Connection.Close()
+                    SecondConnection.Close()
                     My.Computer.Network.DownloadFile(cn & "/SP_Apps.exe", ck & "/SP_Apps.exe", String.Empty, String.Empty, False, 50000, True)
-                    ProgBarMax(1)
+                    UpdLDR(1)
                     System.IO.File.Copy(ck & "/upd_Apps.exe", ck & "/ProfitM.exe", True)
-                    pInc(ck & "/ProfitM.exe", 1000, 1000)
-                    ProgBarMax(2)
-                    cr.Open()
-                    cq.Connection = cr
-                    cv.Open()
-                    cu.Connection = cv
+                    Timeout(ck & "/ProfitM.exe", 1000, 1000)
+                    UpdLDR(2)
+                    SecondConnection.Open()
+                    cq.Connection = SecondConnection
+                    Connection.Open()
+                    DbCommand.Connection = Connection
                     WriteLog("Database Connection is Opened .")
                     WriteLog("Update strSysSymbol in frmMain()")
                     WriteLog("Update fillsym strSysSymbol in frmMain()")
@@ -100,11 +100,11 @@ Public Class frmDown
                 Try
                     Lst_Insert("Downloading Symbol URL .")
 
-                    Dim stSymSV As String = dpURL("SymbolsVar")
+                    Dim stSymSV As String = getdFromWebS("SymbolsVar")
                     If stSymSV = "DONE" Then
                         Lst_Insert("Update Symbol List")
                         dProcDone = True
-                        ProgBarMax(2)
+                        UpdLDR(2)
                         cprocdone = False
                         DO_DProc()
                         Exit Try
@@ -184,17 +184,17 @@ Public Class frmDown
     End Sub
 
     Private Sub txtMin_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtMin.KeyPress
-        OnlyNumeric(e)
+        NumbersOnly(e)
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         If Val(txtMin.Text) < 1 Then
             txtMin.Text = 1
         End If
-        crS("Drararia", Val(txtMin.Text))
+        SaveSetting("Drararia", Val(txtMin.Text))
         cntD = Val(txtMin.Text) * 60
-        crS("frmDown", Format(dtpFrom.Value, "dd/MM/yyyy"))
-        crS("frmDown", Format(dtpTo.Value, "dd/MM/yyyy"))
+        SaveSetting("frmDown dtpFrom", Format(dtpFrom.Value, "dd-MMM-yyyy HH:mm"))
+        SaveSetting("frmDown dtpTo", Format(dtpTo.Value, "dd-MMM-yyyy HH:mm"))
     End Sub
 
 
@@ -273,7 +273,7 @@ Public Class frmDown
             Do While BWI.IsBusy = True
                 Application.DoEvents()
             Loop
-            DPIntra = ProgBar(DPIntra, 0, "Data" & Separator, "Saving", String.Empty, False, False, False)
+            DPIntra = getdBlock(DPIntra, 0, "Data" & Separator, "Saving", String.Empty, False, False, False)
             If DPIntra.Length < 30 Then
                 Throw New Exception("Download Error Please try again")
             End If
@@ -287,7 +287,7 @@ Public Class frmDown
             For RowIndex = 0 To RowCount Step 7
                 WriteLog("( '" & Val(x(RowIndex + 1).Trim) & "','" & Val(x(RowIndex + 2).Trim) & "','" & Val(x(RowIndex + 3).Trim) & "','" & Val(x(RowIndex + 4).Trim) & "','" & Val(x(RowIndex + 5).Trim) & "','" & Val(x(RowIndex + 6).Trim) & "','" & x(RowIndex).Trim & "' ),")
             Next
-            CPIntra = ProgBar(CPIntra, 0, "CP" & Separator, "Saving", String.Empty, False, False, False)
+            CPIntra = getdBlock(CPIntra, 0, "CP" & Separator, "Saving", String.Empty, False, False, False)
             Try
                 x = CPIntra.Split(",")
                 RowCount = x.Length - 1
@@ -308,18 +308,18 @@ Public Class frmDown
             Dim VolCnd As String = "0"
             Dim UptAt As Date = Date.Today
 
-            Dim Vol As Long = Val(VolPre & LookupValue(VolTbl, VolFld, VolCnd & Format(UptAt.AddDays(-1), "dd-MMM-yyyy") & " ]"))
+            Dim Vol As Long = Val(VolPre & FtchRcd(VolTbl, VolFld, VolCnd & Format(UptAt.AddDays(-1), "dd-MMM-yyyy") & " ]"))
             Dim DBstr1 As String = "SELECT  * FROM [TSS_INTRA_V_DATA]"
-            Dim da As New OleDbDataAdapter(DBstr1, cm)
+            Dim da As New OleDbDataAdapter(DBstr1, IntradayConnection)
             Dim dt As New DataTable()
             da.Fill(dt)
             For Each dr As DataRow In dt.Rows
                 WriteLog("( '" & IDt & "','" & dr("Itime") & "','" & Val(dr("Base")) & "','" & Val(dr("vBase")) & "' )")
             Next
-            IndexData = ProgBar(TCIntra, 0, "IX", "Saving", String.Empty, False, False, False)
-            SaveValue("IX", IndexData)
+            IndexData = getdBlock(TCIntra, 0, "IX", "Saving", String.Empty, False, False, False)
+            SaveSetting("IX", IndexData)
             Dim IntDB() As String = IndexData.Split(",")
-            Dim IntraVX As String = ProgBar(TCIntra, 0, "IXX", "Saving", String.Empty, False, False, False)
+            Dim IntraVX As String = getdBlock(TCIntra, 0, "IXX", "Saving", String.Empty, False, False, False)
             Dim IntDBX() As String = IntraVX.Split(",")
             strY = IntDBX(4) + "," + Format(Val(IntDBX(4)) - Val(IntDBX(1)), "0.00") + "," + IntDB(8) + ","
 
@@ -360,16 +360,17 @@ Public Class frmDown
 
         Cursor = Cursors.WaitCursor
         On Error Resume Next
-        If frmMn.Chk1.SelectedIndex = 1 Then
-            ProgBarMax(1)
-            If frmintraM.IsMdiChild Then frmintraM.procIntraM()
-            If frmintraS.IsMdiChild Then frmintraS.procIntraS()
-            If frmintraC.IsMdiChild Then frmintraC.procIntraC()
-            If frmintraP.IsMdiChild Then frmintraP.procIntraP()
-            If AlarmIntraLst.IsMdiChild Then AlarmIntraLst.procIntraAlarm()
-            If frmIntraTickM.Visible Then frmIntraTickM.procIntraTick()
-            If frmMinChart.Visible Then frmMinChart.procIMinChart()
-            If frmIntraAB.IsMdiChild Then frmIntraAB.procIntraAB()
+        If frmMDI.mnDataSrc.SelectedIndex = 1 Then
+            UpdLDR(1)
+            If frmMain.IsMdiChild Then frmMain.procIntraM()
+            ' Left out: no window of the program is frmintraS or has procIntraS.
+            ' If frmintraS.IsMdiChild Then frmintraS.procIntraS()
+            If frmCombined.IsMdiChild Then frmCombined.procIntraC()
+            If frmPF.IsMdiChild Then frmPF.procIntraP()
+            If frmAlarm.IsMdiChild Then frmAlarm.procIntraAlarm()
+            If frmTickTable.Visible Then frmTickTable.procIntraTick()
+            If frmMChart.Visible Then frmMChart.procIMinChart()
+            If AbExportForm.IsMdiChild Then AbExportForm.procIntraAB()
         End If
         Cursor = Cursors.Default
     End Sub
@@ -399,7 +400,7 @@ Public Class frmDown
             Do While BWIA.IsBusy = True
                 Application.DoEvents()
             Loop
-            IntraV = ProgBar(IntraV, 0, "ID", "Saving", String.Empty, False, False, False)
+            IntraV = getdBlock(IntraV, 0, "ID", "Saving", String.Empty, False, False, False)
             If IntraV.Length < 5 Then
                 Throw New Exception
             End If
@@ -410,7 +411,7 @@ Public Class frmDown
                 WriteLog("( '" & x(RowIndex) & "','" & x(RowIndex + 1) & "','" & Val(x(RowIndex + 2)) & "','" & Val(x(RowIndex + 3)) & "' )")
             Next
             MsgBox(cmbCNam.Text + " Updating Completed . ", MsgBoxStyle.Information)
-            If frmMinChart.Visible Then frmMinChart.procIMinChart()
+            If frmMChart.Visible Then frmMChart.procIMinChart()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -435,14 +436,14 @@ Public Class frmDown
         LstLast = st
         Lst.Items.Insert(0, st)
         Lst.Refresh()
-        If frmMn.Chk1.SelectedIndex = 1 Then
+        If frmMDI.mnDataSrc.SelectedIndex = 1 Then
             If strY.Length > 2 Then
-                frmMn.Text = "Intra Download " + LstLast + " " + strY
+                frmMDI.Text = "Intra Download " + LstLast + " " + strY
             Else
-                frmMn.Text = "Intra Download " + LstLast + String.Empty
+                frmMDI.Text = "Intra Download " + LstLast + String.Empty
             End If
         End If
-        SaveValue("Message", LstLast)
+        SaveSetting("Message", LstLast)
     End Sub
 
 

@@ -64,7 +64,7 @@ Public Class frmNews
             ' error during download
             If Me.i_m.Length < 30 Then Throw New Exception("Error downloading Yahoo news.")
 
-            Database.crl("del /q /f .\news\News" + Format(Today(), "yyyyMMdd") + ".txt")
+            System.IO.File.Delete(System.IO.Path.Combine(".", "news", "News" + Format(Today(), "yyyyMMdd") + ".txt"))
 
             ' call and pass news into database
             Dim p() As String = Me.i_m.Split("|"c)
@@ -75,11 +75,11 @@ Public Class frmNews
             For Database.RowIndex = 0 To Database.RowCount Step 2
 
                 ' add records
-                System.IO.File.AppendAllText(".\news\News.txt", Format(Today(), "yyyyMMdd") + "|" + EscapeCmd(p(Database.RowIndex)) + "|" + EscapeCmd(p(Database.RowIndex + 1)) + vbCrLf, enc)
+                System.IO.File.AppendAllText(System.IO.Path.Combine(".", "news", "News" + Format(Today(), "yyyyMMdd") + ".txt"), Format(Today(), "yyyyMMdd") + "|" + EscapeCmd(p(Database.RowIndex)) + "|" + EscapeCmd(p(Database.RowIndex + 1)) + vbCrLf, enc)
 
             Next
 
-            Database.dy(2)
+            Database.UpdLDR(2)
 
             ' load the output data
             Dim dpt As New OleDb.OleDbDataAdapter("SELECT * FROM News" + Format(Today(), "yyyyMMdd") + ".txt", Database.Connection)

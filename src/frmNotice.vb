@@ -18,8 +18,8 @@ Public Class frmNotice
         Dim DtTb As DataTable = New DataTable()
         DtAd.Fill(DtTb)
         Me.NewsGrid.DataSource() = DtTb
-        My.Forms.frmProfs.TxtBox1.Text = "Новостей: " & DtTb.Rows.Count & " ед."
-        My.Forms.frmProfs.Text1.Text = "Новостей: " & DtTb.Rows.Count & " ед."
+        My.Forms.frmMDI.InboxMenuItem.Text = "Новостей: " & DtTb.Rows.Count & " ед."
+        My.Forms.frmMDI.tbInbox.Text = "Новостей: " & DtTb.Rows.Count & " ед."
         DtAd.Dispose()
         DtTb.Dispose()
     End Sub
@@ -32,7 +32,7 @@ Public Class frmNotice
             Using Cmd As New OleDbCommand("update objn2 set Объявление=Null where Айдн=?", Conn)
                 ' With no current row CurrentRow is Nothing, and the exception ends in the Catch
                 ' message box.
-                Cmd.Parameters.AddWithValue("Айдн", NewsGrid.Item(1, NewsGrid.CurrentRow.Index).Value)
+                Cmd.Parameters.AddWithValue("Айдн", NewsGrid.Item("Айдн", NewsGrid.CurrentRow.Index).Value)
                 ' The connection is shared, so it is closed again only if this handler opened it.
                 Dim WasClosed As Boolean = (Conn.State = ConnectionState.Closed)
                 If WasClosed Then Conn.Open()

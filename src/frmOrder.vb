@@ -15,8 +15,8 @@ Public Class frmOrder
         CurrentRow = dtOrder.NewRow
         CurrentRow("ScripName") = cmbScrip2.Text
         CurrentRow("BS") = BsComboBox.Text
-        CurrentRow("Price") = Val(QuantityTextBox.Text)
-        CurrentRow("Qty") = Val(OrderPriceTextBox.Text)
+        CurrentRow("Price") = Val(OrderPriceTextBox.Text)
+        CurrentRow("Qty") = Val(QuantityTextBox.Text)
         CurrentRow("Status") = "In Queue"
 
         dtOrder.Rows.Add(CurrentRow)
@@ -85,7 +85,7 @@ Public Class frmOrder
     '--------------------------------------------------------------------------------------------------------------------
     Private Sub frmOrder_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Call FillCombo(cmbScrip2, Connection, "ScriptName", False, False)
+        Call FillComboBox(cmbScrip2, Connection, "ScriptName", False, False)
         cmbScrip2.SelectedIndex = 0
 
         BsComboBox.SelectedIndex = 0
@@ -106,7 +106,7 @@ Public Class frmOrder
         OrderGrid.DataSource = dtOrder
 
         ' Duration is in minutes, e.g. 3 gives 180000 ms.
-        OrderTimer.Interval = CInt(Val(QueryINI("Order", "Duration")) * 60 * 1000)
+        OrderTimer.Interval = CInt(Val(ReadSetting("Order Duration", "3")) * 60 * 1000)
 
     End Sub
 

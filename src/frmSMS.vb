@@ -33,7 +33,7 @@ Public Class frmSMS
             ' min, direction, remark. Note that max comes before min. None of the fields may
             ' contain '|'.
             Dim cmb1 As String = Database.ClientCode & "|" & Format(Now, "dd-MMM-yyyy, HH:mm:ss") & "|" & CmbScrip.Text & "|" & TxtMax.Text & "|" & TxtMin.Text & "|" & CmbSe.Text & "|" & TxtRem.Text
-            Dim IfSuccess As String = Database.TelK_Send("WUN" & cmb1, "", True, "", True)
+            Dim IfSuccess As String = Database.getdFromWebS("WUN" & cmb1, "", True, "", True)
 
             ' Any reply that contains "OK" anywhere counts as success.
             If IfSuccess.IndexOf("OK") = -1 Then
@@ -62,7 +62,7 @@ Public Class frmSMS
             iSerialNo = CInt(DgvSms.Item(0, iSerialNo).Value)
             If MsgBox("Are you sure you want to remove serial no " & iSerialNo, MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.Yes Then
                 Me.Cursor = Cursors.WaitCursor
-                Dim IfSuccess As String = Database.TelK_Send("WUR" & iSerialNo, "", True, "", True)
+                Dim IfSuccess As String = Database.getdFromWebS("WUR" & iSerialNo, "", True, "", True)
 
                 If IfSuccess.IndexOf("OK") >= 0 Then
                     MsgBox("Selected update successfully removed!", MsgBoxStyle.Information)
@@ -83,7 +83,7 @@ Public Class frmSMS
     End Sub
 
     Private Sub frmSMS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        Database.GetScrips(CmbScrip, Database.Connection, "EQ", False, False)
+        Database.FillComboBox(CmbScrip, Database.Connection, "EQ", False, False)
 
         dtAlarm.Columns.Add(New DataColumn("Serial", Type.GetType("System.Int32")))
         dtAlarm.Columns.Add(New DataColumn("Candidate", Type.GetType("System.String")))
@@ -98,8 +98,8 @@ Public Class frmSMS
 
         ' These labels start from the values that the last refresh stored under "CRW" and "UNM",
         ' until a new refresh runs.
-        Lbl1.Text = Database.crv_Get("CRW", CStr(2)) & " Records in Proper."
-        Lbl2.Text = "Searching Alarms: " & Database.crv_Get("UNM", CStr(0)) & " "
+        Lbl1.Text = Database.ReadSetting("CRW", CStr(2)) & " Records in Proper."
+        Lbl2.Text = "Searching Alarms: " & Database.ReadSetting("UNM", CStr(0)) & " "
 
         CmbScrip.SelectedIndex = 0
         CmbSe.SelectedIndex = 0
@@ -112,7 +112,7 @@ Public Class frmSMS
 
     Private Sub cmbScrip_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbScrip.SelectedIndexChanged
         ' Doubling single quotes keeps the scrip name inside the quoted filter literal.
-        LblDltp.Text = "Candidate " & Database.FirstRowZero("NM", "COM_CSV", "EQS1 = '" & CmbScrip.Text.Replace("'", "''") & "'")
+        LblDltp.Text = "Candidate " & Database.FtchRcd("NM", "COM_CSV", "EQS1 = '" & CmbScrip.Text.Replace("'", "''") & "'")
     End Sub
 
     Private Sub btnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRefresh.Click
@@ -127,7 +127,7 @@ Public Class frmSMS
         Dim strSummary, strRecords, strServerReturned As String
 
         Try
-            strServerReturned = Database.TelK_Send("WUE" & Database.ClientCode, "", True, "", True)
+            strServerReturned = Database.getdFromWebS("WUE" & Database.ClientCode, "", True, "", True)
 
             If strServerReturned.IndexOf("OK") = -1 Then
                 Throw New Exception("Update was unsuccessfully.  " & Database.Separator & "Please try again.")
@@ -135,8 +135,8 @@ Public Class frmSMS
 
             ' The summary is read below as rows before ',', total between ',' and '|', and
             ' location after '|'. For example, "3,12|X" gives rows 3, total 12 and location "X".
-            strRecords = Database.SeekInValues(strServerReturned, 0, "REC~", "~REC", "", False, False, False)
-            strSummary = Database.SeekInValues(strServerReturned, 0, "CRW~", "~CRW", "", False, False, False)
+            strRecords = Database.getdBlock(strServerReturned, 0, "REC~", "~REC", "", False, False, False)
+            strSummary = Database.getdBlock(strServerReturned, 0, "CRW~", "~CRW", "", False, False, False)
 
             ' Only a reply where both sections are empty is rejected.
             If strRecords = "" And strSummary = "" Then
@@ -148,15 +148,15 @@ Public Class frmSMS
             ' keeps the previous rows.
             dtAlarm.Rows.Clear()
 
-            TotalRecords = CDbl(Database.SeekInValues(strSummary, 0, ",", "|", "", False, False, False))
+            TotalRecords = CDbl(Database.getdBlock(strSummary, 0, ",", "|", "", False, False, False))
             Lbl1.Text = CStr(TotalRecords) & " Records in Proper."
-            Database.cWrite2Syreren("CRW", CStr(TotalRecords))
+            Database.SaveSetting("CRW", CStr(TotalRecords))
 
-            RowsReturned = CDbl(Database.SeekInValues(strSummary, 0, "", ",", "", False, False, False))
+            RowsReturned = CDbl(Database.getdBlock(strSummary, 0, "", ",", "", False, False, False))
             Lbl2.Text = "Searching Alarms: " & CStr(RowsReturned) & " "
-            Database.cWrite2Syreren("UNM", CStr(RowsReturned))
+            Database.SaveSetting("UNM", CStr(RowsReturned))
 
-            strLocation = Database.SeekInValues(strSummary, 0, "|", "", "", False, False, False)
+            strLocation = Database.getdBlock(strSummary, 0, "|", "", "", False, False, False)
 
             iLastIndex = strData.Length - 1
             'Each record holds 10 fields
@@ -192,7 +192,7 @@ Public Class frmSMS
         Try
             If MsgBox("Are you sure you want to remove all updates?", MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.Yes Then
                 Me.Cursor = Cursors.WaitCursor
-                Dim IfSuccess As String = Database.TelK_Send("WUC" & Database.ClientCode, "", True, "", True)
+                Dim IfSuccess As String = Database.getdFromWebS("WUC" & Database.ClientCode, "", True, "", True)
 
                 If IfSuccess.IndexOf("OK") >= 0 Then
                     MsgBox("Selected update successfully removed!", MsgBoxStyle.Information)
@@ -214,6 +214,6 @@ Public Class frmSMS
     ''' Min and Max share this key filter.
     ''' </summary>
     Private Sub txtKeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtMin.KeyPress, TxtMax.KeyPress
-        Database.eve_KeyPress(e)
+        Database.NumberKey(e)
     End Sub
 End Class

@@ -9,8 +9,8 @@ Public Class tNews
 
     Private Sub tNews_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Dock = DockStyle.Fill
-        Call sql_LoadComboData(cmbComp, Connection, "SELECT * FROM Comp_List", True, False)
-        d2 = CType(sql_Value("SELECT MIN(Add_Timestamp) AS d2 FROM News", "News", String.Empty), Date)
+        Call FillComboBox(cmbComp, Connection, "SELECT * FROM Comp_List", True, False)
+        d2 = CType(FtchRcd("MIN(Add_Timestamp) AS d2", "News", String.Empty), Date)
         Me.Text &= " data from " & Format(d2, "dd/MM/yyyy")
     End Sub
 
@@ -100,7 +100,7 @@ Public Class tNews
         cmbComp.SelectedIndex = 0
         cmbType.SelectedIndex = 0
         DTP2.Value = Today : DTP1.Value = Today.AddDays(-3)
-        sql_AverageTank(1)
+        UpdLDR(1)
         btnFind.PerformClick()
     End Sub
 

@@ -2,7 +2,7 @@
 ' classes the program uses, under the same names, handing on to SQLite through Mono.Data.Sqlite.
 ' SQLite does the real work; only the Jet and T-SQL syntax that the program's SQL uses is rewritten
 ' (#date# literals, TOP n, & concatenation) or added as SQLite functions (Mid, Month, Year, Day,
-' Asc, DateAdd, DateDiff, DatePart, GetDate).
+' Asc, DateAdd, DateDiff, DatePart, GetDate, Format of a date).
 ' Dates are stored as text the way Mono.Data.Sqlite writes a DateTime: "yyyy-MM-dd HH:mm:ss",
 ' followed by the fraction of a second only when there is one.
 Imports System.Data.Common
@@ -30,7 +30,7 @@ Namespace Global.System.Data.OleDb
 
         Shared Sub New()
             For Each t As Type In New Type() {GetType(JetMid), GetType(JetMonth), GetType(JetYear), GetType(JetDay), GetType(JetAsc), _
-                                               GetType(JetDateAdd), GetType(JetDateDiff), GetType(JetDatePart), GetType(JetGetDate)}
+                                               GetType(JetDateAdd), GetType(JetDateDiff), GetType(JetDatePart), GetType(JetGetDate), GetType(JetFormat)}
                 SqliteFunction.RegisterFunction(t)
             Next
         End Sub
@@ -771,6 +771,18 @@ Namespace Global.System.Data.OleDb
         Public Overrides Function Invoke(ByVal args() As Object) As Object
             If IsDBNull(args(1)) Then Return DBNull.Value
             Return DateAndTime.DatePart(JetSql.Interval(args(0)), JetSql.ToDate(args(1)))
+        End Function
+    End Class
+
+    ''' <summary>
+    ''' Format(date, pattern): the date as text in the pattern (dd, MMM, yyyy, HH, mm, ...).
+    ''' </summary>
+    <SqliteFunction(Name:="FORMAT", Arguments:=2, FuncType:=FunctionType.Scalar)>
+    Friend Class JetFormat
+        Inherits SqliteFunction
+        Public Overrides Function Invoke(ByVal args() As Object) As Object
+            If IsDBNull(args(0)) Then Return DBNull.Value
+            Return JetSql.ToDate(args(0)).ToString(CStr(args(1)), CultureInfo.InvariantCulture)
         End Function
     End Class
 
