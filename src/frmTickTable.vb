@@ -146,10 +146,10 @@ Public Class frmTickTable
         Me.Cursor = Cursors.WaitCursor
 
         If cotadaIntra Then
-            Database.CommandText = "select nome from acoes where cota = 'A' order by [rank]"
+            Database.CommandText = "select nome, ask, prev from acoes where cota = 'A' order by [rank]"
             tickPriceLabelString = "Ask"
         Else
-            Database.CommandText = "select nome from acoes where cota = 'B' order by [rank]"
+            Database.CommandText = "select nome, ask, prev from acoes where cota = 'B' order by [rank]"
             tickPriceLabelString = "Bid"
         End If
 
