@@ -27,7 +27,7 @@ Public Class frmCombined
     End Sub
     Public Sub comFillData()
         Me.Cursor = Cursors.WaitCursor
-        ' Index 0 (Offline) in the data-source list reads from Trade; Online reads from Combined.
+        ' Index 0 (Offline) in the data-source list reads from Trade; any other choice reads from Combined.
         If frmMDI.mnDataSrc.SelectedIndex = 0 Then Database.CommandText = "Select Distinct * From Trade" Else Database.CommandText = "Select Distinct * From Combined"
         Dim adpINTC As New OleDb.OleDbDataAdapter(Database.CommandText, Database.Connection)
         ' A fresh table on each call replaces the grid's rows instead of adding to them.
