@@ -82,13 +82,14 @@ Public Class PortfolioTests
 
     ''' <summary>
     ''' The portfolio window as frmMDI shows it. Its Load stops at the hidden SQL of the account
-    ''' list; the window then shows on the next Show, as it does when the menu is chosen again.
+    ''' list and the holdings query fails; both are answered as a user does.
     ''' </summary>
     Private Shared Function PortfolioWindow() As frmPF
         Dim f As New frmPF()
-        f.Show()
-        If Not f.Visible Then f.Show()
-        Application.DoEvents()
+        Answering(DialogResult.OK, Sub()
+                                       f.Show()
+                                       Application.DoEvents()
+                                   End Sub)
         Return f
     End Function
 

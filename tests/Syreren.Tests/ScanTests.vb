@@ -168,6 +168,7 @@ Public Class ScanTests
     <Fact>
     Public Sub AflFolioScansTheWatchListThroughAmiBroker()
         Dim folder As String = Database.AppPath & "Temp"
+        If IO.Directory.Exists(folder) Then IO.Directory.Delete(folder, True)
         IO.Directory.CreateDirectory(folder)
         Dim quotes As New List(Of String) From {"Ticker,Date,Open,High,Low,Close,Volume"}
         Dim closes As Double() = {10, 10, 10, 12, 13, 9, 8, 8}

@@ -9,9 +9,23 @@ Imports System.Threading
 Public Module TestSupport
 
     ''' <summary>
+    ''' What the windows' event handlers threw: the tests go on as a user does who presses Continue
+    ''' in the error dialog.
+    ''' </summary>
+    Public ReadOnly Errors As New List(Of Exception)
+    Private continuing As Boolean
+
+    Public Sub ContinueOnErrors()
+        If continuing Then Exit Sub
+        continuing = True
+        AddHandler Application.ThreadException, Sub(s, e) Errors.Add(e.Exception)
+    End Sub
+
+    ''' <summary>
     ''' Empties the tables, then runs the statements on the shared connection.
     ''' </summary>
     Public Sub Fresh(ByVal tables As String, ParamArray statements() As String)
+        ContinueOnErrors()
         For Each t As String In tables.Split(","c)
             Database.crl("DELETE FROM " & t.Trim())
         Next
@@ -21,6 +35,7 @@ Public Module TestSupport
     End Sub
 
     Public Function Opened(Of T As {Form, New})() As T
+        ContinueOnErrors()
         Dim f As New T()
         f.Show()
         Application.DoEvents()
@@ -32,6 +47,7 @@ Public Module TestSupport
     ''' result.
     ''' </summary>
     Public Function Answering(ByVal answer As DialogResult, ByVal action As Action) As List(Of String)
+        ContinueOnErrors()
         Dim seen As New List(Of String)
         Dim timer As New Windows.Forms.Timer()
         timer.Interval = 50
