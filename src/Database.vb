@@ -289,4 +289,75 @@ Public Module Database
         End Using
     End Function
 
+    ' ---- Analysis window (frmMain) ----
+
+    ''' <summary>
+    ''' The captions of the analysis windows' caption buttons, saved as "Captions" when one closes.
+    ''' </summary>
+    Public ButtonCaptions(5) As String
+
+    ''' <summary>
+    ''' The row last selected in each analysis window, reselected when its list reloads.
+    ''' </summary>
+    Public SelectedKeys(5) As String
+
+    ''' <summary>
+    ''' A refresh waits for the analysis window of that slot.
+    ''' </summary>
+    Public DoAnalize, DoAnalize1, DoAnalize2, DoAnalize3, DoAnalize4 As Boolean
+
+    ''' <summary>
+    ''' The name under which exports go to the vendor's server.
+    ''' </summary>
+    Public ExportName As String = "Syreren"
+
+    ''' <summary>
+    ''' Separators and captions of the favourite groups: c2 joins a group's scrips, c5 joins them
+    ''' in a filter's quoted list, c1 joins saved lists; c3 and c4 head the remove and apply
+    ''' buttons; c6 is kept out of group names.
+    ''' </summary>
+    Public c1 As String = ";"
+    Public c2 As String = "|"
+    Public c3 As String = "Remove"
+    Public c4 As String = "Apply"
+    Public c5 As String = "','"
+    Public c6 As String = ","
+
+    ''' <summary>
+    ''' The currency prices are shown in, the "Currency" setting.
+    ''' </summary>
+    Public Function nameCurrency(ByVal unused As Boolean) As String
+        Return ReadSetting("Currency", "USD")
+    End Function
+
+    ''' <summary>
+    ''' The scrip the analysis window shows, for the chart windows' captions.
+    ''' </summary>
+    Public dbVName As String = String.Empty
+
+    ''' <summary>
+    ''' A date as the minute chart labels it.
+    ''' </summary>
+    Public Function formatMChart(ByVal d As Date) As String
+        Return Format(d, "dd-MMM HH:mm")
+    End Function
+
+    ''' <summary>
+    ''' Hidden strings of frmMain: the first commit has no key behind them.
+    ''' </summary>
+    Public Function Decrypt(ByVal text As String, ByVal key As String) As String
+        Return String.Empty
+    End Function
+
+    Public Function Decrypt(ByVal text As String, ByVal key As Integer) As String
+        Return String.Empty
+    End Function
+
+    ''' <summary>
+    ''' Sends a file from the program's folder to the vendor's server, which imports it.
+    ''' </summary>
+    Public Sub ImportFile(ByVal fileName As String)
+        getdFromWebS(fileName, File.ReadAllText(AppPath & fileName))
+    End Sub
+
 End Module

@@ -49,7 +49,7 @@ Public Class frmDisplayCol
         Try
             ' The setting is 39 comma-separated column numbers in display order; a leading "-"
             ' marks a hidden column, e.g. "0,1,2,3,5,-4,6,...".
-            Dim mArraySelect As String() = dDefined("ShowColumns", "RowsSeleted").Split(","c)
+            Dim mArraySelect As String() = ReadSetting("ShowColumns", "RowsSeleted").Split(","c)
             Dim u As Integer
             ' Fewer than 39 entries throw and jump to the Catch; entries after the 39th are
             ' ignored.
@@ -122,16 +122,16 @@ Public Class frmDisplayCol
         CommandText = String.Empty
         For RowIndex = 0 To 38
             If Lst.GetItemCheckState(RowIndex) = CheckState.Checked Then
-                CommandText &= "," & GetPart(CStr(Lst.Items(RowIndex)), 0, String.Empty, " - ", String.Empty, False, False, False)
+                CommandText &= "," & getdBlock(CStr(Lst.Items(RowIndex)), 0, String.Empty, " - ", String.Empty, False, False, False)
             Else
                 ' Each item's text starts with its column number before " - ", so the saved order
                 ' follows the list order.
-                CommandText &= ",-" & GetPart(CStr(Lst.Items(RowIndex)), 0, String.Empty, " - ", String.Empty, False, False, False)
+                CommandText &= ",-" & getdBlock(CStr(Lst.Items(RowIndex)), 0, String.Empty, " - ", String.Empty, False, False, False)
             End If
         Next
         ' Drops the leading comma; the list always holds 39 items, so this is never empty.
         CommandText = CommandText.Substring(1)
-        SaveDefined("ShowColumns", CommandText)
+        SaveSetting("ShowColumns", CommandText)
         HaveChange = False
         MsgBox("Cambios establecidos", MsgBoxStyle.Information)
     End Sub

@@ -31,7 +31,7 @@ Public Class frmIndList
             Dim ParC As String
             ' When fewer than three comma-separated values come back, a(1) or a(2) throws and is
             ' swallowed, leaving the remaining boxes empty.
-            ParC = Database.GetIndParams(IndList.SelectedItem, 0, "<PAR>", "</PAR>", String.Empty, False, False, False)
+            ParC = Database.getdBlock(IndList.SelectedItem, 0, "<PAR>", "</PAR>", String.Empty, False, False, False)
             Dim a() As String = ParC.Split(","c)
             FirstTextBox.Text = a(0)
             SecondTextBox.Text = a(1)
@@ -94,7 +94,7 @@ Public Class frmIndList
             End If
         End If
 
-        sI = Database.GetIndParams(IndList.SelectedItem, 0, String.Empty, "<PAR>", String.Empty, False, False, False)
+        sI = Database.getdBlock(IndList.SelectedItem, 0, String.Empty, "<PAR>", String.Empty, False, False, False)
         sI = sI & "<PAR>"
 
         ' For example, 14, 3 and a blank third box append "<PAR>14,3</PAR>".
@@ -118,6 +118,6 @@ Public Class frmIndList
     ''' One handler serves all three boxes.
     ''' </summary>
     Private Sub ThirdTextBox_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles FirstTextBox.KeyPress, SecondTextBox.KeyPress, ThirdTextBox.KeyPress
-        Database.OnlyDigits(e)
+        Database.NumbersOnly(e)
     End Sub
 End Class

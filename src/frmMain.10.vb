@@ -20,12 +20,12 @@ Partial Public Class frmMain
         frm.MdiParent = My.Forms.frmMDI
         frm.Name = "novA"
         frm.Text = "novA"
-        frm.SessionButton1.BackColor = System.Drawing.Color.Blue
-        frm.SessionButton1.ForeColor = System.Drawing.Color.White
-        frm.EditButton.BackColor = System.Drawing.Color.Black
+        frm.a2Button.BackColor = System.Drawing.Color.Blue
+        frm.a2Button.ForeColor = System.Drawing.Color.White
+        frm.a1Button.BackColor = System.Drawing.Color.Black
         frm.Show()
         frm.BringToFront()
-        frm.RefreshTimer.Enabled = True
+        frm.irefTimer.Enabled = True
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -41,12 +41,12 @@ Partial Public Class frmMain
         frm.MdiParent = My.Forms.frmMDI
         frm.Name = "dvA"
         frm.Text = "dvA"
-        frm.SessionButton2.BackColor = System.Drawing.Color.Blue
-        frm.SessionButton2.ForeColor = System.Drawing.Color.White
-        frm.EditButton.BackColor = System.Drawing.Color.Black
+        frm.a3Button.BackColor = System.Drawing.Color.Blue
+        frm.a3Button.ForeColor = System.Drawing.Color.White
+        frm.a1Button.BackColor = System.Drawing.Color.Black
         frm.Show()
         frm.BringToFront()
-        frm.RefreshTimer.Enabled = True
+        frm.irefTimer.Enabled = True
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -62,12 +62,12 @@ Partial Public Class frmMain
         frm.MdiParent = My.Forms.frmMDI
         frm.Name = "omv"
         frm.Text = "omv"
-        frm.CancelButton2.BackColor = System.Drawing.Color.Blue
-        frm.CancelButton2.ForeColor = System.Drawing.Color.White
-        frm.EditButton.BackColor = System.Drawing.Color.Black
+        frm.a4Button.BackColor = System.Drawing.Color.Blue
+        frm.a4Button.ForeColor = System.Drawing.Color.White
+        frm.a1Button.BackColor = System.Drawing.Color.Black
         frm.Show()
         frm.BringToFront()
-        frm.RefreshTimer.Enabled = True
+        frm.irefTimer.Enabled = True
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -83,12 +83,12 @@ Partial Public Class frmMain
         frm.MdiParent = My.Forms.frmMDI
         frm.Name = "piva"
         frm.Text = "piva"
-        frm.SessionButton4.BackColor = System.Drawing.Color.Blue
-        frm.SessionButton4.ForeColor = System.Drawing.Color.White
-        frm.EditButton.BackColor = System.Drawing.Color.Black
+        frm.a5Button.BackColor = System.Drawing.Color.Blue
+        frm.a5Button.ForeColor = System.Drawing.Color.White
+        frm.a1Button.BackColor = System.Drawing.Color.Black
         frm.Show()
         frm.BringToFront()
-        frm.RefreshTimer.Enabled = True
+        frm.irefTimer.Enabled = True
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -104,12 +104,12 @@ Partial Public Class frmMain
         frm.MdiParent = My.Forms.frmMDI
         frm.Name = "zlJs"
         frm.Text = "zlJs"
-        frm.GetHoverButton.BackColor = System.Drawing.Color.Blue
-        frm.GetHoverButton.ForeColor = System.Drawing.Color.White
-        frm.EditButton.BackColor = System.Drawing.Color.Black
+        frm.a6Button.BackColor = System.Drawing.Color.Blue
+        frm.a6Button.ForeColor = System.Drawing.Color.White
+        frm.a1Button.BackColor = System.Drawing.Color.Black
         frm.Show()
         frm.BringToFront()
-        frm.RefreshTimer.Enabled = True
+        frm.irefTimer.Enabled = True
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -118,12 +118,12 @@ Partial Public Class frmMain
     ''' "novA" window also saves FifthSelectorBox and closes the other analysis windows.
     ''' </summary>
     Private Sub HandleFormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Database.WriteParam("Captions", Database.ButtonCaptions(0) & c1 & Database.ButtonCaptions(1) & c1 & Database.ButtonCaptions(2) & c1 & _
+        Database.SaveSetting("Captions", Database.ButtonCaptions(0) & c1 & Database.ButtonCaptions(1) & c1 & Database.ButtonCaptions(2) & c1 & _
                             Database.ButtonCaptions(3) & c1 & Database.ButtonCaptions(4) & c1 & Database.ButtonCaptions(5))
 
         Dim frm As Form
         If Me.Name = "novA" Then
-            Database.WriteParam("DoUmb", FifthSelectorBox.SelectedIndex)
+            Database.SaveSetting("DoUmb", FifthSelectorBox.SelectedIndex)
             ' MdiChildren returns a new array, so closing forms inside this loop does not
             ' change the collection being iterated.
             For Each frm In My.Forms.frmMDI.MdiChildren
@@ -134,16 +134,16 @@ Partial Public Class frmMain
             Next
         End If
 
-        GetStatusInfo.ResetDefaults()
+        wb1Control.Reset()
     End Sub
 
     ''' <summary>
     ''' Each window consumes only the flag that belongs to its Name and clears it after one run.
-    ''' While FileMenuItem is unchecked the flags stay set, so the analysis runs on the first
+    ''' While intraRefMenuItem is unchecked the flags stay set, so the analysis runs on the first
     ''' call after it is checked.
     ''' </summary>
     Private Sub RunPendingAnalysis(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If Not FileMenuItem.Checked Then Exit Sub
+        If Not intraRefMenuItem.Checked Then Exit Sub
         If Me.Name = "novA" And Database.DoAnalize Then DoAnalysis() : Database.DoAnalize = False
         If Me.Name = "dvA" And Database.DoAnalize1 Then DoAnalysis() : Database.DoAnalize1 = False
         If Me.Name = "omv" And Database.DoAnalize2 Then DoAnalysis() : Database.DoAnalize2 = False
@@ -152,39 +152,39 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ShowDropDownMenu(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        ' The point is in this form's client coordinates, just below GroupPanel and at
-        ' DragButton's horizontal offset.
-        Dim p As New Point(Me.GroupPanel.Left + DragButton.Left, Me.GroupPanel.Top + Me.GroupPanel.Height)
+        ' The point is in this form's client coordinates, just below toolPanel and at
+        ' moreButton's horizontal offset.
+        Dim p As New Point(Me.toolPanel.Left + moreButton.Left, Me.toolPanel.Top + Me.toolPanel.Height)
         GroupMenu.Show(Me, p)
     End Sub
 
     Private Sub ShowInfoPanel(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        SidebarPanel.Parent = Me
-        SidebarPanel.Left = GroupPanel.Left
-        SidebarPanel.Top = GroupPanel.Top + GroupPanel.Height
+        favPanel.Parent = Me
+        favPanel.Left = toolPanel.Left
+        favPanel.Top = toolPanel.Top + toolPanel.Height
         Try
             SymbolBox.Text = ReportName
         Catch ex As Exception
 
         End Try
-        SidebarPanel.Visible = True
-        SidebarPanel.BringToFront()
-        GroupTree.Focus()
+        favPanel.Visible = True
+        favPanel.BringToFront()
+        favTree.Focus()
     End Sub
 
     Private Sub AddTreeNode(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             ' With nothing selected, SelectedNode is Nothing and this line throws; the Catch
             ' shows the same message.
-            If GroupTree.SelectedNode.Index < 0 Then
+            If favTree.SelectedNode.Index < 0 Then
                 MsgBox("News selected.", MsgBoxStyle.Information)
                 Exit Sub
             End If
-            If GroupTree.Nodes.Count = 0 Then
+            If favTree.Nodes.Count = 0 Then
                 MsgBox("No Groups to delete.", MsgBoxStyle.Information)
                 Exit Sub
             End If
-            EditTreeNode(0, Me.GroupTree.SelectedNode)
+            EditTreeNode(0, Me.favTree.SelectedNode)
         Catch ex As Exception
             MsgBox("News selected.", MsgBoxStyle.Information)
         End Try
@@ -241,11 +241,11 @@ Partial Public Class frmMain
                 Exit Sub
             End If
         End If
-        Database.TableInsert("insert into tblGroups (GroupSet, [Group]) values('" & _
+        Database.crl("insert into tblGroups (GroupSet, [Group]) values('" & _
                     grCene.Replace("'", "''") & "', '" & Roditelj.Text.Replace("'", "''") & "')")
         Try
-            GroupTree.SelectedNode = PrevNode
-            GroupTree.Focus()
+            favTree.SelectedNode = PrevNode
+            favTree.Focus()
 
             ' The map value is the same list with c5 in place of c2, wrapped in single quotes.
             ' The indexer adds the key or replaces its value.
@@ -258,23 +258,23 @@ Partial Public Class frmMain
 
     Private Sub DeleteSelectedNode(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            If GroupTree.SelectedNode.Index < 0 Then
+            If favTree.SelectedNode.Index < 0 Then
                 MsgBox("News selected.", MsgBoxStyle.Information)
                 Exit Sub
             End If
 
             ' A group node deletes every tblGroups row with that group name. A stock node is
             ' removed through EditTreeNode, and its group is rewritten.
-            If GroupTree.SelectedNode.Level = 0 Then
-                If MsgBox("Delete Group " & GroupTree.SelectedNode.Text & " ??", MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                    Database.TableInsert("delete from tblGroups where [group] ='" & GroupTree.SelectedNode.Text.Replace("'", "''") & "'")
+            If favTree.SelectedNode.Level = 0 Then
+                If MsgBox("Delete Group " & favTree.SelectedNode.Text & " ??", MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                    Database.crl("delete from tblGroups where [group] ='" & favTree.SelectedNode.Text.Replace("'", "''") & "'")
                     MsgBox("Group removed.", MsgBoxStyle.Information)
                     ReloadCatalog()
-                    If GroupTree.Nodes.Count > 0 Then GroupTree.SelectedNode = GroupTree.Nodes(0)
+                    If favTree.Nodes.Count > 0 Then favTree.SelectedNode = favTree.Nodes(0)
                     Exit Sub
                 End If
             Else
-                EditTreeNode(1, Me.GroupTree.SelectedNode)
+                EditTreeNode(1, Me.favTree.SelectedNode)
             End If
         Catch ex As Exception
             MsgBox("Please select Group to delete.", MsgBoxStyle.Information)
@@ -299,12 +299,12 @@ Partial Public Class frmMain
         ' without doubling them. The length check above runs on the text before stripping.
         newData = newData.Replace(c1, String.Empty).Replace(c2, String.Empty).Replace(c3, String.Empty).Replace("'", String.Empty).Replace(c6, String.Empty)
         Try
-            Database.TableInsert("insert into tblGroups ([Group], GroupSet) values('" & newData & "', '')")
-            Database.SetConnectionMode(1)
+            Database.crl("insert into tblGroups ([Group], GroupSet) values('" & newData & "', '')")
+            Database.UpdLDR(1)
             ReloadCatalog()
             Try
-                GroupTree.SelectedNode = GroupTree.Nodes(newData)
-                GroupTree.Focus()
+                favTree.SelectedNode = favTree.Nodes(newData)
+                favTree.Focus()
                 Exit Sub
             Catch exx As Exception
                 Exit Sub
@@ -323,18 +323,18 @@ Partial Public Class frmMain
     Private Sub LoadFromDatabase(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.WaitCursor
         Try
-            Database.Reader = Database.OpenReader("select * from tblGroups")
+            Database.Reader = Database.dy("select * from tblGroups")
             If Database.Reader.HasRows Then
                 Dim containerNewGroupSet As String
                 Try
-                    Database.TableInsert("delete * from tblGroups")
-                    Database.SetConnectionMode(1)
+                    Database.crl("delete * from tblGroups")
+                    Database.UpdLDR(1)
                 Catch cas As Exception
                 End Try
 
                 containerNewGroupSet = String.Empty
                 While Database.Reader.Read
-                    containerNewGroupSet &= c2 & Database.Reader.Item("cGroupSet")
+                    containerNewGroupSet &= c2 & Database.Reader.Item("GroupSet")
                 End While
                 containerNewGroupSet = containerNewGroupSet.Substring(1)
                 ' Truncation keeps whole symbols. After cutting at 254, LastIndexOf(c2) cuts
@@ -346,12 +346,12 @@ Partial Public Class frmMain
                     Database.RowIndex = containerNewGroupSet.LastIndexOf(c2)
                     containerNewGroupSet = containerNewGroupSet.Substring(0, Database.RowIndex)
                 End If
-                Database.TableInsert("insert into tblGroups (GroupSet, [Group]) values('" & containerNewGroupSet & "', '')")
-                Database.SetConnectionMode(1)
+                Database.crl("insert into tblGroups (GroupSet, [Group]) values('" & containerNewGroupSet & "', '')")
+                Database.UpdLDR(1)
                 ReloadCatalog()
                 Try
-                    GroupTree.SelectedNode = GroupTree.Nodes("")
-                    GroupTree.Focus()
+                    favTree.SelectedNode = favTree.Nodes("")
+                    favTree.Focus()
                 Catch cas As Exception
                 End Try
             Else
@@ -366,40 +366,40 @@ Partial Public Class frmMain
 
     Private Sub ShowSettingsPanel(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.WaitCursor
-        Me.ResetButton.Enabled = False
-        Me.FooterPanel.Parent = Me.Panel2
-        Me.FooterPanel.Width = Me.HeaderPanel.Width
-        ' Right-aligns the panel: with Panel2 800 wide and HeaderPanel 300 wide, Left is 500.
+        Me.applyButton.Enabled = False
+        Me.findPanel.Parent = Me.Panel2
+        Me.findPanel.Width = Me.fundPanel.Width
+        ' Right-aligns the panel: with Panel2 800 wide and fundPanel 300 wide, Left is 500.
         ' Top 1 and Height minus 2 leave a one-pixel margin above and below.
-        Me.FooterPanel.Left = Me.Panel2.Width - Me.FooterPanel.Width
-        Me.FooterPanel.Top = 1
-        Me.FooterPanel.Height = Me.Panel2.Height - 2
-        Me.FooterPanel.Visible = True
-        Me.FooterPanel.BringToFront()
+        Me.findPanel.Left = Me.Panel2.Width - Me.findPanel.Width
+        Me.findPanel.Top = 1
+        Me.findPanel.Height = Me.Panel2.Height - 2
+        Me.findPanel.Visible = True
+        Me.findPanel.BringToFront()
 
-        MinValueBox.Text = 0
-        TextBox8.Text = 30000
+        txtPrice1.Text = 0
+        txtPrice2.Text = 30000
         FirstSelectorBox.SelectedIndex = 0
         PeriodBox2.SelectedIndex = 0
         GetFilterComboBox.SelectedIndex = 0
         ThirteenthSelectorBox.SelectedIndex = 0
         TenthSelectorBox.SelectedIndex = 0
-        StrikeBox2.SelectedIndex = 0
-        ModeSelectorBox.SelectedIndex = 0
+        EleventhSelectorBox.SelectedIndex = 0
+        TwelfthSelectorBox.SelectedIndex = 0
         SecondSelectorBox.SelectedIndex = 0
         FourthSelectorBox.SelectedIndex = 0
-        ComboBox3.Text = Me.ResetButton.Tag
-        ' Runs synchronously with the defaults set above, and ResetButton stays disabled until
+        cmbFav.Text = Me.applyButton.Tag
+        ' Runs synchronously with the defaults set above, and applyButton stays disabled until
         ' it returns.
         SecondButton.PerformClick()
         Me.Cursor = Cursors.Default
-        Me.ResetButton.Enabled = True
+        Me.applyButton.Enabled = True
     End Sub
 
     Private Sub ExportToFile(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.WaitCursor
-        Me.ImportButton.Enabled = False
-        Database.SetCaption(Me.ImportButton, "Reading...")
+        Me.portButton.Enabled = False
+        Database.SetCaption(Me.portButton, "Reading...")
         Try
             Dim oiDA As New OleDb.OleDbDataAdapter("select * from tblGroups", Database.Connection)
             Dim dtDataTable As New DataTable
@@ -417,21 +417,21 @@ Partial Public Class frmMain
             ' For rows (S1, G1) and (S2, G2) the text becomes "[GroupSet]S1" & c1 & "G1" & c1
             ' & "S2" & c1 & "G2[End]".
             Database.CommandText = "[GroupSet]" & Database.CommandText & "[End]"
-            Database.SetCaption(Me.ImportButton, "tempCreat")
+            Database.SetCaption(Me.portButton, "tempCreat")
             Dim NazSprem As String = Database.ExportName & ".txt"
             File.WriteAllText(Database.DataFolder & NazSprem, Database.CommandText)
 
             Try
-                Dim dwTekst As String = Database.GetConfigValue("GroupSet")
+                Dim dwTekst As String = Database.getdFromWebS("GroupSet")
                 ' Any config reply other than "OK" becomes the error message shown below.
                 If dwTekst <> "OK" Then
                     Throw New Exception(dwTekst)
                 End If
-                Database.SetCaption(Me.ImportButton, "Creating...")
-                Database.TransferFile(NazSprem)
-                Database.SetCaption(Me.ImportButton, "Tranfering...")
-                Database.SetConnectionMode(4)
-                Dim df As String = Database.ExecuteCommand("exec ReadUDP_txt " & Database.ExportName, String.Empty, True, String.Empty, True)
+                Database.SetCaption(Me.portButton, "Creating...")
+                Database.ImportFile(NazSprem)
+                Database.SetCaption(Me.portButton, "Tranfering...")
+                Database.UpdLDR(4)
+                Dim df As String = Database.getdFromWebS("exec ReadUDP_txt " & Database.ExportName, String.Empty, True, String.Empty, True)
                 ' The transfer counts as done only when the reply contains "UDP_RECEIVED".
                 If df.IndexOf("UDP_RECEIVED") = -1 Then Throw New Exception("UDPstring was not received by IB." & Database.Separator & "Check port and IP address.")
 
@@ -442,8 +442,8 @@ Partial Public Class frmMain
 
             ' Reached both after success and after errors caught by the inner Catch.
             Me.Cursor = Cursors.Default
-            Me.ImportButton.Enabled = True
-            Database.SetCaption(Me.ImportButton, "Create" & Database.Separator & "Group")
+            Me.portButton.Enabled = True
+            Database.SetCaption(Me.portButton, "Create" & Database.Separator & "Group")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
@@ -451,57 +451,57 @@ Partial Public Class frmMain
 
     Private Sub UpdateSelectionInfo(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs)
         If e.Node.Level = 0 Then
-            Me.BrowseButton.Text = c3 & Database.Separator & e.Node.Text
-            Me.ResetButton.Text = c4 & Database.Separator & e.Node.Text
+            Me.removeButton.Text = c3 & Database.Separator & e.Node.Text
+            Me.applyButton.Text = c4 & Database.Separator & e.Node.Text
             ' Tag holds the group name whether a group or one of its stocks is selected;
-            ' ShowSettingsPanel copies it into ComboBox3.
-            Me.ResetButton.Tag = e.Node.Text
-            Me.CountLabel.Text = "Group: " & e.Node.Text & " (" & e.Node.Nodes.Count & ") stocks"
+            ' ShowSettingsPanel copies it into cmbFav.
+            Me.applyButton.Tag = e.Node.Text
+            Me.groupLabel.Text = "Group: " & e.Node.Text & " (" & e.Node.Nodes.Count & ") stocks"
         ElseIf e.Node.Level = 1 Then
-            Me.BrowseButton.Text = c3 & Database.Separator & e.Node.Text
-            Me.CountLabel.Text = "Group: " & e.Node.Parent.Text & " (" & e.Node.Parent.Nodes.Count & ") stocks"
-            Me.ResetButton.Text = c4 & Database.Separator & e.Node.Parent.Text
-            Me.ResetButton.Tag = e.Node.Parent.Text
+            Me.removeButton.Text = c3 & Database.Separator & e.Node.Text
+            Me.groupLabel.Text = "Group: " & e.Node.Parent.Text & " (" & e.Node.Parent.Nodes.Count & ") stocks"
+            Me.applyButton.Text = c4 & Database.Separator & e.Node.Parent.Text
+            Me.applyButton.Tag = e.Node.Parent.Text
         End If
     End Sub
 
     Private Sub HideInfoPanel(ByVal sender As Object, ByVal e As System.EventArgs)
-        Me.SidebarPanel.Visible = False
+        Me.favPanel.Visible = False
     End Sub
 
     Private Sub ToggleTooltipMode(ByVal sender As Object, ByVal e As System.EventArgs)
-        If Not EnableCheck.Checked Then
+        If Not openCheck.Checked Then
             ' Unchecking moves the panel off-screen; checking does not bring it back here.
             Panel2.Left = -600
         End If
-        If EnableCheck.Checked Then
-            EnableCheck.Text = "Hide"
-            HintToolTip.SetToolTip(CType(sender, Control), "Hide the group panel")
+        If openCheck.Checked Then
+            openCheck.Text = "Hide"
+            toolTip.SetToolTip(CType(sender, Control), "Hide the group panel")
         Else
-            EnableCheck.Text = "Show"
-            HintToolTip.SetToolTip(CType(sender, Control), "Show the group panel")
+            openCheck.Text = "Show"
+            toolTip.SetToolTip(CType(sender, Control), "Show the group panel")
         End If
     End Sub
 
     Private Sub ShowTipAboveControl(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' Centres the label over the sender. For example, GroupPanel.Left 10, sender.Left 40,
+        ' Centres the label over the sender. For example, toolPanel.Left 10, sender.Left 40,
         ' sender.Width 30 and label width 60 give 10 + 40 + 15 - 30 = 35. sender is
         ' late-bound, so it must expose Left and Width.
-        GetPrimaryLabel.Left = CInt(GroupPanel.Left + sender.Left + sender.Width / 2 - GetPrimaryLabel.Width / 2)
-        GetPrimaryLabel.Top = GroupPanel.Top - GetPrimaryLabel.Height
+        GetPrimaryLabel.Left = CInt(toolPanel.Left + sender.Left + sender.Width / 2 - GetPrimaryLabel.Width / 2)
+        GetPrimaryLabel.Top = toolPanel.Top - GetPrimaryLabel.Height
         ' Caption indexes 0 to 5 follow the same order as the captions saved in
         ' HandleFormClosing.
-        If sender Is EditButton Then
+        If sender Is a1Button Then
             GetPrimaryLabel.Text = Database.ButtonCaptions(0)
-        ElseIf sender Is SessionButton1 Then
+        ElseIf sender Is a2Button Then
             GetPrimaryLabel.Text = Database.ButtonCaptions(1)
-        ElseIf sender Is SessionButton2 Then
+        ElseIf sender Is a3Button Then
             GetPrimaryLabel.Text = Database.ButtonCaptions(2)
-        ElseIf sender Is CancelButton2 Then
+        ElseIf sender Is a4Button Then
             GetPrimaryLabel.Text = Database.ButtonCaptions(3)
-        ElseIf sender Is SessionButton4 Then
+        ElseIf sender Is a5Button Then
             GetPrimaryLabel.Text = Database.ButtonCaptions(4)
-        ElseIf sender Is GetHoverButton Then
+        ElseIf sender Is a6Button Then
             GetPrimaryLabel.Text = Database.ButtonCaptions(5)
         End If
         GetPrimaryLabel.Visible = True
@@ -512,6 +512,6 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub OpenLinkInBrowser(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-        Process.Start("http://www.stockviewer.example/viewer/" & Me.GetHelpLinkLabel.Text)
+        Process.Start("http://www.stockviewer.example/viewer/" & Me.webLink.Text)
     End Sub
 End Class

@@ -16,15 +16,15 @@ Partial Public Class frmMain
 
 
     Private Sub ShowLineTooltip(ByVal e As Object, ByVal m As System.EventArgs)
-        Dim lbl As Label = CType(WinChartViewer1.Controls.Item("mousePrice"), Label)
+        Dim lbl As Label = CType(chrtFin.Controls.Item("mousePrice"), Label)
 
-        Dim wLoc As Point = WinChartViewer1.PointToClient(MousePosition)
+        Dim wLoc As Point = chrtFin.PointToClient(MousePosition)
         ' The label sits 15 px right of and 10 px below the cursor, and never closer than 10 px to
         ' the top. It is pulled back to keep 120 px on the right. With an 800 px viewer and the
         ' cursor at x 700, it is placed at 680.
         wLoc.X += 15: wLoc.Y += 10
         If wLoc.Y < 10 Then wLoc.Y = 10
-        If wLoc.X + 120 > WinChartViewer1.Width Then wLoc.X = WinChartViewer1.Width - 120
+        If wLoc.X + 120 > chrtFin.Width Then wLoc.X = chrtFin.Width - 120
         lbl.Location = wLoc
         lbl.Visible = True
         lbl.BringToFront()
@@ -32,7 +32,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub EnableCanvas(ByVal e As Object, ByVal m As System.EventArgs)
 
-        GetRefreshTimer().Enabled = True
+        tipTimer.Enabled = True
 
     End Sub
 
@@ -71,7 +71,7 @@ Partial Public Class frmMain
             Try
                 ' The stored record is deleted before any helper shape. If that delete throws,
                 ' none of the shapes below are removed, but the line itself is already gone.
-                Database.dz("delete from trend_lines where name = '" & Replace(e.name, "'", "''") & "'")
+                Database.crl("delete from trend_lines where name = '" & Replace(e.name, "'", "''") & "'")
                 ' IndexOfKey gives -1 for a missing name, so RemoveAt throws and ends this block.
                 ' The order must keep each helper set a prefix: guide lines are _END, _L, _R;
                 ' highlight lines add _START; the overlay adds _UL, _UR, _LL, _LR.
@@ -90,14 +90,14 @@ Partial Public Class frmMain
             ' Labels live in the viewer's Controls rather than ShapeHolder, so they get their own
             ' Try and are removed even when the shape block stopped early.
             Try
-                WinChartViewer1.Controls.RemoveByKey(e.name & "_UL")
-                WinChartViewer1.Controls.RemoveByKey(e.name & "_UR")
-                WinChartViewer1.Controls.RemoveByKey(e.name & "_LR")
-                WinChartViewer1.Controls.RemoveByKey(e.name & "_LL")
-                WinChartViewer1.Controls.RemoveByKey(e.name & "_R")
-                WinChartViewer1.Controls.RemoveByKey(e.name & "_L")
-                WinChartViewer1.Controls.RemoveByKey(e.name & "_START")
-                WinChartViewer1.Controls.RemoveByKey(e.name & "_END")
+                chrtFin.Controls.RemoveByKey(e.name & "_UL")
+                chrtFin.Controls.RemoveByKey(e.name & "_UR")
+                chrtFin.Controls.RemoveByKey(e.name & "_LR")
+                chrtFin.Controls.RemoveByKey(e.name & "_LL")
+                chrtFin.Controls.RemoveByKey(e.name & "_R")
+                chrtFin.Controls.RemoveByKey(e.name & "_L")
+                chrtFin.Controls.RemoveByKey(e.name & "_START")
+                chrtFin.Controls.RemoveByKey(e.name & "_END")
             Catch ex As Exception
             End Try
         End If
@@ -105,7 +105,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Function IsPointNearMouse(ByVal e As Point) As Boolean
-        e = WinChartViewer1.PointToScreen(e)
+        e = chrtFin.PointToScreen(e)
         ' The point counts as near when both screen axes are within 10 px, edges included.
         If Math.Abs(e.X - MousePosition.X) > 10 Then Return False
         If Math.Abs(e.Y - MousePosition.Y) > 10 Then Return False
@@ -198,14 +198,14 @@ Partial Public Class frmMain
         mcc.Name = _baseLine.Name & "_L"
         mee.Name = _baseLine.Name & "_START"
         mea.Name = _baseLine.Name & "_END"
-        WinChartViewer1.Controls.Add(mec)
-        WinChartViewer1.Controls.Add(mpa)
-        WinChartViewer1.Controls.Add(mpd)
-        WinChartViewer1.Controls.Add(mwe)
-        WinChartViewer1.Controls.Add(mwa)
-        WinChartViewer1.Controls.Add(mcc)
-        WinChartViewer1.Controls.Add(mee)
-        WinChartViewer1.Controls.Add(mea)
+        chrtFin.Controls.Add(mec)
+        chrtFin.Controls.Add(mpa)
+        chrtFin.Controls.Add(mpd)
+        chrtFin.Controls.Add(mwe)
+        chrtFin.Controls.Add(mwa)
+        chrtFin.Controls.Add(mcc)
+        chrtFin.Controls.Add(mee)
+        chrtFin.Controls.Add(mea)
         mwe.BackColor = Color.Transparent
         mwa.BackColor = Color.Transparent
         mpd.BackColor = Color.Transparent

@@ -87,17 +87,17 @@ Partial Public Class frmMain
             '====================================================================================
 
             '====================================================================================
-            Dim label363 As Label = DirectCast(WinChartViewer1.Controls.Item(_baseLine.Name & "363"), Label)
+            Dim label363 As Label = DirectCast(chrtFin.Controls.Item(_baseLine.Name & "363"), Label)
             ' Each label takes its line's left end as its location and reads its price from that
             ' line's Y, so the line must be placed before its label.
             label363.Location = line300.StartPoint
             label363.Text = "Уровень 4.236" & " - " & PixelToValueText(line300.StartPoint.Y) & " " & nameCurrency(False)
             '====================================================================================
-            Dim label370 As Label = DirectCast(WinChartViewer1.Controls.Item(_baseLine.Name & "370"), Label)
+            Dim label370 As Label = DirectCast(chrtFin.Controls.Item(_baseLine.Name & "370"), Label)
             label370.Location = line311.StartPoint
             label370.Text = "Уровень 4.618" & " - " & PixelToValueText(line311.StartPoint.Y) & " " & nameCurrency(False)
             '====================================================================================
-            Dim label377 As Label = DirectCast(WinChartViewer1.Controls.Item(_baseLine.Name & "377"), Label)
+            Dim label377 As Label = DirectCast(chrtFin.Controls.Item(_baseLine.Name & "377"), Label)
             label377.Location = line318.StartPoint
             label377.Text = "Уровень 6.854" & " - " & PixelToValueText(line318.StartPoint.Y) & " " & nameCurrency(False)
             '====================================================================================
@@ -116,39 +116,39 @@ Partial Public Class frmMain
             downLine318.EndPoint = New Point(_boundsMax.X, levels(8))
             '====================================================================================
             ' Надписи на линиях
-            Dim downLabel363 As Label = DirectCast(WinChartViewer1.Controls.Item(_baseLine.Name & "363"), Label)
+            Dim downLabel363 As Label = DirectCast(chrtFin.Controls.Item(_baseLine.Name & "363"), Label)
             downLabel363.Location = downLine300.StartPoint
             downLabel363.Text = "Уровень 6.854" & " - " & PixelToValueText(downLine300.StartPoint.Y) & " " & nameCurrency(False)
             '====================================================================================
-            Dim downLabel370 As Label = DirectCast(WinChartViewer1.Controls.Item(_baseLine.Name & "370"), Label)
+            Dim downLabel370 As Label = DirectCast(chrtFin.Controls.Item(_baseLine.Name & "370"), Label)
             downLabel370.Location = downLine311.StartPoint
             downLabel370.Text = "Уровень 4.618" & " - " & PixelToValueText(downLine311.StartPoint.Y) & " " & nameCurrency(False)
             '====================================================================================
-            Dim downLabel377 As Label = DirectCast(WinChartViewer1.Controls.Item(_baseLine.Name & "377"), Label)
+            Dim downLabel377 As Label = DirectCast(chrtFin.Controls.Item(_baseLine.Name & "377"), Label)
             downLabel377.Location = downLine318.StartPoint
             downLabel377.Text = "Уровень 4.236" & " - " & PixelToValueText(downLine318.StartPoint.Y) & " " & nameCurrency(False)
             '====================================================================================
         End If
         '====================================================================================
-        label090 = DirectCast(WinChartViewer1.Controls.Item(_baseLine.Name & "090"), Label)
+        label090 = DirectCast(chrtFin.Controls.Item(_baseLine.Name & "090"), Label)
         ' These five labels are set after the branch. They read line positions fixed above and do
         ' not depend on direction.
         label090.Location = line100.StartPoint
         label090.Text = "Уровень 0.000" & " - " & PixelToValueText(line100.StartPoint.Y) & " " & nameCurrency(False)
         '====================================================================================
-        label097 = DirectCast(WinChartViewer1.Controls.Item(_baseLine.Name & "097"), Label)
+        label097 = DirectCast(chrtFin.Controls.Item(_baseLine.Name & "097"), Label)
         label097.Location = line138.StartPoint
         label097.Text = "Уровень 0.382" & " - " & PixelToValueText(line138.StartPoint.Y) & " " & nameCurrency(False)
         '====================================================================================
-        label104 = DirectCast(WinChartViewer1.Controls.Item(_baseLine.Name & "104"), Label)
+        label104 = DirectCast(chrtFin.Controls.Item(_baseLine.Name & "104"), Label)
         label104.Location = line145.StartPoint
         label104.Text = "Уровень 0.500" & " - " & PixelToValueText(line145.StartPoint.Y) & " " & nameCurrency(False)
         '====================================================================================
-        label111 = DirectCast(WinChartViewer1.Controls.Item(_baseLine.Name & "111"), Label)
+        label111 = DirectCast(chrtFin.Controls.Item(_baseLine.Name & "111"), Label)
         label111.Location = line152.StartPoint
         label111.Text = "Уровень 0.618" & " - " & PixelToValueText(line152.StartPoint.Y) & " " & nameCurrency(False)
         '====================================================================================
-        label118 = DirectCast(WinChartViewer1.Controls.Item(_baseLine.Name & "118"), Label)
+        label118 = DirectCast(chrtFin.Controls.Item(_baseLine.Name & "118"), Label)
         label118.Location = line159.StartPoint
         label118.Text = "Уровень 1.000" & " - " & PixelToValueText(line159.StartPoint.Y) & " " & nameCurrency(False)
         '====================================================================================

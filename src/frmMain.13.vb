@@ -150,7 +150,7 @@ Partial Public Class frmMain
             xx0 = xx0 * 180 / Math.PI
             ' The radius reaches from pnt to the viewer's right edge plus 100 pixels, so the line
             ' always runs past the visible plot.
-            rr0 = WinChartViewer1.Width - pnt.X + 100
+            rr0 = chrtFin.Width - pnt.X + 100
 
             ' 360 minus the angle flips the sine back into screen coordinates. For pnt (100,200)
             ' through (300,100): the angle is 26.57 degrees, so y0 falls as x0 grows.
@@ -302,7 +302,7 @@ Partial Public Class frmMain
         ' excludes an empty filter.
         If Me._currentFilter.Length > 1 AndAlso (Not _baseLine Is Nothing) Then
 
-            Settings.dz("frmMain.ShapeMouseUp - step 1: " & GetNearestChartIndex(_baseLine.StartPoint.X) _
+            Database.WriteLog("frmMain.ShapeMouseUp - step 1: " & GetNearestChartIndex(_baseLine.StartPoint.X) _
                                   & StringLookup.om(-339699832) & PixelToValueText(_baseLine.StartPoint.Y) _
                                   & StringLookup.om(-339699814) & GetNearestChartIndex(_baseLine.EndPoint.X) _
                                   & StringLookup.om(-339699740) & PixelToValueText(_baseLine.EndPoint.Y) _
@@ -316,7 +316,7 @@ Partial Public Class frmMain
 
         ' Refresh runs only if a drag began. Mouse-down sets a flag only when the hit test passed.
         If (_draggingStart = True) Or (_isDragging = True) Then
-            WinChartViewer1.Refresh()
+            chrtFin.Refresh()
 
         End If
         _draggingStart = False
@@ -325,7 +325,7 @@ Partial Public Class frmMain
     End Sub
     Private Function GetNearestChartIndex(ByVal iX As Integer) As Integer
 
-        Dim cc As MultiChart = WinChartViewer1.Chart
+        Dim cc As MultiChart = chrtFin.Chart
         Dim m0 As XYChart = cc.getChart(0)
 
 
@@ -336,7 +336,7 @@ Partial Public Class frmMain
     Private Function GetChartXCoordinate(ByVal idx As Integer) As Integer
 
 
-        Dim cc As MultiChart = WinChartViewer1.Chart
+        Dim cc As MultiChart = chrtFin.Chart
         Dim m0 As XYChart = cc.getChart(0)
 
         ' Inverse of GetNearestChartIndex: index 59 with offset 50 maps back to x value 10.
@@ -573,15 +573,15 @@ Partial Public Class frmMain
 
         Next
 
-        ' bPaint selects the short form, showing only tradeX. Otherwise FilterRadioButton picks
-        ' the date-only or intraday format, and RadioButton1 picks msg2 or msg0 with tradeInfo.
+        ' bPaint selects the short form, showing only tradeX. Otherwise intraOption picks
+        ' the date-only or intraday format, and optPV picks msg2 or msg0 with tradeInfo.
         If Not bPaint Then
 
-            If FilterRadioButton.Checked = True Then
+            If intraOption.Checked = True Then
 
-                If RadioButton1.Checked = True Then
+                If optPV.Checked = True Then
 
-                    GetTertiaryLabel.Text = c.xAxis.getFormattedLabel(xValue, "yyyy-mm-dd") _
+                    dTextLabel.Text = c.xAxis.getFormattedLabel(xValue, "yyyy-mm-dd") _
                                     & StringLookup.om(-339700466) _
                                     & msg2 _
                                     & StringLookup.om(-339700437) _
@@ -589,7 +589,7 @@ Partial Public Class frmMain
                                     & StringLookup.om(-339700453) _
                                     & _cursorValueText
                 Else
-                    GetTertiaryLabel.Text = c.xAxis.getFormattedLabel(xValue, "yyyy-mm-dd") _
+                    dTextLabel.Text = c.xAxis.getFormattedLabel(xValue, "yyyy-mm-dd") _
                                     & StringLookup.om(-339700466) _
                                     & msg0 _
                                     & StringLookup.om(-339700437) _
@@ -601,9 +601,9 @@ Partial Public Class frmMain
                 End If
 
             Else
-                If RadioButton1.Checked = True Then
+                If optPV.Checked = True Then
 
-                    GetTertiaryLabel.Text = c.xAxis.getFormattedLabel(xValue, "dd-Mon-hh:nn") _
+                    dTextLabel.Text = c.xAxis.getFormattedLabel(xValue, "dd-Mon-hh:nn") _
                                     & StringLookup.om(-339700466) _
                                     & msg2 _
                                     & StringLookup.om(-339700437) _
@@ -612,7 +612,7 @@ Partial Public Class frmMain
                                     & _cursorValueText
                 Else
 
-                    GetTertiaryLabel.Text = c.xAxis.getFormattedLabel(xValue, "dd-Mon-hh:nn") _
+                    dTextLabel.Text = c.xAxis.getFormattedLabel(xValue, "dd-Mon-hh:nn") _
                                     & StringLookup.om(-339700466) _
                                     & msg0 _
                                     & StringLookup.om(-339700437) _
@@ -626,7 +626,7 @@ Partial Public Class frmMain
             End If
 
         Else
-            GetTertiaryLabel.Text = c.xAxis.getFormattedLabel(xValue, "dd-Mon-hh:nn") _
+            dTextLabel.Text = c.xAxis.getFormattedLabel(xValue, "dd-Mon-hh:nn") _
                             & StringLookup.om(-339700466) _
                             & tradeX.Trim
 
@@ -634,7 +634,7 @@ Partial Public Class frmMain
         End If
 
 
-        GetTertiaryLabel.Refresh()
+        dTextLabel.Refresh()
 
     End Sub
 
@@ -643,8 +643,8 @@ Partial Public Class frmMain
 
         ' Tab index 2 is where OnPanelToggled docks the status panel, so this assumes two tabs
         ' come before it.
-        If TabControl1.SelectedIndex = 2 Then
-            GetStatusInfo.pm(ReportName, ReportIndex)
+        If MainTabs.SelectedIndex = 2 Then
+            wb1Control.ShowReport(ReportName, ReportIndex)
         End If
 
 
@@ -654,22 +654,22 @@ Partial Public Class frmMain
 
         ' Undocking reparents the panel to the form and hides it before its tab page is removed by
         ' key.
-        If Not GetOptionCheckBox.Checked Then
-            GetStatusInfo.Visible = False
-            GetStatusInfo.Parent = Me
-            Me.TabControl1.TabPages.RemoveByKey("tbc010")
+        If Not newsCheck.Checked Then
+            wb1Control.Visible = False
+            wb1Control.Parent = Me
+            Me.MainTabs.TabPages.RemoveByKey("tbc010")
 
         Else
-            Me.TabControl1.TabPages.Add("tbc010", "True")
-            GetStatusInfo.Parent = TabControl1.TabPages("tbc010")
-            GetStatusInfo.Top = 0
-            GetStatusInfo.Left = 0
-            GetStatusInfo.Visible = True
+            Me.MainTabs.TabPages.Add("tbc010", "True")
+            wb1Control.Parent = MainTabs.TabPages("tbc010")
+            wb1Control.Top = 0
+            wb1Control.Left = 0
+            wb1Control.Visible = True
             ' The panel is sized 10 pixels narrower than the tab control so it fits inside the
             ' page.
-            GetStatusInfo.__n3f4d850e319e9e24b4bb864f.Width = TabControl1.Width - 10
+            wb1Control.WebBrowser1.Width = MainTabs.Width - 10
 
-            Me.TabControl1.SelectedIndex = 2
+            Me.MainTabs.SelectedIndex = 2
 
         End If
         ' Runs in both branches so the panel and tabs are restyled after reparenting.
@@ -679,7 +679,7 @@ Partial Public Class frmMain
 
     Private Sub SyncReportName()
 
-        __ncfcbe6e0e941f11abbf5586a.aeh = ReportName
+        Database.dbVName = ReportName
 
     End Sub
 End Class

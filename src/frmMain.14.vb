@@ -8,11 +8,11 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' Adds a blue 5x5 square for each stored comment that falls in the visible chart window, only
-    ''' when chkColorCoded is checked.
+    ''' when GetShowDetailsCheckBox is checked.
     ''' </summary>
     Private Sub DrawMarkers()
 
-        If chkColorCoded.Checked = False Then
+        If GetShowDetailsCheckBox.Checked = False Then
             Exit Sub
         End If
 
@@ -46,9 +46,9 @@ Partial Public Class frmMain
         lblW.AutoEllipsis = True
         lblW.BorderStyle = BorderStyle.FixedSingle
         lblW.Font = New Font("Book Antiqure", 8, FontStyle.Regular)
-        WinChartViewer1.Controls.Add(lblW)
+        chrtFin.Controls.Add(lblW)
 
-        Dim TRChart As MultiChart = CType(WinChartViewer1.Chart, MultiChart)
+        Dim TRChart As MultiChart = CType(chrtFin.Chart, MultiChart)
         Dim cc As ChartDirector.XYChart = CType(TRChart.getChart(0), ChartDirector.XYChart)
 
         Dim xCR0, nX As Double, yCR0 As Double
@@ -129,27 +129,27 @@ NxtRow:
 
         Dim dtTC As DateTime
         Try
-            dtTC = findDateTime(sender.Name, 0, String.Empty, " - ", String.Empty, False, False, False)
+            dtTC = getdBlock(sender.Name, 0, String.Empty, " - ", String.Empty, False, False, False)
 
             ' Access date literals between # signs are read month first, so MM/dd/yy works
             ' whatever the regional settings.
-            cs = findDateTime("SELECT comments FROM " & ReportName & " WHERE date_time=#" & Format(dtTC, "MM/dd/yy") & "#")
+            Database.Reader = dy("SELECT comments FROM " & ReportName & " WHERE date_time=#" & Format(dtTC, "MM/dd/yy") & "#")
 
-            If cs.HasRows Then
-                Dim lblW As Label = CType(WinChartViewer1.Controls.Item("lblCColor"), Label)
+            If Database.Reader.HasRows Then
+                Dim lblW As Label = CType(chrtFin.Controls.Item("lblCColor"), Label)
                 lblW.Text = String.Empty
                 ' 132 is the label height plus 2, so the label sits just above the square.
                 Dim pt As Point = New Point(sender.Left + 2, sender.Top - 132)
 
                 If pt.Y < 10 Then pt.Y = 10
                 ' Keeps the label inside the viewer: with width 800 and x 700, x becomes 575.
-                If pt.X + 220 > Me.WinChartViewer1.Width Then pt.X = (Me.WinChartViewer1.Width - 225)
+                If pt.X + 220 > Me.chrtFin.Width Then pt.X = (Me.chrtFin.Width - 225)
 
                 lblW.Location = pt
 
-                While cs.Read
+                While Database.Reader.Read
                     ' Each row is put in front, so the last row read shows first.
-                    lblW.Text = Format(dtTC, "MM/dd/yy") & "  " & cs.Item("comments") & Separator & Separator & lblW.Text
+                    lblW.Text = Format(dtTC, "MM/dd/yy") & "  " & Database.Reader.Item("comments") & Separator & Separator & lblW.Text
                 End While
 
                 lblW.Visible = True
@@ -159,36 +159,36 @@ NxtRow:
 
         End Try
 
-        cs.Close()
+        Database.Reader.Close()
     End Sub
 
     ''' <summary>
-    ''' Hiding happens later through GetRefreshTimer, not here.
+    ''' Hiding happens later through tipTimer, not here.
     ''' </summary>
     Private Sub OnMarkerLeave(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        GetRefreshTimer.Enabled = True
+        tipTimer.Enabled = True
     End Sub
 
 
     Private Sub OnMarkerLabelsHidden(ByVal sender As Object, ByVal e As System.EventArgs)
 
         ' Turned off first so the timer acts once per mouse leave.
-        GetRefreshTimer.Enabled = False
+        tipTimer.Enabled = False
         On Error Resume Next
 
         _chartOffset = formatMChart(dtTChart)
 
         'delete coloring
-        WinChartViewer1.Controls.Item("lblCColor").Visible = False
-        WinChartViewer1.Controls.Item("pnlCCol").Visible = False
+        chrtFin.Controls.Item("lblCColor").Visible = False
+        chrtFin.Controls.Item("pnlCCol").Visible = False
 
         'recolor
         Call DrawMarkers()
     End Sub
 
     Private Sub OnToggleMarkers(ByVal sender As Object, ByVal e As System.EventArgs)
-        GetRefreshTimer.Enabled = False
+        tipTimer.Enabled = False
 
         If GetShowDetailsCheckBox.Checked Then
             Call DrawMarkers()
@@ -197,7 +197,7 @@ NxtRow:
                 ' The ContainsKey check skips names whose shape is already gone.
                 If ShapeHolder.Shapes.ContainsKey(dh) Then ShapeHolder.Shapes.RemoveAt(ShapeHolder.Shapes.IndexOfKey(dh))
             Next
-            WinChartViewer1.Controls.RemoveByKey("pnlCColor")
+            chrtFin.Controls.RemoveByKey("pnlCColor")
             _codeList.Clear()
         End If
     End Sub

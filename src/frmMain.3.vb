@@ -47,17 +47,17 @@ Partial Public Class frmMain
 
     _lookupMap.Clear()
 
-    ComboBox3.Items.Clear()
-    ComboBox3.Items.Add(StringTable.GetString(-339716588))
+    cmbFav.Items.Clear()
+    cmbFav.Items.Add(StringTable.GetString(-339716588))
 
-    tvStrategies.Nodes.Clear()
+    favTree.Nodes.Clear()
 
-    tvStrategies.BeginUpdate()
+    favTree.BeginUpdate()
 
-    ' The Try covers only the query and the loop, so ComboBox3 keeps its fixed first item even
+    ' The Try covers only the query and the loop, so cmbFav keeps its fixed first item even
     ' when the table cannot be read, and SelectedIndex = 0 below always has an item to select.
     Try
-      Reader = ReadData("Select * from LGstrategies")
+      Reader = dy("Select * from tblGroups")
 
       If Reader.HasRows Then
 
@@ -68,17 +68,17 @@ Partial Public Class frmMain
           ' This builds the scenario's lookup text: the stored strategy string with one substring
           ' replaced, wrapped in the same delimiter on both sides. It is stored under the scenario
           ' name.
-          Dim str As String = StringTable.GetString(-339734307) & Reader("strategystring").ToString.Replace(StringTable.GetString(-339718697), StringTable.GetString(-339708807)) & StringTable.GetString(-339734307)
+          Dim str As String = StringTable.GetString(-339734307) & Reader("GroupSet").ToString.Replace(StringTable.GetString(-339718697), StringTable.GetString(-339708807)) & StringTable.GetString(-339734307)
 
-          _lookupMap.Add(CStr(Reader("scenario")), str)
+          _lookupMap.Add(CStr(Reader("Group")), str)
 
-          ComboBox3.Items.Add(Reader("scenario"))
+          cmbFav.Items.Add(Reader("Group"))
 
-          tvStrategies.Nodes.Add(CStr(Reader("scenario")), CStr(Reader("scenario")))
+          favTree.Nodes.Add(CStr(Reader("Group")), CStr(Reader("Group")))
 
           ' A strategy string holds its items separated by "|". They are sorted so the child nodes
           ' appear in alphabetical order, not stored order.
-          strategystringsplit = Reader("strategystring").ToString.Split("|"c)
+          strategystringsplit = Reader("GroupSet").ToString.Split("|"c)
 
           Array.Sort(strategystringsplit)
 
@@ -86,7 +86,7 @@ Partial Public Class frmMain
 
             ' Pieces of length 0 or 1 are skipped. For example, "ab||c|de" yields "", "ab", "c",
             ' "de", and only "ab" and "de" become child nodes.
-            If strategystringsplit(RowIndex).Length > 1 Then tvStrategies.Nodes(Reader("scenario").ToString).Nodes.Add(strategystringsplit(RowIndex))
+            If strategystringsplit(RowIndex).Length > 1 Then favTree.Nodes(Reader("Group").ToString).Nodes.Add(strategystringsplit(RowIndex))
 
           Next
 
@@ -95,17 +95,17 @@ Partial Public Class frmMain
 
       Reader.Close()
 
-      tvStrategies.EndUpdate()
+      favTree.EndUpdate()
 
     Catch ex As Exception
     End Try
 
-    ComboBox3.SelectedIndex = 0
+    cmbFav.SelectedIndex = 0
 
     ' A count above 1 means at least one scenario was added after the fixed first item, so
     ' Nodes(0) exists.
-    If ComboBox3.Items.Count > 1 Then
-      tvStrategies.SelectedNode = tvStrategies.Nodes(0)
+    If cmbFav.Items.Count > 1 Then
+      favTree.SelectedNode = favTree.Nodes(0)
     End If
 
 
@@ -114,11 +114,11 @@ Partial Public Class frmMain
   Private Sub HandleFunctionKeys(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
     Select Case e.KeyCode
       Case Keys.F7
-        SaveMenuItem.PerformClick()
+        gridMenuItem.PerformClick()
       Case Keys.F8
-        ExportMenuItem.PerformClick()
+        chartMenuItem.PerformClick()
       Case Keys.F6
-        btnKill.PerformClick()
+        btnExit.PerformClick()
     End Select
   End Sub
 
@@ -135,10 +135,10 @@ Partial Public Class frmMain
     ReloadCatalog()
 
 
-    ContentPanel.Parent = FirstTabPage
-    ContentPanel.Top = 1
-    ContentPanel.Left = 0
-    ContentPanel.BringToFront()
+    panCCrit.Parent = FirstTabPage
+    panCCrit.Top = 1
+    panCCrit.Left = 0
+    panCCrit.BringToFront()
 
     Panel2.Parent = FirstTabPage
     Panel2.Top = 0
@@ -146,26 +146,26 @@ Partial Public Class frmMain
     ' showing".
     Panel2.Left = -700
 
-    GetStatusInfo.Reset()
+    wb1Control.Reset()
 
     SummaryView.Initialize()
 
     ' Each list is filled from the database before its SelectedIndex is set below. An empty list
     ' would make SelectedIndex = 0 throw.
     fillComboBox(FirstSelectorBox, Connection, StringTable.GetString(-339738320), True, False)
-    fillComboBox(ComboBox1, Connection, StringTable.GetString(-339738320), False, False)
+    fillComboBox(cmbSector, Connection, StringTable.GetString(-339738320), False, False)
     fillComboBox(cmbLastPrice, Connection, "lastprice", True, False)
     fillComboBox(GetFilterComboBox, Connection, "totalvolume", True, False)
     fillComboBox(SymbolBox, Connection, "netchange", False, False)
 
-    Dim NewFntGrid1 As New Font(Decrypt("4F6362636567536D75", "3CFFAC9B9EBE1608C3A5"), CStr(Decrypt("34", 8)), FontStyle.Regular)
+    Dim NewFntGrid1 As New Font(Database.Decrypt("4F6362636567536D75", "3CFFAC9B9EBE1608C3A5"), CSng(Database.Decrypt("34", 8)), FontStyle.Regular)
 
     MainResultsGrid.DefaultCellStyle.Font = NewFntGrid1
     MainResultsGrid.ColumnHeadersDefaultCellStyle.Font = NewFntGrid1
 
     FourthSelectorBox.SelectedIndex = 0
 
-    FifthSelectorBox.SelectedIndex = Val(Decrypt("67685764536468595668", "4C1C371C78187B"))
+    FifthSelectorBox.SelectedIndex = Val(Database.Decrypt("67685764536468595668", "4C1C371C78187B"))
 
     cmbInputD.SelectedIndex = 0
 
@@ -176,7 +176,7 @@ Partial Public Class frmMain
 
     FirstSelectorBox.SelectedIndex = 0
 
-    ComboBox1.SelectedIndex = 0
+    cmbSector.SelectedIndex = 0
 
     cmbLastPrice.SelectedIndex = 0
 
@@ -188,16 +188,16 @@ Partial Public Class frmMain
 
     cmbProcType.SelectedIndex = 0
 
-    SortComboBox.SelectedIndex = 0
+    tickBox.SelectedIndex = 0
 
 
-    ' FileMenuItem is checked only in this mode, and procIntraM does nothing unless it is checked.
-    If My.Forms.frmMDI.cmbMode.SelectedIndex = 1 Then
+    ' intraRefMenuItem is checked only in this mode, and procIntraM does nothing unless it is checked.
+    If My.Forms.frmMDI.mnDataSrc.SelectedIndex = 1 Then
 
-      FileMenuItem.Checked = True
-      SortComboBox.Enabled = True
-      FilterRadioButton.Enabled = True
-      FileMenuItem.Visible = True
+      intraRefMenuItem.Checked = True
+      tickBox.Enabled = True
+      intraOption.Enabled = True
+      intraRefMenuItem.Visible = True
 
     End If
 
@@ -224,14 +224,14 @@ Partial Public Class frmMain
 
     NinthSelectorBox.SelectedIndex = 0
 
-    GroupRadio.Checked = True
+    eodOption.Checked = True
     FirstRadioButton.Checked = True
     cbxReversalLine.Checked = True
-    FilterRadio.Checked = True
+    adjustOption.Checked = True
 
     ' Concatenating with String.Empty turns a missing value into "", which Val reads as 0. A
     ' stored "5" gives 0.05.
-    _rateFactor = Val(String.Empty & GetValue(StringTable.GetString(-339727543), StringTable.GetString(-339727527), StringTable.GetString(-339728217))) / 100
+    _rateFactor = Val(String.Empty & FtchRcd(StringTable.GetString(-339727543), StringTable.GetString(-339727527), StringTable.GetString(-339728217))) / 100
 
     _suppressEvents = False
 
@@ -246,7 +246,7 @@ Partial Public Class frmMain
 
   Public Sub procIntraM()
 
-    If FileMenuItem.Checked = False Then Exit Sub
+    If intraRefMenuItem.Checked = False Then Exit Sub
 
     DoAnalysis()
 
@@ -287,32 +287,32 @@ Partial Public Class frmMain
       ReportName = CStr(MainResultsGrid("float", RowNo).Value)
 
       ' Only these six form names record the selection, each in its own slot 0 to 5 of
-      ' bool_DataHistoric. Any other form name stores nothing.
+      ' Database.SelectedKeys. Any other form name stores nothing.
       If Me.Name = "Form3" Then
-        bool_DataHistoric(0) = ReportName
+        Database.SelectedKeys(0) = ReportName
       End If
 
       If Me.Name = "Form7" Then
-        bool_DataHistoric(1) = ReportName
+        Database.SelectedKeys(1) = ReportName
       End If
 
       If Me.Name = "Form29" Then
-        bool_DataHistoric(2) = ReportName
+        Database.SelectedKeys(2) = ReportName
       End If
 
       If Me.Name = "positiondetail" Then
-        bool_DataHistoric(3) = ReportName
+        Database.SelectedKeys(3) = ReportName
       End If
 
       If Me.Name = "Form18" Then
-        bool_DataHistoric(4) = ReportName
+        Database.SelectedKeys(4) = ReportName
       End If
 
       If Me.Name = "controlPanel" Then
-        bool_DataHistoric(5) = ReportName
+        Database.SelectedKeys(5) = ReportName
       End If
 
-      GetTertiaryLabel.Text = String.Empty
+      dTextLabel.Text = String.Empty
 
       ' The linked panels refresh only while _isExporting is True. Otherwise only ReportName and
       ' the history slot change.
@@ -336,11 +336,11 @@ Partial Public Class frmMain
         Catch ex As Exception
         End Try
 
-        If HeaderPanel.Visible = True Then
+        If fundPanel.Visible = True Then
           FillData()
         End If
 
-        If ToolbarPanel.Visible = True Then
+        If newsPanel.Visible = True Then
           LoadDataTable(String.Empty, CStr(20))
         End If
 
@@ -348,21 +348,21 @@ Partial Public Class frmMain
           DetailPanel2.LoadCharts(ReportName)
         End If
 
-        If FooterPanel.Visible = True Then
+        If findPanel.Visible = True Then
           SecondInputBox.Text = String.Empty & MainResultsGrid(StringTable.GetString(-339737302), RowNo).Value
         End If
 
         ' The quote text is fetched only when Panel2 is on-screen and none of the other three
         ' panels is showing.
-        If Panel2.Left >= 0 And HeaderPanel.Visible = False And ToolbarPanel.Visible = False And FooterPanel.Visible = False Then
+        If Panel2.Left >= 0 And fundPanel.Visible = False And newsPanel.Visible = False And findPanel.Visible = False Then
 
-          TextBox7.Text = String.Empty & GetValue(StringTable.GetString(-339707268), StringTable.GetString(-339707320), StringTable.GetString(-339734328) & ReportName & StringTable.GetString(-339734307))
+          txtNote.Text = String.Empty & FtchRcd(StringTable.GetString(-339707268), StringTable.GetString(-339707320), StringTable.GetString(-339734328) & ReportName & StringTable.GetString(-339734307))
 
         End If
 
-        If cmbAnalysisType.SelectedIndex = 2 Then
+        If MainTabs.SelectedIndex = 2 Then
 
-          GetStatusInfo.ShowReport(ReportName, ReportIndex)
+          wb1Control.ShowReport(ReportName, ReportIndex)
 
 
         End If
@@ -372,7 +372,7 @@ Partial Public Class frmMain
     Catch ex As Exception
       ' Any failure while switching rows clears the chart instead of leaving the previous
       ' security's chart showing.
-      Me.WinChartViewer1.Image = Nothing
+      Me.chrtFin.Image = Nothing
     End Try
 
   End Sub
@@ -384,7 +384,7 @@ Partial Public Class frmMain
 
     Try
 
-      Reader = ReadData("Select * from " & ReportName & StringTable.GetString(-339734307))
+      Reader = dy("Select * from " & ReportName & StringTable.GetString(-339734307))
 
       DT.Rows.Clear()
 
@@ -471,14 +471,14 @@ Partial Public Class frmMain
 
     Try
 
-      Reader = ReadData(StringTable.GetString(-339707760) & ReportName & StringTable.GetString(-339734307))
+      Reader = dy(StringTable.GetString(-339707760) & ReportName & StringTable.GetString(-339734307))
 
       DtFinData.Rows.Clear()
 
       Reader.Read()
 
-      Dim s As String = GetBetween(CStr(Reader(StringTable.GetString(-339707652))), 0, StringTable.GetString(-339707698), StringTable.GetString(-339707686), String.Empty, False, False, False)
-      Dim s1 As String = GetBetween(CStr(Reader(StringTable.GetString(-339707652))), 0, StringTable.GetString(-339707867), StringTable.GetString(-339707849), String.Empty, False, False, False)
+      Dim s As String = getdBlock(CStr(Reader(StringTable.GetString(-339707652))), 0, StringTable.GetString(-339707698), StringTable.GetString(-339707686), String.Empty, False, False, False)
+      Dim s1 As String = getdBlock(CStr(Reader(StringTable.GetString(-339707652))), 0, StringTable.GetString(-339707867), StringTable.GetString(-339707849), String.Empty, False, False, False)
 
       ' Both strings are extracted before the reader is closed, and everything below works on the
       ' copies.
@@ -517,7 +517,7 @@ Partial Public Class frmMain
 
       End While
 
-      DataGridView2.DataSource = DtFinData
+      DGVFin.DataSource = DtFinData
 
       DT.Clear()
       DT.Columns.Add(New DataColumn(StringTable.GetString(-339713907), Type.GetType(StringTable.GetString(-339735709))))
@@ -531,7 +531,7 @@ Partial Public Class frmMain
       Dim fdgLen As Integer = fDataG.Length - 1
       ' History values come in groups of seven, one group per row. For example, 21 values give
       ' rows at fx = 0, 7 and 14. A partial last group goes out of range, and the Catch runs
-      ' before DataGridView1 is rebound.
+      ' before DGVInt is rebound.
       For fx As Integer = 0 To fdgLen Step 7
 
         CurrentRow = DT.NewRow
@@ -546,9 +546,9 @@ Partial Public Class frmMain
 
       Next
 
-      DataGridView1.DataSource = DT
+      DGVInt.DataSource = DT
       ' Rows are sorted by the first column, highest first, after binding.
-      DataGridView1.Sort(DataGridView1.Columns(0), ListSortDirection.Descending)
+      DGVInt.Sort(DGVInt.Columns(0), ListSortDirection.Descending)
 
     Catch ex As Exception
       DtFinData.Rows.Clear()

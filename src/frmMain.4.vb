@@ -123,23 +123,23 @@ Partial Public Class frmMain
 
         ' Slot 5 is always filled. Val reads only the leading number: "150abc" gives 150, and
         ' blank text gives 0. So _filterFrom always gets at least this clause.
-        Oper(5) = StringTable.Decode(-339707602) + CStr(Val(textBoxSum1.Text)) + StringTable.Decode(-339707585) + CStr(Val(TextBox8.Text))
+        Oper(5) = StringTable.Decode(-339707602) + CStr(Val(txtPrice1.Text)) + StringTable.Decode(-339707585) + CStr(Val(txtPrice2.Text))
 
         ' Needs both a text other than the no-clause entry and a selected number. Both operands of
         ' And are evaluated either way.
-        If Not (ThirteenthSelectorBox.Text = StringTable.Decode(-339716588)) And comboBoxNumerBank.SelectedIndex >= 0 Then
+        If Not (ThirteenthSelectorBox.Text = StringTable.Decode(-339716588)) And cmbVCap.SelectedIndex >= 0 Then
             If (FourteenthSelectorBox.SelectedIndex = 0) Then
-                Oper(6) = StringTable.Decode(-339707629) + ThirteenthSelectorBox.Text + CStr(Val(comboBoxNumerBank.Text))
+                Oper(6) = StringTable.Decode(-339707629) + ThirteenthSelectorBox.Text + CStr(Val(cmbVCap.Text))
             ElseIf (FourteenthSelectorBox.SelectedIndex = 1) Then
-                Oper(6) = StringTable.Decode(-339707549) + ThirteenthSelectorBox.Text + CStr(Val(comboBoxNumerBank.Text))
+                Oper(6) = StringTable.Decode(-339707549) + ThirteenthSelectorBox.Text + CStr(Val(cmbVCap.Text))
 
             ElseIf (FourteenthSelectorBox.SelectedIndex = 2) Then
-                Oper(6) = StringTable.Decode(-339707540) + ThirteenthSelectorBox.Text + CStr(Val(comboBoxNumerBank.Text))
+                Oper(6) = StringTable.Decode(-339707540) + ThirteenthSelectorBox.Text + CStr(Val(cmbVCap.Text))
 
             ElseIf (FourteenthSelectorBox.SelectedIndex = 3) Then
                 ' Index 3 writes slot 10, not slot 6, so this choice lands in _filterSecondary.
                 ' Its first piece is the same entry used as DataPropertyName for Column34.
-                Oper(10) = StringTable.Decode(-339708992) + ThirteenthSelectorBox.Text + CStr(Val(comboBoxNumerBank.Text))
+                Oper(10) = StringTable.Decode(-339708992) + ThirteenthSelectorBox.Text + CStr(Val(cmbVCap.Text))
 
             End If
         End If
@@ -168,32 +168,32 @@ Partial Public Class frmMain
         End If
 
 
-        If comboBoxCurrency.Text <> StringTable.Decode(-339716588) Then
+        If MaxLotBox.Text <> StringTable.Decode(-339716588) Then
             ' Val keeps only the leading number of the currency text, so any trailing label is
             ' dropped from the clause.
-            Oper(8) = StringTable.Decode(-339706209) + CStr(Val(comboBoxCurrency.Text))
+            Oper(8) = StringTable.Decode(-339706209) + CStr(Val(MaxLotBox.Text))
         End If
 
-        If ComboBox3.Text <> StringTable.Decode(-339716588) Then
+        If cmbFav.Text <> StringTable.Decode(-339716588) Then
 
-            ' Throws if ComboBox3 shows text that is not a key in _lookupMap. MakeFilter has no
+            ' Throws if cmbFav shows text that is not a key in _lookupMap. MakeFilter has no
             ' handler, so the exception reaches its caller.
-            OperValue2 = _lookupMap(ComboBox3.Text)
+            OperValue2 = _lookupMap(cmbFav.Text)
             Oper(9) = StringTable.Decode(-339706133) + OperValue2 + StringTable.Decode(-339726005)
         End If
 
         ' Slot 11 feeds _filterSecondary. Its first pieces are the entries used as
         ' DataPropertyName for Numer, Rekv and OutCash.
-        If Not (comboBoxNumOnTypeTable.Text = StringTable.Decode(-339716588)) And comboBoxNumOnTable.SelectedIndex >= 0 Then
+        If Not (cmbComp4.Text = StringTable.Decode(-339716588)) And cmbVPE.SelectedIndex >= 0 Then
 
             ' Indexes 0 and 1 append a closing piece after the number; index 2 appends none. Any
             ' other index leaves slot 11 empty.
             If QuarterBox.SelectedIndex = 0 Then
-                Oper(11) = StringTable.Decode(-339710848) + comboBoxNumOnTypeTable.Text + CStr(Val(comboBoxNumOnTable.Text)) + StringTable.Decode(-339706119)
+                Oper(11) = StringTable.Decode(-339710848) + cmbComp4.Text + CStr(Val(cmbVPE.Text)) + StringTable.Decode(-339706119)
             ElseIf QuarterBox.SelectedIndex = 1 Then
-                Oper(11) = StringTable.Decode(-339710721) + comboBoxNumOnTypeTable.Text + CStr(Val(comboBoxNumOnTable.Text)) + StringTable.Decode(-339706161)
+                Oper(11) = StringTable.Decode(-339710721) + cmbComp4.Text + CStr(Val(cmbVPE.Text)) + StringTable.Decode(-339706161)
             ElseIf QuarterBox.SelectedIndex = 2 Then
-                Oper(11) = StringTable.Decode(-339710589) + comboBoxNumOnTypeTable.Text + CStr(Val(comboBoxNumOnTable.Text))
+                Oper(11) = StringTable.Decode(-339710589) + cmbComp4.Text + CStr(Val(cmbVPE.Text))
 
             End If
         End If

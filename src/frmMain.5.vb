@@ -82,7 +82,7 @@ Partial Public Class frmMain
             _dataTable.Rows.Clear()
             adapter.Fill(_dataTable)
             Me.MainResultsGrid.DataSource = _dataTable
-            Me.ResultsGrid.DataSource = _dataTable
+            Me.printGrid.DataSource = _dataTable
 
             'b.v. select the specified row
             Try
@@ -144,18 +144,18 @@ Partial Public Class frmMain
 #Region "TextBoxSTOP"
 
     Private Sub HandleNumericKeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        Database.FilterNumericKey(e)
+        Database.NumberKey(e)
     End Sub
 
     Private Sub HandleTextKeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        Database.FilterTextKey(e)
+        Database.KeyTab(e)
     End Sub
 
 #End Region
 
 
     Private Sub ComputeAllocation(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim balance As Double = Val(Me.BalanceInputBox.Text), stopLoss As Double = Val(Me.SecondInputBox.Text)
+        Dim balance As Double = Val(Me.ThirdInputBox.Text), stopLoss As Double = Val(Me.SecondInputBox.Text)
         ' A zero balance, or a zero lot count at either step below, exits without touching
         ' FirstInputBox, so the earlier result stays on screen. A zero stop loss or a zero
         ' _pageNumber clears it instead.
@@ -166,7 +166,7 @@ Partial Public Class frmMain
         Dim positionNum As Integer, qq, pp As Long
         ' Reads the multiple for the current pair from the Config table. Any error from here down,
         ' including division by zero, ends at L1 and clears the output.
-        _pageNumber = CInt(Val(Database.LookupValue("periodNum", "Config", "pair=" + ReportName + ";")))
+        _pageNumber = CInt(Val(Database.FtchRcd("periodNum", "Config", "pair='" + ReportName + "';")))
 
         If _pageNumber = 0 Then GoTo L1
 
@@ -205,8 +205,8 @@ L1:
         'not eq to ucConfig.CheckBoxUsingAllPair().checked
         Dim query As String
 
-        If GroupRadio.Checked = True Then
-            If Me.CurrentPairRadio.Checked = True Then        'checked=surrent 1 pair
+        If eodOption.Checked = True Then
+            If Me.scripOption.Checked = True Then        'checked=surrent 1 pair
                 Me.FirstTabPage.Text = ReportName
                 query = "SELECT * FROM " & Me.Text & " WHERE pairString=? AND type='OPEN' AND eventDate>=" & Chr(35) & Format(_startDate, "MM/dd/yyyy") & Chr(35) & " ORDER BY eventDate ASC;"
                 Me.SecondaryGrid.Columns.Item("profit").HeaderText = "SL"
@@ -222,7 +222,7 @@ L1:
             Dim adapter As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter(query, Database.Connection)
             ' OLE DB parameters are positional, so the single ? is bound only in the one-pair
             ' query.
-            If Me.CurrentPairRadio.Checked = True Then adapter.SelectCommand.Parameters.AddWithValue("?", ReportName)
+            If Me.scripOption.Checked = True Then adapter.SelectCommand.Parameters.AddWithValue("?", ReportName)
             Dim tmp As DataTable = New DataTable
 
             tmp.Rows.Clear()
@@ -235,10 +235,10 @@ L1:
             tmp.Dispose()
         End If
 
-        If FilterRadioButton.Checked = True Then
+        If intraOption.Checked = True Then
             Dim dayAdapter As OleDb.OleDbDataAdapter
 
-            If Me.CurrentPairRadio.Checked = True Then        'checked=surrent 1 pair
+            If Me.scripOption.Checked = True Then        'checked=surrent 1 pair
                 Me.FirstTabPage.Text = ReportName
                 ' This mode reads through SecondConnection, while the plain list above reads
                 ' through Connection. Both blocks run if both radios are checked.
@@ -262,7 +262,7 @@ L1:
             Dim firstIndex, lastIndex As Integer, lastRow As Integer = sourceTable.Rows.Count - 1
             ' The block size is the number in the first two characters of the combo text, for
             ' example "10 rows" gives 10.
-            Dim tmpInteger As Integer = CInt(Val(Me.SortComboBox.Text.Substring(0, 2).Trim))
+            Dim tmpInteger As Integer = CInt(Val(Me.tickBox.Text.Substring(0, 2).Trim))
             Dim grandMin, grandMax, highvalue As Double, tmpHighLowNumber As Integer
             Dim tmpDatarow As DataRow
 
@@ -331,7 +331,7 @@ L1:
 
     Private Sub ColorCompareCells(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs)
         ' Grouped rows are not compared.
-        If FilterRadioButton.Checked = True Then Exit Sub
+        If intraOption.Checked = True Then Exit Sub
 
         'clear specified row/column color
         e.CellStyle.SelectionBackColor = Color.LightYellow

@@ -30,17 +30,17 @@ Partial Public Class frmMain
 
         Dim lastQuoteSelect As String = StringTable.GetText(-339737379)
 
-        If FilterRadio.Checked Then
+        If adjustOption.Checked Then
             lastQuoteSelect = StringTable.GetText(-339737390)
         End If
 
         Dim subset As DBTable
-        If GroupRadio.Checked Then
+        If eodOption.Checked Then
 
             '-------------------------------------
             ' Retrieve chart data from symbol table
             '-------------------------------------
-            If SingleRadioButton.Checked Then
+            If scripOption.Checked Then
                 FirstTabPage.Text = ReportName
                 ' Doubling single quotes keeps the name inside the quoted SQL literal.
                 mySelectSQL = StringTable.GetText(-339704710) & lastQuoteSelect & StringTable.GetText(-339737497) & Replace(ReportName, "'", "''") & StringTable.GetText(-339737477)
@@ -48,7 +48,7 @@ Partial Public Class frmMain
                 FirstTabPage.Text = "groupQuotes"
                 mySelectSQL = StringTable.GetText(-339704402)
             ElseIf SecondRadioButton.Checked Then
-                Dim mySymbolScan As String = Database.LookupValue(ComboBox1.Text, 0, String.Empty, StringTable.GetText(-339738100), String.Empty, False, False, True)
+                Dim mySymbolScan As String = Database.getdBlock(cmbSector.Text, 0, String.Empty, StringTable.GetText(-339738100), String.Empty, False, False, True)
                 Select Case mySymbolScan
                     Case StringTable.GetText(-339704373)
                         mySymbolScan = StringTable.GetText(-339704541)
@@ -57,7 +57,7 @@ Partial Public Class frmMain
                 End Select
                 FirstTabPage.Text = mySymbolScan
                 'Generate SQL String 
-                mySelectSQL = StringTable.GetText(-339704566) & Replace(ComboBox1.Text, "'", "''") & StringTable.GetText(-339703102)
+                mySelectSQL = StringTable.GetText(-339704566) & Replace(cmbSector.Text, "'", "''") & StringTable.GetText(-339703102)
             End If
 
             If EighthSelectorBox.SelectedIndex = 2 Then
@@ -129,10 +129,10 @@ Partial Public Class frmMain
             End If
         End If
 
-        If FilterRadioButton.Checked Then
+        If intraOption.Checked Then
 
             Dim da5 As OleDbDataAdapter = Nothing
-            If SingleRadioButton.Checked Then
+            If scripOption.Checked Then
                 FirstTabPage.Text = ReportName
                 ' This branch reads from Database.SecondConnection rather than
                 ' Database.Connection.
@@ -149,7 +149,7 @@ Partial Public Class frmMain
             Dim rmax As Integer = subset2.Rows.Count - 1
 
             ' number of rows to combine into one bar
-            Dim ival As Integer = CInt(Val(SortComboBox.Text.Substring(0, 2).Trim))
+            Dim ival As Integer = CInt(Val(tickBox.Text.Substring(0, 2).Trim))
             Dim i As Integer
             Dim j As Integer
             Dim tClose As Double
@@ -215,7 +215,7 @@ Partial Public Class frmMain
 
         ' With no rows the chart is cleared and the arrays stay empty.
         If dataSize = 0 Then
-            WinChartViewer1.Image = Nothing
+            chrtFin.Image = Nothing
             Exit Sub
         End If
 
@@ -238,7 +238,7 @@ Partial Public Class frmMain
         If _dates.Length < 2 Then
 
             ' Use no data to draw chart
-            WinChartViewer1.Image = Nothing
+            chrtFin.Image = Nothing
 
         Else
 
@@ -248,9 +248,9 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ResetViewPort()
-        WinChartViewer1.setFullRange("x", 0, CDbl(_dates.Length - 1))
+        chrtFin.setFullRange("x", 0, CDbl(_dates.Length - 1))
         ' Stops zooming in below 30 slots. With 300 slots the limit is 0.1 of the full width.
-        WinChartViewer1.ZoomInWidthLimit = 30 / _dates.Length
+        chrtFin.ZoomInWidthLimit = 30 / _dates.Length
 
 
         ' Returns -1 when no date is on or after _startDate.
@@ -265,17 +265,17 @@ Partial Public Class frmMain
         End If
 
         ' scroll to make the range visible
-        Dim newViewPortLeft As Double = WinChartViewer1.getViewPortAtValue("x", scrollPos)
-        Dim newViewPortRight As Double = WinChartViewer1.getViewPortAtValue("x", newViewPortWidth)
+        Dim newViewPortLeft As Double = chrtFin.getViewPortAtValue("x", scrollPos)
+        Dim newViewPortRight As Double = chrtFin.getViewPortAtValue("x", newViewPortWidth)
         ' Worked example with 100 slots and a start index of 40: left = 40/99, right = 1, so width
         ' = 59/99.
         newViewPortWidth = newViewPortRight - newViewPortLeft
 
-        WinChartViewer1.ViewPortLeft = newViewPortLeft
-        WinChartViewer1.ViewPortWidth = newViewPortWidth
+        chrtFin.ViewPortLeft = newViewPortLeft
+        chrtFin.ViewPortWidth = newViewPortWidth
         ' Set before updateViewPort so the scroll bar handler only acts once the view port exists.
         _isDrawing = True
-        WinChartViewer1.updateViewPort(True, True)
+        chrtFin.updateViewPort(True, True)
     End Sub
 
     Private Function IsOnOrAfterStart(ByVal d As DateTime) As Boolean
@@ -325,9 +325,9 @@ Partial Public Class frmMain
 
         End If
 
-        If PeriodSelectorBox.SelectedIndex = 2 Then
+        If MainTabs.SelectedIndex = 2 Then
 
-            GetStatusInfo.ShowReport(ReportName, ReportIndex)
+            wb1Control.ShowReport(ReportName, ReportIndex)
 
         End If
 
@@ -350,13 +350,13 @@ Partial Public Class frmMain
 
                 SixthInputBox.Text = "10"
                 FifthInputBox.Text = "25"
-                TextBox1.Text = "40"
+                movAvg3.Text = "40"
 
-                TextBox5.Text = StringTable.GetText(-339720969)
-                TextBox4.Text = StringTable.GetText(-339720840)
-                TextBox3.Text = StringTable.GetText(-339720951)
-                TextBox2.Text = StringTable.GetText(-339702908)
-                TextBox6.Text = StringTable.GetText(-339720506)
+                txtInd1.Text = StringTable.GetText(-339720969)
+                txtInd2.Text = StringTable.GetText(-339720840)
+                txtInd3.Text = StringTable.GetText(-339720951)
+                txtInd4.Text = StringTable.GetText(-339702908)
+                txtInd5.Text = StringTable.GetText(-339720506)
 
             Catch ex As Exception
 
@@ -377,12 +377,12 @@ Partial Public Class frmMain
                 SixthSelectorBox.SelectedIndex = CInt(parts(2))
                 SixthInputBox.Text = parts(3)
                 FifthInputBox.Text = parts(4)
-                TextBox1.Text = parts(5)
-                TextBox5.Text = parts(6)
-                TextBox4.Text = parts(7)
-                TextBox3.Text = parts(8)
-                TextBox2.Text = parts(9)
-                TextBox6.Text = parts(10)
+                movAvg3.Text = parts(5)
+                txtInd1.Text = parts(6)
+                txtInd2.Text = parts(7)
+                txtInd3.Text = parts(8)
+                txtInd4.Text = parts(9)
+                txtInd5.Text = parts(10)
 
             Catch ex As Exception
 
@@ -423,23 +423,23 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
-        If sender Is Button6 Then
+        If sender Is btnShow Then
             ' Field order must match parts(0) to parts(10) in RestoreSettings.
             Dim settings As String = CStr(EighthSelectorBox.SelectedIndex) & StringTable.GetText(-339718697) &
                 CStr(SeventhSelectorBox.SelectedIndex) & StringTable.GetText(-339718697) &
                 CStr(SixthSelectorBox.SelectedIndex) & StringTable.GetText(-339718697) &
                 SixthInputBox.Text & StringTable.GetText(-339718697) &
                 FifthInputBox.Text & StringTable.GetText(-339718697) &
-                TextBox1.Text & StringTable.GetText(-339718697) &
-                TextBox5.Text & StringTable.GetText(-339718697) &
-                TextBox4.Text & StringTable.GetText(-339718697) &
-                TextBox3.Text & StringTable.GetText(-339718697) &
-                TextBox2.Text & StringTable.GetText(-339718697) &
-                TextBox6.Text
-            Database.WriteSetting(NinthSelectorBox.Text, settings)
+                movAvg3.Text & StringTable.GetText(-339718697) &
+                txtInd1.Text & StringTable.GetText(-339718697) &
+                txtInd2.Text & StringTable.GetText(-339718697) &
+                txtInd3.Text & StringTable.GetText(-339718697) &
+                txtInd4.Text & StringTable.GetText(-339718697) &
+                txtInd5.Text
+            Database.SaveSetting(NinthSelectorBox.Text, settings)
         End If
 
-        If sender Is Button6 Or sender Is MainCheckBox Then
+        If sender Is btnShow Or sender Is MainCheckBox Then
             _hasSavedSelection = False
             _measureStep = -1
         End If
@@ -464,15 +464,15 @@ Partial Public Class frmMain
         ' These buttons change only when switching to the chart. For SecondRadioButton they are
         ' disabled, for the other two enabled.
         If Not showGrid Then
-            If ThirdRadioButton.Checked Or SingleRadioButton.Checked Then
+            If ThirdRadioButton.Checked Or scripOption.Checked Then
 
                 FourthRadioButton.Enabled = Not showGrid
-                RefreshButton.Enabled = Not showGrid
+                c6Button.Enabled = Not showGrid
 
             ElseIf SecondRadioButton.Checked Then
 
                 FourthRadioButton.Enabled = showGrid
-                RefreshButton.Enabled = showGrid
+                c6Button.Enabled = showGrid
 
             End If
 
@@ -486,28 +486,28 @@ Partial Public Class frmMain
             FirstButton.Text = StringTable.GetText(-339712061)
         End If
 
-        WinChartViewer1.Visible = Not showGrid
-        ZoomBar.Visible = Not showGrid
-        GetTertiaryLabel.Visible = Not showGrid
+        chrtFin.Visible = Not showGrid
+        hScroll.Visible = Not showGrid
+        dTextLabel.Visible = Not showGrid
 
         SecondRadioButton.Enabled = Not showGrid
-        ComboBox1.Enabled = Not showGrid
+        cmbSector.Enabled = Not showGrid
 
-        StatusPanel.Visible = Not showGrid
+        adjustPanel.Visible = Not showGrid
 
         If showGrid Then
-            GetCloseButton.Text = StringTable.GetText(-339702793)
-            HintToolTip.SetToolTip(GetCloseButton, StringTable.GetText(-339702785))
-        ElseIf SortRadio.Checked Then
-            GetCloseButton.Text = StringTable.GetText(-339702793)
-            HintToolTip.SetToolTip(GetCloseButton, StringTable.GetText(-339702785))
+            c27Button.Text = StringTable.GetText(-339702793)
+            toolTip.SetToolTip(c27Button, StringTable.GetText(-339702785))
+        ElseIf actualOption.Checked Then
+            c27Button.Text = StringTable.GetText(-339702793)
+            toolTip.SetToolTip(c27Button, StringTable.GetText(-339702785))
         Else
-            GetCloseButton.Text = StringTable.GetText(-339716098)
-            HintToolTip.SetToolTip(GetCloseButton, StringTable.GetText(-339702821))
+            c27Button.Text = StringTable.GetText(-339716098)
+            toolTip.SetToolTip(c27Button, StringTable.GetText(-339702821))
         End If
 
-        GetCloseButton.Enabled = Not showGrid
-        GetApplyButton.Enabled = Not showGrid
+        c27Button.Enabled = Not showGrid
+        c28Button.Enabled = Not showGrid
 
     End Sub
 
@@ -516,7 +516,7 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
-        If GroupRadio.Checked AndAlso SingleRadioButton.Checked AndAlso (RadioButton1.Checked Or FirstRadioButton.Checked) Then
+        If eodOption.Checked AndAlso scripOption.Checked AndAlso (optPV.Checked Or FirstRadioButton.Checked) Then
             getDailyData()
         End If
 
@@ -524,7 +524,7 @@ Partial Public Class frmMain
 
     Private Sub OnDateModeChecked(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        If FilterRadioButton.Checked Then
+        If intraOption.Checked Then
             If FourthRadioButton.Checked Then
                 SetChartMode(True)
                 RefreshGrid()
@@ -541,7 +541,7 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
-        If ThirdRadioButton.Checked Or SingleRadioButton.Checked Then
+        If ThirdRadioButton.Checked Or scripOption.Checked Then
             If FourthRadioButton.Checked Then
                 SetChartMode(True)
                 RefreshGrid()
@@ -563,15 +563,15 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
-        If FilterRadioButton.Checked Then
+        If intraOption.Checked Then
 
             SecondRadioButton.Visible = False
-            ComboBox1.Visible = False
+            cmbSector.Visible = False
 
-        ElseIf GroupRadio.Checked Then
+        ElseIf eodOption.Checked Then
 
             SecondRadioButton.Visible = True
-            ComboBox1.Visible = True
+            cmbSector.Visible = True
 
         End If
 
@@ -580,7 +580,7 @@ Partial Public Class frmMain
         _suppressEvents = True
 
         If SecondRadioButton.Checked Then
-            SingleRadioButton.Checked = True
+            scripOption.Checked = True
         End If
 
         If FourthRadioButton.Checked Then
@@ -630,17 +630,17 @@ Partial Public Class frmMain
     Private Sub OnScrollBarScroll(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         ' Scroll the viewport if the view range is changed by the scroll bar
-        If _isDrawing And (Not WinChartViewer1.IsInViewPortChangedEvent) Then
+        If _isDrawing And (Not chrtFin.IsInViewPortChangedEvent) Then
 
             ' Maps the scroll value to a 0-1 fraction. Minimum 0, Maximum 1000 and Value 250 give
             ' 0.25.
-            Dim viewPortLeft As Double = (ZoomBar.Value - ZoomBar.Minimum) / (ZoomBar.Maximum - ZoomBar.Minimum)
+            Dim viewPortLeft As Double = (hScroll.Value - hScroll.Minimum) / (hScroll.Maximum - hScroll.Minimum)
 
             ' Set the new position to the ViewPortLeft property of Chart Viewer
-            WinChartViewer1.ViewPortLeft = viewPortLeft
+            chrtFin.ViewPortLeft = viewPortLeft
 
             ' Update the chart to the new view port
-            WinChartViewer1.updateViewPort(True, False)
+            chrtFin.updateViewPort(True, False)
 
         End If
 
@@ -655,11 +655,11 @@ Partial Public Class frmMain
         ' Points below _mainChartHeight belong to the lower panel, which the last argument flags.
         If e.Y > _mainChartHeight Then
 
-            Call UpdateCrosshairLabel(WinChartViewer1.Chart, WinChartViewer1.PlotAreaMouseX, WinChartViewer1.PlotAreaMouseY, True)
+            Call UpdateCrosshairLabel(chrtFin.Chart, chrtFin.PlotAreaMouseX, chrtFin.PlotAreaMouseY, True)
 
         Else
 
-            Call UpdateCrosshairLabel(WinChartViewer1.Chart, WinChartViewer1.PlotAreaMouseX, WinChartViewer1.PlotAreaMouseY, False)
+            Call UpdateCrosshairLabel(chrtFin.Chart, chrtFin.PlotAreaMouseX, chrtFin.PlotAreaMouseY, False)
 
         End If
     End Sub
@@ -668,7 +668,7 @@ Partial Public Class frmMain
 
 
         ' update scroll bar when there is a view port update
-        Call UpdateScrollBar(WinChartViewer1)
+        Call UpdateScrollBar(chrtFin)
 
         ' need to update chart
         If e.NeedUpdateChart Then
@@ -681,16 +681,16 @@ Partial Public Class frmMain
 
     Private Sub UpdateScrollBar(ByVal viewer As WinChartViewer)
         ' enable/disable scrollbar
-        ZoomBar.Enabled = (WinChartViewer1.ViewPortWidth < 1)
+        hScroll.Enabled = (chrtFin.ViewPortWidth < 1)
 
         ' set scrollbar page size same as viewport width
-        ZoomBar.LargeChange = CInt(Math.Ceiling(WinChartViewer1.ViewPortWidth * (ZoomBar.Maximum - ZoomBar.Minimum)))
+        hScroll.LargeChange = CInt(Math.Ceiling(chrtFin.ViewPortWidth * (hScroll.Maximum - hScroll.Minimum)))
 
         ' scroll bar step
-        ZoomBar.SmallChange = 1
+        hScroll.SmallChange = 1
 
         ' convert fractional scroll bar position to actual scroll bar value
-        ZoomBar.Value = CInt(Math.Round(WinChartViewer1.ViewPortLeft * (ZoomBar.Maximum - ZoomBar.Minimum)) + ZoomBar.Minimum)
+        hScroll.Value = CInt(Math.Round(chrtFin.ViewPortLeft * (hScroll.Maximum - hScroll.Minimum)) + hScroll.Minimum)
     End Sub
 
 #End Region

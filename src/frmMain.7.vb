@@ -38,8 +38,8 @@ Partial Public Class frmMain
 
             ' Floor and Ceiling widen the range to whole records, so partly visible bars at either
             ' edge are included.
-            Dim point11 As Integer = Math.Floor(WinChartViewer1.getValueAtViewPort(StringTable.om(-339702852), WinChartViewer1.ViewPortLeft))
-            Dim point22 As Integer = Math.Ceiling(WinChartViewer1.getValueAtViewPort(StringTable.om(-339702852), WinChartViewer1.ViewPortLeft + WinChartViewer1.ViewPortWidth))
+            Dim point11 As Integer = Math.Floor(chrtFin.getValueAtViewPort(StringTable.om(-339702852), chrtFin.ViewPortLeft))
+            Dim point22 As Integer = Math.Ceiling(chrtFin.getValueAtViewPort(StringTable.om(-339702852), chrtFin.ViewPortLeft + chrtFin.ViewPortWidth))
             '----------------------------------------------------------------------------------------------
             'The last n records from the data array to plot the chart. point11 represents the start point;
             'point22 represents the end point(record number); len represents the length in number of records.
@@ -81,7 +81,7 @@ Partial Public Class frmMain
             ' Negative entries count as positive, and each period is capped at 120 bars.
             posBars = Math.Abs(Val(SixthInputBox.Text))
             negBars = Math.Abs(Val(FifthInputBox.Text))
-            targetBars = Math.Abs(Val(TextBox1.Text))
+            targetBars = Math.Abs(Val(movAvg3.Text))
             If posBars > 120 Then posBars = 120
             If negBars > 120 Then negBars = 120
             If targetBars > 120 Then targetBars = 120
@@ -116,7 +116,7 @@ Partial Public Class frmMain
                 ' The title is placed near the centre. Example: width 800 puts it at x = 355.
                 m.addText(CInt(_chartWidth / 2 - 45), 15, StringTable.om(-339702985), StringTable.om(-339703022), (8), 255)
             ElseIf SecondRadioButton.Checked = True Then
-                m.addText(CInt(_chartWidth / 2 - 45), 15, StringTable.om(-339702943) & ComboBox1.Text, StringTable.om(-339703022), (8), 255)
+                m.addText(CInt(_chartWidth / 2 - 45), 15, StringTable.om(-339702943) & cmbSector.Text, StringTable.om(-339703022), (8), 255)
             ElseIf FirstRadioButton.Checked = True Then
                 m.addText(CInt(_chartWidth / 2 - 45), 15, StringTable.om(-339702943) & ReportName, StringTable.om(-339703022), (8), 255)
             End If
@@ -145,7 +145,7 @@ Partial Public Class frmMain
 
             ' This mode always draws a close line with volume bars and returns early. Saved
             ' drawings are not loaded and _endIndex stays 0.
-            If RadioButton1.Checked = True Then
+            If optPV.Checked = True Then
                 mainChartHt = _chartHeight - 20
                 ' Volume bars take 40% of the main chart height. Example: _chartHeight 500 gives a
                 ' main chart of 480 and volume bars of 192.
@@ -160,8 +160,8 @@ Partial Public Class frmMain
                 '------------------------------------------------------
                 'Assign the chart to the WinChartViewer
                 '--------------------------------------------------
-                WinChartViewer1.Chart = m
-                WinChartViewer1.ImageMap = m.getHTMLImageMap("", "", StringTable.om(-339702922) & m.getToolTipDateFormat() & StringTable.om(-339702976))
+                chrtFin.Chart = m
+                chrtFin.ImageMap = m.getHTMLImageMap("", "", StringTable.om(-339702922) & m.getToolTipDateFormat() & StringTable.om(-339702976))
                 ' _maxPrice receives the axis minimum and _maxValue the axis maximum.
                 _maxPrice = mainChart.yAxis.getMinValue()
                 _maxValue = mainChart.yAxis.getMaxValue()
@@ -170,13 +170,13 @@ Partial Public Class frmMain
             Else
                 ' When there is neither a price style nor an indicator, the viewer is blanked.
                 If (EighthSelectorBox.SelectedIndex = 0) And (intIndicatorsForMainChart = 0) Then
-                    WinChartViewer1.Image = Nothing
+                    chrtFin.Image = Nothing
                     Exit Sub
                 End If
             End If
 
             If _dates.Length <= 1 Then
-                WinChartViewer1.Image = Nothing
+                chrtFin.Image = Nothing
                 Exit Sub
             End If
 
@@ -256,13 +256,13 @@ Partial Public Class frmMain
 
                 ' In percentage mode both marks added at 287 are reassigned to this fixed value in
                 ' place of the price extremes.
-                If (CheckBox1.Checked = True) Then
+                If (chkPercent.Checked = True) Then
                     m.setPercentageAxis()
                     _bandLower = 50000
                     _bandUpper = 50000
                 End If
 
-                If (CheckBox2.Checked = True) Then
+                If (chkPara.Checked = True) Then
                     m.addParabolicSAR(0.02, 0.02, 0.2, 2, 5, &H8800, &H0)
                 End If
 
@@ -302,24 +302,24 @@ Partial Public Class frmMain
             ' other value, including 0, adds no indicator panel.
             If blnIndicatorsPresent = True Then
                 If chartype = -1 Then
-                    addIndicator(TextBox5, m, indicatorHeight)
-                    addIndicator(TextBox4, m, indicatorHeight)
-                    addIndicator(TextBox3, m, indicatorHeight)
-                    addIndicator(TextBox2, m, indicatorHeight)
-                    addIndicator(TextBox6, m, indicatorHeight)
+                    addIndicator(txtInd1, m, indicatorHeight)
+                    addIndicator(txtInd2, m, indicatorHeight)
+                    addIndicator(txtInd3, m, indicatorHeight)
+                    addIndicator(txtInd4, m, indicatorHeight)
+                    addIndicator(txtInd5, m, indicatorHeight)
                 ElseIf chartype = 1 Then
-                    addIndicator(TextBox5, m, indicatorHeight)
+                    addIndicator(txtInd1, m, indicatorHeight)
                 ElseIf chartype = 2 Then
-                    addIndicator(TextBox4, m, indicatorHeight)
+                    addIndicator(txtInd2, m, indicatorHeight)
                 ElseIf chartype = 3 Then
-                    addIndicator(TextBox3, m, indicatorHeight)
+                    addIndicator(txtInd3, m, indicatorHeight)
                 ElseIf chartype = 4 Then
-                    addIndicator(TextBox2, m, indicatorHeight)
+                    addIndicator(txtInd4, m, indicatorHeight)
                 ElseIf chartype = 5 Then
-                    addIndicator(TextBox6, m, indicatorHeight)
+                    addIndicator(txtInd5, m, indicatorHeight)
                 End If
             End If
-            WinChartViewer1.Chart = m
+            chrtFin.Chart = m
 
             ' Without a main chart both stay 0 and _mainChartHeight keeps the 0 set at the start.
             _maxPrice = 0
@@ -335,9 +335,9 @@ Partial Public Class frmMain
             LoadDrawings()
 
         Catch ex As Exception
-            WinChartViewer1.Image = Nothing
+            chrtFin.Image = Nothing
             TitleLabel.Visible = True
-            TitleLabel.Left = WinChartViewer1.Left
+            TitleLabel.Left = chrtFin.Left
             TitleLabel.Width = _chartWidth
             TitleLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
             TitleLabel.Text = StringTable.om(-339702954) & Database.Separator & Database.Separator & StringTable.om(-339703674) & ex.Message & StringTable.om(-339703674)
@@ -368,19 +368,19 @@ Partial Public Class frmMain
     ''' </summary>
     Private Function CountActiveIndicators() As Integer
         Dim intno_of_indicators As Integer
-        If TextBox5.Text <> StringTable.om(-339720506) Then
+        If txtInd1.Text <> StringTable.om(-339720506) Then
             intno_of_indicators = intno_of_indicators + 1
         End If
-        If TextBox4.Text <> StringTable.om(-339720506) Then
+        If txtInd2.Text <> StringTable.om(-339720506) Then
             intno_of_indicators = intno_of_indicators + 1
         End If
-        If TextBox3.Text <> StringTable.om(-339720506) Then
+        If txtInd3.Text <> StringTable.om(-339720506) Then
             intno_of_indicators = intno_of_indicators + 1
         End If
-        If TextBox2.Text <> StringTable.om(-339720506) Then
+        If txtInd4.Text <> StringTable.om(-339720506) Then
             intno_of_indicators = intno_of_indicators + 1
         End If
-        If TextBox6.Text <> StringTable.om(-339720506) Then
+        If txtInd5.Text <> StringTable.om(-339720506) Then
             intno_of_indicators = intno_of_indicators + 1
         End If
         Return intno_of_indicators
@@ -394,10 +394,10 @@ Partial Public Class frmMain
 
         ' A non-numeric case makes CInt throw here. When called from RenderChart, that error ends
         ' up in its Catch message.
-        Dim intIndicatorCase As Integer = CInt(Database.dy(txtInd.Text, 0, String.Empty, StringTable.om(-339736231), String.Empty, False, False, False))
+        Dim intIndicatorCase As Integer = CInt(Database.getdBlock(txtInd.Text, 0, String.Empty, StringTable.om(-339736231), String.Empty, False, False, False))
         Dim mintfirstperiod, mintsecondperiod, mintthirdperiod As Integer
         Dim mStringOfnumeric As String
-        mStringOfnumeric = Database.dy(txtInd.Text, 0, StringTable.om(-339719524), StringTable.om(-339726005), String.Empty, False, False, False)
+        mStringOfnumeric = Database.getdBlock(txtInd.Text, 0, StringTable.om(-339719524), StringTable.om(-339726005), String.Empty, False, False, False)
 
         Dim strNumericArray() As String
         ' Fewer than three values, or a non-numeric one, stops the assignments there. The
@@ -457,10 +457,10 @@ Partial Public Class frmMain
         '---------------------------------------------------
         'REMOVE ALL VARIABLE LABELS FROM CONTAINER BEFORE NEW ONES ARRIVE FROM THE DATABASE.
         '-----------------------------------------------------------------------------------
-        WinChartViewer1.Controls.Clear()
+        chrtFin.Controls.Clear()
 
         ' ShapeHolder is parented to the viewer so the shapes sit over the chart.
-        ShapeHolder.Parent = WinChartViewer1
+        ShapeHolder.Parent = chrtFin
 
         ' The crosshair shapes and dots must be recreated because the Clear above removed them.
         ' The dots start hidden.
@@ -496,7 +496,7 @@ Partial Public Class frmMain
             .Font = New System.Drawing.Font(StringTable.om(-339735501), 8, System.Drawing.FontStyle.Regular)
         End With
 
-        Me.WinChartViewer1.Controls.Add(divider)
+        Me.chrtFin.Controls.Add(divider)
 
         Dim command1 As OleDbDataAdapter
         Dim dt As DataTable
@@ -553,7 +553,7 @@ Partial Public Class frmMain
                     CreateLevelLines()
                     PlaceLevelLines(_baseLine.StartPoint)
                     ' Only this drawing type forces an immediate repaint of the viewer.
-                    WinChartViewer1.Refresh()
+                    chrtFin.Refresh()
                 End If
 
 nextline:
@@ -574,17 +574,17 @@ nextline:
         If FourthRadioButton.Checked = True Then
             mprintdocument = New DataGridPrinter(SecondaryGrid)
             With mprintdocument
-                .ce(Color.Red)
-                .ce(New System.Drawing.Font(StringTable.om(-339721907), 12, FontStyle.Bold, GraphicsUnit.Point))
-                .crh()
-                .ce(StringTable.om(-339703688) & ReportName)
-                .cf(StringTable.om(-339703732))
-                .cg(True)
-                .ce(System.Drawing.Printing.PrintAction.PrintToPreview)
+                .SetTitleColor(Color.Red)
+                .SetTitleFont(New System.Drawing.Font(StringTable.om(-339721907), 12, FontStyle.Bold, GraphicsUnit.Point))
+                .UseProportionalColumns()
+                .SetTitle(StringTable.om(-339703688) & ReportName)
+                .SetSubtitle(StringTable.om(-339703732))
+                .SetPageNumbers(True)
+                .Print(System.Drawing.Printing.PrintAction.PrintToPreview)
             End With
         Else
             ' The watermark is drawn on a copy, so the image shown on screen is not altered.
-            Dim myImage As Image = WinChartViewer1.Image.Clone()
+            Dim myImage As Image = chrtFin.Image.Clone()
             Dim g As Graphics = Graphics.FromImage(myImage)
             Dim aFont As New System.Drawing.Font(StringTable.om(-339721907), 14, System.Drawing.FontStyle.Bold)
             Dim aBrush As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(64, &HC0, &HFF, &HFF))
@@ -608,7 +608,7 @@ nextline:
 
         _dataTable.DefaultView.RowFilter = String.Empty
         _suppressEvents = False
-        ComboBox3.SelectedIndex = 0
+        cmbFav.SelectedIndex = 0
         NinthSelectorBox.SelectedIndex = 0
         GetFilterComboBox.SelectedIndex = 0
         ThirteenthSelectorBox.SelectedIndex = 0
@@ -619,8 +619,8 @@ nextline:
         ' Only ThirdButton also resets the 0 to 30000 range and the first, second and fourth
         ' selectors.
         If sender Is ThirdButton Then
-            TextBox7.Text = 0
-            TextBox8.Text = 30000
+            txtPrice1.Text = 0
+            txtPrice2.Text = 30000
             FirstSelectorBox.SelectedIndex = 0
             SecondSelectorBox.SelectedIndex = 0
             FourthSelectorBox.SelectedIndex = 0
@@ -634,7 +634,7 @@ nextline:
     End Sub
 
     Private Sub HidePanelUnlessChecked(ByVal sender As Object, ByVal e As System.EventArgs)
-        If EnableCheck.Checked = True Then
+        If openCheck.Checked = True Then
 
         Else
             ' The panel is moved off screen, not hidden. Nothing here moves it back when the box

@@ -6,48 +6,48 @@ Partial Public Class frmMain
     Inherits Form
 
     Private Sub OnPanelButtonClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        HeaderPanel.Visible = False
-        FooterPanel.Visible = False
-        ToolbarPanel.Visible = False
+        fundPanel.Visible = False
+        findPanel.Visible = False
+        newsPanel.Visible = False
         DetailPanel2.Visible = False
-        If sender Is FirstPageButton Then
+        If sender Is fundButton Then
             ' Appending String.Empty turns a Nothing tag into "", so the first visit always loads.
             If (ThirdGrid.Tag & String.Empty <> ReportName) Then
                 FillData()
                 ThirdGrid.Tag = ReportName
             End If
-            HeaderPanel.Visible = True
-            HeaderPanel.BringToFront()
+            fundPanel.Visible = True
+            fundPanel.BringToFront()
         ElseIf sender Is RefreshButton2 Then
             If (DetailPanel2.Tag & String.Empty <> ReportName) Then
-                DetailPanel2.LoadReport(ReportName)
+                DetailPanel2.LoadCharts(ReportName)
                 DetailPanel2.Tag = ReportName
             End If
             DetailPanel2.Visible = True
             DetailPanel2.BringToFront()
-        ElseIf sender Is NextButton2 Then
+        ElseIf sender Is searchButton Then
             Try
                 ' If there is no current row, the exception is swallowed and the box keeps its old
                 ' text.
                 SecondInputBox.Text = String.Empty & (MainResultsGrid.Item("Symbol", MainResultsGrid.CurrentRow.Index).Value)
             Catch ex As Exception
             End Try
-            FooterPanel.Visible = True
-            FooterPanel.BringToFront()
-        ElseIf sender Is PreviousButton2 Then
-            If (DetailGrid.Tag & String.Empty <> ReportName) Then
+            findPanel.Visible = True
+            findPanel.BringToFront()
+        ElseIf sender Is newsButton Then
+            If (newsGrid.Tag & String.Empty <> ReportName) Then
                 LoadDataTable(String.Empty, 20)
             End If
-            ToolbarPanel.Visible = True
-            ToolbarPanel.BringToFront()
-        ElseIf sender Is HoverButton AndAlso (TextBox7.Tag & String.Empty <> ReportName) Then
-            TextBox7.Text = String.Empty & Database.ReadValue("°", "®", "Make Target Table For <strong>" & ReportName & StringTable.GetString(-339734307))
-            TextBox7.Tag = ReportName
+            newsPanel.Visible = True
+            newsPanel.BringToFront()
+        ElseIf sender Is HoverButton AndAlso (txtNote.Tag & String.Empty <> ReportName) Then
+            txtNote.Text = String.Empty & Database.FtchRcd("°", "®", "Make Target Table For <strong>" & ReportName & StringTable.GetString(-339734307))
+            txtNote.Tag = ReportName
         End If
         ' These two are brought to the front after the chosen panel so that they stay above it.
         Panel2.Left = 0
         Panel2.BringToFront()
-        ContentPanel.BringToFront()
+        panCCrit.BringToFront()
     End Sub
 
     Private Sub OnLinkLabelClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
@@ -57,13 +57,13 @@ Partial Public Class frmMain
             LoadDataTable("0", "20")
         ElseIf sender Is FirstLinkLabel Then
             LoadDataTable(String.Empty, "20")
-        ElseIf sender Is LinkLabel1 Then
+        ElseIf sender Is lnkQuart Then
             LoadDataTable("Symbol", "20")
-        ElseIf sender Is LinkLabel2 Then
+        ElseIf sender Is lnkRight Then
             LoadDataTable("ROI", "20")
-        ElseIf sender Is ReportLink Then
+        ElseIf sender Is recordLink Then
             LoadDataTable("Type", "20")
-        ElseIf sender Is HelpLink Then
+        ElseIf sender Is agmLink Then
             LoadDataTable("%Change", "20")
         End If
     End Sub
@@ -71,12 +71,12 @@ Partial Public Class frmMain
     Private Sub LoadDataTable(ByVal filterText As String, ByVal topCount As String)
         ' Single quotes in ReportName are doubled so the timeframe stays one SQL literal. topCount
         ' is pasted into TOP as it is.
-        Dim queryParts() As String = {"SELECT TOP ", topCount, " * FROM (SELECT Instrument & ' | ' & TimeFrame & ' ' & SetupID AS SetupID, ScrollIndex, % FROM Setups WHERE TimeFrame = '", Replace(ReportName, "'", "''"), "') ORDER BY % DESC"}
+        Dim queryParts() As String = {"SELECT TOP ", topCount, " * FROM (SELECT Instrument & ' | ' & TimeFrame & ' ' & SetupID AS SetupID, ScrollIndex, [%] FROM Setups WHERE TimeFrame = '", Replace(ReportName, "'", "''"), "') ORDER BY [%] DESC"}
         Dim adapter As New OleDbDataAdapter(String.Concat(queryParts), Database.Connection)
         Dim table As New DataTable()
         adapter.Fill(table)
         If filterText = String.Empty Then
-            DetailGrid.DataSource = table
+            newsGrid.DataSource = table
         Else
             Dim filtered As New Data.DataTable
             filtered = table.Clone
@@ -92,19 +92,19 @@ Partial Public Class frmMain
                     filtered.Rows.Add(newRow)
                 End If
             Next
-            DetailGrid.DataSource = filtered
+            newsGrid.DataSource = filtered
         End If
         ' The header is set after binding because binding rebuilds the columns.
-        DetailGrid.Columns(0).HeaderText = ReportName & " System Setups"
+        newsGrid.Columns(0).HeaderText = ReportName & " System Setups"
         ' This tag records the timeframe already loaded, so OnPanelButtonClick reloads only after
         ' ReportName changes.
-        DetailGrid.Tag = ReportName
+        newsGrid.Tag = ReportName
     End Sub
 
     Private Sub OnChartMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        SidebarPanel.Visible = False
+        favPanel.Visible = False
         If e.Button = Windows.Forms.MouseButtons.Right Then
-            If (RadioButton1.Checked) Then Exit Sub
+            If (optPV.Checked) Then Exit Sub
             ' A right click works as a toggle. The first one picks a pane from the click height
             ' and the next one clears it with -1.
             If Not _hasSavedSelection Then
@@ -165,11 +165,11 @@ Partial Public Class frmMain
                 RenderChart(-1)
             End If
             ' After any right click, the tool goes back to the crosshair.
-            DrawingToolBox.SelectedIndex = 0
+            cmbDraw.SelectedIndex = 0
         ElseIf e.Button = Windows.Forms.MouseButtons.Left Then
             _currentFilter = String.Empty
             _dragStart = e.Location
-            If DrawingToolBox.SelectedIndex = 0 Then
+            If cmbDraw.SelectedIndex = 0 Then
                 ' The crosshair spans the whole chart, with one line across at the cursor Y and
                 ' one line down at the cursor X.
                 _crossLineV.StartPoint = New Point(0, e.Y)
@@ -182,23 +182,23 @@ Partial Public Class frmMain
                 ' Drawing tools need a main chart height, so without one the tool falls back to
                 ' the crosshair.
                 If (_mainChartHeight <= 0) Then
-                    DrawingToolBox.SelectedIndex = 0
+                    cmbDraw.SelectedIndex = 0
                     Exit Sub
                 End If
-                If DrawingToolBox.SelectedIndex = 1 Then
+                If cmbDraw.SelectedIndex = 1 Then
                     _currentFilter = "TrendLine"
-                ElseIf DrawingToolBox.SelectedIndex = 2 Then
+                ElseIf cmbDraw.SelectedIndex = 2 Then
                     _currentFilter = "Circle"
-                ElseIf DrawingToolBox.SelectedIndex = 3 Then
+                ElseIf cmbDraw.SelectedIndex = 3 Then
                     _currentFilter = StringTable.GetString(-339703712)
-                ElseIf DrawingToolBox.SelectedIndex = 4 Then
+                ElseIf cmbDraw.SelectedIndex = 4 Then
                     _currentFilter = "Arrows"
-                ElseIf DrawingToolBox.SelectedIndex = 5 Then
+                ElseIf cmbDraw.SelectedIndex = 5 Then
                     _currentFilter = "FiboRetrace"
                 End If
                 ' FiboRetrace places its set of level lines at the press point. Every other tool
                 ' starts a single line, which the mouse-move handler stretches.
-                If DrawingToolBox.SelectedIndex = 5 Then
+                If cmbDraw.SelectedIndex = 5 Then
                     CreateTimestampedLine(e.Location)
                     CreateLevelLines()
                     PlaceLevelLines(e.Location)
@@ -212,26 +212,26 @@ Partial Public Class frmMain
     Private Sub OnChartMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         _cursorValueText = PixelToValueText(e.Y)
         If e.Button = Windows.Forms.MouseButtons.Left Then
-            If (DrawingToolBox.SelectedIndex = 0) Then
+            If (cmbDraw.SelectedIndex = 0) Then
                 _crossLineV.StartPoint = New Point(0, e.Y)
                 _crossLineV.EndPoint = New Point(_chartWidth, e.Y)
                 _crosshairVertical.StartPoint = New Point(e.X, 0)
                 _crosshairVertical.EndPoint = New Point(e.X, _chartHeight)
             Else
-                If DrawingToolBox.SelectedIndex = 5 Then
+                If cmbDraw.SelectedIndex = 5 Then
                     ' Each move repositions the level lines. Other tools move the line end to the
                     ' cursor, and tools 2 to 4 also redraw their extra lines.
                     PlaceLevelLines(e.Location)
                 Else
                     SetLinePoints(_dragStart, e.Location)
                 End If
-                If DrawingToolBox.SelectedIndex = 2 Then
+                If cmbDraw.SelectedIndex = 2 Then
                     MoveParallelLines(_dragStart, e.Location)
                 End If
-                If DrawingToolBox.SelectedIndex = 3 Then
+                If cmbDraw.SelectedIndex = 3 Then
                     DrawRetracement(_dragStart, e.Location)
                 End If
-                If DrawingToolBox.SelectedIndex = 4 Then
+                If cmbDraw.SelectedIndex = 4 Then
                     DrawFibonacciLevels(_dragStart, e.Location)
                 End If
             End If
@@ -269,12 +269,12 @@ Partial Public Class frmMain
     Private Sub OnChartMouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         _crossLineV.Visible = False
         _crosshairVertical.Visible = False
-        If DrawingToolBox.SelectedIndex > 0 Then
+        If cmbDraw.SelectedIndex > 0 Then
             _boundsMax = e.Location
             ' A left drag shorter than 10 pixels on both axes counts as a click on the current
             ' drawing and deletes its shapes and buttons instead of saving it. FiboRetrace (index
             ' 5) is never deleted this way.
-            If DrawingToolBox.SelectedIndex <> 5 AndAlso ((Math.Abs(_dragStart.X - _boundsMax.X) < 10) And (Math.Abs(_dragStart.Y - _boundsMax.Y) < 10)) Then
+            If cmbDraw.SelectedIndex <> 5 AndAlso ((Math.Abs(_dragStart.X - _boundsMax.X) < 10) And (Math.Abs(_dragStart.Y - _boundsMax.Y) < 10)) Then
                 Try
                     _currentFilter = String.Empty
                     ' Removal stops at the first key that is absent, because IndexOfKey then gives
@@ -294,14 +294,14 @@ Partial Public Class frmMain
                 Catch ex As Exception
                 End Try
                 Try
-                    WinChartViewer1.Controls.RemoveByKey(_baseLine.Name & "Bottom")
-                    WinChartViewer1.Controls.RemoveByKey(_baseLine.Name & "Top")
-                    WinChartViewer1.Controls.RemoveByKey(_baseLine.Name & "TimeFrame")
-                    WinChartViewer1.Controls.RemoveByKey(_baseLine.Name & "Summary")
-                    WinChartViewer1.Controls.RemoveByKey(_baseLine.Name & "Symbol")
-                    WinChartViewer1.Controls.RemoveByKey(_baseLine.Name & "MsgBtn")
-                    WinChartViewer1.Controls.RemoveByKey(_baseLine.Name & "DelBtn")
-                    WinChartViewer1.Controls.RemoveByKey(_baseLine.Name & "SaveBtn")
+                    chrtFin.Controls.RemoveByKey(_baseLine.Name & "Bottom")
+                    chrtFin.Controls.RemoveByKey(_baseLine.Name & "Top")
+                    chrtFin.Controls.RemoveByKey(_baseLine.Name & "TimeFrame")
+                    chrtFin.Controls.RemoveByKey(_baseLine.Name & "Summary")
+                    chrtFin.Controls.RemoveByKey(_baseLine.Name & "Symbol")
+                    chrtFin.Controls.RemoveByKey(_baseLine.Name & "MsgBtn")
+                    chrtFin.Controls.RemoveByKey(_baseLine.Name & "DelBtn")
+                    chrtFin.Controls.RemoveByKey(_baseLine.Name & "SaveBtn")
                 Catch ex As Exception
                 End Try
             Else
@@ -309,10 +309,10 @@ Partial Public Class frmMain
                     _hoverText = IIf(ThirdRadioButton.Checked, "FiboShapes", ReportName)
                     ' Saves both end points as a chart index and a price text. Today has no time
                     ' of day, so the stored time is always 00:00:00.
-                    Database.ExecuteSql(StringTable.GetString(-339702216) & Format(Today, "yyyy/MM/dd HH:mm:ss") & StringTable.GetString(-339726067) & _baseLine.Name & StringTable.GetString(-339702195) & _hoverText & StringTable.GetString(-339702195) & _currentFilter & StringTable.GetString(-339725977) & GetNearestChartIndex(_baseLine.StartPoint.X) & StringTable.GetString(-339733086) & PixelToValueText(_baseLine.StartPoint.Y) & StringTable.GetString(-339733086) & GetNearestChartIndex(_baseLine.EndPoint.X) & StringTable.GetString(-339733086) & PixelToValueText(_baseLine.EndPoint.Y) & StringTable.GetString(-339726005))
+                    Database.crl(StringTable.GetString(-339702216) & Format(Today, "yyyy/MM/dd HH:mm:ss") & StringTable.GetString(-339726067) & _baseLine.Name & StringTable.GetString(-339702195) & _hoverText & StringTable.GetString(-339702195) & _currentFilter & StringTable.GetString(-339725977) & GetNearestChartIndex(_baseLine.StartPoint.X) & StringTable.GetString(-339733086) & PixelToValueText(_baseLine.StartPoint.Y) & StringTable.GetString(-339733086) & GetNearestChartIndex(_baseLine.EndPoint.X) & StringTable.GetString(-339733086) & PixelToValueText(_baseLine.EndPoint.Y) & StringTable.GetString(-339726005))
                 End If
-                WinChartViewer1.Refresh()
-                DrawingToolBox.SelectedIndex = 0
+                chrtFin.Refresh()
+                cmbDraw.SelectedIndex = 0
                 _currentFilter = String.Empty
             End If
         End If
@@ -320,13 +320,13 @@ Partial Public Class frmMain
 
     Private Sub OnSortClick(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.Cursor = Windows.Forms.Cursors.WaitCursor
-        If sender Is SettingsMenuItem Then
+        If sender Is tgPriceMenuItem Then
             MainResultsGrid.Sort(MainResultsGrid.Columns("ROI"), System.ComponentModel.ListSortDirection.Descending)
-        ElseIf sender Is ResetMenuItem Then
+        ElseIf sender Is tlPriceMenuItem Then
             MainResultsGrid.Sort(MainResultsGrid.Columns("ROI"), System.ComponentModel.ListSortDirection.Ascending)
-        ElseIf sender Is ReloadMenuItem Then
+        ElseIf sender Is tgVolMenuItem Then
             MainResultsGrid.Sort(MainResultsGrid.Columns("Per Change"), System.ComponentModel.ListSortDirection.Descending)
-        ElseIf sender Is LogMenuItem Then
+        ElseIf sender Is tlVolMenuItem Then
             MainResultsGrid.Sort(MainResultsGrid.Columns("Per Change"), System.ComponentModel.ListSortDirection.Ascending)
         End If
         ' On an empty grid, selecting cell 0,0 throws, and the Catch leaves the selection as it
@@ -340,7 +340,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ApplyColumnOrder()
-        Dim columnSetting As String = Database.ReadSetting("Columns", StringTable.GetString(-339702182))
+        Dim columnSetting As String = Database.ReadSetting("ShowColumns", StringTable.GetString(-339702182))
         Dim index As Integer
         Dim parts() As String
         Dim columnIndex As Integer
@@ -359,60 +359,60 @@ Partial Public Class frmMain
                 MainResultsGrid.Columns(columnIndex).Visible = False
             End If
         Next
-        ResultsGrid.Columns.Clear()
+        printGrid.Columns.Clear()
         BuildColumns()
-        ' Columns are added in the same order as the entries, so ResultsGrid.Columns(index)
+        ' Columns are added in the same order as the entries, so printGrid.Columns(index)
         ' matches parts(index) in the next loop.
         For index = 0 To parts.Length - 1
             columnIndex = Math.Abs(CInt(parts(index)))
-            ResultsGrid.Columns.Add(_columnsByName(columnIndex))
+            printGrid.Columns.Add(_columnsByName(columnIndex))
         Next
         For index = 0 To parts.Length - 1
             columnIndex = Math.Abs(CInt(parts(index)))
             If parts(index).Substring(0, 1) = StringTable.GetString(-339737398) Then
-                ResultsGrid.Columns(index).Visible = False
+                printGrid.Columns(index).Visible = False
             Else
-                ResultsGrid.Columns(index).Visible = True
+                printGrid.Columns(index).Visible = True
             End If
         Next
-        ResultsGrid.AutoResizeColumns(Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells)
+        printGrid.AutoResizeColumns(Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells)
     End Sub
 
     Private Sub OnPickFieldClick(ByVal sender As Object, ByVal e As System.EventArgs)
         ' The field picker writes its choice to CommandText, so it is cleared first and still
         ' being empty afterwards means nothing was picked.
         Database.CommandText = String.Empty
-        My.Forms.frmFieldPicker.Left = 0
-        My.Forms.frmFieldPicker.Top = 0
-        My.Forms.frmFieldPicker.ShowDialog()
+        My.Forms.frmIndList.Left = 0
+        My.Forms.frmIndList.Top = 0
+        My.Forms.frmIndList.ShowDialog()
         If Database.CommandText = String.Empty Then Exit Sub
-        If sender Is Button2 Then
-            TextBox5.Text = Database.CommandText
-        ElseIf sender Is Button3 Then
-            TextBox4.Text = Database.CommandText
-        ElseIf sender Is Button5 Then
-            TextBox3.Text = Database.CommandText
-        ElseIf sender Is Button4 Then
-            TextBox2.Text = Database.CommandText
-        ElseIf sender Is Button7 Then
-            TextBox6.Text = Database.CommandText
+        If sender Is btnBrw1 Then
+            txtInd1.Text = Database.CommandText
+        ElseIf sender Is btnBrw2 Then
+            txtInd2.Text = Database.CommandText
+        ElseIf sender Is btnBrw3 Then
+            txtInd3.Text = Database.CommandText
+        ElseIf sender Is btnBrw4 Then
+            txtInd4.Text = Database.CommandText
+        ElseIf sender Is btnBrw5 Then
+            txtInd5.Text = Database.CommandText
         End If
     End Sub
 
     Private Sub OnSubmitClick(ByVal sender As Object, ByVal e As System.EventArgs)
         ' The string-table value is removed from the note before it is saved.
-        TextBox7.Text = TextBox7.Text.Replace(StringTable.GetString(-339734307), String.Empty)
+        txtNote.Text = txtNote.Text.Replace(StringTable.GetString(-339734307), String.Empty)
         Try
-            If TextBox7.Text = String.Empty Then
-                Database.ExecuteSql(StringTable.GetString(-339701815) & ReportName & StringTable.GetString(-339734307))
+            If txtNote.Text = String.Empty Then
+                Database.crl(StringTable.GetString(-339701815) & ReportName & StringTable.GetString(-339734307))
                 Exit Try
             End If
             ' Quotes in the note are doubled so it stays one SQL literal.
-            Database.ExecuteSql(StringTable.GetString(-339701965) & ReportName & StringTable.GetString(-339702195) & Replace(TextBox7.Text, "'", "''") & StringTable.GetString(-339728140))
+            Database.crl(StringTable.GetString(-339701965) & ReportName & StringTable.GetString(-339702195) & Replace(txtNote.Text, "'", "''") & StringTable.GetString(-339728140))
         Catch ex As Exception
             ' If the first statement fails, this alternative runs with the same note. If it fails
             ' too, the exception propagates and no message is shown.
-            Database.ExecuteSql(StringTable.GetString(-339702000) & Replace(TextBox7.Text, "'", "''") & StringTable.GetString(-339721289) & ReportName & StringTable.GetString(-339734307))
+            Database.crl(StringTable.GetString(-339702000) & Replace(txtNote.Text, "'", "''") & StringTable.GetString(-339721289) & ReportName & StringTable.GetString(-339734307))
         End Try
         MsgBox(StringTable.GetString(-339701904), MsgBoxStyle.Information)
     End Sub

@@ -285,7 +285,7 @@ Partial Public Class frmMain
     Friend WithEvents cmbYEnd As System.Windows.Forms.ComboBox
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents btnHist As System.Windows.Forms.Button
-    Friend WithEvents panHist As HistoryPanel
+    Friend WithEvents panHist As ChartDashboard
     Friend WithEvents lblSVPer As System.Windows.Forms.Label
     Friend WithEvents cmbDivDt As System.Windows.Forms.ComboBox
     Friend WithEvents cmbVPE As System.Windows.Forms.ComboBox
