@@ -7,7 +7,7 @@ Public Class ChartDashboard
     Private Sub Plotchartpe(ByVal stockCode As String)
         Try
 
-            Dim mySqlDA As New OleDbDataAdapter("SELECT Contract,EPS FROM ForCharts WHERE StockCode=? ORDER BY Contract, ID", Database.Connection)
+            Dim mySqlDA As New OleDbDataAdapter("SELECT [Bidāyat al-fitra al-māliyya],Contract,EPS FROM ForCharts WHERE StockCode=? ORDER BY Contract, ID", Database.Connection)
             mySqlDA.SelectCommand.Parameters.AddWithValue("StockCode", stockCode)
             Dim dt As New DataTable
             dt.Rows.Clear()

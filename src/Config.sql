@@ -1,2 +1,4 @@
 -- D.pcfg: the program's settings, one row a key.
 CREATE TABLE tSettings (sKey TEXT PRIMARY KEY, sValue TEXT);
+-- The analysis grid's column order and visibility, as frmDisplayCol's Default writes it.
+INSERT INTO tSettings (sKey, sValue) VALUES ('ShowColumns', '0,1,2,3,4,5,6,7,8,9,10,11,12,13,14,15,16,17,18,19,20,21,22,23,24,25,26,27,28,29,30,31,32,33,34,35,36,37,38');

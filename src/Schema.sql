@@ -22,3 +22,18 @@ CREATE TABLE PSR (Scrip_Name TEXT);
 CREATE TABLE PSP (Scrip_Name TEXT);
 CREATE TABLE PTD (Scrip_Name TEXT);
 CREATE TABLE PBn (Scrip_Name TEXT);
+
+-- Analysis window (frmMain): the trade list of each analysis window is the table named by its
+-- caption (Analysis, novA, dvA, omv, piva, zlJs); favourite groups (one row a group: saving a
+-- group again replaces its row), setups, position multiples, drawn lines, EPS history.
+CREATE TABLE Analysis (pairString TEXT, type TEXT, eventDate DATETIME, closeDate DATETIME, profit DOUBLE, openVal DOUBLE, TotalCount DOUBLE, Highvalue DOUBLE, LowValue DOUBLE, float TEXT, Symbol TEXT, ROI DOUBLE, [Per Change] DOUBLE);
+CREATE TABLE novA (pairString TEXT, type TEXT, eventDate DATETIME, closeDate DATETIME, profit DOUBLE, openVal DOUBLE, TotalCount DOUBLE, Highvalue DOUBLE, LowValue DOUBLE, float TEXT, Symbol TEXT, ROI DOUBLE, [Per Change] DOUBLE);
+CREATE TABLE dvA (pairString TEXT, type TEXT, eventDate DATETIME, closeDate DATETIME, profit DOUBLE, openVal DOUBLE, TotalCount DOUBLE, Highvalue DOUBLE, LowValue DOUBLE, float TEXT, Symbol TEXT, ROI DOUBLE, [Per Change] DOUBLE);
+CREATE TABLE omv (pairString TEXT, type TEXT, eventDate DATETIME, closeDate DATETIME, profit DOUBLE, openVal DOUBLE, TotalCount DOUBLE, Highvalue DOUBLE, LowValue DOUBLE, float TEXT, Symbol TEXT, ROI DOUBLE, [Per Change] DOUBLE);
+CREATE TABLE piva (pairString TEXT, type TEXT, eventDate DATETIME, closeDate DATETIME, profit DOUBLE, openVal DOUBLE, TotalCount DOUBLE, Highvalue DOUBLE, LowValue DOUBLE, float TEXT, Symbol TEXT, ROI DOUBLE, [Per Change] DOUBLE);
+CREATE TABLE zlJs (pairString TEXT, type TEXT, eventDate DATETIME, closeDate DATETIME, profit DOUBLE, openVal DOUBLE, TotalCount DOUBLE, Highvalue DOUBLE, LowValue DOUBLE, float TEXT, Symbol TEXT, ROI DOUBLE, [Per Change] DOUBLE);
+CREATE TABLE tblGroups ([Group] TEXT PRIMARY KEY ON CONFLICT REPLACE, GroupSet TEXT);
+CREATE TABLE Setups (Instrument TEXT, TimeFrame TEXT, SetupID TEXT, ScrollIndex DOUBLE, [%] DOUBLE);
+CREATE TABLE Config (pair TEXT, periodNum DOUBLE);
+CREATE TABLE trend_lines (name TEXT);
+CREATE TABLE ForCharts (ID INTEGER PRIMARY KEY, StockCode TEXT, Contract DATETIME, EPS DOUBLE, Share DOUBLE, [Bidāyat al-fitra al-māliyya] TEXT);

@@ -8,7 +8,7 @@ Partial Public Class frmMain
     ''' brought forward instead of opening a second one. HandleFormClosing and
     ''' RunPendingAnalysis match the same names, so all three must stay in step.
     ''' </summary>
-    Private Sub OpenChildOne(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenChildOne(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles a2Button.Click
         For Each chl As Form In My.Forms.frmMDI.MdiChildren
             If chl.Name = "novA" Then
                 chl.BringToFront()
@@ -29,7 +29,7 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub OpenChildTwo(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenChildTwo(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles a3Button.Click
         For Each chl As Form In My.Forms.frmMDI.MdiChildren
             If chl.Name = "dvA" Then
                 chl.BringToFront()
@@ -50,7 +50,7 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub OpenChildThree(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenChildThree(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles a4Button.Click
         For Each chl As Form In My.Forms.frmMDI.MdiChildren
             If chl.Name = "omv" Then
                 chl.BringToFront()
@@ -71,7 +71,7 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub OpenChildFour(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenChildFour(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles a5Button.Click
         For Each chl As Form In My.Forms.frmMDI.MdiChildren
             If chl.Name = "piva" Then
                 chl.BringToFront()
@@ -92,7 +92,7 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub OpenChildFive(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenChildFive(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles a6Button.Click
         For Each chl As Form In My.Forms.frmMDI.MdiChildren
             If chl.Name = "zlJs" Then
                 chl.BringToFront()
@@ -142,7 +142,7 @@ Partial Public Class frmMain
     ''' While intraRefMenuItem is unchecked the flags stay set, so the analysis runs on the first
     ''' call after it is checked.
     ''' </summary>
-    Private Sub RunPendingAnalysis(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RunPendingAnalysis(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles irefTimer.Tick
         If Not intraRefMenuItem.Checked Then Exit Sub
         If Me.Name = "novA" And Database.DoAnalize Then DoAnalysis() : Database.DoAnalize = False
         If Me.Name = "dvA" And Database.DoAnalize1 Then DoAnalysis() : Database.DoAnalize1 = False
@@ -151,14 +151,14 @@ Partial Public Class frmMain
         If Me.Name = "zlJs" And Database.DoAnalize4 Then DoAnalysis() : Database.DoAnalize4 = False
     End Sub
 
-    Private Sub ShowDropDownMenu(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ShowDropDownMenu(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles moreButton.MouseDown
         ' The point is in this form's client coordinates, just below toolPanel and at
         ' moreButton's horizontal offset.
         Dim p As New Point(Me.toolPanel.Left + moreButton.Left, Me.toolPanel.Top + Me.toolPanel.Height)
         GroupMenu.Show(Me, p)
     End Sub
 
-    Private Sub ShowInfoPanel(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShowInfoPanel(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles favButton.Click
         favPanel.Parent = Me
         favPanel.Left = toolPanel.Left
         favPanel.Top = toolPanel.Top + toolPanel.Height
@@ -172,7 +172,7 @@ Partial Public Class frmMain
         favTree.Focus()
     End Sub
 
-    Private Sub AddTreeNode(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AddTreeNode(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addButton.Click
         Try
             ' With nothing selected, SelectedNode is Nothing and this line throws; the Catch
             ' shows the same message.
@@ -256,7 +256,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub DeleteSelectedNode(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DeleteSelectedNode(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles removeButton.Click
         Try
             If favTree.SelectedNode.Index < 0 Then
                 MsgBox("News selected.", MsgBoxStyle.Information)
@@ -281,7 +281,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub FindNodeByInput(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FindNodeByInput(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles newButton.Click
         Dim DiaTitle As String = "Insert new Group Name"
         Dim DiaPromt As String = "Insert new Group Name"
         Dim DiaText As String = String.Empty
@@ -320,22 +320,22 @@ Partial Public Class frmMain
     ''' table with a single row whose group name is empty and selects that node by the empty
     ''' key.
     ''' </summary>
-    Private Sub LoadFromDatabase(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LoadFromDatabase(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles syncButton.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             Database.Reader = Database.dy("select * from tblGroups")
             If Database.Reader.HasRows Then
                 Dim containerNewGroupSet As String
-                Try
-                    Database.crl("delete * from tblGroups")
-                    Database.UpdLDR(1)
-                Catch cas As Exception
-                End Try
 
                 containerNewGroupSet = String.Empty
                 While Database.Reader.Read
                     containerNewGroupSet &= c2 & Database.Reader.Item("GroupSet")
                 End While
+                Try
+                    Database.crl("delete * from tblGroups")
+                    Database.UpdLDR(1)
+                Catch cas As Exception
+                End Try
                 containerNewGroupSet = containerNewGroupSet.Substring(1)
                 ' Truncation keeps whole symbols. After cutting at 254, LastIndexOf(c2) cuts
                 ' back to the last separator, so a symbol split at position 254 is dropped. If
@@ -364,7 +364,7 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub ShowSettingsPanel(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShowSettingsPanel(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles applyButton.Click
         Me.Cursor = Cursors.WaitCursor
         Me.applyButton.Enabled = False
         Me.findPanel.Parent = Me.Panel2
@@ -396,7 +396,7 @@ Partial Public Class frmMain
         Me.applyButton.Enabled = True
     End Sub
 
-    Private Sub ExportToFile(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExportToFile(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles portButton.Click
         Me.Cursor = Cursors.WaitCursor
         Me.portButton.Enabled = False
         Database.SetCaption(Me.portButton, "Reading...")
@@ -449,7 +449,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub UpdateSelectionInfo(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs)
+    Private Sub UpdateSelectionInfo(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles favTree.AfterSelect
         If e.Node.Level = 0 Then
             Me.removeButton.Text = c3 & Database.Separator & e.Node.Text
             Me.applyButton.Text = c4 & Database.Separator & e.Node.Text
@@ -465,11 +465,11 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub HideInfoPanel(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HideInfoPanel(ByVal sender As Object, ByVal e As System.EventArgs) Handles hideButton.Click
         Me.favPanel.Visible = False
     End Sub
 
-    Private Sub ToggleTooltipMode(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToggleTooltipMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles openCheck.CheckedChanged
         If Not openCheck.Checked Then
             ' Unchecking moves the panel off-screen; checking does not bring it back here.
             Panel2.Left = -600
@@ -483,7 +483,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub ShowTipAboveControl(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ShowTipAboveControl(ByVal sender As Object, ByVal e As System.EventArgs) Handles a1Button.MouseEnter, a2Button.MouseEnter, a3Button.MouseEnter, a4Button.MouseEnter, a5Button.MouseEnter, a6Button.MouseEnter
         ' Centres the label over the sender. For example, toolPanel.Left 10, sender.Left 40,
         ' sender.Width 30 and label width 60 give 10 + 40 + 15 - 30 = 35. sender is
         ' late-bound, so it must expose Left and Width.
@@ -507,11 +507,11 @@ Partial Public Class frmMain
         GetPrimaryLabel.Visible = True
     End Sub
 
-    Private Sub HideTipLabel(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HideTipLabel(ByVal sender As Object, ByVal e As System.EventArgs) Handles a1Button.MouseLeave, a2Button.MouseLeave, a3Button.MouseLeave, a4Button.MouseLeave, a5Button.MouseLeave, a6Button.MouseLeave
         GetPrimaryLabel.Visible = False
     End Sub
 
-    Private Sub OpenLinkInBrowser(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub OpenLinkInBrowser(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles webLink.LinkClicked
         Process.Start("http://www.stockviewer.example/viewer/" & Me.webLink.Text)
     End Sub
 End Class

@@ -73,9 +73,9 @@ Partial Public Class frmMain
 
     Private Sub MoveParallelLines(ByVal pnt0 As Drawing.Point, ByVal pnt1 As Drawing.Point)
 
-        ' Reached only in "ls" mode, which mouse-down picks only when the shapes with suffixes "0"
-        ' and "3" exist. There is no Try here, so a missing shape throws.
-        Dim LineF As LineShape = CType(ShapeHolder.Shapes(ShapeHolder.Shapes.IndexOfKey(_baseLine.Name & "0")), LineShape)
+        ' Reached only in "ls" mode, which mouse-down picks only when the highlight lines with
+        ' suffixes "_END" and "_START" exist. There is no Try here, so a missing shape throws.
+        Dim LineF As LineShape = CType(ShapeHolder.Shapes(ShapeHolder.Shapes.IndexOfKey(_baseLine.Name & "_END")), LineShape)
         With LineF
             ' The four companions are the edges of the rectangle spanned by the two endpoints: two
             ' verticals and two horizontals, with the base line as its diagonal.
@@ -84,15 +84,15 @@ Partial Public Class frmMain
 
         End With
 
-        With CType(ShapeHolder.Shapes(ShapeHolder.Shapes.IndexOfKey(_baseLine.Name & "1")), LineShape)
+        With CType(ShapeHolder.Shapes(ShapeHolder.Shapes.IndexOfKey(_baseLine.Name & "_L")), LineShape)
             .StartPoint = pnt1
             .EndPoint = New System.Drawing.Point(pnt1.X, pnt0.Y)
         End With
-        With CType(ShapeHolder.Shapes(ShapeHolder.Shapes.IndexOfKey(_baseLine.Name & "2")), LineShape)
+        With CType(ShapeHolder.Shapes(ShapeHolder.Shapes.IndexOfKey(_baseLine.Name & "_R")), LineShape)
             .StartPoint = pnt0
             .EndPoint = New System.Drawing.Point(pnt1.X, pnt0.Y)
         End With
-        With CType(ShapeHolder.Shapes(ShapeHolder.Shapes.IndexOfKey(_baseLine.Name & "3")), LineShape)
+        With CType(ShapeHolder.Shapes(ShapeHolder.Shapes.IndexOfKey(_baseLine.Name & "_START")), LineShape)
             .StartPoint = pnt1
             .EndPoint = New System.Drawing.Point(pnt0.X, pnt1.Y)
         End With
@@ -125,11 +125,11 @@ Partial Public Class frmMain
 
         End If
         ' Each level line starts at the left point, passes through (right X, level Y) and is
-        ' extended. The Single level is rounded to Integer when passed, and shapes with suffixes
-        ' "0" to "2" must exist.
-        ExtendLine(_boundsMin, _boundsMax.X, fLvl(0), _baseLine.Name & "0")
-        ExtendLine(_boundsMin, _boundsMax.X, fLvl(1), _baseLine.Name & "1")
-        ExtendLine(_boundsMin, _boundsMax.X, fLvl(2), _baseLine.Name & "2")
+        ' extended. The Single level is rounded to Integer when passed, and the guide lines with
+        ' suffixes "_END", "_L" and "_R" must exist.
+        ExtendLine(_boundsMin, _boundsMax.X, fLvl(0), _baseLine.Name & "_END")
+        ExtendLine(_boundsMin, _boundsMax.X, fLvl(1), _baseLine.Name & "_L")
+        ExtendLine(_boundsMin, _boundsMax.X, fLvl(2), _baseLine.Name & "_R")
 
     End Sub
     Private Sub ExtendLine(ByVal pnt As System.Drawing.Point _
@@ -172,7 +172,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnLineMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OnLineMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ShapeHolder.MouseDown
 
         If _baseLine.HitTest(MousePosition.X, MousePosition.Y) _
             Or _startDot.HitTest(MousePosition.X, MousePosition.Y) _
@@ -199,11 +199,11 @@ Partial Public Class frmMain
             ' no branch matches, the filter stays empty and only the base line moves.
             _currentFilter = String.Empty
 
-            If Not ShapeHolder.Shapes.ContainsKey(_baseLine.Name & "0") Then
+            If Not ShapeHolder.Shapes.ContainsKey(_baseLine.Name & "_END") Then
 
                 _currentFilter = StringLookup.om(-339713701)
 
-            ElseIf Not ShapeHolder.Shapes.ContainsKey(_baseLine.Name & "3") Then
+            ElseIf Not ShapeHolder.Shapes.ContainsKey(_baseLine.Name & "_START") Then
 
                 _currentFilter = "lhn"
 
@@ -224,7 +224,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnLineMouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub OnLineMouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles ShapeHolder.MouseMove
 
         If _currentFilter = "lvrs" Then
             If _draggingStart Then
@@ -296,7 +296,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnLineMouseUp(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub OnLineMouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles ShapeHolder.MouseUp
 
         ' The log line is written only when the filter holds more than one character, which
         ' excludes an empty filter.
@@ -639,7 +639,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub OnReportTabChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub OnReportTabChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MainTabs.SelectedIndexChanged
 
         ' Tab index 2 is where OnPanelToggled docks the status panel, so this assumes two tabs
         ' come before it.
@@ -650,7 +650,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnPanelToggled(sender As Object, e As EventArgs)
+    Private Sub OnPanelToggled(sender As Object, e As EventArgs) Handles newsCheck.CheckedChanged
 
         ' Undocking reparents the panel to the form and hides it before its tab page is removed by
         ' key.

@@ -171,7 +171,7 @@ NxtRow:
     End Sub
 
 
-    Private Sub OnMarkerLabelsHidden(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnMarkerLabelsHidden(ByVal sender As Object, ByVal e As System.EventArgs) Handles tipTimer.Tick
 
         ' Turned off first so the timer acts once per mouse leave.
         tipTimer.Enabled = False
@@ -187,7 +187,7 @@ NxtRow:
         Call DrawMarkers()
     End Sub
 
-    Private Sub OnToggleMarkers(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnToggleMarkers(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetShowDetailsCheckBox.CheckedChanged
         tipTimer.Enabled = False
 
         If GetShowDetailsCheckBox.Checked Then
@@ -222,7 +222,7 @@ NxtRow:
         End Try
     End Sub
 
-    Private Sub OnSelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles EleventhSelectorBox.SelectedIndexChanged
         If EleventhSelectorBox.SelectedIndex = 0 Then
             TwelfthSelectorBox.Items.Clear()
             TwelfthSelectorBox.Items.AddRange(New Object() {"Date", "DayofWeek", "DayN", "No.N", "Sequence.", "DatesPerTotal", "DayTimeFromT", "Time"})

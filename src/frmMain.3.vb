@@ -267,7 +267,7 @@ Partial Public Class frmMain
 
 #End Region
 
-  Private Sub OnGridCellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+  Private Sub OnGridCellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles MainResultsGrid.CellClick
 
     ' Clicks are ignored while controls are being reset and until _isDirty is set again.
     ' OnClearFilter clears _isDirty.
@@ -285,6 +285,7 @@ Partial Public Class frmMain
 
       ' The grid's "float" column supplies the report name that every panel below loads.
       ReportName = CStr(MainResultsGrid("float", RowNo).Value)
+      SyncReportName()
 
       ' Only these six form names record the selection, each in its own slot 0 to 5 of
       ' Database.SelectedKeys. Any other form name stores nothing.
@@ -560,7 +561,7 @@ Partial Public Class frmMain
 
 #Region " Advanced Stuff "
 
-  Private Sub OnClearFilter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub OnClearFilter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clFilterButton.Click
 
     ' Events are suppressed while the filter text is cleared, so the change does not start a
     ' filter pass of its own. The analysis runs once at the end.
@@ -578,7 +579,7 @@ Partial Public Class frmMain
 
   End Sub
 
-  Private Sub OnSearchKeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+  Private Sub OnSearchKeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles FourthInputBox.KeyDown
 
     ' Pressing the top-row 0 key empties the search box.
     If e.KeyCode = Keys.D0 Then

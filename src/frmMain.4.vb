@@ -5,7 +5,7 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub FilterTextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FilterTextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles FourthInputBox.TextChanged
 
         ' Returns before _isDirty is touched, so a suppressed change leaves the flag as it was.
         If _suppressEvents Then Return

@@ -120,7 +120,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub ColorCellByValue(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs)
+    Private Sub ColorCellByValue(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles MainResultsGrid.CellFormatting
         'clear specified row/column color
         e.CellStyle.ForeColor = Color.Black
         e.CellStyle.SelectionForeColor = Color.White
@@ -143,18 +143,18 @@ Partial Public Class frmMain
 
 #Region "TextBoxSTOP"
 
-    Private Sub HandleNumericKeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub HandleNumericKeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPrice1.KeyPress, txtPrice2.KeyPress, ThirdInputBox.KeyPress, SecondInputBox.KeyPress, SixthInputBox.KeyPress, FifthInputBox.KeyPress, movAvg3.KeyPress
         Database.NumberKey(e)
     End Sub
 
-    Private Sub HandleTextKeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub HandleTextKeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles FourthInputBox.KeyPress
         Database.KeyTab(e)
     End Sub
 
 #End Region
 
 
-    Private Sub ComputeAllocation(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComputeAllocation(ByVal sender As Object, ByVal e As System.EventArgs) Handles ThirdInputBox.TextChanged, SecondInputBox.TextChanged
         Dim balance As Double = Val(Me.ThirdInputBox.Text), stopLoss As Double = Val(Me.SecondInputBox.Text)
         ' A zero balance, or a zero lot count at either step below, exits without touching
         ' FirstInputBox, so the earlier result stays on screen. A zero stop loss or a zero
@@ -329,7 +329,7 @@ L1:
         End If
     End Sub
 
-    Private Sub ColorCompareCells(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs)
+    Private Sub ColorCompareCells(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles SecondaryGrid.CellFormatting
         ' Grouped rows are not compared.
         If intraOption.Checked = True Then Exit Sub
 

@@ -308,7 +308,7 @@ Partial Public Class frmMain
 
 #Region " GUI Changes "
 
-    Private Sub OnModeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnModeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecondButton.Click, FifthSelectorBox.SelectedIndexChanged
 
         ' Skipped while InitializeDefaults is setting radio buttons.
         If _suppressEvents Then
@@ -334,7 +334,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub RestoreSettings(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RestoreSettings(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NinthSelectorBox.SelectedIndexChanged
 
         ' saved settings of the report
         Dim savedSettings As String = Database.ReadSetting(NinthSelectorBox.Text, String.Empty)
@@ -414,7 +414,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnSettingsChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnSettingsChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShow.Click, MainCheckBox.CheckedChanged, EighthSelectorBox.SelectedIndexChanged, SeventhSelectorBox.SelectedIndexChanged, SixthSelectorBox.SelectedIndexChanged, chkPercent.CheckedChanged, chkPara.CheckedChanged
         If _suppressEvents Then
             Exit Sub
         End If
@@ -511,7 +511,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnRefreshRequested(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnRefreshRequested(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles adjustOption.CheckedChanged
         If _suppressEvents Then
             Exit Sub
         End If
@@ -522,7 +522,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnDateModeChecked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnDateModeChecked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles intraOption.CheckedChanged
 
         If intraOption.Checked Then
             If FourthRadioButton.Checked Then
@@ -536,7 +536,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnPeriodChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnPeriodChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles scripOption.CheckedChanged, SecondRadioButton.CheckedChanged, ThirdRadioButton.CheckedChanged
         If _suppressEvents Then
             Exit Sub
         End If
@@ -557,7 +557,7 @@ Partial Public Class frmMain
         ApplyColorScheme()
     End Sub
 
-    Private Sub InitializeDefaults(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub InitializeDefaults(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles eodOption.CheckedChanged
 
         If _suppressEvents Then
             Exit Sub
@@ -596,7 +596,7 @@ Partial Public Class frmMain
         ApplyColorScheme()
     End Sub
 
-    Private Sub OnViewModeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnViewModeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstRadioButton.CheckedChanged, FourthRadioButton.CheckedChanged, optPV.CheckedChanged
         If _suppressEvents Then
             Exit Sub
         End If
@@ -612,7 +612,7 @@ Partial Public Class frmMain
         ApplyColorScheme()
     End Sub
 
-    Private Sub OnDailyChecked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnDailyChecked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSector.SelectedIndexChanged
         If _suppressEvents Then
             Exit Sub
         End If
@@ -627,7 +627,7 @@ Partial Public Class frmMain
 
 #Region " Chart Interaction and Zooming "
 
-    Private Sub OnScrollBarScroll(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnScrollBarScroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hScroll.ValueChanged
 
         ' Scroll the viewport if the view range is changed by the scroll bar
         If _isDrawing And (Not chrtFin.IsInViewPortChangedEvent) Then
@@ -650,7 +650,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnPlotAreaMouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OnPlotAreaMouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chrtFin.MouseMovePlotArea
 
         ' Points below _mainChartHeight belong to the lower panel, which the last argument flags.
         If e.Y > _mainChartHeight Then
@@ -664,7 +664,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub OnViewPortChanged(ByVal sender As System.Object, ByVal e As ChartDirector.WinViewPortEventArgs)
+    Private Sub OnViewPortChanged(ByVal sender As System.Object, ByVal e As ChartDirector.WinViewPortEventArgs) Handles chrtFin.ViewPortChanged
 
 
         ' update scroll bar when there is a view port update

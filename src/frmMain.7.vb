@@ -567,7 +567,7 @@ nextline:
 
     End Sub
 
-    Private Sub OnPrintClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnPrintClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         Dim mprintdocument As DataGridPrinter
 
         ' In grid mode the grid is sent to print preview, otherwise the chart is saved as a PNG.
@@ -598,7 +598,7 @@ nextline:
         End If
     End Sub
 
-    Private Sub OnResetClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnResetClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ThirdButton.Click, btnClear.Click
 
         ' Events are suppressed only while the text and row filter are cleared. They are
         ' re-enabled before the selector resets, so those changes raise their handlers.
@@ -629,11 +629,11 @@ nextline:
         SecondButton.PerformClick()
     End Sub
 
-    Private Sub OnCloseClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnCloseClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Me.Close()
     End Sub
 
-    Private Sub HidePanelUnlessChecked(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HidePanelUnlessChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles openCheck.Click
         If openCheck.Checked = True Then
 
         Else

@@ -5,7 +5,7 @@ Imports Microsoft.VisualBasic.PowerPacks
 Partial Public Class frmMain
     Inherits Form
 
-    Private Sub OnPanelButtonClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnPanelButtonClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles fundButton.Click, RefreshButton2.Click, searchButton.Click, newsButton.Click, HoverButton.Click
         fundPanel.Visible = False
         findPanel.Visible = False
         newsPanel.Visible = False
@@ -50,7 +50,7 @@ Partial Public Class frmMain
         panCCrit.BringToFront()
     End Sub
 
-    Private Sub OnLinkLabelClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub OnLinkLabelClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles FirstLinkLabel.LinkClicked, SecondLinkLabel.LinkClicked, ThirdLinkLabel.LinkClicked, lnkQuart.LinkClicked, lnkRight.LinkClicked, recordLink.LinkClicked, agmLink.LinkClicked
         If sender Is ThirdLinkLabel Then
             LoadDataTable("2", "20")
         ElseIf sender Is SecondLinkLabel Then
@@ -101,7 +101,7 @@ Partial Public Class frmMain
         newsGrid.Tag = ReportName
     End Sub
 
-    Private Sub OnChartMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OnChartMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ShapeHolder.MouseDown
         favPanel.Visible = False
         If e.Button = Windows.Forms.MouseButtons.Right Then
             If (optPV.Checked) Then Exit Sub
@@ -188,13 +188,13 @@ Partial Public Class frmMain
                 If cmbDraw.SelectedIndex = 1 Then
                     _currentFilter = "TrendLine"
                 ElseIf cmbDraw.SelectedIndex = 2 Then
-                    _currentFilter = "Circle"
+                    _currentFilter = "ls"
                 ElseIf cmbDraw.SelectedIndex = 3 Then
                     _currentFilter = StringTable.GetString(-339703712)
                 ElseIf cmbDraw.SelectedIndex = 4 Then
-                    _currentFilter = "Arrows"
+                    _currentFilter = "lhn"
                 ElseIf cmbDraw.SelectedIndex = 5 Then
-                    _currentFilter = "FiboRetrace"
+                    _currentFilter = "lvrs"
                 End If
                 ' FiboRetrace places its set of level lines at the press point. Every other tool
                 ' starts a single line, which the mouse-move handler stretches.
@@ -209,7 +209,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub OnChartMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OnChartMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ShapeHolder.MouseMove
         _cursorValueText = PixelToValueText(e.Y)
         If e.Button = Windows.Forms.MouseButtons.Left Then
             If (cmbDraw.SelectedIndex = 0) Then
@@ -266,7 +266,7 @@ Partial Public Class frmMain
         End Try
     End Function
 
-    Private Sub OnChartMouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OnChartMouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ShapeHolder.MouseUp
         _crossLineV.Visible = False
         _crosshairVertical.Visible = False
         If cmbDraw.SelectedIndex > 0 Then
@@ -318,7 +318,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub OnSortClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSortClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tgPriceMenuItem.Click, tlPriceMenuItem.Click, tgVolMenuItem.Click, tlVolMenuItem.Click
         Me.Cursor = Windows.Forms.Cursors.WaitCursor
         If sender Is tgPriceMenuItem Then
             MainResultsGrid.Sort(MainResultsGrid.Columns("ROI"), System.ComponentModel.ListSortDirection.Descending)
@@ -378,7 +378,7 @@ Partial Public Class frmMain
         printGrid.AutoResizeColumns(Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells)
     End Sub
 
-    Private Sub OnPickFieldClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnPickFieldClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBrw1.Click, btnBrw2.Click, btnBrw3.Click, btnBrw4.Click, btnBrw5.Click
         ' The field picker writes its choice to CommandText, so it is cleared first and still
         ' being empty afterwards means nothing was picked.
         Database.CommandText = String.Empty
@@ -399,7 +399,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub OnSubmitClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSubmitClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNoteSv.Click
         ' The string-table value is removed from the note before it is saved.
         txtNote.Text = txtNote.Text.Replace(StringTable.GetString(-339734307), String.Empty)
         Try

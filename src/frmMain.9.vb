@@ -118,7 +118,7 @@ Partial Public Class frmMain
     ''' The sender arrives as e and is matched by reference against each button. Toggle buttons
     ''' flip their CheckBox; the others select a fixed radio button or cmbDraw index.
     ''' </summary>
-    Private Sub HandleItemClick(ByVal e As Object, ByVal m As System.EventArgs)
+    Private Sub HandleItemClick(ByVal e As Object, ByVal m As System.EventArgs) Handles c2Button.Click, c3Button.Click, c6Button.Click, c7Button.Click, btnC9.Click, btnC10.Click, ExitButton.Click, c0Button.Click, c13Button.Click, c16Button.Click, c17Button.Click, c18Button.Click, btnC11.Click, c12Button.Click, c19Button.Click, btnC21.Click, c23Button.Click, c24Button.Click, c25Button.Click, c26Button.Click, c27Button.Click, c28Button.Click
         If e Is c2Button Then
             SecondRadioButton.Checked = True
         ElseIf e Is c3Button Then
@@ -216,7 +216,7 @@ Partial Public Class frmMain
         ApplyColorScheme()
     End Sub
 
-    Private Sub HandleMouseUsageClick(ByVal e As Object, ByVal m As System.EventArgs)
+    Private Sub HandleMouseUsageClick(ByVal e As Object, ByVal m As System.EventArgs) Handles c29Button.Click, optionButton.Click, CloseButton.Click, ConfirmButton.Click
         If e Is c29Button Then
             chrtFin.MouseUsage = ChartDirector.WinChartMouseUsage.ZoomIn
             c29Button.BackColor = Color.LightSalmon
@@ -238,7 +238,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub PrintReport(ByVal e As Object, ByVal m As System.EventArgs)
+    Private Sub PrintReport(ByVal e As Object, ByVal m As System.EventArgs) Handles printMenuItem.Click
         Dim printer As New DataGridPrinter(printGrid)
         With printer
             .SetTitleColor(Color.Red)
@@ -287,7 +287,7 @@ Partial Public Class frmMain
         ApplyColumnOrder()
     End Sub
 
-    Private Sub HandleViewClick(ByVal e As Object, ByVal m As System.EventArgs)
+    Private Sub HandleViewClick(ByVal e As Object, ByVal m As System.EventArgs) Handles fontMenuItem.Click, fontDefaultMenuItem.Click, smallMenuItem.Click, normalMenuItem.Click, chartMenuItem.Click, gridMenuItem.Click, colSeqMenuItem.Click
         If e Is fontMenuItem Then
             fontDialog.ShowDialog()
             ' The same font goes to cells and headers, so header height and row height stay in
@@ -423,11 +423,11 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub RefreshColors(ByVal e As Object, ByVal m As System.EventArgs)
+    Private Sub RefreshColors(ByVal e As Object, ByVal m As System.EventArgs) Handles cmbDraw.SelectedIndexChanged
         ApplyColorScheme()
     End Sub
 
-    Private Sub ActivateMdiChild(ByVal e As Object, ByVal m As System.EventArgs)
+    Private Sub ActivateMdiChild(ByVal e As Object, ByVal m As System.EventArgs) Handles a1Button.Click
         ' Every child with a matching Name is brought forward; if none matches, nothing
         ' happens.
         For Each child As Form In My.Forms.frmMDI.MdiChildren

@@ -231,6 +231,15 @@ Partial Public Class frmMain
         Me.paidUpColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.epsColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.yEpsColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.lclNameColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.lclDateColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.lclLtpColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.lclHighColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.lclLowColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.lclVolColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.lclTradeColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.lclCVolColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.lclCTradeColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.contextMenu = New System.Windows.Forms.ContextMenuStrip(Me._components)
         Me.GroupMenu = New System.Windows.Forms.ContextMenuStrip(Me._components)
         Me.normalMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -781,6 +790,7 @@ Partial Public Class frmMain
         Me.SecondaryGrid.Location = New System.Drawing.Point(202, 0)
         Me.SecondaryGrid.Name = "SecondaryGrid"
         Me.SecondaryGrid.Size = New System.Drawing.Size(790, 350)
+        Me.SecondaryGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.lclNameColumn, Me.lclDateColumn, Me.lclLtpColumn, Me.lclHighColumn, Me.lclLowColumn, Me.lclVolColumn, Me.lclTradeColumn, Me.lclCVolColumn, Me.lclCTradeColumn})
         Me.SecondaryGrid.AllowUserToAddRows = False
         Me.SecondaryGrid.Visible = False
         Me.FirstTabPage.Controls.Add(Me.SecondaryGrid)
@@ -1603,6 +1613,33 @@ Partial Public Class frmMain
         Me.epsColumn.HeaderText = "37"
         Me.yEpsColumn.Name = "yEpsColumn"
         Me.yEpsColumn.HeaderText = "38"
+        Me.lclNameColumn.DataPropertyName = "pairString"
+        Me.lclNameColumn.HeaderText = "pairString"
+        Me.lclNameColumn.Name = "pairString"
+        Me.lclDateColumn.DataPropertyName = "eventDate"
+        Me.lclDateColumn.HeaderText = "eventDate"
+        Me.lclDateColumn.Name = "eventDate"
+        Me.lclLtpColumn.DataPropertyName = "profit"
+        Me.lclLtpColumn.HeaderText = "profit"
+        Me.lclLtpColumn.Name = "profit"
+        Me.lclHighColumn.DataPropertyName = "type"
+        Me.lclHighColumn.HeaderText = "type"
+        Me.lclHighColumn.Name = "type"
+        Me.lclLowColumn.DataPropertyName = "TotalCount"
+        Me.lclLowColumn.HeaderText = "TotalCount"
+        Me.lclLowColumn.Name = "TotalCount"
+        Me.lclVolColumn.DataPropertyName = "openVal"
+        Me.lclVolColumn.HeaderText = "openVal"
+        Me.lclVolColumn.Name = "openVal"
+        Me.lclTradeColumn.DataPropertyName = "Highvalue"
+        Me.lclTradeColumn.HeaderText = "Highvalue"
+        Me.lclTradeColumn.Name = "Highvalue"
+        Me.lclCVolColumn.DataPropertyName = "LowValue"
+        Me.lclCVolColumn.HeaderText = "LowValue"
+        Me.lclCVolColumn.Name = "LowValue"
+        Me.lclCTradeColumn.DataPropertyName = "closeDate"
+        Me.lclCTradeColumn.HeaderText = "closeDate"
+        Me.lclCTradeColumn.Name = "closeDate"
         '
         'contextMenu
         '
@@ -1647,6 +1684,13 @@ Partial Public Class frmMain
         Me.clickSortMenuItem.Text = "Click a column header to sort"
         Me.contextMenu.Name = "contextMenu"
         Me.GroupMenu.Name = "GroupMenu"
+        ' The options start as OnFormLoad sets them; their handlers wait, as they do there.
+        _suppressEvents = True
+        Me.eodOption.Checked = True
+        Me.scripOption.Checked = True
+        Me.FirstRadioButton.Checked = True
+        Me.adjustOption.Checked = True
+        _suppressEvents = False
         Me.irefTimer.Interval = 2000
         Me.tipTimer.Interval = 1000
         '

@@ -1,7 +1,7 @@
 ' A stand-in for the Jet/OleDb provider (System.Data.OleDb), which Mono does not implement: the
 ' classes the program uses, under the same names, handing on to SQLite through Mono.Data.Sqlite.
 ' SQLite does the real work; only the Jet and T-SQL syntax that the program's SQL uses is rewritten
-' (#date# literals, TOP n, & concatenation) or added as SQLite functions (Mid, Month, Year, Day,
+' (#date# literals, TOP n, & concatenation, DELETE * FROM) or added as SQLite functions (Mid, Month, Year, Day,
 ' Asc, DateAdd, DateDiff, DatePart, GetDate).
 ' Dates are stored as text the way Mono.Data.Sqlite writes a DateTime: "yyyy-MM-dd HH:mm:ss",
 ' followed by the fraction of a second only when there is one.
@@ -629,9 +629,11 @@ Namespace Global.System.Data.OleDb
 
         ''' <summary>
         ''' Outside quotes and [names]: #date# becomes 'yyyy-MM-dd HH:mm:ss', &amp; becomes ||, a
-        ''' bare interval (DateAdd(d, ...)) is quoted, and a leading SELECT TOP n becomes LIMIT n.
+        ''' bare interval (DateAdd(d, ...)) is quoted, a leading SELECT TOP n becomes LIMIT n, and
+        ''' Jet's DELETE * FROM becomes DELETE FROM.
         ''' </summary>
         Public Shared Function Rewrite(ByVal sql As String) As String
+            sql = Regex.Replace(sql, "^\s*DELETE\s+\*\s+FROM\s", "DELETE FROM ", RegexOptions.IgnoreCase)
             Dim limit As String = String.Empty
             Dim top As Match = Regex.Match(sql, "^\s*SELECT\s+(DISTINCT\s+)?TOP\s+(\d+)\s", RegexOptions.IgnoreCase)
             If top.Success Then

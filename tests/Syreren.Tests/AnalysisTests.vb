@@ -1,0 +1,231 @@
+Imports System.IO
+
+''' <summary>
+''' The analysis window (frmMain) as frmMDI opens it, with its groups, grids, panels, dialogs and
+''' caption buttons, and the dialogs and panel it uses (frmDisplayCol, frmIndList, ChartDashboard).
+''' </summary>
+Public Class AnalysisTests
+
+    ' frmMain's Load stops at its first hidden string (the list queries, the grid font size, the
+    ' rate lookup: all empty) and Mono closes a window whose Load fails, so the jobs are driven on
+    ' the window with its Load event held back, opened as frmMDI.FrmShow opens it. Its Shown
+    ' stops at the chart query, hidden as well.
+    Public Class AnalysisWithoutLoad
+        Inherits frmMain
+        Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+        End Sub
+    End Class
+
+    Private Shared Function OpenAnalysis() As frmMain
+        Syreren.My.MyProject.Forms.frmMDI.Show()
+        Dim f As New AnalysisWithoutLoad()
+        f.MdiParent = Syreren.My.MyProject.Forms.frmMDI
+        Dim e = Record(Sub() f.Show())
+        Assert.Equal("Empty SQL statement", e.Message)
+        Application.DoEvents()
+        Return f
+    End Function
+
+    Private Shared Sub NewGroup(ByVal f As frmMain, ByVal name As String)
+        f.favButton.PerformClick()
+        WithDialog(Of Form)(Sub(d)
+                                If d.GetType().Name.Contains("MessageBox") OrElse TypeOf d Is frmMain OrElse TypeOf d Is frmMDI Then Exit Sub
+                                d.Controls.OfType(Of TextBox)().First().Text = name
+                                d.AcceptButton.PerformClick()
+                            End Sub, Sub() f.newButton.PerformClick())
+    End Sub
+
+    Private Shared Function Record(ByVal action As Action) As Exception
+        Try
+            action()
+        Catch ex As Exception
+            Return ex
+        End Try
+        Return Nothing
+    End Function
+
+    ' Runs the action while a timer hands each dialog of the type shown to step, once.
+    Private Shared Sub WithDialog(Of T As Form)(ByVal stepOnIt As Action(Of T), ByVal action As Action)
+        Dim timer As New Timer() With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each d In Application.OpenForms.OfType(Of T)().ToList()
+                                       If d.Visible Then timer.Stop() : stepOnIt(d)
+                                   Next
+                               End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Stop()
+        End Try
+    End Sub
+
+    Private Shared Function Groups() As String
+        Dim rows As New List(Of String)
+        Using r = Database.dy("SELECT [Group], GroupSet FROM tblGroups ORDER BY [Group]")
+            While r.Read()
+                rows.Add(r(0) & "=" & r(1))
+            End While
+        End Using
+        Return String.Join(";", rows)
+    End Function
+
+    Private Shared Sub CloseAll()
+        For Each f In Application.OpenForms.OfType(Of frmMain)().ToList()
+            f.Close()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub NewGroupIsStoredUnderACleanName()
+        Fresh("tblGroups", "INSERT INTO tblGroups ([Group], GroupSet) VALUES ('Banks', 'XYZ|ABC')")
+        Dim f = OpenAnalysis()
+        Assert.True(f.IsMdiChild)
+        NewGroup(f, "Tech's")
+        NewGroup(f, "T")
+        Assert.Equal("Banks=XYZ|ABC;Techs=", Groups())
+        Dim seen = Answering(DialogResult.OK, Sub() NewGroup(f, ""))
+        Assert.Contains(" is not a Name.", seen.Single())
+        Assert.Equal("Banks=XYZ|ABC;Techs=", Groups())
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub GroupsMergeIntoOneAndExport()
+        Fresh("tblGroups", "INSERT INTO tblGroups ([Group], GroupSet) VALUES ('Banks', 'ABC|XYZ')",
+              "INSERT INTO tblGroups ([Group], GroupSet) VALUES ('Techs', 'DEF')")
+        Dim f = OpenAnalysis()
+        f.favButton.PerformClick()
+        f.syncButton.PerformClick()
+        Assert.Equal("=ABC|XYZ|DEF", Groups())
+        Dim seen = Answering(DialogResult.OK, Sub() f.portButton.PerformClick())
+        Assert.Equal("[GroupSet]ABC|XYZ|DEF;[End]", File.ReadAllText(Database.DataFolder & Database.ExportName & ".txt"))
+        Assert.Single(seen)
+        Assert.True(f.portButton.Enabled)
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub OpenTradeGridListsOpenRowsOfThePeriod()
+        Dim d1 = Format(Today.AddDays(-5), "yyyy-MM-dd 00:00:00"), d2 = Format(Today.AddDays(-3), "yyyy-MM-dd 00:00:00")
+        Fresh("Analysis",
+              "INSERT INTO Analysis (pairString, type, eventDate, profit, openVal, TotalCount) VALUES ('ABC', 'OPEN', '" & d2 & "', 5, 10, 1)",
+              "INSERT INTO Analysis (pairString, type, eventDate, profit, openVal, TotalCount) VALUES ('XYZ', 'OPEN', '" & d1 & "', 7, 12, 1)",
+              "INSERT INTO Analysis (pairString, type, eventDate, profit, openVal, TotalCount) VALUES ('XYZ', 'CLOSE', '" & d1 & "', 9, 12, 1)",
+              "INSERT INTO Analysis (pairString, type, eventDate, profit, openVal, TotalCount) VALUES ('OLD', 'OPEN', '2000-01-01 00:00:00', 1, 1, 1)")
+        Dim f = OpenAnalysis()
+        ' The period (one month) is taken when the list reloads; the list's own query is hidden.
+        Dim seen = Answering(DialogResult.OK, Sub() f.FifthSelectorBox.SelectedIndex = 0)
+        Assert.Single(seen)
+        f.c6Button.PerformClick()
+        Assert.Empty(f.SecondaryGrid.Rows)
+        f.c3Button.PerformClick()
+        Assert.True(f.SecondaryGrid.Visible)
+        Assert.False(f.chrtFin.Visible)
+        Assert.Equal("Weighted SL", f.SecondaryGrid.Columns("profit").HeaderText)
+        Assert.Equal({"XYZ", "ABC"}, f.SecondaryGrid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("pairString").Value)).ToArray())
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub LotSizeIsCutToTheMultipleOfThePair()
+        Fresh("Config", "INSERT INTO Config (pair, periodNum) VALUES ('', 5)")
+        Dim f = OpenAnalysis()
+        f.ThirdInputBox.Text = "1000"
+        f.SecondInputBox.Text = "30"
+        Assert.Equal("30 lot(s)" & vbNewLine & vbCrLf & "Risk: 900 USD" & vbCrLf & "Leverage: 0 USD" & vbCrLf & "Balance: 100 USD", f.FirstInputBox.Text)
+        f.SecondInputBox.Text = "0"
+        Assert.Equal("", f.FirstInputBox.Text)
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub ColumnOrderComesFromTheColumnsDialog()
+        Dim f = OpenAnalysis()
+        Assert.Empty(f.printGrid.Columns)
+        WithDialog(Of frmDisplayCol)(Sub(d)
+                                         Answering(DialogResult.OK, Sub() d.btnDefault.PerformClick())
+                                         d.Lst.SelectedIndex = 6
+                                         d.btnUp.PerformClick()
+                                         d.Lst.SetItemChecked(8, False)
+                                         Answering(DialogResult.OK, Sub() d.btnSave.PerformClick())
+                                         d.Close()
+                                     End Sub, Sub() f.colSeqMenuItem.PerformClick())
+        Assert.StartsWith("0,1,2,3,4,6,5,7,-8,9,", Database.ReadSetting("ShowColumns", ""))
+        ' The grid's columns are reordered through DisplayIndex, which Mono keeps without moving
+        ' them, and hidden by a hidden marker; the print grid's columns are rebuilt in that order.
+        Assert.Equal(39, f.printGrid.Columns.Count)
+        Answering(DialogResult.OK, Sub() Call New frmDisplayCol().btnDefault.PerformClick())
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub GridFontsFollowTheFontMenu()
+        Dim f = OpenAnalysis()
+        f.smallMenuItem.PerformClick()
+        Assert.Equal(7.0F, f.MainResultsGrid.DefaultCellStyle.Font.Size)
+        Assert.Equal(7.0F, f.MainResultsGrid.ColumnHeadersDefaultCellStyle.Font.Size)
+        f.fontDefaultMenuItem.PerformClick()
+        Assert.Equal(8.0F, f.MainResultsGrid.DefaultCellStyle.Font.Size)
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub IndicatorPickerFillsTheIndicatorBox()
+        Dim f = OpenAnalysis()
+        WithDialog(Of frmIndList)(Sub(d)
+                                      d.IndList.SelectedIndex = 4
+                                      d.SelectButton.PerformClick()
+                                  End Sub, Sub() f.btnBrw3.PerformClick())
+        Assert.Equal("<PAR></PAR>", f.txtInd3.Text)
+        WithDialog(Of frmIndList)(Sub(d) d.ExitButton.PerformClick(), Sub() f.btnBrw3.PerformClick())
+        Assert.Equal("<PAR></PAR>", f.txtInd3.Text)
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub ClosingSavesTheCaptionButtonsCaptions()
+        Dim f = OpenAnalysis()
+        Database.ButtonCaptions(1) = "Second"
+        f.Close()
+        Assert.Equal(";Second;;;;", Database.ReadSetting("Captions", ""))
+        Database.ButtonCaptions(1) = Nothing
+    End Sub
+
+    <Fact>
+    Public Sub SetupsListTheBestFirstAndFilter()
+        Fresh("Setups", "INSERT INTO Setups (Instrument, TimeFrame, SetupID, ScrollIndex, [%]) VALUES ('ABC', '', 'Symbol one', 1, 10)",
+              "INSERT INTO Setups (Instrument, TimeFrame, SetupID, ScrollIndex, [%]) VALUES ('XYZ', '', 'ROI two', 2, 30)",
+              "INSERT INTO Setups (Instrument, TimeFrame, SetupID, ScrollIndex, [%]) VALUES ('DEF', 'D1', 'Symbol three', 3, 50)")
+        Dim f = OpenAnalysis()
+        CallLink(f.FirstLinkLabel)
+        Assert.Equal({"XYZ |  ROI two", "ABC |  Symbol one"}, f.newsGrid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("SetupID").Value)).ToArray())
+        CallLink(f.lnkQuart)
+        Assert.Equal({"ABC |  Symbol one"}, f.newsGrid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("SetupID").Value)).ToArray())
+        CloseAll()
+    End Sub
+
+    Private Shared Sub CallLink(ByVal link As LinkLabel)
+        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+    End Sub
+
+    <Fact>
+    Public Sub EpsHistoryChartsTheScripsContracts()
+        Fresh("ForCharts")
+        For i = 0 To 9
+            Database.crl("INSERT INTO ForCharts (ID, StockCode, Contract, EPS, Share, [Bidāyat al-fitra al-māliyya]) VALUES (" & i & ", 'ABC', '" & If(i < 5, "2025-03-31", "2026-03-31") & " 00:00:00', " & i & ", " & 10 * i & ", 'FY')")
+        Next
+        Dim host As New Form()
+        Dim p As New ChartDashboard()
+        host.Controls.Add(p)
+        host.Show()
+        p.LoadCharts("ABC")
+        Assert.Equal("ABC", p.CustomerLabel.Text)
+        Assert.Equal(2, p.ShareGrid.Rows.Count)
+        Assert.Equal(5D, CDec(p.ShareGrid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CDate(r.Cells("ShareDateColumn").Value).Year = 2026).Cells("ShareColumnD").Value))
+        Assert.Equal(10, p.LpeGrid.Rows.Count)
+        Assert.Equal(2026, CDate(p.LpeGrid.Rows(0).Cells("LpeDateColumn").Value).Year)
+        host.Close()
+    End Sub
+
+End Class
