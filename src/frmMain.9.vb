@@ -423,7 +423,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub RefreshColors(ByVal e As Object, ByVal m As System.EventArgs) Handles cmbDraw.SelectedIndexChanged
+    Private Sub RefreshColors(ByVal e As Object, ByVal m As System.EventArgs) Handles Me.Activated
         ApplyColorScheme()
     End Sub
 

@@ -160,6 +160,24 @@ Public Class AnalysisTests
     End Sub
 
     <Fact>
+    Public Sub ZoomButtonsSetTheChartsMouseUntilAnOptionIsPicked()
+        Dim f = OpenAnalysis()
+        f.cmbDraw.SelectedIndex = 2
+        f.c29Button.PerformClick()
+        Assert.Equal(ChartDirector.WinChartMouseUsage.ZoomIn, f.chrtFin.MouseUsage)
+        Assert.Equal(0, f.cmbDraw.SelectedIndex)
+        Assert.Equal(Color.LightSalmon, f.c29Button.BackColor)
+        f.optionButton.PerformClick()
+        Assert.Equal(ChartDirector.WinChartMouseUsage.ZoomOut, f.chrtFin.MouseUsage)
+        Assert.Equal(Color.Honeydew, f.c29Button.BackColor)
+        f.c24Button.PerformClick()
+        Assert.Equal(ChartDirector.WinChartMouseUsage.Default, f.chrtFin.MouseUsage)
+        Assert.Equal(3, f.cmbDraw.SelectedIndex)
+        Assert.Equal(Color.LightSteelBlue, f.c24Button.BackColor)
+        CloseAll()
+    End Sub
+
+    <Fact>
     Public Sub GridFontsFollowTheFontMenu()
         Dim f = OpenAnalysis()
         f.smallMenuItem.PerformClick()
