@@ -48,7 +48,12 @@ Public Module Database
         Return "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & AppPath & fileName
     End Function
 
+    ''' <summary>
+    ''' Opens the shared connection where it is closed; one disposed at a logout or restart opens
+    ''' on D.pdat again.
+    ''' </summary>
     Private Sub OpenShared()
+        If Connection.ConnectionString = String.Empty Then Connection.ConnectionString = JetConnection("D.pdat")
         If Connection.State <> ConnectionState.Open Then Connection.Open()
     End Sub
 
@@ -236,7 +241,7 @@ Public Module Database
                     If conn.State = ConnectionState.Open Then conn.Close()
                 Next
             Case 2
-                If Connection.State <> ConnectionState.Open AndAlso Connection.ConnectionString <> String.Empty Then Connection.Open()
+                OpenShared()
         End Select
     End Sub
 
@@ -481,5 +486,156 @@ Public Module Database
             ChartEngine.RefreshAll()
         End If
     End Sub
+
+    ' ---- Analysis window (frmMain) ----
+
+    ''' <summary>
+    ''' The captions of the analysis windows' caption buttons, saved as "Captions" when one closes.
+    ''' </summary>
+    Public ButtonCaptions(5) As String
+
+    ''' <summary>
+    ''' The row last selected in each analysis window, reselected when its list reloads.
+    ''' </summary>
+    Public SelectedKeys(5) As String
+
+    ''' <summary>
+    ''' A refresh waits for the analysis window of that slot.
+    ''' </summary>
+    Public DoAnalize, DoAnalize1, DoAnalize2, DoAnalize3, DoAnalize4 As Boolean
+
+    ''' <summary>
+    ''' The name under which exports go to the vendor's server.
+    ''' </summary>
+    Public ExportName As String = "Syreren"
+
+    ''' <summary>
+    ''' Separators and captions of the favourite groups: c2 joins a group's scrips, c5 joins them
+    ''' in a filter's quoted list, c1 joins saved lists; c3 and c4 head the remove and apply
+    ''' buttons; c6 is kept out of group names.
+    ''' </summary>
+    Public c1 As String = ";"
+    Public c2 As String = "|"
+    Public c3 As String = "Remove"
+    Public c4 As String = "Apply"
+    Public c5 As String = "','"
+    Public c6 As String = ","
+
+    ''' <summary>
+    ''' Loads the settings kept for every window at the start: the six caption buttons' captions
+    ''' that the analysis windows save as "Captions".
+    ''' </summary>
+    Public Sub LoadSettings()
+        Dim captions() As String = ReadSetting("Captions", String.Empty).Split({c1}, StringSplitOptions.None)
+        For i As Integer = 0 To Math.Min(5, captions.Length - 1)
+            ButtonCaptions(i) = captions(i)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The currency prices are shown in, the "Currency" setting.
+    ''' </summary>
+    Public Function nameCurrency(ByVal unused As Boolean) As String
+        Return ReadSetting("Currency", "USD")
+    End Function
+
+    ''' <summary>
+    ''' A date as the minute chart labels it.
+    ''' </summary>
+    Public Function formatMChart(ByVal d As Date) As String
+        Return Format(d, "dd-MMM HH:mm")
+    End Function
+
+    ''' <summary>
+    ''' Sends a file from the program's folder to the vendor's server, which imports it.
+    ''' </summary>
+    Public Sub ImportFile(ByVal fileName As String)
+        getdFromWebS(fileName, File.ReadAllText(AppPath & fileName))
+    End Sub
+
+    ' Registration and the data update (frmReg, frmUpdate).
+
+    ''' <summary>
+    ''' The registered user's name, and whether requests go through the system's proxy.
+    ''' </summary>
+    Public dUserName As String = String.Empty
+    Public dUseProxy As Boolean
+
+    ''' <summary>
+    ''' This copy's instance ID: made once and kept in the settings.
+    ''' </summary>
+    Public ReadOnly Property dInstanceID As String
+        Get
+            Dim id As String = ReadSetting("InstanceID", String.Empty)
+            If id = String.Empty Then
+                id = Guid.NewGuid().ToString("N").ToUpper()
+                SaveSetting("InstanceID", id)
+            End If
+            Return id
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The ID the registration goes under: the registered user's name.
+    ''' </summary>
+    Public Function GetRegIDx() As String
+        Return dUserName
+    End Function
+
+    ''' <summary>
+    ''' Sends a picture to the vendor's server under the given name, as Base64 text.
+    ''' </summary>
+    Public Sub ImgToBin(ByVal fileName As String, ByVal name As String)
+        getdFromWebS(name, Convert.ToBase64String(File.ReadAllBytes(fileName)))
+    End Sub
+
+    ' The censor (the feed server) and its answers: blocks start with ^ markers, and an answer that
+    ' holds SEP is the censor's letter instead of data.
+    Public vbQuote As String = "'"
+    Public SEP As String = "^E-"
+    Public dSEP As String = "', '"
+    Public SYSC As String = My.Application.Info.Title
+    Public host As String = String.Empty
+    Public market As String = String.Empty
+    Public BSE As String = "BSE"
+    Public VSE As String = "VSE"
+    Public PointUnit As String = String.Empty
+    Public updateFileV As String = String.Empty
+
+    ''' <summary>
+    ''' The two feed servers the update can use: the "Server" setting and its "MirrorServer".
+    ''' </summary>
+    Public ReadOnly Property budapest As String
+        Get
+            Return ReadSetting("Server", "http://127.0.0.1:8085").TrimEnd("/"c)
+        End Get
+    End Property
+
+    Public ReadOnly Property vienna As String
+        Get
+            Return ReadSetting("MirrorServer", budapest).TrimEnd("/"c)
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Asks the censor whether the named data may be updated: "1*1" when it may, else the reason.
+    ''' </summary>
+    Public Function getFileState(ByVal name As String) As String
+        Return getdFromWebS(host & "/FileState" & name)
+    End Function
+
+    ''' <summary>
+    ''' A value as the settings keep it: as text.
+    ''' </summary>
+    Public Function encodeValue(ByVal value As String) As String
+        Return value
+    End Function
+
+    ''' <summary>
+    ''' The day of the last data update, for the analysis window's caption.
+    ''' </summary>
+    Public Function getLastDate() As String
+        Return ReadSetting("lastupdate", String.Empty)
+    End Function
 
 End Module

@@ -83,3 +83,23 @@ CREATE TABLE ABData (SCRIPNAME TEXT, [Date] DATETIME, [Open] DOUBLE, High DOUBLE
 CREATE TABLE ABDataAdj (SCRIPNAME TEXT, [Date] DATETIME, [Open] DOUBLE, High DOUBLE, Low DOUBLE, [Close] DOUBLE, Volume DOUBLE, Id DOUBLE);
 CREATE TABLE ABSector (SCRIPNAME TEXT, [Date] DATETIME, [Open] DOUBLE, High DOUBLE, Low DOUBLE, [Close] DOUBLE, Volume DOUBLE, Id DOUBLE);
 CREATE TABLE [Intraday<ALL SCRIPT>2012] (Ticker TEXT, [Date Time] DATETIME, [Open] DOUBLE, [Close] DOUBLE, [Date] DATETIME, ID DOUBLE);
+-- Analysis window (frmMain): the trade list of each analysis window is the table named by its
+-- caption (Analysis, novA, dvA, omv, piva, zlJs); favourite groups (one row a group: saving a
+-- group again replaces its row), setups, position multiples, drawn lines, EPS history.
+CREATE TABLE Analysis (pairString TEXT, type TEXT, eventDate DATETIME, closeDate DATETIME, profit DOUBLE, openVal DOUBLE, TotalCount DOUBLE, Highvalue DOUBLE, LowValue DOUBLE, float TEXT, Symbol TEXT, ROI DOUBLE, [Per Change] DOUBLE);
+CREATE TABLE novA (pairString TEXT, type TEXT, eventDate DATETIME, closeDate DATETIME, profit DOUBLE, openVal DOUBLE, TotalCount DOUBLE, Highvalue DOUBLE, LowValue DOUBLE, float TEXT, Symbol TEXT, ROI DOUBLE, [Per Change] DOUBLE);
+CREATE TABLE dvA (pairString TEXT, type TEXT, eventDate DATETIME, closeDate DATETIME, profit DOUBLE, openVal DOUBLE, TotalCount DOUBLE, Highvalue DOUBLE, LowValue DOUBLE, float TEXT, Symbol TEXT, ROI DOUBLE, [Per Change] DOUBLE);
+CREATE TABLE omv (pairString TEXT, type TEXT, eventDate DATETIME, closeDate DATETIME, profit DOUBLE, openVal DOUBLE, TotalCount DOUBLE, Highvalue DOUBLE, LowValue DOUBLE, float TEXT, Symbol TEXT, ROI DOUBLE, [Per Change] DOUBLE);
+CREATE TABLE piva (pairString TEXT, type TEXT, eventDate DATETIME, closeDate DATETIME, profit DOUBLE, openVal DOUBLE, TotalCount DOUBLE, Highvalue DOUBLE, LowValue DOUBLE, float TEXT, Symbol TEXT, ROI DOUBLE, [Per Change] DOUBLE);
+CREATE TABLE zlJs (pairString TEXT, type TEXT, eventDate DATETIME, closeDate DATETIME, profit DOUBLE, openVal DOUBLE, TotalCount DOUBLE, Highvalue DOUBLE, LowValue DOUBLE, float TEXT, Symbol TEXT, ROI DOUBLE, [Per Change] DOUBLE);
+CREATE TABLE tblGroups ([Group] TEXT PRIMARY KEY ON CONFLICT REPLACE, GroupSet TEXT);
+CREATE TABLE Setups (Instrument TEXT, TimeFrame TEXT, SetupID TEXT, ScrollIndex DOUBLE, [%] DOUBLE);
+CREATE TABLE Config (pair TEXT, periodNum DOUBLE);
+CREATE TABLE trend_lines (name TEXT);
+CREATE TABLE ForCharts (ID INTEGER PRIMARY KEY, StockCode TEXT, Contract DATETIME, EPS DOUBLE, Share DOUBLE, [Bidāyat al-fitra al-māliyya] TEXT);
+
+-- Data update (frmUpdate): the censor's companies, prices, news texts and links
+CREATE TABLE companies (name TEXT, fullname TEXT, dhalt TEXT, dspread TEXT, v5 DOUBLE, v6 DOUBLE, v7 DOUBLE, v8 DOUBLE, v9 DOUBLE, v10 DOUBLE);
+CREATE TABLE prices (dname TEXT, p2 DOUBLE, p3 DOUBLE, p4 DOUBLE, p5 DOUBLE, p6 DOUBLE, p7 DOUBLE);
+CREATE TABLE tt (t1 TEXT, t2 TEXT, t3 TEXT);
+CREATE TABLE links (ldate TEXT, link TEXT);

@@ -64,4 +64,15 @@ Friend Module StreamCipher
         Return Convert.ToBase64String(header.Concat(cipher).ToArray())
     End Function
 
+    ''' <summary>
+    ''' Hidden strings of frmMain: the first commit has no key behind them.
+    ''' </summary>
+    Public Function Decrypt(ByVal text As String, ByVal key As String) As String
+        Return String.Empty
+    End Function
+
+    Public Function Decrypt(ByVal text As String, ByVal key As Integer) As String
+        Return String.Empty
+    End Function
+
 End Module

@@ -9,16 +9,16 @@ Public Class frmReg
         UserTextBox.Text = Database.GetRegIDx()
         IdLabel.Text = "Your Instance ID: " & Database.dInstanceID
 
-        MailTextBox.Text = Database.GetRegKey(StringTable.GetString(-339680122), String.Empty)
-        MobileTextBox.Text = Database.GetRegKey(StringTable.GetString(-339680110), String.Empty)
-        CityTextBox.Text = Database.GetRegKey(StringTable.GetString(-339680104), String.Empty)
-        CountryTextBox.Text = Database.GetRegKey(StringTable.GetString(-339680027), String.Empty)
+        MailTextBox.Text = Database.ReadSetting(StringTable.GetString(-339680122), String.Empty)
+        MobileTextBox.Text = Database.ReadSetting(StringTable.GetString(-339680110), String.Empty)
+        CityTextBox.Text = Database.ReadSetting(StringTable.GetString(-339680104), String.Empty)
+        CountryTextBox.Text = Database.ReadSetting(StringTable.GetString(-339680027), String.Empty)
         ProxyCheckBox.Checked = Database.dUseProxy
     End Sub
 
     Private Sub Form_Registration_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Database.dUseProxy = ProxyCheckBox.Checked
-        Database.SaveRegKey("UseProxy", ProxyCheckBox.Checked)
+        Database.SaveSetting("UseProxy", ProxyCheckBox.Checked)
     End Sub
 
     Private Sub Form_Registration_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MobileTextBox.KeyPress
@@ -81,7 +81,7 @@ Public Class frmReg
 
     Private Function RegisterUser() As String
         Dim sResponse, sResult As String
-        sResponse = Database.dSendQuery(StringTable.GetString(-339679335) & UserTextBox.Text & _
+        sResponse = Database.getdFromWebS(StringTable.GetString(-339679335) & UserTextBox.Text & _
             StringTable.GetString(-339679281) & MailTextBox.Text & _
             StringTable.GetString(-339679270) & MobileTextBox.Text & _
             StringTable.GetString(-339679450) & NewPasswordCheckBox.Checked.ToString() & _
@@ -93,7 +93,7 @@ Public Class frmReg
             StringTable.GetString(-339679376) & Database.FileNumber, String.Empty, True, String.Empty, True)
         sResult = String.Empty
         If sResponse <> String.Empty Then
-            sResult = Database.ExtractValue(sResponse, 0, StringTable.GetString(-339734448), StringTable.GetString(-339734448), String.Empty, False, False, False)
+            sResult = Database.getdBlock(sResponse, 0, StringTable.GetString(-339734448), StringTable.GetString(-339734448), String.Empty, False, False, False)
         End If
         If sResult = String.Empty Then
             sResult = StringTable.GetString(-339679421)
@@ -102,13 +102,13 @@ Public Class frmReg
     End Function
 
     Private Sub SaveUserInfo()
-        Database.ExecuteQuery(StringTable.GetString(-339679404))
-        Database.SetStatus(1)
-        Database.SaveRegKey(StringTable.GetString(-339680122), MailTextBox.Text)
-        Database.SaveRegKey(StringTable.GetString(-339680110), MobileTextBox.Text)
-        Database.SaveRegKey(StringTable.GetString(-339680104), CityTextBox.Text)
-        Database.SaveRegKey(StringTable.GetString(-339680027), CountryTextBox.Text)
-        Database.ExecuteQuery(StringTable.GetString(-339680009) & Today.AddDays(-365) & StringTable.GetString(-339680042) & UserTextBox.Text & StringTable.GetString(-339679812))
+        Database.crl(StringTable.GetString(-339679404))
+        Database.UpdLDR(1)
+        Database.SaveSetting(StringTable.GetString(-339680122), MailTextBox.Text)
+        Database.SaveSetting(StringTable.GetString(-339680110), MobileTextBox.Text)
+        Database.SaveSetting(StringTable.GetString(-339680104), CityTextBox.Text)
+        Database.SaveSetting(StringTable.GetString(-339680027), CountryTextBox.Text)
+        Database.crl(StringTable.GetString(-339680009) & Today.AddDays(-365) & StringTable.GetString(-339680042) & UserTextBox.Text & StringTable.GetString(-339679812))
         Database.dUserName = UserTextBox.Text
     End Sub
 
@@ -150,7 +150,7 @@ Public Class frmReg
         End If
         Try
             Database.ImgToBin(ImageTextBox.Text, strImgDesc)
-            Dim sResponse As String = Database.dSendQuery("AIBR:" & strImgDesc & "%x|%IDA=" & Database.dUserName, String.Empty, True, String.Empty, True)
+            Dim sResponse As String = Database.getdFromWebS("AIBR:" & strImgDesc & "%x|%IDA=" & Database.dUserName, String.Empty, True, String.Empty, True)
             If sResponse.IndexOf(StringTable.GetString(-339678587)) <> -1 Then Throw New Exception("Requested Content is missing on the Syreren server at this moment")
             If sResponse.IndexOf("OK") = -1 Then Throw New Exception("Couldn't get [" & Database.Separator & "] response from Syreren Online Service.")
             MsgBox("Your Logo File will be available to other user for their usage as well. Ensure that the logo is Your business logo.", MsgBoxStyle.Information)

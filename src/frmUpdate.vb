@@ -48,7 +48,7 @@ Public Class frmUpdate
     Public Sub UpdatePrice()
 
         Try
-            Dim cD As Date = getPropertyNode("db_settings.xml", "lastupdate", String.Empty)
+            Dim cD As Date = ReadSetting("lastupdate", String.Empty)
             Dim fD As String = Format(cD, "yyyyMMdd") 'fD will be the value for the filter
 
             Dim msg As String = getFileState("lastupdate")
@@ -104,21 +104,21 @@ Public Class frmUpdate
                 'write s
                 For RowIndex = 0 To s_s.Length - 1 Step 10
                     Dim q As String = "Insert into companies values( " + vbQuote + s_s(RowIndex) + vbQuote + ", " + vbQuote + s_s(RowIndex + 1) + vbQuote + ", " + CStr(Val(s_s(RowIndex + 2))) + ", " + CStr(Val(s_s(RowIndex + 3))) + ", " + CStr(Val(s_s(RowIndex + 4))) + ", " + CStr(Val(s_s(RowIndex + 5))) + ", " + CStr(Val(s_s(RowIndex + 6))) + ", " + CStr(Val(s_s(RowIndex + 7))) + ", " + CStr(Val(s_s(RowIndex + 8))) + ", " + CStr(Val(s_s(RowIndex + 9))) + " )"
-                    write2db(q)
+                    crl(q)
                     Dim q1 As String = StringLookup.om(-339669681) + s_s(RowIndex) + vbQuote + ", " + vbQuote + s_s(RowIndex + 1) + vbQuote + ", " + CStr(Val(s_s(RowIndex + 2))) + ", " + CStr(Val(s_s(RowIndex + 3))) + ", " + CStr(Val(s_s(RowIndex + 4))) + ", " + CStr(Val(s_s(RowIndex + 5))) + ", " + CStr(Val(s_s(RowIndex + 6))) + " )"
-                    write2db(q1)
+                    crl(q1)
                 Next
 
                 'write n 
                 For RowIndex = 0 To n_s.Length - 1 Step 4
                     Dim q = "insert into news values ( " + vbQuote + n_s(RowIndex) + vbQuote + ", " + vbQuote + n_s(RowIndex + 1) + vbQuote + ", " + CStr(Val(n_s(RowIndex + 2))) + ", " + CStr(Val(n_s(RowIndex + 3))) + " )"
-                    write2db(q)
+                    crl(q)
                 Next
 
                 Try
                     'write d
                     For RowIndex = 0 To d_s.Length - 1 Step 7
-                        write2db("insert into prices values( " + vbQuote + d_s(RowIndex) + vbQuote + ", " + CStr(Val(d_s(RowIndex + 1))) + ", " + CStr(Val(d_s(RowIndex + 2))) + ", " + CStr(Val(d_s(RowIndex + 3))) + ", " + CStr(Val(d_s(RowIndex + 4))) + ", " + CStr(Val(d_s(RowIndex + 5))) + ", " + CStr(Val(d_s(RowIndex + 6))) + " )")
+                        crl("insert into prices values( " + vbQuote + d_s(RowIndex) + vbQuote + ", " + CStr(Val(d_s(RowIndex + 1))) + ", " + CStr(Val(d_s(RowIndex + 2))) + ", " + CStr(Val(d_s(RowIndex + 3))) + ", " + CStr(Val(d_s(RowIndex + 4))) + ", " + CStr(Val(d_s(RowIndex + 5))) + ", " + CStr(Val(d_s(RowIndex + 6))) + " )")
                     Next
                 Catch ex As Exception
 
@@ -127,7 +127,7 @@ Public Class frmUpdate
                 Try
                     'write t
                     For RowIndex = 0 To t_s.Length - 1 Step 7
-                        write2db(StringLookup.om(-339668288) + t_s(RowIndex) + "', dspread='" + t_s(RowIndex + 1) + vbQuote + ", " + vbQuote + t_s(RowIndex + 2) + vbQuote + ", " + vbQuote + t_s(RowIndex + 3) + vbQuote + ", " + CStr(Val(t_s(RowIndex + 4))) + ", " + CStr(Val(t_s(RowIndex + 5))) + ", " + CStr(Val(t_s(RowIndex + 6))) + " )")
+                        crl(StringLookup.om(-339668288) + t_s(RowIndex) + "', dspread='" + t_s(RowIndex + 1) + vbQuote + ", " + vbQuote + t_s(RowIndex + 2) + vbQuote + ", " + vbQuote + t_s(RowIndex + 3) + vbQuote + ", " + CStr(Val(t_s(RowIndex + 4))) + ", " + CStr(Val(t_s(RowIndex + 5))) + ", " + CStr(Val(t_s(RowIndex + 6))) + " )")
                     Next
                 Catch ex As Exception
 
@@ -136,8 +136,8 @@ Public Class frmUpdate
                 'write p
                 For RowIndex = 0 To p_s.Length - 1 Step 52
                     Try
-                        write2db(StringLookup.om(-339668429) + p_s(RowIndex) + vbQuote + " )")
-                        write2db(StringLookup.om(-339668453) + p_s(RowIndex) + vbQuote + " )")
+                        crl(StringLookup.om(-339668429) + p_s(RowIndex) + vbQuote + " )")
+                        crl(StringLookup.om(-339668453) + p_s(RowIndex) + vbQuote + " )")
                     Catch ex As Exception
 
                     End Try
@@ -193,7 +193,7 @@ Public Class frmUpdate
                     StringLookup.om(-339725578) & Val(p_s(RowIndex + 48)) & StringLookup.om(-339725631) & Val(p_s(RowIndex + 49)) & _
                     StringLookup.om(-339725613) & Val(p_s(RowIndex + 50)) & _
                     StringLookup.om(-339737497) & p_s(RowIndex) & StringLookup.om(-339734307)
-                    write2db(CommandText)
+                    crl(CommandText)
 
                 Next
 
@@ -203,8 +203,8 @@ Public Class frmUpdate
                 frmMain.Text = getLastDate()
 
                 Try
-                    write2db(StringLookup.om(-339668731) + Format(Today, "yyyyMMdd") + StringLookup.om(-339667227))
-                    saveProperty(StringLookup.om(-339667416), encodeValue(Format(Today, "yyyyMMdd")))
+                    crl(StringLookup.om(-339668731) + Format(Today, "yyyyMMdd") + StringLookup.om(-339667227))
+                    SaveSetting(StringLookup.om(-339667416), encodeValue(Format(Today, "yyyyMMdd")))
                 Catch ex As Exception
                     MsgBox(ex.Message, MsgBoxStyle.Critical)
                 End Try
@@ -216,7 +216,7 @@ Public Class frmUpdate
         End Try
 
         If AbCheckBox.Checked = True Then
-            frmPB.ShowDialog()
+            frmTickTable.ShowDialog()
         End If
 
     End Sub
@@ -227,7 +227,7 @@ Public Class frmUpdate
         DetailLabel.Refresh()
 
         Try
-            Dim cD As Date = getPropertyNode("db_settings.xml", StringLookup.om(-339716082), String.Empty)
+            Dim cD As Date = ReadSetting(StringLookup.om(-339716082), String.Empty)
             Dim fD As String = Format(cD, "yyyyMMdd") 'fD will be the value for the filter
 
             Dim msg As String = getFileState(StringLookup.om(-339716082))
@@ -261,13 +261,13 @@ Public Class frmUpdate
 
                 'write new values to the DB.
                 For RowIndex = 0 To n_s.Length - 1 Step 3
-                    write2db("insert into tt values ( " + vbQuote + n_s(RowIndex) + vbQuote + ", " + vbQuote + n_s(RowIndex + 1) + vbQuote + ", " + vbQuote + n_s(RowIndex + 2) + vbQuote + " )")
+                    crl("insert into tt values ( " + vbQuote + n_s(RowIndex) + vbQuote + ", " + vbQuote + n_s(RowIndex + 1) + vbQuote + ", " + vbQuote + n_s(RowIndex + 2) + vbQuote + " )")
                 Next
 
                 For RowIndex = 0 To l_s.Length - 1
                     Try
                         If l_s(RowIndex) <> String.Empty Then
-                            write2db("insert into links values ( " + vbQuote + Format(Today, "yyyyMMdd") + vbQuote + ", " + vbQuote + l_s(RowIndex) + vbQuote + " )")
+                            crl("insert into links values ( " + vbQuote + Format(Today, "yyyyMMdd") + vbQuote + ", " + vbQuote + l_s(RowIndex) + vbQuote + " )")
                         End If
                     Catch ex As Exception
 
@@ -277,9 +277,9 @@ Public Class frmUpdate
                 MsgBox("Data successfully saved.", MsgBoxStyle.Information)
                 DetailLabel.Text = "Awaiting instructions ..."
 
-                Dim tCount As Integer = Val("" + getPropertyNode("db_settings.xml", "tCount", String.Empty))
-                frmMain.lblNew.Text = "Unused news (" + CStr(tCount) + " )"
-                frmMain.lblOld.Text = "Unused news (" + CStr(tCount) + " )"
+                Dim tCount As Integer = Val("" + ReadSetting("tCount", String.Empty))
+                frmMain.lnkNews.Text = "Unused news (" + CStr(tCount) + " )"
+                frmMain.lnkNews.Text = "Unused news (" + CStr(tCount) + " )"
 
                 If tCount > 0 Then
                     MsgBox("There are " + CStr(tCount) + " unused news.", MsgBoxStyle.Information)
@@ -301,10 +301,10 @@ Public Class frmUpdate
         DataSourceCombo.SelectedIndex = 0
         CriteriaCombo.SelectedIndex = 0
         DurationText.Text = 1
-        AbCheckBox.Checked = CBool(getPropertyNode("bprice", CStr(False)))
-        ProxyCheck.Checked = useProxy
+        AbCheckBox.Checked = CBool(ReadSetting("bprice", CStr(False)))
+        ProxyCheck.Checked = dUseProxy
 
-        Dim last_warned As String = getPropertyNode("last_warned", String.Empty)
+        Dim last_warned As String = ReadSetting("last_warned", String.Empty)
 
         If last_warned <> String.Empty Then
             Dim bD As Date = CDate(last_warned).AddDays(-3)
@@ -343,11 +343,11 @@ Public Class frmUpdate
                     Else
                         My.Computer.Network.DownloadFile(StringLookup.om(-339667824), db_dir + updateFileV, String.Empty, String.Empty, True, 5000, True)
 
-                        myConnection.Close()
-                        updateDBs(2)
-                        myConnection.Dispose()
+                        Connection.Close()
+                        UpdLDR(2)
+                        Connection.Dispose()
                         Process.Start(db_dir + updateFileV)
-                        updateDBs(1)
+                        UpdLDR(1)
                         End
 
 
@@ -363,12 +363,12 @@ Public Class frmUpdate
     End Sub
 
     Private Sub AbCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AbCheckBox.CheckedChanged
-        updatePropertyNode("bprice", AbCheckBox.Checked)
+        SaveSetting("bprice", AbCheckBox.Checked)
     End Sub
 
     Private Sub ProxyCheck_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProxyCheck.CheckedChanged
-        useProxy = ProxyCheck.Checked
-        updatePropertyNode("useproxy", ProxyCheck.Checked)
+        dUseProxy = ProxyCheck.Checked
+        SaveSetting("useproxy", ProxyCheck.Checked)
     End Sub
 
     Private Sub ShowStatus(ByVal msg As String)
@@ -378,16 +378,16 @@ Public Class frmUpdate
 
     Public Sub DownloadFinData()
         'refreshing fin performace data first
-        rFinPerData = getDReader("Select distinct dname from prices")
-        If rFinPerData.HasRows Then
-            While rFinPerData.Read
+        Reader = dy("Select distinct dname from prices")
+        If Reader.HasRows Then
+            While Reader.Read
                 Try
-                    write2db(StringLookup.om(-339668453) & rFinPerData.Item("dname") & vbQuote + " )")
+                    crl(StringLookup.om(-339668453) & Reader.Item("dname") & vbQuote + " )")
                 Catch ex As Exception
                 End Try
             End While
         End If
-        rFinPerData.Close()
+        Reader.Close()
 
         Try
             Dim l As String = getFileState("lastUpdate.txt")
@@ -406,15 +406,15 @@ Public Class frmUpdate
 
             For RowIndex = 0 To ud_s.Length - 1 Step 3
 
-                write2db("insert into companies values( " + vbQuote + ud_s(RowIndex + 1) + vbQuote + ", " + _
+                crl("insert into companies values( " + vbQuote + ud_s(RowIndex + 1) + vbQuote + ", " + _
                 vbQuote + ud_s(RowIndex + 2) + StringLookup.om(-339721289) + ud_s(RowIndex) + StringLookup.om(-339734307))
 
             Next
 
             ShowStatus("Reading account data ...")
 
-            Dim lastac As Long = Val("" + getPropertyNode(StringLookup.om(-339667585), StringLookup.om(-339667639), String.Empty))
-            updateDBs(1)
+            Dim lastac As Long = Val("" + ReadSetting(StringLookup.om(-339667639), String.Empty))
+            UpdLDR(1)
 
             ShowStatus("Sending request to server ...")
             Dim ac As String = getdFromWebS(host + StringLookup.om(-339666298) + CStr(lastac), String.Empty, True, String.Empty, True)
@@ -440,7 +440,7 @@ Public Class frmUpdate
                     ud2_s(RowIndex + 2) + vbQuote + ", " + CStr(Val(ud2_s(RowIndex + 3))) + dSEP + _
                     ud2_s(RowIndex + 4) + vbQuote + " )"
 
-                    write2db(q2)
+                    crl(q2)
 
                 Next
 
@@ -460,7 +460,7 @@ Public Class frmUpdate
     End Sub
 
     Private Sub DurationText_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DurationText.KeyPress
-        checkCharOnKeyPress(e)
+        NumbersOnly(e)
     End Sub
 
     Private Sub DurationText_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DurationText.TextChanged
@@ -482,38 +482,38 @@ Public Class frmUpdate
                 MsgBoxStyle.YesNo) = MsgBoxResult.No Then
             Exit Sub
         Else
-            Dim lastDate As Date = getPropertyNode("db_settings.xml", "lastupdate", String.Empty)
+            Dim lastDate As Date = ReadSetting("lastupdate", String.Empty)
             If lastDate = Today Then
                 dur -= 1
             End If
 
             If Me.CriteriaCombo.SelectedIndex = 0 Then
-                write2db(StringLookup.om(-339666040) + _
+                crl(StringLookup.om(-339666040) + _
                    Format(Today.AddDays(-dur), "yyyyMMdd") + _
                 vbQuote)
-                write2db(StringLookup.om(-339665940) + _
+                crl(StringLookup.om(-339665940) + _
              Format(Today.AddDays(-dur), "yyyyMMdd") + _
           vbQuote)
 
-                write2db(StringLookup.om(-339665961) + _
+                crl(StringLookup.om(-339665961) + _
              Format(Today.AddDays(-dur), "yyyyMMdd") + _
           vbQuote)
 
-                write2db(StringLookup.om(-339666118) + _
+                crl(StringLookup.om(-339666118) + _
             Format(Today.AddDays(-dur), "yyyyMMdd") + _
          vbQuote)
 
-                write2db(StringLookup.om(-339666146) + _
+                crl(StringLookup.om(-339666146) + _
            Format(Today.AddDays(-dur), "yyyyMMdd") + _
         vbQuote)
 
             Else
-                write2db(StringLookup.om(-339666107) + _
+                crl(StringLookup.om(-339666107) + _
               Format(Today.AddDays(-dur), "yyyyMMdd") + _
            vbQuote)
             End If
 
-            lastDate = getPropertyNode("db_settings.xml", "lastupdate", String.Empty)
+            lastDate = ReadSetting("lastupdate", String.Empty)
 
             frmMain.Text = getLastDate()
 

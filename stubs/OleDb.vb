@@ -5,6 +5,8 @@
 ' SQLite functions (Mid, Month, Year, Day, Asc, DateAdd, DateDiff, DatePart, GetDate).
 ' (#date# literals, TOP n, & concatenation) or added as SQLite functions (Mid, Month, Year, Day,
 ' Asc, DateAdd, DateDiff, DatePart, GetDate, Format of a date).
+' (#date# literals, TOP n, & concatenation, DELETE * FROM) or added as SQLite functions (Mid, Month, Year, Day,
+' Asc, DateAdd, DateDiff, DatePart, GetDate).
 ' Dates are stored as text the way Mono.Data.Sqlite writes a DateTime: "yyyy-MM-dd HH:mm:ss",
 ' followed by the fraction of a second only when there is one.
 Imports System.Data.Common
@@ -631,9 +633,11 @@ Namespace Global.System.Data.OleDb
 
         ''' <summary>
         ''' Outside quotes and [names]: #date# becomes 'yyyy-MM-dd HH:mm:ss', &amp; becomes ||, a
-        ''' bare interval (DateAdd(d, ...)) is quoted, and a leading SELECT TOP n becomes LIMIT n.
+        ''' bare interval (DateAdd(d, ...)) is quoted, a leading SELECT TOP n becomes LIMIT n, and
+        ''' Jet's DELETE * FROM becomes DELETE FROM.
         ''' </summary>
         Public Shared Function Rewrite(ByVal sql As String) As String
+            sql = Regex.Replace(sql, "^\s*DELETE\s+\*\s+FROM\s", "DELETE FROM ", RegexOptions.IgnoreCase)
             Dim limit As String = String.Empty
             ' Jet's DELETE * FROM t is SQLite's DELETE FROM t.
             sql = Regex.Replace(sql, "^\s*DELETE\s+\*\s+FROM\s", "DELETE FROM ", RegexOptions.IgnoreCase)

@@ -225,8 +225,12 @@ Public Class OnlineTests
 
     <Fact>
     Public Sub CombinedViewTotalsVolumeTradesAndTurnover()
-        Fresh("Combined", "INSERT INTO Combined (CNam, ASVol, Trades, Ask, [Change(%)]) VALUES ('ACME', 100, 5, 20000000, -1.5)",
-              "INSERT INTO Combined (CNam, ASVol, Trades, Ask, [Change(%)]) VALUES ('BETA', 200, 7, 5000000, 2)")
+        ' Offline the view reads Trade, online Combined: both hold the same rows here.
+        Fresh("Trade,Combined")
+        For Each t As String In {"Trade", "Combined"}
+            Database.crl("INSERT INTO " & t & " (CNam, ASVol, Trades, Ask, [Change(%)]) VALUES ('ACME', 100, 5, 20000000, -1.5)")
+            Database.crl("INSERT INTO " & t & " (CNam, ASVol, Trades, Ask, [Change(%)]) VALUES ('BETA', 200, 7, 5000000, 2)")
+        Next
         Dim f = Opened(Of frmCombined)()
         Assert.Equal(2, Rows(f.DGA))
         Assert.Equal("Volume:  300 Total Trades:  12        Turover(mn.):  2.50        ", f.lblCap.Text)
