@@ -7,9 +7,9 @@ Imports System.IO
 Public Class AnalysisTests
 
     ' frmMain's Load stops at its first hidden string (the list queries, the grid font size, the
-    ' rate lookup: all empty) and Mono closes a window whose Load fails, so the jobs are driven on
-    ' the window with its Load event held back, opened as frmMDI.FrmShow opens it. Its Shown
-    ' stops at the chart query, hidden as well.
+    ' rate lookup: all empty) and leaves the window half set up, so the jobs are driven on the
+    ' window with its Load event held back, opened as frmMDI.FrmShow opens it. Its Shown stops at
+    ' the chart query, hidden as well.
     Public Class AnalysisWithoutLoad
         Inherits frmMain
         Protected Overrides Sub OnLoad(ByVal e As EventArgs)
