@@ -283,7 +283,7 @@ Public Module Database
     ''' <summary>
     ''' Sends a request to the vendor's server and returns its answer. The server's address is the
     ''' "Server" setting; a query that is a whole URL goes there as it is. Data, where given, is
-    ''' posted.
+    ''' posted. The system's proxy serves only where the user chose it (dUseProxy).
     ''' </summary>
     Public Function getdFromWebS(ByVal query As String, Optional ByVal data As String = "", Optional ByVal unused1 As Boolean = True, Optional ByVal unused2 As String = "", Optional ByVal unused3 As Boolean = True) As String
         Dim url As String = query
@@ -292,6 +292,7 @@ Public Module Database
         End If
         Using client As New Net.WebClient()
             client.Encoding = Text.Encoding.UTF8
+            If Not dUseProxy Then client.Proxy = Nothing
             If data = String.Empty Then Return client.DownloadString(url)
             Return client.UploadString(url, data)
         End Using
@@ -522,10 +523,11 @@ Public Module Database
     Public c6 As String = ","
 
     ''' <summary>
-    ''' Loads the settings kept for every window at the start: the six caption buttons' captions
-    ''' that the analysis windows save as "Captions".
+    ''' Loads the settings kept for every window at the start: the proxy choice ("UseProxy") and
+    ''' the six caption buttons' captions that the analysis windows save as "Captions".
     ''' </summary>
     Public Sub LoadSettings()
+        dUseProxy = getFlag("UseProxy", String.Empty, String.Empty)
         Dim captions() As String = ReadSetting("Captions", String.Empty).Split({c1}, StringSplitOptions.None)
         For i As Integer = 0 To Math.Min(5, captions.Length - 1)
             ButtonCaptions(i) = captions(i)

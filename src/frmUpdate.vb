@@ -368,7 +368,7 @@ Public Class frmUpdate
 
     Private Sub ProxyCheck_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProxyCheck.CheckedChanged
         dUseProxy = ProxyCheck.Checked
-        SaveSetting("useproxy", ProxyCheck.Checked)
+        SaveSetting("UseProxy", ProxyCheck.Checked)
     End Sub
 
     Private Sub ShowStatus(ByVal msg As String)

@@ -7,7 +7,9 @@
 '   WUE<client>    lists a client's alerts: OK REC~serial|client|time|scrip|max|min|direction|
 '                  reached|reached at|remark|...~REC CRW~<listed>,<all kept>|<location>~CRW
 '   a file name in its folder, or a name that starts with one (Update.html<machine>): that file,
-'                  e.g. the feed files dProc reads, SyrerenTicker.ptlive, Update.html, SymbolsVar
+'                  e.g. the feed files dProc reads, SyrerenTicker.ptlive, Update.html, SymbolsVar,
+'                  the censor's daily.asp and todaysNews.asp (daily.asp?filter=<date>), and
+'                  FileState<name>, the censor's "1*1" when that update may run, else its reason
 '   anything else, the registration (licence) request among them: REFUSED.
 ' Start: mono SyrerenServer.exe [folder] [address]; the folder defaults to the current one.
 Imports System.IO
