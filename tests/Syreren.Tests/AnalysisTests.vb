@@ -246,4 +246,144 @@ Public Class AnalysisTests
         host.Close()
     End Sub
 
+    ' The chart's data arrays and computing steps are private members of frmMain; the chart
+    ' queries that fill them are hidden, so the tests hand them their data by name.
+    Private Const Members = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+
+    Private Shared Function Field(ByVal f As frmMain, ByVal name As String) As Object
+        Return GetType(frmMain).GetField(name, Members).GetValue(f)
+    End Function
+
+    Private Shared Sub SetField(ByVal f As frmMain, ByVal name As String, ByVal value As Object)
+        GetType(frmMain).GetField(name, Members).SetValue(f, value)
+    End Sub
+
+    Private Shared Function Run(ByVal f As frmMain, ByVal name As String, ParamArray args() As Object) As Object
+        Return GetType(frmMain).GetMethod(name, Members).Invoke(f, args)
+    End Function
+
+    ' One row a day: high, low, open, close and volume, the chart query's column order.
+    Private Shared Sub SetBars(ByVal f As frmMain, ByVal dates() As Date, ByVal rows(,) As Double)
+        SetField(f, "_dates", dates)
+        For c = 0 To 4
+            Dim col(dates.Length - 1) As Double
+            For r = 0 To dates.Length - 1
+                col(r) = rows(r, c)
+            Next
+            SetField(f, {"_highValues", "_highPrices", "_closeValues", "_closePrices", "_volumes"}(c), col)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub WeeklyBarsGatherTheDailyRows()
+        Dim f = OpenAnalysis()
+        ' Monday 1 to Wednesday 10 January 2024: three days, then a week, then three days.
+        SetBars(f, {#1/1/2024#, #1/2/2024#, #1/3/2024#, #1/8/2024#, #1/9/2024#, #1/10/2024#},
+                {{12, 9, 10, 11, 100}, {14, 10, 11, 13, 200}, {13, 8, 13, 9, 300},
+                 {20, 15, 16, 19, 10}, {21, 17, 19, 18, 20}, {19, 16, 18, 17, 30}})
+        Run(f, "convertDailyToWeeklyData")
+        Assert.Equal({#1/1/2024#, #1/8/2024#}, Field(f, "_dates"))
+        Assert.Equal({14.0, 21}, Field(f, "_highValues"))
+        Assert.Equal({8.0, 15}, Field(f, "_highPrices"))
+        Assert.Equal({10.0, 16}, Field(f, "_closeValues"))
+        Assert.Equal({9.0, 17}, Field(f, "_closePrices"))
+        Assert.Equal({600.0, 60}, Field(f, "_volumes"))
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub SmoothedCandlesAreHeikinAshiBars()
+        Fresh("BSE_SENSEX", "INSERT INTO BSE_SENSEX VALUES ('2024-01-01 00:00:00', 12, 8, 9, 11, 100, 'ABC')",
+              "INSERT INTO BSE_SENSEX VALUES ('2024-01-02 00:00:00', 14, 10, 11, 13, 200, 'ABC')",
+              "INSERT INTO BSE_SENSEX VALUES ('2024-01-03 00:00:00', 12.5, 11.5, 12, 12, 300, 'ABC')")
+        Dim f = OpenAnalysis()
+        ' The chart query around the scrip's name is hidden (empty), so the name is the whole query.
+        SetField(f, "ReportName", "SELECT * FROM BSE_SENSEX ORDER BY Dates")
+        ' The chart types that Load lists (hidden); the third is the smoothed candles.
+        f.EighthSelectorBox.Items.AddRange({"", "", "", "", "", "", ""})
+        f.EighthSelectorBox.SelectedIndex = 2
+        Assert.True(CBool(Field(f, "_isAscending")))
+        ' Close (H+L+O+C)/4; open the mean of the previous bar's open and close, (O+C)/2 at first;
+        ' high and low widened to take them in.
+        Assert.Equal({10.0, 10, 11}, Field(f, "_closeValues"))
+        Assert.Equal({10.0, 12, 12}, Field(f, "_closePrices"))
+        Assert.Equal({12.0, 14, 12.5}, Field(f, "_highValues"))
+        Assert.Equal({8.0, 10, 11}, Field(f, "_highPrices"))
+        CloseAll()
+    End Sub
+
+    ' A candle chart of the bars given, set up as getDailyData sets it up once the rows are in.
+    Private Shared Function Charted(ByVal rows(,) As Double) As frmMain
+        Dim f = OpenAnalysis()
+        SetField(f, "_suppressEvents", True)
+        f.EighthSelectorBox.Items.AddRange({"", "", "", "", "", "", ""})
+        f.EighthSelectorBox.SelectedIndex = 1
+        SetField(f, "_chartWidth", 600)
+        SetField(f, "_chartHeight", 400)
+        SetBars(f, Enumerable.Range(0, rows.GetLength(0)).Select(Function(i) #1/1/2024#.AddDays(i)).ToArray(), rows)
+        Run(f, "ResetViewPort")
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub VisibleBarsSetThePriceRange()
+        Dim f = Charted({{104, 100, 101, 103, 5}, {106, 101, 103, 105, 6}, {150, 99, 140, 145, 7}})
+        ' The view on the first two of the three bars.
+        f.chrtFin.ViewPortWidth = 0.5
+        Run(f, "RenderChart", -1)
+        Assert.Equal({106.0, 100, 105, 103}, {"_bandLower", "_bandUpper", "_avgValue", "_minClose"}.Select(Function(n) CDbl(Field(f, n))))
+        Dim lo = CDbl(Field(f, "_maxPrice")), hi = CDbl(Field(f, "_maxValue"))
+        Assert.InRange(lo, 90, 100)
+        Assert.InRange(hi, 106, 110)
+        Assert.Equal(Field(f, "_mainChartHeight"), Run(f, "ValueToRowIndex", lo))
+        CloseAll()
+    End Sub
+
+    ' A press, a drag or a release of the left button on the chart's drawing layer.
+    Private Shared Sub Mouse(ByVal f As frmMain, ByVal what As String, ByVal x As Integer, ByVal y As Integer)
+        GetType(Control).GetMethod("OnMouse" & what, Members).Invoke(f.ShapeHolder, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+    End Sub
+
+    <Fact>
+    Public Sub FibonacciFanCrossesTheDraggedSpanAtItsLevels()
+        Dim f = Charted({{104, 100, 101, 103, 5}, {106, 101, 103, 105, 6}})
+        f.cmbDraw.SelectedIndex = 4
+        Mouse(f, "Down", 100, 300)
+        Mouse(f, "Move", 400, 100)
+        Dim line As String = Field(f, "_baseLine").Name
+        ' From the left point (100, 300) through the right point's X at 38.2%, 50% and 61.8% of the
+        ' 200-pixel rise, measured back from the right point (Y 100): 176.4, 200, 223.6.
+        For Each level In {"_END=176.4", "_L=200", "_R=223.6"}
+            Dim l = CType(f.ShapeHolder.Shapes(f.ShapeHolder.Shapes.IndexOfKey(line & level.Split("="c)(0))), Microsoft.VisualBasic.PowerPacks.LineShape)
+            Assert.Equal(New Point(100, 300), l.StartPoint)
+            Dim yAt400 = l.StartPoint.Y + (l.EndPoint.Y - l.StartPoint.Y) * 300 / (l.EndPoint.X - l.StartPoint.X)
+            Assert.InRange(yAt400, Val(level.Split("="c)(1)) - 1, Val(level.Split("="c)(1)) + 1)
+        Next
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub ADrawnLineIsPickedAgainAndDeletedWithItsRecord()
+        Dim f = Charted({{104, 100, 101, 103, 5}, {106, 101, 103, 105, 6}})
+        f.cmbDraw.SelectedIndex = 4
+        Mouse(f, "Down", 100, 300)
+        Mouse(f, "Move", 400, 100)
+        ' The release saves the line with a hidden statement, which fails; the row stands in for it.
+        Record(Sub() Mouse(f, "Up", 400, 100))
+        Dim line As String = Field(f, "_baseLine").Name
+        Fresh("trend_lines", "INSERT INTO trend_lines (name) VALUES ('" & line & "')", "INSERT INTO trend_lines (name) VALUES ('other')")
+        f.cmbDraw.SelectedIndex = 0
+        ' Hovering fails at the tooltip label, whose name is hidden; the press then picks the line.
+        Record(Sub() Mouse(f, "Move", 250, 200))
+        Mouse(f, "Down", 250, 200)
+        Dim handle = CType(Field(f, "_startDot"), Microsoft.VisualBasic.PowerPacks.OvalShape)
+        Assert.True(handle.Visible)
+        Assert.Equal(New Point(98, 298), handle.Location)
+        GetType(Control).GetMethod("OnKeyDown", Members).Invoke(f.ShapeHolder, {New KeyEventArgs(Keys.Delete)})
+        Assert.Equal("other", Database.FtchRcd("name", "trend_lines", ""))
+        Assert.Equal(1L, Database.FtchRcd("count(*)", "trend_lines", ""))
+        Assert.False({"", "_END", "_L", "_R"}.Any(Function(k) f.ShapeHolder.Shapes.ContainsKey(line & k)))
+        CloseAll()
+    End Sub
+
 End Class
