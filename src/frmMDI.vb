@@ -177,7 +177,9 @@ Public Class frmMDI
 
     Private Sub tbExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MaintainMenuItem.Click
         ' UpdLDR(3) runs while the connection is still open and UpdLDR(2) after it is closed. The
-        ' splash is shown before Close so FormClosed does not end the program.
+        ' splash is shown before Close so FormClosed does not end the program. Mono raises the
+        ' splash's Shown inside Show: without a password the splash has then shown this window
+        ' again and closed, so this window stays open.
         For Each ch As Form In MdiChildren
             ch.Close()
         Next
@@ -196,7 +198,7 @@ Public Class frmMDI
 
         Me.Cursor = Cursors.Default
         frmSplash.Show()
-        Me.Close()
+        If frmSplash.Visible Then Me.Close()
     End Sub
 
     Private Sub mnMobile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnFeature.Click, mnVideo.Click, _
