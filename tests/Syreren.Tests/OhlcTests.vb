@@ -10,8 +10,8 @@ Public Class OhlcTests
     Private Shared Sub ScripRows(ByVal daysAgo As Integer, ByVal ParamArray closes() As Double)
         Dim sql As New List(Of String) From {
             "INSERT INTO MarketCode (MarketCode) VALUES ('FIRST')", "INSERT INTO MarketCode (MarketCode) VALUES ('ACME')",
-            "DROP TABLE IF EXISTS ACME",
-            "CREATE TABLE ACME (Dates DATETIME, High DOUBLE, Low DOUBLE, Open DOUBLE, [Close] DOUBLE, Volume DOUBLE, Scrip TEXT)"}
+            "CREATE TABLE IF NOT EXISTS ACME (Dates DATETIME, High DOUBLE, Low DOUBLE, Open DOUBLE, [Close] DOUBLE, Volume DOUBLE, Scrip TEXT)",
+            "DELETE FROM ACME"}
         For k As Integer = 0 To closes.Length - 1
             sql.Add(String.Format("INSERT INTO ACME VALUES ('{0:yyyy-MM-dd} 00:00:00', {1}, {2}, {3}, {3}, 100, 'ACME')", Today.AddDays(k - daysAgo), closes(k) + 1, closes(k) - 1, closes(k)))
         Next
