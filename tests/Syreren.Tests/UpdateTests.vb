@@ -21,7 +21,7 @@ Public Class UpdateTests
             probe.Stop()
             SyrerenServer.Server.Start(Url, FeedFolder)
         End If
-        OldServer = Database.ReadSetting("Server", String.Empty)
+        OldServer = Database.ReadSetting("Server", "http://127.0.0.1:8085")
         Database.SaveSetting("Server", Url)
         Database.SaveSetting("lastupdate", Format(Today.AddDays(-1), "yyyy-MM-dd"))
     End Sub
