@@ -4,19 +4,11 @@
 ' Written from the callers (frmMain, StockIndicatorPanel, ChartDashboard), not from the maker's
 ' code. What computes: Chart.CTime/NTime/arraySlice, ArrayMath (weekly aggregation), DBTable,
 ' the axis scales (setPlotArea plus an autoscale of the data on the layers), XYChart.getXCoor,
-' getYCoor and getNearestXValue, the layers' data sets, and every FinanceChart overlay and
+' getNearestXValue, the layers' data sets, and every FinanceChart overlay and
 ' indicator (their values are kept on the layers, where the crosshair code reads them). What
 ' does not: the picture. A chart's image is a blank white bitmap of the chart's size, and
 ' getHTMLImageMap gives no hot spots.
 ' Chart time is seconds elapsed since 1 Jan 0001 00:00:00; Chart.NoValue marks a missing value.
-
-Option Strict Off
-
-Imports System.Collections.Generic
-Imports System.Data
-Imports System.Drawing
-Imports System.Linq
-Imports System.Windows.Forms
 
 Namespace Global.ChartDirector
 
@@ -544,12 +536,6 @@ Namespace Global.ChartDirector
             m_xAxis.getScale(lo, hi)
             If hi = lo Then Return m_plot.m_left + m_plot.m_width \ 2
             Return CInt(Math.Round(m_plot.m_left + (v - lo) / (hi - lo) * m_plot.m_width))
-        End Function
-
-        Public Function getYCoor(ByVal v As Double) As Integer
-            Dim lo, hi As Double
-            m_yAxis.getScale(lo, hi)
-            Return CInt(Math.Round(m_plot.m_top + m_plot.m_height - (v - lo) / (hi - lo) * m_plot.m_height))
         End Function
 
         ' The x value (point index) of the point nearest to the pixel xCoor.

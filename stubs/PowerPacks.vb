@@ -12,13 +12,6 @@
 ' MouseHover comes once when the pointer rests on a shape. A press on a shape gives it the focus;
 ' the container's KeyDown goes to that shape first. Changing a shape repaints its part of the
 ' container.
-Option Strict Off
-Option Explicit On
-
-Imports System
-Imports System.Collections.Generic
-Imports System.Drawing
-Imports System.Windows.Forms
 
 Namespace Global.Microsoft.VisualBasic.PowerPacks
 
