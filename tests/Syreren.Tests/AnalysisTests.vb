@@ -44,22 +44,6 @@ Public Class AnalysisTests
         Return Nothing
     End Function
 
-    ' Runs the action while a timer hands each dialog of the type shown to step, once.
-    Private Shared Sub WithDialog(Of T As Form)(ByVal stepOnIt As Action(Of T), ByVal action As Action)
-        Dim timer As New Timer() With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   For Each d In Application.OpenForms.OfType(Of T)().ToList()
-                                       If d.Visible Then timer.Stop() : stepOnIt(d)
-                                   Next
-                               End Sub
-        timer.Start()
-        Try
-            action()
-        Finally
-            timer.Stop()
-        End Try
-    End Sub
-
     Private Shared Function Groups() As String
         Dim rows As New List(Of String)
         Using r = Database.dy("SELECT [Group], GroupSet FROM tblGroups ORDER BY [Group]")

@@ -62,21 +62,11 @@ Public Class PortfolioTests
     ''' </summary>
     Private Shared Function Previewed(ByVal button As Button) As Boolean
         Dim shown As Boolean = False
-        Dim timer As New Windows.Forms.Timer()
-        timer.Interval = 100
-        AddHandler timer.Tick, Sub()
-                                   For Each g As Form In Application.OpenForms.OfType(Of PrintPreviewDialog)().ToList()
-                                       shown = True
-                                       g.Close()
-                                   Next
-                               End Sub
-        timer.Start()
-        Dim ex As Exception
-        Try
-            ex = Record.Exception(Sub() button.PerformClick())
-        Finally
-            timer.Stop()
-        End Try
+        Dim ex As Exception = Nothing
+        WithDialog(Of PrintPreviewDialog)(Sub(d)
+                                              shown = True
+                                              d.Close()
+                                          End Sub, Sub() ex = Record.Exception(Sub() button.PerformClick()))
         Return shown OrElse TypeOf ex Is InvalidPrinterException
     End Function
 

@@ -26,26 +26,11 @@ Public Class PrintTests
         Dim printer As New DataGridPrinter(grid)
         printer.SetTitle("Rows")
         printer.SetPageNumbers(True)
-        Answering(DialogResult.OK, Sub() CloseWhenShown(Of PrintPreviewDialog)(Sub() printer.Print(PrintAction.PrintToPreview)))
+        Answering(DialogResult.OK, Sub() WithDialog(Of PrintPreviewDialog)(Sub(d) d.Close(), Sub() printer.Print(PrintAction.PrintToPreview)))
         Dim tall As Integer = Pages(printer)
         Assert.True(tall > 1)
         Assert.Equal(tall, Pages(printer))
         f.Close()
-    End Sub
-
-    Private Shared Sub CloseWhenShown(Of T As Form)(ByVal action As Action)
-        Dim timer As New Windows.Forms.Timer With {.Interval = 100}
-        AddHandler timer.Tick, Sub()
-                                   For Each d As T In Application.OpenForms.OfType(Of T)().ToList()
-                                       d.Close()
-                                   Next
-                               End Sub
-        timer.Start()
-        Try
-            action()
-        Finally
-            timer.Stop()
-        End Try
     End Sub
 
 End Class

@@ -68,4 +68,22 @@ Public Module TestSupport
         Return seen
     End Function
 
+    ''' <summary>
+    ''' Runs the action while a timer hands each dialog of the type shown to step, once.
+    ''' </summary>
+    Public Sub WithDialog(Of T As Form)(ByVal stepOnIt As Action(Of T), ByVal action As Action)
+        Dim timer As New Windows.Forms.Timer() With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each d In Application.OpenForms.OfType(Of T)().ToList()
+                                       If d.Visible Then timer.Stop() : stepOnIt(d)
+                                   Next
+                               End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Stop()
+        End Try
+    End Sub
+
 End Module
