@@ -391,11 +391,6 @@ Public Module Database
     ''' </summary>
     Public FileNumber As Integer
 
-    ''' <summary>
-    ''' The client's code on the vendor's server; uploads and alerts are sent under it.
-    ''' </summary>
-    Public ClientCode As String = String.Empty
-
     ' Message parts of the tariff window (frmPFSett); the first commit holds no text for them.
     Public VarMsgIn1 As String = String.Empty
     Public VarMsgIn2 As String = String.Empty
@@ -558,7 +553,9 @@ Public Module Database
     ' Registration and the data update (frmReg, frmUpdate).
 
     ''' <summary>
-    ''' The registered user's name, and whether requests go through the system's proxy.
+    ''' The registered user's ID, which frmReg keeps once the server accepts a registration (SMS
+    ''' alerts, portfolio uploads and alerts go under it), and whether requests go through the
+    ''' system's proxy.
     ''' </summary>
     Public dUserName As String = String.Empty
     Public dUseProxy As Boolean

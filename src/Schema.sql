@@ -97,6 +97,10 @@ CREATE TABLE Setups (Instrument TEXT, TimeFrame TEXT, SetupID TEXT, ScrollIndex 
 CREATE TABLE Config (pair TEXT, periodNum DOUBLE);
 CREATE TABLE trend_lines (name TEXT);
 CREATE TABLE ForCharts (ID INTEGER PRIMARY KEY, StockCode TEXT, Contract DATETIME, EPS DOUBLE, Share DOUBLE, [Bidāyat al-fitra al-māliyya] TEXT);
+-- The analysis window's price, volume and change filter lists (one column each).
+CREATE TABLE lastprice (lastprice TEXT);
+CREATE TABLE totalvolume (totalvolume TEXT);
+CREATE TABLE netchange (netchange TEXT);
 
 -- Data update (frmUpdate): the censor's companies, prices, news texts and links
 CREATE TABLE companies (name TEXT, fullname TEXT, dhalt TEXT, dspread TEXT, v5 DOUBLE, v6 DOUBLE, v7 DOUBLE, v8 DOUBLE, v9 DOUBLE, v10 DOUBLE);

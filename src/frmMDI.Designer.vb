@@ -66,6 +66,7 @@ Partial Class frmMDI
         Me.MinuteMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator16 = New System.Windows.Forms.ToolStripSeparator
         Me.TickerMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.OrderMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.mnSMS = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator17 = New System.Windows.Forms.ToolStripSeparator
         Me.OmoMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -344,7 +345,7 @@ Partial Class frmMDI
         '
         'SpareMenuItemTwelve
         '
-        Me.SpareMenuItemTwelve.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BonusMenuItem, Me.PositionMenuItem, Me.MobileMenuItem, Me.IntradayMenuItem, Me.OfferMenuItem, Me.MinuteMenuItem, Me.ToolStripSeparator16, Me.TickerMenuItem, Me.mnSMS, Me.ToolStripSeparator17, Me.OmoMenuItem})
+        Me.SpareMenuItemTwelve.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BonusMenuItem, Me.PositionMenuItem, Me.MobileMenuItem, Me.IntradayMenuItem, Me.OfferMenuItem, Me.MinuteMenuItem, Me.ToolStripSeparator16, Me.TickerMenuItem, Me.OrderMenuItem, Me.mnSMS, Me.ToolStripSeparator17, Me.OmoMenuItem})
         Me.SpareMenuItemTwelve.ForeColor = System.Drawing.Color.Blue
         Me.SpareMenuItemTwelve.Name = "SpareMenuItemTwelve"
         Me.SpareMenuItemTwelve.Size = New System.Drawing.Size(86, 21)
@@ -394,6 +395,12 @@ Partial Class frmMDI
         Me.TickerMenuItem.Name = "TickerMenuItem"
         Me.TickerMenuItem.Size = New System.Drawing.Size(182, 22)
         Me.TickerMenuItem.Text = "Alarm Setting"
+        '
+        'OrderMenuItem
+        '
+        Me.OrderMenuItem.Name = "OrderMenuItem"
+        Me.OrderMenuItem.Size = New System.Drawing.Size(182, 22)
+        Me.OrderMenuItem.Text = "Order Watch"
         '
         'mnSMS
         '
@@ -896,6 +903,7 @@ Partial Class frmMDI
     Friend WithEvents MinuteMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents TickerMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OrderMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnSMS As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents OmoMenuItem As System.Windows.Forms.ToolStripMenuItem

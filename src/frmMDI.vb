@@ -14,6 +14,20 @@ Public Class frmMDI
     Private mrt As New List(Of String)
     Private mSVal1 As Point
 
+    ''' <summary>
+    ''' A menu's shortcut key runs its item from here, outside the message loop that hands an
+    ''' error to Application.ThreadException under Mono; the error is handed on there, shown as
+    ''' any handler's error is, and the program goes on.
+    ''' </summary>
+    Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
+        Try
+            Return MyBase.ProcessCmdKey(msg, keyData)
+        Catch ex As Exception
+            Application.OnThreadException(ex)
+            Return True
+        End Try
+    End Function
+
     Private Sub frmMDI_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' End stops the whole application unless the splash form is visible. Logout shows the
         ' splash before closing this form, so the program keeps running after a logout.
@@ -275,7 +289,7 @@ Public Class frmMDI
     End Sub
 
     Private Sub tbNews_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BonusMenuItem.Click, PositionMenuItem.Click, _
-            IntradayMenuItem.Click, OfferMenuItem.Click, MinuteMenuItem.Click, TickerMenuItem.Click, mnSMS.Click, OmoMenuItem.Click
+            IntradayMenuItem.Click, OfferMenuItem.Click, MinuteMenuItem.Click, TickerMenuItem.Click, OrderMenuItem.Click, mnSMS.Click, OmoMenuItem.Click
         If sender Is BonusMenuItem Then
             If Not frmDown.Visible Then
                 ' Switching to index 1 raises SelectedIndexChanged, which closes all children and
@@ -298,6 +312,8 @@ Public Class frmMDI
         ElseIf sender Is TickerMenuItem Then
             mnDataSrc.SelectedIndex = 1
             FrmShow(frmAlarm)
+        ElseIf sender Is OrderMenuItem Then
+            FrmShow(frmOrder)
         ElseIf sender Is PositionMenuItem Then
             frmOffBrowse.Show()
             frmOffBrowse.BringToFront()

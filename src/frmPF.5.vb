@@ -158,7 +158,7 @@ Partial Public Class frmPF
 
         Database.SetCaption(btnUpload, StringTable.Lookup(-339701747))
 
-        Dim FileImport As String = Database.ClientCode & StringTable.Lookup(-339688337)
+        Dim FileImport As String = Database.dUserName & StringTable.Lookup(-339688337)
 
         ' WriteAllText creates the file or replaces an existing one of the same name.
         System.IO.File.WriteAllText(Database.WorkFolder & FileImport, allQueries)
@@ -182,7 +182,7 @@ Partial Public Class frmPF
             ' Runs between the import and the remote command. Keep it before RunCommand.
             Database.Timeout(Database.WorkFolder & FileImport, 3000, 100)
 
-            Dim res As String = Database.getdFromWebS(StringTable.Lookup(-339688374) & Database.ClientCode, String.Empty, True, String.Empty, True)
+            Dim res As String = Database.getdFromWebS(StringTable.Lookup(-339688374) & Database.dUserName, String.Empty, True, String.Empty, True)
 
             ' Success only needs the marker to appear somewhere in the reply.
             If res.IndexOf(StringTable.Lookup(-339701337)) = -1 Then
@@ -453,7 +453,7 @@ Partial Public Class frmPF
 
         ' Concatenating with String.Empty turns Nothing into "", so a missing name is caught as
         ' well.
-        If String.Empty & Database.ClientCode = String.Empty Then
+        If String.Empty & Database.dUserName = String.Empty Then
             MsgBox(StringTable.Lookup(-339686403), MsgBoxStyle.Information)
             Exit Sub
 
@@ -473,7 +473,7 @@ Partial Public Class frmPF
 
             ' The fields go in this order: current name, timestamp, row name, nVal, lVal. The
             ' confirmation above shows lVal before nVal.
-            Dim q As String = Database.ClientCode & StringTable.Lookup(-339718697) & Format(Now, StringTable.Lookup(-339704733)) & StringTable.Lookup(-339718697) & namaPA & StringTable.Lookup(-339718697) & _
+            Dim q As String = Database.dUserName & StringTable.Lookup(-339718697) & Format(Now, StringTable.Lookup(-339704733)) & StringTable.Lookup(-339718697) & namaPA & StringTable.Lookup(-339718697) & _
                 Format(nVal, StringTable.Lookup(-339736699)) & StringTable.Lookup(-339718697) & Format(lVal, StringTable.Lookup(-339736699)) & StringTable.Lookup(-339686634)
 
             Dim newmembership As String = Database.getdFromWebS(StringTable.Lookup(-339686552) & q, String.Empty, True, String.Empty, True)

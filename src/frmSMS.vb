@@ -20,7 +20,7 @@ Public Class frmSMS
 
         ' Prefixing "" turns Nothing into an empty string, so a null and an empty client code are
         ' both refused.
-        If CStr("" & Database.ClientCode) = "" Then
+        If CStr("" & Database.dUserName) = "" Then
             MsgBox("Client Code not found! Please logout and login again.", MsgBoxStyle.Critical)
             Exit Sub
         End If
@@ -32,7 +32,7 @@ Public Class frmSMS
             ' The fields are pipe-separated in this fixed order: client, timestamp, scrip, max,
             ' min, direction, remark. Note that max comes before min. None of the fields may
             ' contain '|'.
-            Dim cmb1 As String = Database.ClientCode & "|" & Format(Now, "dd-MMM-yyyy, HH:mm:ss") & "|" & CmbScrip.Text & "|" & TxtMax.Text & "|" & TxtMin.Text & "|" & CmbSe.Text & "|" & TxtRem.Text
+            Dim cmb1 As String = Database.dUserName & "|" & Format(Now, "dd-MMM-yyyy, HH:mm:ss") & "|" & CmbScrip.Text & "|" & TxtMax.Text & "|" & TxtMin.Text & "|" & CmbSe.Text & "|" & TxtRem.Text
             Dim IfSuccess As String = Database.getdFromWebS("WUN" & cmb1, "", True, "", True)
 
             ' Any reply that contains "OK" anywhere counts as success.
@@ -127,7 +127,7 @@ Public Class frmSMS
         Dim strSummary, strRecords, strServerReturned As String
 
         Try
-            strServerReturned = Database.getdFromWebS("WUE" & Database.ClientCode, "", True, "", True)
+            strServerReturned = Database.getdFromWebS("WUE" & Database.dUserName, "", True, "", True)
 
             If strServerReturned.IndexOf("OK") = -1 Then
                 Throw New Exception("Update was unsuccessfully.  " & Database.Separator & "Please try again.")
@@ -192,7 +192,7 @@ Public Class frmSMS
         Try
             If MsgBox("Are you sure you want to remove all updates?", MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.Yes Then
                 Me.Cursor = Cursors.WaitCursor
-                Dim IfSuccess As String = Database.getdFromWebS("WUC" & Database.ClientCode, "", True, "", True)
+                Dim IfSuccess As String = Database.getdFromWebS("WUC" & Database.dUserName, "", True, "", True)
 
                 If IfSuccess.IndexOf("OK") >= 0 Then
                     MsgBox("Selected update successfully removed!", MsgBoxStyle.Information)

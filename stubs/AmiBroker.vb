@@ -2,7 +2,7 @@
 ' program that the program starts with CreateObject. Mono's CreateObject finds this class by its
 ' ProgId. Only the members the program calls are here: the analysis (Translator) loads an AFL
 ' formula, runs its Buy and Sell rules over the quotes of every symbol and exports the signals as
-' AmiBroker's scan does (Ticker, Trade, Date/Time, Price).
+' AmiBroker's scan does (Ticker, Trade, Date/Time, Price), and Import takes an export's file in.
 ' Its quote database is the CSV files in the program's Temp folder, where the AmiBroker export
 ' window writes them: one quote a line, Ticker,Date,Open,High,Low,Close,Volume; lines that do not
 ' read as quotes (the header) are passed over.
@@ -23,6 +23,22 @@ Public Class AmiBrokerApplication
     ''' The analysis window.
     ''' </summary>
     Public ReadOnly Property Translator As New AmiBrokerAnalysis
+
+    ''' <summary>
+    ''' Imports a quote file (type 0: the export's CSV) into the quote database, the Temp folder,
+    ''' where the analysis reads it; a file already there is read as it stands.
+    ''' </summary>
+    Public Sub Import(ByVal type As Integer, ByVal path As String, ByVal definition As String)
+        Dim target As String = IO.Path.Combine(Database.AppPath & "Temp", IO.Path.GetFileName(path))
+        If IO.Path.GetFullPath(path) <> IO.Path.GetFullPath(target) Then IO.File.Copy(path, target, True)
+    End Sub
+
+    ''' <summary>
+    ''' Redraws the charts after an import; a scan reads the quotes afresh each run, and the
+    ''' stand-in draws no chart.
+    ''' </summary>
+    Public Sub RefreshAll()
+    End Sub
 
 End Class
 

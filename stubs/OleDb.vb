@@ -1,12 +1,9 @@
 ' A stand-in for the Jet/OleDb provider (System.Data.OleDb), which Mono does not implement: the
 ' classes the program uses, under the same names, handing on to SQLite through Mono.Data.Sqlite.
 ' SQLite does the real work; only the Jet and T-SQL syntax that the program's SQL uses is rewritten
-' (#date# literals, TOP n, & concatenation, DELETE *, Transaction as a field name) or added as
-' SQLite functions (Mid, Month, Year, Day, Asc, DateAdd, DateDiff, DatePart, GetDate).
-' (#date# literals, TOP n, & concatenation) or added as SQLite functions (Mid, Month, Year, Day,
-' Asc, DateAdd, DateDiff, DatePart, GetDate, Format of a date).
-' (#date# literals, TOP n, & concatenation, DELETE * FROM) or added as SQLite functions (Mid, Month, Year, Day,
-' Asc, DateAdd, DateDiff, DatePart, GetDate).
+' (#date# literals, TOP n, & concatenation, DELETE * FROM, Transaction as a field name) or added as
+' SQLite functions (Mid, Month, Year, Day, Asc, DateAdd, DateDiff, DatePart, GetDate, Format of a
+' date); a .txt file named as a table is read as Jet's text driver reads it.
 ' Dates are stored as text the way Mono.Data.Sqlite writes a DateTime: "yyyy-MM-dd HH:mm:ss",
 ' followed by the fraction of a second only when there is one.
 Imports System.Data.Common
@@ -214,7 +211,7 @@ Namespace Global.System.Data.OleDb
             If _connection Is Nothing Then Throw New InvalidOperationException("The Connection property has not been initialized.")
             _connection.Prepare()
             If Inner.Connection IsNot _connection.Inner Then Inner.Connection = _connection.Inner
-            Dim text As String = JetSql.Rewrite(CommandText)
+            Dim text As String = TextTable(JetSql.Rewrite(CommandText))
             If Inner.CommandText <> text Then Inner.CommandText = text
             Inner.Parameters.Clear()
             For Each p As OleDbParameter In _parameters
@@ -223,6 +220,35 @@ Namespace Global.System.Data.OleDb
                 Inner.Parameters.Add(lite)
             Next
             Return Inner
+        End Function
+
+        ''' <summary>
+        ''' Jet's text driver: a table named as a .txt file in the data file's folder or below it is
+        ''' that file, its fields split on |, with no header row, so its columns are F1, F2, ...; it
+        ''' is read into a temporary table of that name on the open connection.
+        ''' </summary>
+        Private Function TextTable(ByVal sql As String) As String
+            Dim m As Match = Regex.Match(sql, "\bFROM\s+(\w+\.txt)\b", RegexOptions.IgnoreCase)
+            If Not m.Success Then Return sql
+            Dim name As String = m.Groups(1).Value
+            Dim folder As String = IO.Path.GetDirectoryName(IO.Path.GetFullPath(_connection.DataSource))
+            Dim file As String = IO.Directory.GetFiles(folder, name, IO.SearchOption.AllDirectories).FirstOrDefault()
+            If file Is Nothing Then Return sql
+            Dim rows = IO.File.ReadAllLines(file, Encoding.GetEncoding(CultureInfo.CurrentCulture.TextInfo.OEMCodePage)).Where(Function(l) l <> String.Empty).Select(Function(l) l.Split("|"c)).ToList()
+            Dim width As Integer = If(rows.Count = 0, 1, rows.Max(Function(r) r.Length))
+            Using load As SqliteCommand = _connection.Inner.CreateCommand()
+                load.CommandText = "DROP TABLE IF EXISTS temp.[" & name & "]; CREATE TEMP TABLE [" & name & "] (" & String.Join(", ", Enumerable.Range(1, width).Select(Function(i) "F" & i)) & ")"
+                load.ExecuteNonQuery()
+                load.CommandText = "INSERT INTO temp.[" & name & "] VALUES (" & String.Join(", ", Enumerable.Repeat("?", width)) & ")"
+                For Each fields As String() In rows
+                    load.Parameters.Clear()
+                    For i As Integer = 0 To width - 1
+                        load.Parameters.Add(New SqliteParameter() With {.Value = If(i < fields.Length, fields(i), CObj(DBNull.Value))})
+                    Next
+                    load.ExecuteNonQuery()
+                Next
+            End Using
+            Return sql.Substring(0, m.Groups(1).Index) & "[" & name & "]" & sql.Substring(m.Groups(1).Index + name.Length)
         End Function
 
         Public Overrides Function ExecuteNonQuery() As Integer
@@ -637,7 +663,6 @@ Namespace Global.System.Data.OleDb
         ''' Jet's DELETE * FROM becomes DELETE FROM.
         ''' </summary>
         Public Shared Function Rewrite(ByVal sql As String) As String
-            sql = Regex.Replace(sql, "^\s*DELETE\s+\*\s+FROM\s", "DELETE FROM ", RegexOptions.IgnoreCase)
             Dim limit As String = String.Empty
             ' Jet's DELETE * FROM t is SQLite's DELETE FROM t.
             sql = Regex.Replace(sql, "^\s*DELETE\s+\*\s+FROM\s", "DELETE FROM ", RegexOptions.IgnoreCase)

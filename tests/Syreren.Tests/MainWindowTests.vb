@@ -78,7 +78,7 @@ Public Class MainWindowTests
             {m.PatternToolButton, GetType(frmScans)}, {m.TradeCalcToolButton, GetType(frmTCalc)}, {m.tbSMS, GetType(frmSMS)},
             {m.tbInbox, GetType(frmNotice)},
             {m.BonusMenuItem, GetType(frmDown)}, {m.PositionMenuItem, GetType(frmOffBrowse)}, {m.IntradayMenuItem, GetType(frmAlarm)},
-            {m.OfferMenuItem, GetType(frmTickTable)}, {m.MinuteMenuItem, GetType(tNews)}, {m.TickerMenuItem, GetType(frmAlarm)},
+            {m.OfferMenuItem, GetType(frmTickTable)}, {m.MinuteMenuItem, GetType(tNews)}, {m.TickerMenuItem, GetType(frmAlarm)}, {m.OrderMenuItem, GetType(frmOrder)},
             {m.mnSMS, GetType(frmSMS)}, {m.OmoMenuItem, GetType(frmMChart)},
             {m.tbIData, GetType(frmDown)}, {m.tbOffer, GetType(frmOffBrowse)}, {m.tbMChart, GetType(frmAlarm)},
             {m.tbTicker, GetType(frmTickTable)}, {m.tbINews, GetType(tNews)}, {m.tbAlarm, GetType(frmAlarm)},
@@ -90,6 +90,23 @@ Public Class MainWindowTests
             If Not Clicking(Sub() item.PerformClick()).Contains(CType(items(i, 1), Type)) Then missing.Add(item.Name)
         Next
         Assert.Empty(missing)
+        CloseWindows()
+    End Sub
+
+    <Fact>
+    Public Sub AShortcutKeysErrorIsShownAndTheProgramGoesOn()
+        Dim m = Main()
+        CloseWindows()
+        Clicking(Sub() m.mnDataSrc.SelectedIndex = 0)
+        Errors.Clear()
+        Dim key As Message = Message.Create(m.Handle, &H100, New IntPtr(Keys.F2), IntPtr.Zero)
+        Dim escaped As Exception = Nothing
+        Answering(DialogResult.OK, Sub() escaped = Record.Exception(Sub() m.PreProcessMessage(key)))
+        Assert.Null(escaped)
+        ' Load's lists fill from the data file; it stops first at the hidden grid font size.
+        Assert.IsType(Of InvalidCastException)(Errors.First())
+        Assert.Contains(Errors, Function(e) e.Message = "Empty SQL statement")
+        Assert.Contains(m.MdiChildren, Function(c) TypeOf c Is frmMain)
         CloseWindows()
     End Sub
 

@@ -108,7 +108,7 @@ Public Class OnlineTests
     End Sub
 
     <Fact>
-    Public Sub NewsIsDownloadedAndAppendedToTodaysFile()
+    Public Sub NewsIsDownloadedToTodaysFileAndListed()
         Feeds("News.txt", "Acme wins the tender|Acme Ltd won the port tender." & vbLf & "Beta splits|Beta announces a 2:1 split.")
         Directory.CreateDirectory("news")
         Dim name As String = Path.Combine("news", "News" & Format(Today, "yyyyMMdd") & ".txt")
@@ -117,6 +117,9 @@ Public Class OnlineTests
         Answering(DialogResult.OK, Sub() f.ShowButton.PerformClick())
         Dim d As String = Format(Today, "yyyyMMdd")
         Assert.Equal({d & "|Acme wins the tender|Acme Ltd won the port tender.", d & "|Beta splits|Beta announces a 2:1 split."}, File.ReadAllLines(name))
+        Assert.Equal({"Acme wins the tender", "Beta splits"}, f.DataGridNews.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("WideColumn").Value)).ToArray())
+        ' The other windows keep the data file's connection.
+        Assert.Equal("admin", Database.FtchRcd("pUser", "tAdmins", String.Empty))
         f.TimeComboBox.SelectedIndex = 1
         f.AutoCheckBox.Checked = True
         Assert.True(f.RefreshTimer.Enabled)
@@ -217,6 +220,10 @@ Public Class OnlineTests
         f.StopButton.PerformClick()
         Assert.Equal("Sound", f.StopButton.Text)
         Assert.True(f.AlarmTimer.Enabled)
+        ' A tick plays alarm.wav from the program's folder. Mono loads it on another thread, where
+        ' a missing file ends the program but passes the test host by, so it is loaded here too.
+        GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.AlarmTimer, {EventArgs.Empty})
+        Call New Media.SoundPlayer("alarm.wav").Load()
         f.AlarmGrid.CurrentCell = f.AlarmGrid.Rows(0).Cells(0)
         f.RemoveButton.PerformClick()
         Assert.Equal(String.Empty, File.ReadAllText(Database.AppPath & "alarm.dat"))
@@ -238,23 +245,27 @@ Public Class OnlineTests
     End Sub
 
     <Fact>
-    Public Sub OrdersAreWrittenToOrderTxtAndReadBack()
-        Fresh("TblScripVal", "INSERT INTO TblScripVal (ScriptName) VALUES ('ACME')")
+    Public Sub OrderWatchKeepsItsOrdersInOrderTxt()
+        Fresh("TblScripVal", "INSERT INTO TblScripVal (ScriptName) VALUES ('ACME')", "INSERT INTO TblScripVal (ScriptName) VALUES ('BETA')")
         File.Delete("Order.txt")
-        Dim f As New frmOrder()
-        f.Show()
+        Dim mdi = Global.Syreren.My.MyProject.Forms.frmMDI
+        mdi.OrderMenuItem.PerformClick()
+        Dim f = Global.Syreren.My.MyProject.Forms.frmOrder
+        Assert.Same(mdi, f.MdiParent)
         Assert.Equal(180000, f.OrderTimer.Interval)
         f.OrderPriceTextBox.Text = "12.5" : f.QuantityTextBox.Text = "100"
         f.SubmitButton.PerformClick()
-        Assert.Equal("ACME,BUY,12.5,100", File.ReadAllText("Order.txt"))
+        f.cmbScrip2.SelectedItem = "BETA" : f.OrderPriceTextBox.Text = "20" : f.QuantityTextBox.Text = "50"
+        f.SubmitButton.PerformClick()
+        Assert.Equal("ACME,BUY,12.5,100,BETA,BUY,20,50", File.ReadAllText("Order.txt"))
         f.ExitButton.PerformClick()
-        f = New frmOrder()
-        f.Show()
-        Assert.Equal(1, Rows(f.OrderGrid))
+        mdi.OrderMenuItem.PerformClick()
+        f = Global.Syreren.My.MyProject.Forms.frmOrder
+        Assert.Equal(2, Rows(f.OrderGrid))
         Assert.Equal(12.5D, f.OrderGrid.Rows(0).Cells("DataGridViewTextBoxColumn9").Value)
         f.OrderGrid.CurrentCell = f.OrderGrid.Rows(0).Cells(0)
         f.CancelButton.PerformClick()
-        Assert.Equal(String.Empty, File.ReadAllText("Order.txt"))
+        Assert.Equal("BETA,BUY,20,50", File.ReadAllText("Order.txt"))
         f.Close()
     End Sub
 
@@ -262,12 +273,12 @@ Public Class OnlineTests
     Public Sub SmsAlertIsAddedListedAndRemovedOnTheServer()
         Feeds()
         Fresh("EQ,COM_CSV", "INSERT INTO EQ (EQS1) VALUES ('ACME')", "INSERT INTO COM_CSV (NM, EQS1) VALUES ('Acme Corp', 'ACME')")
-        Database.ClientCode = String.Empty
+        Database.dUserName = String.Empty
         Dim f = Opened(Of frmSMS)()
         Assert.Equal("Candidate Acme Corp", f.LblDltp.Text)
         f.TxtMax.Text = "120" : f.TxtMin.Text = "90" : f.TxtRem.Text = "watch"
         Assert.Contains(Answering(DialogResult.OK, Sub() f.BtnAdd.PerformClick()), Function(m) m.Contains("Client Code not found!"))
-        Database.ClientCode = "C" & Process.GetCurrentProcess().Id
+        Database.dUserName = "C" & Process.GetCurrentProcess().Id
         Answering(DialogResult.OK, Sub() f.BtnAdd.PerformClick())
         Assert.Equal(1, Rows(f.DgvSms))
         Assert.Equal("ACME", f.DgvSms.Rows(0).Cells("textColumn6").Value)
@@ -318,6 +329,30 @@ Public Class OnlineTests
         Dim intraday = File.ReadAllLines(temp & Format(Today, "dd-MMM-yyyy") & ".csv")
         Assert.Equal(6, intraday.Length)
         Assert.Equal("ACME," & Format(Today, "dd-MMM-yyyy") & ",10:05,105,106", intraday(1))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DirectScanImportsEachDaysExportIntoAmiBroker()
+        Fresh("ABData")
+        For Each d As String In {"12/09/2026", "12/10/2026", "12/11/2026"}
+            For Each scrip As String In {"ACME", "BETA", "GAMMA"}
+                Database.crl("INSERT INTO ABData VALUES ('" & scrip & "', #" & d & "#, 10, 11, 9, 10.5, 100, 1)")
+            Next
+        Next
+        Dim temp As String = Database.AppPath & "Temp" & Path.DirectorySeparatorChar
+        If Directory.Exists(temp) Then Directory.Delete(temp, True)
+        Dim f = Opened(Of AbExportForm)()
+        f.chkDirect.Checked = True : f.chkSector.Checked = False
+        f.dtpFrom.Value = #12/9/2026# : f.dtpTo.Value = #12/11/2026#
+        f.btnExport.PerformClick()
+        Assert.Equal({"09-Dec-2026.csv", "10-Dec-2026.csv", "11-Dec-2026.csv"}, Directory.GetFiles(temp).Select(Function(x) Path.GetFileName(x)).OrderBy(Function(x) x).ToArray())
+        ' A scan over the imported quotes signals each scrip's bar of each day.
+        Dim afl As String = Path.Combine(Path.GetTempPath(), "every.afl")
+        File.WriteAllText(afl, "Buy = C > 0;")
+        Dim scan = Database.ChartEngine.Translator
+        scan.Reset() : scan.FullName(afl) : scan.Run() : scan.ExportTo(afl & ".csv")
+        Assert.Equal(1 + 9, File.ReadAllLines(afl & ".csv").Length)
         f.Close()
     End Sub
 

@@ -328,14 +328,14 @@ Public Class PortfolioTests
     <Fact>
     Public Sub PortfolioUploadEndsInAMessageWhenTheServerFails()
         Dim f = PortfolioWindow()
-        Database.ClientCode = "CL1"
+        Database.dUserName = "CL1"
         Try
             Dim said = Answering(DialogResult.OK, Sub() f.btnUpload.PerformClick())
             Assert.NotEqual(String.Empty, said.Single().Trim())
             Assert.True(IO.File.Exists(Database.WorkFolder & "CL1"))
             Assert.True(f.btnUpload.Enabled)
         Finally
-            Database.ClientCode = String.Empty
+            Database.dUserName = String.Empty
         End Try
         f.Close()
     End Sub
