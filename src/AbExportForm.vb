@@ -12,6 +12,9 @@ Public Class AbExportForm
     Dim chkdet As String
     Dim chkProc As Boolean
     Dim InsertAll As Boolean
+    Dim ExFrom As Date
+    Dim ExTo As Date
+    Dim ExSector As Boolean
 #End Region
 #Region "Form Event"
     Private Sub frmAB_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -88,6 +91,9 @@ Public Class AbExportForm
         ' Copied on the UI thread before the worker starts, so the worker reads this field instead
         ' of the check box.
         chkProc = chkDirect.Checked
+        ExFrom = dtpFrom.Value
+        ExTo = dtpTo.Value
+        ExSector = chkSector.Checked
 
         If optFrom.Checked = True Then
             BWAbEOD.RunWorkerAsync()
@@ -130,14 +136,14 @@ Public Class AbExportForm
         Dim strDTES As String = Nothing
         ' Counts both ends of the range, so 1 Jan to 3 Jan gives DateDiff 2 plus 1, which is 3
         ' days. If To is before From, the count is zero or less and the loop does not run.
-        Dim DiffDays As Integer = DateAndTime.DateDiff(DateInterval.Day, dtpFrom.Value, dtpTo.Value) + 1
+        Dim DiffDays As Integer = DateAndTime.DateDiff(DateInterval.Day, ExFrom, ExTo) + 1
 
         Dim Da As OleDb.OleDbDataAdapter
 
         Dim dA2 As OleDb.OleDbDataAdapter
         For xDay As Integer = 1 To DiffDays
-            strFDTE = Format(dtpFrom.Value.AddDays(xDay - 1), "dd-MMM-yyyy")
-            strDTES = Format(dtpFrom.Value.AddDays(xDay - 1), gDTFRM)
+            strFDTE = Format(ExFrom.AddDays(xDay - 1), "dd-MMM-yyyy")
+            strDTES = Format(ExFrom.AddDays(xDay - 1), gDTFRM)
 
             strData = String.Empty
             ds.Clear()
@@ -180,7 +186,7 @@ Public Class AbExportForm
                     strData = strData & Database.Separator
 
                 Next
-                If chkSector.Checked Then
+                If ExSector Then
                     ' Sector
                     strQ = gSQL1 & strFDTE & "' Order by Id"
                     dA2 = New OleDb.OleDbDataAdapter(strQ, Database.Connection)
@@ -225,7 +231,7 @@ Public Class AbExportForm
         Next
         ' Stores the date of the last day that was exported. frmAB_Load reads it back with CDate,
         ' so gDTFRM must produce a value CDate can parse. Otherwise the load falls back to Today.
-        Database.SaveSetting("dtpFrom", retSSQL.Replace("TFSEC", "TFsector"))
+        If retSSQL IsNot Nothing Then Database.SaveSetting("dtpFrom", retSSQL.Replace("TFSEC", "TFsector"))
     End Sub
 
     Private Sub ResultCallBack()
