@@ -58,8 +58,8 @@ Public Class ChartDashboard
             dt2.DefaultView.Sort = "Contract ASC"
             ShareGrid.DataSource = dt2
 
-            Dim W As Integer = LpeChart.Width
-            Dim H As Integer = LpeChart.Height
+            Dim W As Integer = ShareChart.Width
+            Dim H As Integer = ShareChart.Height
 
             Dim c As XYChart = New XYChart(W, H)
             c.setPlotArea(25, 5, W - 27, H - 21, &HFFFFFF, &HF8F8F8, &HFF000000, c.dashLineColor(&HCCCCCC, &H202), c.dashLineColor(&H0, &H202))
@@ -84,7 +84,7 @@ Public Class ChartDashboard
 
             ''Include tool tip for the chart
             ShareChart.ImageMap = c.getHTMLImageMap("clickable", "", _
-                "title='EPS for '{xLabel}': US$ {value|2}")
+                "title='EPS for {xLabel}: US$ {value|2}'")
 
 
         Catch ex As Exception
