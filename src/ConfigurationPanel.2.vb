@@ -153,6 +153,7 @@ Partial Public NotInheritable Class ConfigurationPanel
             bandWidth = 0
             Spread1 = 0
             Change1 = 0
+            Change2 = 0
 
             If HistoryRows.Length >= Period Then
                 SeriesStart = HistoryRows.Length - Period
