@@ -193,8 +193,8 @@ Partial Public NotInheritable Class ConfigurationPanel
                 For Each u As Single In listSignal
                     macdArray(4) += u
                 Next
-                ' Divides the sum of all signal values by MediumPeriod, not by listSignal.Count.
-                macdArray(4) = macdArray(4) / MediumPeriod
+                ' Divides the sum of all signal values by listSignal.Count.
+                macdArray(4) = macdArray(4) / listSignal.Count
                 ' Momentum4 is the previous signal value and Ratio2 the latest. Ratio1 is the
                 ' latest minus that average.
                 Momentum4 = listSignal(listSignal.Count - 2)
@@ -302,16 +302,15 @@ Partial Public NotInheritable Class ConfigurationPanel
                 For Database.RowCount = 0 To LastIndex
                     varMath(3) = varMath(3) + Math.Abs(varMath(0) - listVarMath(Database.RowCount))
                 Next
-                ' The deviation sum is divided by the fixed 20 whatever Period holds, while the
-                ' means above divide by Period.
-                varMath(3) = varMath(3) / 20
+                ' The deviation sum is divided by Period, as are the means above.
+                varMath(3) = varMath(3) / Period
                 ' Channel index = (typical price − mean) / (0.015 × mean deviation). Delta1 is for
                 ' the previous bar and Delta2 for the latest.
                 Delta1 = (listVarMath(LastIndex) - varMath(0)) / (0.015 * varMath(3))
                 For Database.RowCount = 1 To LastIndex + 1
                     varMath(4) = varMath(4) + Math.Abs(varMath(1) - listVarMath(Database.RowCount))
                 Next
-                varMath(4) = varMath(4) / 20
+                varMath(4) = varMath(4) / Period
                 Delta2 = (listVarMath(listVarMath.Count - 1) - varMath(1)) / (0.015 * varMath(4))
             End If
         Catch ex As Exception
