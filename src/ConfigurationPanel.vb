@@ -488,7 +488,9 @@ Partial Public NotInheritable Class ConfigurationPanel
             Next
             ' This is where the latest RSI sits within the window's range. For example, min 30,
             ' max 70 and last 60 give (60-30)/(70-30)*100 = 75.
-            StochasticValue = (RsiList(LastIndex) - avgP) / (aNV - avgP) * 100
+            If aNV > avgP Then
+               StochasticValue = (RsiList(LastIndex) - avgP) / (aNV - avgP) * 100
+            End If
          End If
 
       Catch ex As Exception
