@@ -94,11 +94,11 @@ Partial Public NotInheritable Class DataGridPrinter
         Private textColor As Color
         Private showHeaders As Boolean
         ''' <summary>
-        ''' Shared by every GridPrintState, so constructing any instance resets the row and page
-        ''' counters for all of them.
+        ''' Held by each GridPrintState, so constructing an instance resets only its own row and
+        ''' page counters.
         ''' </summary>
-        Private Shared rowIndex As Integer
-        Private Shared pageNumber As Integer
+        Private rowIndex As Integer
+        Private pageNumber As Integer
         Private columnIndex As Integer = 0
         Private pageWidth As Integer
         Private pageHeight As Integer
