@@ -29,8 +29,9 @@ Public NotInheritable Class OfferMonitorPanel
     ''' false.
     ''' </summary>
     Private Sub DataWorker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles DataWorker.DoWork
+        _DStr = String.Empty
         Dim dP As New dProc.dProc
-        _DStr = dP.ProcessDOffer(StringTable.om(-339727162), _ScripName)
+        _DStr = dP.ProcessDOffer(StringTable.om(-339727162), CStr(e.Argument))
         dP = Nothing
 
     End Sub
@@ -39,8 +40,9 @@ Public NotInheritable Class OfferMonitorPanel
     ''' Same as DataWorker_DoWork, but for the other exchange, writing _CStr.
     ''' </summary>
     Private Sub BWC_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BWC.DoWork
+        _CStr = String.Empty
         Dim dP As New dProc.dProc
-        _CStr = dP.ProcessCOffer(StringTable.om(-339727162), _ScripName)
+        _CStr = dP.ProcessCOffer(StringTable.om(-339727162), CStr(e.Argument))
         dP = Nothing
 
 
@@ -74,7 +76,8 @@ Public NotInheritable Class OfferMonitorPanel
                 Do While DataWorker.IsBusy
                     Application.DoEvents()
                 Loop
-                DataWorker.RunWorkerAsync()
+                Dim scrip As String = _ScripName
+                DataWorker.RunWorkerAsync(scrip)
                 ' Pump messages until DoWork has written _DStr. The fields below read _DStr and
                 ' must not run before this loop ends.
                 Do While DataWorker.IsBusy
@@ -110,7 +113,7 @@ Public NotInheritable Class OfferMonitorPanel
 
                     ' Kept for the hover text on UpdateLabel. It is set only when the fetch gets
                     ' this far.
-                    _Upt = _ScripName + StringTable.om(-339699963) + Format(Now, StringTable.om(-339704733))
+                    _Upt = scrip + StringTable.om(-339699963) + Format(Now, StringTable.om(-339704733))
                     Dim totReq = CInt(dt.Compute(StringTable.om(-339649760), String.Empty))
                     Dim totMat = CInt(dt.Compute(StringTable.om(-339649743), String.Empty))
                     Dim diff1 As Single = 0.0
@@ -146,7 +149,7 @@ Public NotInheritable Class OfferMonitorPanel
                     TradeLabel.Text = ary1(4)
                     VolumeLabel.Text = ary1(5)
                 Catch ex As Exception
-                    UpdateLabel.Text = StringTable.om(-339649715) + _ScripName
+                    UpdateLabel.Text = StringTable.om(-339649715) + scrip
                     UpdateLabel.ForeColor = System.Drawing.Color.Red
                     OpenLabel.Text = String.Empty
                     HighLabel.Text = String.Empty
@@ -161,7 +164,8 @@ Public NotInheritable Class OfferMonitorPanel
                 Do While BWC.IsBusy
                     Application.DoEvents()
                 Loop
-                BWC.RunWorkerAsync()
+                Dim scrip As String = _ScripName
+                BWC.RunWorkerAsync(scrip)
                 Do While BWC.IsBusy
                     System.Windows.Forms.Application.DoEvents()
                 Loop
@@ -190,7 +194,7 @@ Public NotInheritable Class OfferMonitorPanel
                     DOfferGrid.DataSource = dt
 
 
-                    _Upt = _ScripName + StringTable.om(-339699963) + Format(Now, StringTable.om(-339704733))
+                    _Upt = scrip + StringTable.om(-339699963) + Format(Now, StringTable.om(-339704733))
                     Dim totReq = CInt(dt.Compute(StringTable.om(-339649760), String.Empty))
                     Dim totMat = CInt(dt.Compute(StringTable.om(-339649743), String.Empty))
                     Dim diff1 As Single = 0.0
@@ -219,7 +223,7 @@ Public NotInheritable Class OfferMonitorPanel
                     VolumeLabel.Text = ary1(5)
 
                 Catch ex As Exception
-                    UpdateLabel.Text = StringTable.om(-339650384) + _ScripName
+                    UpdateLabel.Text = StringTable.om(-339650384) + scrip
                     UpdateLabel.ForeColor = System.Drawing.Color.Red
                     OpenLabel.Text = String.Empty
                     HighLabel.Text = String.Empty
@@ -274,9 +278,9 @@ Public NotInheritable Class OfferMonitorPanel
     Private Sub UpdateLabel_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpdateLabel.MouseLeave
         ' _tTime is cleared on every refresh, so leaving after a refresh does not restore older
         ' text.
+        TipLabel.Visible = False
         If _tTime = String.Empty Then Exit Sub
         UpdateLabel.Text = _tTime
         UpdateLabel.ForeColor = _tClr
-        TipLabel.Visible = False
     End Sub
 End Class
