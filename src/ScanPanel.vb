@@ -50,7 +50,7 @@ Public NotInheritable Class ScanPanel
             AflTextBox.Text = lstDsetVal(0)
             DayTextBox.Text = Val(lstDsetVal(1))
         Catch ex As Exception
-            lstDsetVal = "lastDashLayout".Split(",")
+            lstDsetVal = "lastDashLayout,".Split(",")
             AflTextBox.Text = lstDsetVal(0)
             DayTextBox.Text = Val(lstDsetVal(1))
         End Try
@@ -145,7 +145,7 @@ Public NotInheritable Class ScanPanel
             CommandText = CommandText.ToLower
 
             'if strict AFL scripts (has Filter)
-            If CommandText.IndexOf("filter") > 0 Then
+            If CommandText.IndexOf("filter") >= 0 Then
 
                 AflTextBox.Text = FileDialog.FileName
 
@@ -249,7 +249,7 @@ Public NotInheritable Class ScanPanel
             For Each prc0 As Process In prcs0
                 Dim dict As IDictionary(Of IntPtr, String) = app0.GetAllScreens(prc0.Id)
                 For Each kvp As KeyValuePair(Of IntPtr, String) In dict
-                    If kvp.Value.IndexOf("Translator") > 0 Then
+                    If kvp.Value.IndexOf("Translator") >= 0 Then
                         app0.KILLP(kvp.Key.ToInt64)
                     End If
                 Next
