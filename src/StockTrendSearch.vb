@@ -141,6 +141,8 @@ Public Class StockTrendSearch
             optDir.Checked = False
 
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            btnFind.Enabled = True
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
@@ -176,10 +178,9 @@ Public Class StockTrendSearch
             ' rows keep moving the same way.
             dpos = refChp > chP
 
-            If Ival = 2 Then
+            If Ival = 1 Then
                 ' & binds looser than +, so the sign text is prefixed to the whole sum, and the
-                ' result converts back to Double. With exactly three rows the streak stays 1 and
-                ' the third row is not read.
+                ' result converts back to Double. With exactly two rows the streak stays 1.
                 dblChPr = IIf(dpos, StringTable.om(-339670039), StringTable.om(-339737398)) & 1 + Math.Abs(refChp - chP) / chP
             Else
                 Dim i2 As Integer
