@@ -34,9 +34,12 @@ Public Class frmAlarm
             CurrentRow.Item("MAX") = Val(MaxTextBox.Text)
             DTAAlarm.Rows.Add(CurrentRow)
             SaveAlarms()
-        Catch ex As Exception
+        Catch ex As ConstraintException
             ' The Unique constraint on SCRIP makes Rows.Add throw for an entity already listed.
             MsgBox("Duplicate entity in Investor Corner.", MsgBoxStyle.OkOnly)
+        Catch ex As Exception
+            If CurrentRow.RowState <> DataRowState.Detached Then DTAAlarm.Rows.Remove(CurrentRow)
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "SYREREN")
         End Try
     End Sub
 
@@ -138,7 +141,7 @@ Public Class frmAlarm
 
     Private Sub btnRem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RemoveButton.Click
         If AlarmGrid.CurrentCell Is Nothing Then Exit Sub
-        CurrentRow = DTAAlarm.Rows(AlarmGrid.CurrentCell.RowIndex)
+        CurrentRow = CType(AlarmGrid.CurrentRow.DataBoundItem, DataRowView).Row
         CurrentRow.Delete()
         ' This drops the deleted row, so grid indexes still match table rows and SaveAlarms never
         ' reads a deleted row.
