@@ -177,7 +177,7 @@ Partial Class frmCombined
         '
         Me.clmnTrade.DataPropertyName = "ATrades"
         DataGridViewCellStyle8.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        DataGridViewCellStyle8.Format = "P2"
+        DataGridViewCellStyle8.Format = "N0"
         Me.clmnTrade.DefaultCellStyle = DataGridViewCellStyle8
         Me.clmnTrade.HeaderText = "Trades"
         Me.clmnTrade.Name = "clmnTrade"
@@ -187,7 +187,7 @@ Partial Class frmCombined
         '
         Me.clVal.DataPropertyName = "ASValue"
         DataGridViewCellStyle9.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        DataGridViewCellStyle9.Format = "P2"
+        DataGridViewCellStyle9.Format = "N2"
         DataGridViewCellStyle9.NullValue = Nothing
         Me.clVal.DefaultCellStyle = DataGridViewCellStyle9
         Me.clVal.HeaderText = "Value"
