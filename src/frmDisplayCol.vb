@@ -65,7 +65,7 @@ Public Class frmDisplayCol
             Next
         Catch ex As Exception
             Lst.Items.Clear()
-            Dim mArraySelect As String() = "RowsSeleted".Split(","c)
+            Dim mArraySelect As String() = Enumerable.Range(0, 39).Select(Function(i) CStr(i)).ToArray()
             Dim u As Integer
             For RowCount = 0 To 38
                 u = Math.Abs(CInt(mArraySelect(RowCount)))
@@ -94,9 +94,11 @@ Public Class frmDisplayCol
         If Lst.SelectedIndex < 5 Then Exit Sub
         Dim ch As Integer = Lst.SelectedIndex
         Dim b As String = CStr(Lst.Items(ch - 1))
+        Dim c As Boolean = Lst.GetItemChecked(ch - 1)
         Lst.Items.RemoveAt(ch - 1)
         Lst.Items.Insert(ch, b)
-        Lst.SetItemChecked(ch, True)
+        Lst.SetItemChecked(ch, c)
+        Lst.SelectedIndex = ch - 1
         HaveChange = True
     End Sub
 
