@@ -159,7 +159,7 @@ Public Class frmDivCalc
         lblProfit.Text = Format(fvalue, "#,##0")
 
         If fvalue > 0 Then
-            lblProfitLoss.Text = "Commission"
+            lblProfitLoss.Text = "Profit"
             lblProfitLoss.ForeColor = Color.Green
             lblProfit.ForeColor = Color.Green
         Else
