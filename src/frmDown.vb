@@ -56,6 +56,7 @@ Public Class frmDown
 
     Private Sub btnStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
         If RT = True Then
+            RT = False
             btnStart.Text = " Start"
             btnStart.Image = ImageResources._14
             btnStart.ForeColor = Color.DarkGreen
@@ -134,6 +135,14 @@ Public Class frmDown
             tmrMain.Enabled = False
             MsgBox(ex.Message, MsgBoxStyle.Critical)
             cprocdone = False
+            Try
+                If SecondConnection.State <> ConnectionState.Open Then SecondConnection.Open()
+                cq.Connection = SecondConnection
+                If Connection.State <> ConnectionState.Open Then Connection.Open()
+                DbCommand.Connection = Connection
+            Catch ex2 As Exception
+                Lst_Insert(ex2.Message)
+            End Try
         End Try
         Cursor = Cursors.Default
     End Sub
@@ -347,7 +356,7 @@ Public Class frmDown
             procDone()
 
         Catch ex As Exception
-            Lst_Insert("Updating Time  [ " + ITime)
+            Lst_Insert(ex.Message)
         End Try
 
         Cursor = Cursors.Default
