@@ -136,8 +136,9 @@ Public Class frmMDI
     End Sub
 
     Private Sub mClient_MouseMove(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mClient.Resize
-        Dim gg As Graphics = mClient.CreateGraphics()
-        PaintSplash(gg)
+        Using gg As Graphics = mClient.CreateGraphics()
+            PaintSplash(gg)
+        End Using
     End Sub
 
     Private Sub tbOffer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateMenuItem.Click
