@@ -118,7 +118,7 @@ Partial Public Class frmMain
             ' Надписи на линиях
             Dim downLabel363 As Label = DirectCast(chrtFin.Controls.Item(_baseLine.Name & "363"), Label)
             downLabel363.Location = downLine300.StartPoint
-            downLabel363.Text = "Уровень 6.854" & " - " & PixelToValueText(downLine300.StartPoint.Y) & " " & nameCurrency(False)
+            downLabel363.Text = "Уровень 4.236" & " - " & PixelToValueText(downLine300.StartPoint.Y) & " " & nameCurrency(False)
             '====================================================================================
             Dim downLabel370 As Label = DirectCast(chrtFin.Controls.Item(_baseLine.Name & "370"), Label)
             downLabel370.Location = downLine311.StartPoint
@@ -126,7 +126,7 @@ Partial Public Class frmMain
             '====================================================================================
             Dim downLabel377 As Label = DirectCast(chrtFin.Controls.Item(_baseLine.Name & "377"), Label)
             downLabel377.Location = downLine318.StartPoint
-            downLabel377.Text = "Уровень 4.236" & " - " & PixelToValueText(downLine318.StartPoint.Y) & " " & nameCurrency(False)
+            downLabel377.Text = "Уровень 6.854" & " - " & PixelToValueText(downLine318.StartPoint.Y) & " " & nameCurrency(False)
             '====================================================================================
         End If
         '====================================================================================
@@ -161,9 +161,9 @@ Partial Public Class frmMain
     Private Sub CreateTimestampedLine(location As Point)
         Dim newLine = New LineShape(ShapeHolder)
 
-        ' Built from unpadded date and time parts at one-second resolution. All level-line names
+        ' Built from a new GUID so each marker gets a distinct name. All level-line names
         ' and their lookups derive from this string.
-        newLine.Name = Now.Year & Now.Month & Now.Day & Now.Hour & Now.Minute & Now.Second
+        newLine.Name = Guid.NewGuid().ToString("N")
 
         newLine.Cursor = Cursors.SizeAll
         newLine.BorderWidth = 1
