@@ -16,13 +16,8 @@ Partial Public Class frmMain
 
         With LineF
             ' Companion shapes are looked up by this name plus a digit suffix, so it must be
-            ' unique among the shapes. Its parts are not zero-padded and only reach to the second.
-            .Name = Now.Year.ToString _
-                   & Now.Month.ToString _
-                   & Now.Day.ToString _
-                  & Now.Hour.ToString _
-                  & Now.Minute.ToString _
-                  & Now.Second.ToString
+            ' unique among the shapes. Its parts are zero-padded and reach to the millisecond.
+            .Name = Now.ToString("yyyyMMddHHmmssfff", System.Globalization.CultureInfo.InvariantCulture)
 
         End With
         With LineF
@@ -375,23 +370,23 @@ Partial Public Class frmMain
                 Dim dataSetCount As Integer = layer.getDataSetCount
 
                 ' A layer with four data sets is treated as the price bars, read by data set
-                ' position.
+                ' position: high, low, open, close, the order the candlestick layer adds them.
                 If dataSetCount = 4 Then
 
                     Dim yHigh As Double = layer.getDataSet(0).getValue(xIndex)
-                    Dim yOpen As Double = layer.getDataSet(1).getValue(xIndex)
-                    Dim yClose As Double = layer.getDataSet(2).getValue(xIndex)
-                    Dim yLow As Double = layer.getDataSet(3).getValue(xIndex)
+                    Dim yOpen As Double = layer.getDataSet(2).getValue(xIndex)
+                    Dim yClose As Double = layer.getDataSet(3).getValue(xIndex)
+                    Dim yLow As Double = layer.getDataSet(1).getValue(xIndex)
 
                     ' Pixels per bar, for example 800 / 200 = 4. A _pointCount of zero gives
                     ' infinity.
                     _bandWidth = c.getPlotArea.getWidth / _pointCount
 
-                    msg0 = "Open=" & Format(yLow, "0.0000") _
+                    msg0 = "Open=" & Format(yOpen, "0.0000") _
                     & StringLookup.om(-339699753) _
                     & Format(yHigh, "0.0000") _
                     & StringLookup.om(-339699935) _
-                    & Format(yOpen, "0.0000") _
+                    & Format(yLow, "0.0000") _
                     & StringLookup.om(-339699917) _
                     & Format(yClose, "0.0000")
 
