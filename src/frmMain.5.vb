@@ -68,10 +68,10 @@ Partial Public Class frmMain
                 ' eventDate. Jet date literals between # marks are read month first, hence the
                 ' fixed MM/dd/yyyy format. The table name is the form caption, and MakeFilter
                 ' supplies the pairString condition.
-                Database.CommandText = "SELECT * FROM " & Me.Text & " WHERE eventDate>=" & Chr(35) & Format(_startDate, "MM/dd/yyyy") & Chr(35) & " AND " & _
+                Database.CommandText = "SELECT * FROM " & Me.Text & " WHERE eventDate>=" & Chr(35) & Format(_startDate, "MM\/dd\/yyyy") & Chr(35) & " AND " & _
                         "pairString " & _filterFrom & " " & _filterSecondary & " ORDER BY eventDate ASC;"
             Else
-                Database.CommandText = "SELECT * FROM " & Me.Text & " WHERE closeDate>=" & Chr(35) & Format(_startDate, "MM/dd/yyyy") & Chr(35) & " AND " & _
+                Database.CommandText = "SELECT * FROM " & Me.Text & " WHERE closeDate>=" & Chr(35) & Format(_startDate, "MM\/dd\/yyyy") & Chr(35) & " AND " & _
                         "pairString " & _filterFrom & " " & _filterSecondary & " ORDER BY eventDate ASC;"
             End If
 
@@ -208,12 +208,12 @@ L1:
         If eodOption.Checked = True Then
             If Me.scripOption.Checked = True Then        'checked=surrent 1 pair
                 Me.FirstTabPage.Text = ReportName
-                query = "SELECT * FROM " & Me.Text & " WHERE pairString=? AND type='OPEN' AND eventDate>=" & Chr(35) & Format(_startDate, "MM/dd/yyyy") & Chr(35) & " ORDER BY eventDate ASC;"
+                query = "SELECT * FROM " & Me.Text & " WHERE pairString=? AND type='OPEN' AND eventDate>=" & Chr(35) & Format(_startDate, "MM\/dd\/yyyy") & Chr(35) & " ORDER BY eventDate ASC;"
                 Me.SecondaryGrid.Columns.Item("profit").HeaderText = "SL"
                 Me.SecondaryGrid.Columns.Item("eventDate").DefaultCellStyle.Format = "MM/dd/yyyy"
             ElseIf Me.ThirdRadioButton.Checked = True Then    'checked=surrent ALL pairs
                 Me.FirstTabPage.Text = "All Pairs"
-                query = "SELECT * FROM " & Me.Text & " WHERE type='OPEN' AND eventDate>=" & Chr(35) & Format(_startDate, "MM/dd/yyyy") & Chr(35) & " ORDER BY eventDate ASC;"
+                query = "SELECT * FROM " & Me.Text & " WHERE type='OPEN' AND eventDate>=" & Chr(35) & Format(_startDate, "MM\/dd\/yyyy") & Chr(35) & " ORDER BY eventDate ASC;"
                 Me.SecondaryGrid.Columns.Item("profit").HeaderText = "Weighted SL"
                 Me.SecondaryGrid.Columns.Item("eventDate").DefaultCellStyle.Format = "MM/dd/yyyy"
             End If
@@ -242,11 +242,11 @@ L1:
                 Me.FirstTabPage.Text = ReportName
                 ' This mode reads through SecondConnection, while the plain list above reads
                 ' through Connection. Both blocks run if both radios are checked.
-                dayAdapter = New OleDb.OleDbDataAdapter("SELECT * FROM " & Me.Text & " WHERE pairString=? AND type='OPEN' AND eventDate>=" & Chr(35) & Format(_startDate, "MM/dd/yyyy") & Chr(35) & " ORDER BY eventDate ASC;", Database.SecondConnection)
+                dayAdapter = New OleDb.OleDbDataAdapter("SELECT * FROM " & Me.Text & " WHERE pairString=? AND type='OPEN' AND eventDate>=" & Chr(35) & Format(_startDate, "MM\/dd\/yyyy") & Chr(35) & " ORDER BY eventDate ASC;", Database.SecondConnection)
                 dayAdapter.SelectCommand.Parameters.AddWithValue("?", ReportName)
             ElseIf Me.ThirdRadioButton.Checked = True Then    'checked=surrent ALL pairs
                 Me.FirstTabPage.Text = "All Pairs"
-                dayAdapter = New OleDb.OleDbDataAdapter("SELECT * FROM " & Me.Text & " WHERE type='OPEN' AND eventDate>=" & Chr(35) & Format(_startDate, "MM/dd/yyyy") & Chr(35) & " ORDER BY eventDate ASC;", Database.SecondConnection)
+                dayAdapter = New OleDb.OleDbDataAdapter("SELECT * FROM " & Me.Text & " WHERE type='OPEN' AND eventDate>=" & Chr(35) & Format(_startDate, "MM\/dd\/yyyy") & Chr(35) & " ORDER BY eventDate ASC;", Database.SecondConnection)
             End If
 
             Dim sourceTable As DataTable = New DataTable
@@ -278,6 +278,8 @@ L1:
                     grandMax = Database.CurrentRow.Item("openVal")
                     grandMin = Database.CurrentRow.Item("openVal")
                     tmpHighLowNumber = Database.CurrentRow.Item("TotalCount")
+                    highvalue = Database.CurrentRow.Item("openVal")
+                    tmpDatarow("eventDate") = Database.CurrentRow.Item("eventDate")
                     firstIndex = i + 1
                     lastIndex = i + (tmpInteger - 1)
 
