@@ -164,6 +164,8 @@ Partial Public Class frmMain
 
                     Dim tHigh As Double = CDbl(Database.CurrentRow(StringTable.GetText(-339737302)))
                     Dim tLow As Double = CDbl(Database.CurrentRow(StringTable.GetText(-339737302)))
+                    tClose = CDbl(Database.CurrentRow(StringTable.GetText(-339737302)))
+                    trow(StringTable.GetText(-339737147)) = Database.CurrentRow(StringTable.GetText(-339737147))
                     ' CInt overflow here is caught by the outer handler and drops the whole bar.
                     Dim tVolume As Integer = CInt(Database.CurrentRow(StringTable.GetText(-339737289)))
 
