@@ -124,16 +124,16 @@ Partial Public Class frmMain
                             Case Is <= 1
                                 RenderChart(1)
                                 _measureStep = 1
-                            Case 1.01 To 1.99
+                            Case Is <= 2
                                 RenderChart(2)
                                 _measureStep = 2
-                            Case 2.01 To 2.99
+                            Case Is <= 3
                                 RenderChart(3)
                                 _measureStep = 3
-                            Case 3.01 To 3.99
+                            Case Is <= 4
                                 RenderChart(4)
                                 _measureStep = 4
-                            Case 4.01 To 4.99
+                            Case Is <= 4.99
                                 RenderChart(5)
                                 _measureStep = 5
                         End Select
@@ -144,16 +144,16 @@ Partial Public Class frmMain
                         Case Is <= 1
                             RenderChart(1)
                             _measureStep = 1
-                        Case 1.01 To 1.99
+                        Case Is <= 2
                             RenderChart(2)
                             _measureStep = 2
-                        Case 2.01 To 2.99
+                        Case Is <= 3
                             RenderChart(3)
                             _measureStep = 3
-                        Case 3.01 To 3.99
+                        Case Is <= 4
                             RenderChart(4)
                             _measureStep = 4
-                        Case 4.01 To 4.99
+                        Case Is <= 4.99
                             RenderChart(5)
                             _measureStep = 5
                     End Select
