@@ -43,7 +43,7 @@ Public Class frmPFSett
         If CrM.Position = -1 Then Exit Sub
         Try
             ' Edit and Delete act on drw, the row last loaded here.
-            drw = tb.Rows(CrM.Position)
+            drw = CType(CrM.Current, DataRowView).Row
             txtNam.Text = drw("gcName")
             txtCom.Text = drw("clCom")
         Catch ex As Exception
