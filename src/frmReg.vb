@@ -142,6 +142,10 @@ Public Class frmReg
     End Sub
 
     Private Sub btnUpload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UploadButton.Click
+        If ImageTextBox.Text.LastIndexOf(".") < 0 Then
+            MsgBox("Image not specified.", MsgBoxStyle.Information)
+            Exit Sub
+        End If
         Dim sMe As String = ImageTextBox.Text.Substring(ImageTextBox.Text.LastIndexOf("."))
         Dim strImgDesc As String = StringTable.GetString(-339679995) & UserTextBox.Text & "-" & Format(Today, "ddMMMyyyy") & sMe
         If UserTextBox.Text = String.Empty Then
