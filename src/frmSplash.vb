@@ -101,7 +101,10 @@ Public Class frmSplash
         adapter.Fill(table)
         RowCount = table.Rows.Count - 1
         ' An empty table ends the cleanup here, before any balances are carried forward.
-        If RowCount < 0 Then Exit Sub
+        If RowCount < 0 Then
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         Dim balances As Dictionary(Of String, Double)
         Dim lastDate As Date = CDate(table.Compute("", String.Empty))
         balances = New Dictionary(Of String, Double)
