@@ -103,22 +103,22 @@ Public Class frmUpdate
 
                 'write s
                 For RowIndex = 0 To s_s.Length - 1 Step 10
-                    Dim q As String = "Insert into companies values( " + vbQuote + s_s(RowIndex) + vbQuote + ", " + vbQuote + s_s(RowIndex + 1) + vbQuote + ", " + CStr(Val(s_s(RowIndex + 2))) + ", " + CStr(Val(s_s(RowIndex + 3))) + ", " + CStr(Val(s_s(RowIndex + 4))) + ", " + CStr(Val(s_s(RowIndex + 5))) + ", " + CStr(Val(s_s(RowIndex + 6))) + ", " + CStr(Val(s_s(RowIndex + 7))) + ", " + CStr(Val(s_s(RowIndex + 8))) + ", " + CStr(Val(s_s(RowIndex + 9))) + " )"
+                    Dim q As String = "Insert into companies values( " + vbQuote + SqlText(s_s(RowIndex)) + vbQuote + ", " + vbQuote + SqlText(s_s(RowIndex + 1)) + vbQuote + ", " + CStr(Val(s_s(RowIndex + 2))) + ", " + CStr(Val(s_s(RowIndex + 3))) + ", " + CStr(Val(s_s(RowIndex + 4))) + ", " + CStr(Val(s_s(RowIndex + 5))) + ", " + CStr(Val(s_s(RowIndex + 6))) + ", " + CStr(Val(s_s(RowIndex + 7))) + ", " + CStr(Val(s_s(RowIndex + 8))) + ", " + CStr(Val(s_s(RowIndex + 9))) + " )"
                     crl(q)
-                    Dim q1 As String = StringLookup.om(-339669681) + s_s(RowIndex) + vbQuote + ", " + vbQuote + s_s(RowIndex + 1) + vbQuote + ", " + CStr(Val(s_s(RowIndex + 2))) + ", " + CStr(Val(s_s(RowIndex + 3))) + ", " + CStr(Val(s_s(RowIndex + 4))) + ", " + CStr(Val(s_s(RowIndex + 5))) + ", " + CStr(Val(s_s(RowIndex + 6))) + " )"
+                    Dim q1 As String = StringLookup.om(-339669681) + SqlText(s_s(RowIndex)) + vbQuote + ", " + vbQuote + SqlText(s_s(RowIndex + 1)) + vbQuote + ", " + CStr(Val(s_s(RowIndex + 2))) + ", " + CStr(Val(s_s(RowIndex + 3))) + ", " + CStr(Val(s_s(RowIndex + 4))) + ", " + CStr(Val(s_s(RowIndex + 5))) + ", " + CStr(Val(s_s(RowIndex + 6))) + " )"
                     crl(q1)
                 Next
 
                 'write n 
                 For RowIndex = 0 To n_s.Length - 1 Step 4
-                    Dim q = "insert into news values ( " + vbQuote + n_s(RowIndex) + vbQuote + ", " + vbQuote + n_s(RowIndex + 1) + vbQuote + ", " + CStr(Val(n_s(RowIndex + 2))) + ", " + CStr(Val(n_s(RowIndex + 3))) + " )"
+                    Dim q = "insert into news values ( " + vbQuote + SqlText(n_s(RowIndex)) + vbQuote + ", " + vbQuote + SqlText(n_s(RowIndex + 1)) + vbQuote + ", " + CStr(Val(n_s(RowIndex + 2))) + ", " + CStr(Val(n_s(RowIndex + 3))) + " )"
                     crl(q)
                 Next
 
                 Try
                     'write d
                     For RowIndex = 0 To d_s.Length - 1 Step 7
-                        crl("insert into prices values( " + vbQuote + d_s(RowIndex) + vbQuote + ", " + CStr(Val(d_s(RowIndex + 1))) + ", " + CStr(Val(d_s(RowIndex + 2))) + ", " + CStr(Val(d_s(RowIndex + 3))) + ", " + CStr(Val(d_s(RowIndex + 4))) + ", " + CStr(Val(d_s(RowIndex + 5))) + ", " + CStr(Val(d_s(RowIndex + 6))) + " )")
+                        crl("insert into prices values( " + vbQuote + SqlText(d_s(RowIndex)) + vbQuote + ", " + CStr(Val(d_s(RowIndex + 1))) + ", " + CStr(Val(d_s(RowIndex + 2))) + ", " + CStr(Val(d_s(RowIndex + 3))) + ", " + CStr(Val(d_s(RowIndex + 4))) + ", " + CStr(Val(d_s(RowIndex + 5))) + ", " + CStr(Val(d_s(RowIndex + 6))) + " )")
                     Next
                 Catch ex As Exception
 
@@ -127,7 +127,7 @@ Public Class frmUpdate
                 Try
                     'write t
                     For RowIndex = 0 To t_s.Length - 1 Step 7
-                        crl(StringLookup.om(-339668288) + t_s(RowIndex) + "', dspread='" + t_s(RowIndex + 1) + vbQuote + ", " + vbQuote + t_s(RowIndex + 2) + vbQuote + ", " + vbQuote + t_s(RowIndex + 3) + vbQuote + ", " + CStr(Val(t_s(RowIndex + 4))) + ", " + CStr(Val(t_s(RowIndex + 5))) + ", " + CStr(Val(t_s(RowIndex + 6))) + " )")
+                        crl(StringLookup.om(-339668288) + SqlText(t_s(RowIndex)) + "', dspread='" + SqlText(t_s(RowIndex + 1)) + vbQuote + ", " + vbQuote + SqlText(t_s(RowIndex + 2)) + vbQuote + ", " + vbQuote + SqlText(t_s(RowIndex + 3)) + vbQuote + ", " + CStr(Val(t_s(RowIndex + 4))) + ", " + CStr(Val(t_s(RowIndex + 5))) + ", " + CStr(Val(t_s(RowIndex + 6))) + " )")
                     Next
                 Catch ex As Exception
 
@@ -136,8 +136,8 @@ Public Class frmUpdate
                 'write p
                 For RowIndex = 0 To p_s.Length - 1 Step 52
                     Try
-                        crl(StringLookup.om(-339668429) + p_s(RowIndex) + vbQuote + " )")
-                        crl(StringLookup.om(-339668453) + p_s(RowIndex) + vbQuote + " )")
+                        crl(StringLookup.om(-339668429) + SqlText(p_s(RowIndex)) + vbQuote + " )")
+                        crl(StringLookup.om(-339668453) + SqlText(p_s(RowIndex)) + vbQuote + " )")
                     Catch ex As Exception
 
                     End Try
@@ -152,19 +152,19 @@ Public Class frmUpdate
                     hp = String.Empty
 
                     If IsDate(p_s(RowIndex + 31)) = True Then
-                        o = "and odate= " + vbQuote + p_s(RowIndex + 31) + vbQuote
+                        o = "and odate= " + vbQuote + SqlText(p_s(RowIndex + 31)) + vbQuote
                     End If
 
                     If IsDate(p_s(RowIndex + 33)) Then
-                        h = "and hdate= " + vbQuote + p_s(RowIndex + 33) + vbQuote
+                        h = "and hdate= " + vbQuote + SqlText(p_s(RowIndex + 33)) + vbQuote
                     End If
 
                     If IsDate(p_s(RowIndex + 36)) Then
-                        op = "and opdate= " + vbQuote + p_s(RowIndex + 36) + vbQuote
+                        op = "and opdate= " + vbQuote + SqlText(p_s(RowIndex + 36)) + vbQuote
                     End If
 
                     If IsDate(p_s(RowIndex + 37)) Then
-                        hp = "and hpdate= " + vbQuote + p_s(RowIndex + 37) + vbQuote
+                        hp = "and hpdate= " + vbQuote + SqlText(p_s(RowIndex + 37)) + vbQuote
                     End If
 
                     CommandText = StringLookup.om(-339668085) & p_s(RowIndex + 1) & StringLookup.om(-339667994) & Val(p_s(RowIndex + 2)) & _
@@ -261,13 +261,13 @@ Public Class frmUpdate
 
                 'write new values to the DB.
                 For RowIndex = 0 To n_s.Length - 1 Step 3
-                    crl("insert into tt values ( " + vbQuote + n_s(RowIndex) + vbQuote + ", " + vbQuote + n_s(RowIndex + 1) + vbQuote + ", " + vbQuote + n_s(RowIndex + 2) + vbQuote + " )")
+                    crl("insert into tt values ( " + vbQuote + SqlText(n_s(RowIndex)) + vbQuote + ", " + vbQuote + SqlText(n_s(RowIndex + 1)) + vbQuote + ", " + vbQuote + SqlText(n_s(RowIndex + 2)) + vbQuote + " )")
                 Next
 
                 For RowIndex = 0 To l_s.Length - 1
                     Try
                         If l_s(RowIndex) <> String.Empty Then
-                            crl("insert into links values ( " + vbQuote + Format(Today, "yyyyMMdd") + vbQuote + ", " + vbQuote + l_s(RowIndex) + vbQuote + " )")
+                            crl("insert into links values ( " + vbQuote + Format(Today, "yyyyMMdd") + vbQuote + ", " + vbQuote + SqlText(l_s(RowIndex)) + vbQuote + " )")
                         End If
                     Catch ex As Exception
 
@@ -311,7 +311,7 @@ Public Class frmUpdate
             Dim cD As Date = CDate(last_warned).AddDays(-2)
             Dim dD As Date = CDate(last_warned).AddDays(-1)
 
-            If cD.Day = Today.Day Or dD.Day = Today.Day Or bD.Day = Today.Day Then
+            If cD.Date = Today Or dD.Date = Today Or bD.Date = Today Then
                 console = True
             End If
         End If
@@ -376,6 +376,10 @@ Public Class frmUpdate
         DetailLabel.Refresh()
     End Sub
 
+    Private Function SqlText(ByVal value As String) As String
+        Return Replace(value, vbQuote, vbQuote & vbQuote)
+    End Function
+
     Public Sub DownloadFinData()
         'refreshing fin performace data first
         Reader = dy("Select distinct dname from prices")
@@ -406,8 +410,8 @@ Public Class frmUpdate
 
             For RowIndex = 0 To ud_s.Length - 1 Step 3
 
-                crl("insert into companies values( " + vbQuote + ud_s(RowIndex + 1) + vbQuote + ", " + _
-                vbQuote + ud_s(RowIndex + 2) + StringLookup.om(-339721289) + ud_s(RowIndex) + StringLookup.om(-339734307))
+                crl("insert into companies values( " + vbQuote + SqlText(ud_s(RowIndex + 1)) + vbQuote + ", " + _
+                vbQuote + SqlText(ud_s(RowIndex + 2)) + StringLookup.om(-339721289) + SqlText(ud_s(RowIndex)) + StringLookup.om(-339734307))
 
             Next
 
@@ -436,9 +440,9 @@ Public Class frmUpdate
                 Dim q2 As String
                 For RowIndex = 0 To ud2_s.Length - 1 Step 5
 
-                    q2 = "update companies set dhalt='" + ud2_s(RowIndex + 1) + "', dspread='" + _
-                    ud2_s(RowIndex + 2) + vbQuote + ", " + CStr(Val(ud2_s(RowIndex + 3))) + dSEP + _
-                    ud2_s(RowIndex + 4) + vbQuote + " )"
+                    q2 = "update companies set dhalt='" + SqlText(ud2_s(RowIndex + 1)) + "', dspread='" + _
+                    SqlText(ud2_s(RowIndex + 2)) + vbQuote + ", " + CStr(Val(ud2_s(RowIndex + 3))) + dSEP + _
+                    SqlText(ud2_s(RowIndex + 4)) + vbQuote + " )"
 
                     crl(q2)
 
