@@ -20,11 +20,11 @@ Public Class tNews
         If cmbComp.Text = "All" Then
             ' Dates use MM/dd/yyyy inside # literals because Jet/Access reads these as month
             ' first.
-            da = New OleDb.OleDbDataAdapter("SELECT * FROM News WHERE Add_TimeStamp BETWEEN #" & Format(DTP1.Value, "MM/dd/yyyy") & "# AND #" & Format(DTP2.Value, "MM/dd/yyyy") & "#", Connection)
+            da = New OleDb.OleDbDataAdapter("SELECT * FROM News WHERE Add_TimeStamp >= #" & Format(DTP1.Value, "MM/dd/yyyy") & "# AND Add_TimeStamp < #" & Format(DTP2.Value.AddDays(1), "MM/dd/yyyy") & "#", Connection)
         Else
             ' OleDb parameters are positional, so the single ? is bound by order, not by the @Comp
             ' name.
-            da = New OleDb.OleDbDataAdapter("SELECT * FROM News WHERE Comp = ? AND Add_TimeStamp BETWEEN #" & Format(DTP1.Value, "MM/dd/yyyy") & "# AND #" & Format(DTP2.Value, "MM/dd/yyyy") & "#", Connection)
+            da = New OleDb.OleDbDataAdapter("SELECT * FROM News WHERE Comp = ? AND Add_TimeStamp >= #" & Format(DTP1.Value, "MM/dd/yyyy") & "# AND Add_TimeStamp < #" & Format(DTP2.Value.AddDays(1), "MM/dd/yyyy") & "#", Connection)
             da.SelectCommand.Parameters.AddWithValue("@Comp", cmbComp.Text)
         End If
 
@@ -70,7 +70,7 @@ Public Class tNews
             For Each CurrentRow In dt.Rows
                 ' This is a case-insensitive substring match; rows whose News lacks m_txt are
                 ' dropped.
-                If InStr(CStr(CurrentRow("News")), m_txt, vbTextCompare) <> 0 Then
+                If InStr(CStr(CurrentRow("News")), m_txt.TrimEnd("*"c), vbTextCompare) <> 0 Then
                     Dim newRow As DataRow
                     newRow = dt3.NewRow
                     newRow("Add_Timestamp") = CurrentRow("Add_Timestamp")
