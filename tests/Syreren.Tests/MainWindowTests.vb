@@ -7,7 +7,7 @@ Public Class MainWindowTests
     ''' <summary>
     ''' The main window, opened through the splash as the program opens it where none is open.
     ''' </summary>
-    Private Shared Function Main() As frmMDI
+    Friend Shared Function Main() As frmMDI
         Dim f = Application.OpenForms.OfType(Of frmMDI)().FirstOrDefault(Function(x) x.Visible)
         If f Is Nothing Then
             Database.crl("UPDATE tAdmins SET pPass = ''")

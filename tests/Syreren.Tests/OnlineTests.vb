@@ -248,7 +248,7 @@ Public Class OnlineTests
     Public Sub OrderWatchKeepsItsOrdersInOrderTxt()
         Fresh("TblScripVal", "INSERT INTO TblScripVal (ScriptName) VALUES ('ACME')", "INSERT INTO TblScripVal (ScriptName) VALUES ('BETA')")
         File.Delete("Order.txt")
-        Dim mdi = Global.Syreren.My.MyProject.Forms.frmMDI
+        Dim mdi = MainWindowTests.Main()
         mdi.OrderMenuItem.PerformClick()
         Dim f = Global.Syreren.My.MyProject.Forms.frmOrder
         Assert.Same(mdi, f.MdiParent)
