@@ -307,9 +307,9 @@ Public NotInheritable Class StockIndicatorPanel
         If IntraCombo.SelectedIndex = 0 Then
             If ScripCombo.SelectedIndex > 1 Then
                 ' The date is written as a #month/day/year# literal.
-                querystr = "Select * From " & QuoteTable(ScripCombo.Text) & " Where Dates >= " & Format(Today.AddDays(days), "#MM/dd/yyyy#") & " Order By Dates"
+                querystr = "Select * From " & QuoteTable(ScripCombo.Text) & " Where Dates >= " & Format(Today.AddDays(days), "#MM\/dd\/yyyy#") & " Order By Dates"
             ElseIf ScripCombo.SelectedIndex = 1 Then
-                querystr = "Select * From " & "BSE_SENSEX" & " Where " & "Dates >= " & Format(Today.AddDays(days), "#MM/dd/yyyy#") & " Order By Dates"
+                querystr = "Select * From " & "BSE_SENSEX" & " Where " & "Dates >= " & Format(Today.AddDays(days), "#MM\/dd\/yyyy#") & " Order By Dates"
             End If
             Dim adt As OleDbDataAdapter = New OleDbDataAdapter(querystr, Database.Connection)
             Dim dt As New DataTable()

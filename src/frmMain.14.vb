@@ -133,7 +133,7 @@ NxtRow:
 
             ' Access date literals between # signs are read month first, so MM/dd/yy works
             ' whatever the regional settings.
-            Database.Reader = dy("SELECT comments FROM " & ReportName & " WHERE date_time=#" & Format(dtTC, "MM/dd/yy") & "#")
+            Database.Reader = dy("SELECT comments FROM " & ReportName & " WHERE date_time=#" & Format(dtTC, "MM\/dd\/yy") & "#")
 
             If Database.Reader.HasRows Then
                 Dim lblW As Label = CType(chrtFin.Controls.Item("lblCColor"), Label)

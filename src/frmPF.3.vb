@@ -82,8 +82,8 @@ Partial Public Class frmPF
         Dim p As Integer = 1
         ' Dates are written as MM/dd/yyyy between # marks, so the literal reads month first
         ' whatever the machine's culture is.
-        Dim cts() As String = {StringTable.om(-339689834), Format(dtpFrom.Value, "MM/dd/yyyy"), StringTable.om(-339689749), _
-                               Format(dtpTo.Value, "MM/dd/yyyy"), "# And Active<>False"}
+        Dim cts() As String = {StringTable.om(-339689834), Format(dtpFrom.Value, "MM\/dd\/yyyy"), StringTable.om(-339689749), _
+                               Format(dtpTo.Value, "MM\/dd\/yyyy"), "# And Active<>False"}
         s(p) = String.Concat(cts)
 
         If cmbAccount.SelectedIndex = 0 Then

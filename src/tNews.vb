@@ -20,11 +20,11 @@ Public Class tNews
         If cmbComp.Text = "All" Then
             ' Dates use MM/dd/yyyy inside # literals because Jet/Access reads these as month
             ' first.
-            da = New OleDb.OleDbDataAdapter("SELECT * FROM News WHERE Add_TimeStamp >= #" & Format(DTP1.Value, "MM/dd/yyyy") & "# AND Add_TimeStamp < #" & Format(DTP2.Value.AddDays(1), "MM/dd/yyyy") & "#", Connection)
+            da = New OleDb.OleDbDataAdapter("SELECT * FROM News WHERE Add_TimeStamp >= #" & Format(DTP1.Value, "MM\/dd\/yyyy") & "# AND Add_TimeStamp < #" & Format(DTP2.Value.AddDays(1), "MM\/dd\/yyyy") & "#", Connection)
         Else
             ' OleDb parameters are positional, so the single ? is bound by order, not by the @Comp
             ' name.
-            da = New OleDb.OleDbDataAdapter("SELECT * FROM News WHERE Comp = ? AND Add_TimeStamp >= #" & Format(DTP1.Value, "MM/dd/yyyy") & "# AND Add_TimeStamp < #" & Format(DTP2.Value.AddDays(1), "MM/dd/yyyy") & "#", Connection)
+            da = New OleDb.OleDbDataAdapter("SELECT * FROM News WHERE Comp = ? AND Add_TimeStamp >= #" & Format(DTP1.Value, "MM\/dd\/yyyy") & "# AND Add_TimeStamp < #" & Format(DTP2.Value.AddDays(1), "MM\/dd\/yyyy") & "#", Connection)
             da.SelectCommand.Parameters.AddWithValue("@Comp", cmbComp.Text)
         End If
 
