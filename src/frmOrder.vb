@@ -27,9 +27,7 @@ Public Class frmOrder
 
         If OrderGrid.CurrentCell Is Nothing Then Exit Sub
 
-        ' The grid row index is used as the table index, which holds only while the grid shows
-        ' rows in table order.
-        CurrentRow = dtOrder.Rows(OrderGrid.CurrentCell.RowIndex)
+        CurrentRow = CType(OrderGrid.CurrentRow.DataBoundItem, DataRowView).Row
         CurrentRow.Delete()
         ' AcceptChanges takes the deleted row out of Rows; WriteOrder would throw on reading a row
         ' that is only marked Deleted.
