@@ -127,7 +127,9 @@ Public Class AnalysisTests
     Public Sub ColumnOrderComesFromTheColumnsDialog()
         Dim f = OpenAnalysis()
         Assert.Empty(f.printGrid.Columns)
+        Database.SaveSetting("ShowColumns", String.Empty)
         WithDialog(Of frmDisplayCol)(Sub(d)
+                                         Assert.Equal(39, d.Lst.CheckedItems.Count)
                                          Answering(DialogResult.OK, Sub() d.btnDefault.PerformClick())
                                          d.Lst.SelectedIndex = 6
                                          d.btnUp.PerformClick()

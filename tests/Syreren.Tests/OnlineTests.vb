@@ -86,6 +86,9 @@ Public Class OnlineTests
         Assert.Equal(start + 1, f.dtpTo.Value.Hour)
         Assert.Equal("Out Market Hours .", f.Lst.Items(0))
         Assert.False(f.btnFUp.Enabled)
+        ' The first press stops the run that the hours ended; the next one starts again.
+        f.btnStart.PerformClick()
+        Assert.Contains(Answering(DialogResult.No, Sub() f.btnStart.PerformClick()), Function(m) m.Contains("Do You want to update symbol list"))
         f.btnHide.PerformClick()
         Assert.False(f.Visible)
         CloseDown(f)
@@ -224,6 +227,11 @@ Public Class OnlineTests
         ' a missing file ends the program but passes the test host by, so it is loaded here too.
         GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.AlarmTimer, {EventArgs.Empty})
         Call New Media.SoundPlayer("alarm.wav").Load()
+        f.ScripCombo.SelectedItem = "BETA" : f.AddButton.PerformClick()
+        f.AlarmGrid.Sort(f.AlarmGrid.Columns(0), System.ComponentModel.ListSortDirection.Descending)
+        f.AlarmGrid.CurrentCell = f.AlarmGrid.Rows(0).Cells(0)
+        f.RemoveButton.PerformClick()
+        Assert.Equal("ACME,90,110", File.ReadAllText(Database.AppPath & "alarm.dat"))
         f.AlarmGrid.CurrentCell = f.AlarmGrid.Rows(0).Cells(0)
         f.RemoveButton.PerformClick()
         Assert.Equal(String.Empty, File.ReadAllText(Database.AppPath & "alarm.dat"))
@@ -263,6 +271,11 @@ Public Class OnlineTests
         f = Global.Syreren.My.MyProject.Forms.frmOrder
         Assert.Equal(2, Rows(f.OrderGrid))
         Assert.Equal(12.5D, f.OrderGrid.Rows(0).Cells("DataGridViewTextBoxColumn9").Value)
+        f.OrderGrid.CurrentCell = f.OrderGrid.Rows(0).Cells(0)
+        f.CancelButton.PerformClick()
+        Assert.Equal("BETA,BUY,20,50", File.ReadAllText("Order.txt"))
+        f.cmbScrip2.SelectedItem = "ACME" : f.SubmitButton.PerformClick()
+        f.OrderGrid.Sort(f.OrderGrid.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
         f.OrderGrid.CurrentCell = f.OrderGrid.Rows(0).Cells(0)
         f.CancelButton.PerformClick()
         Assert.Equal("BETA,BUY,20,50", File.ReadAllText("Order.txt"))

@@ -244,6 +244,9 @@ Public Class PortfolioTests
         f.DGV.CurrentCell = f.DGV(0, 1)
         Answering(DialogResult.No, Sub() f.btnDel.PerformClick())
         Assert.Equal(2.0, Val(Database.FtchRcd("COUNT(*)", "tblPF", "")))
+        ' Sorted by name, Online is the first row shown and the second in the table.
+        f.DGV.Sort(f.DGV.Columns("gcName"), System.ComponentModel.ListSortDirection.Ascending)
+        f.DGV.CurrentCell = f.DGV(0, 0)
         Answering(DialogResult.Yes, Sub() f.btnDel.PerformClick())
         Assert.Null(Database.FtchRcd("clCom", "tblPF", "gcName = 'Online'"))
         Assert.Contains("Online", IO.File.ReadAllLines(Database.AppPath & "Syreren.log").Last())

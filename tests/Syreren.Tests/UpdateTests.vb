@@ -49,10 +49,10 @@ Public Class UpdateTests
     Public Sub PriceUpdateWritesTheFirstCompanyThenStopsAtItsHiddenStatement()
         Fresh("companies")
         Feeds("FileStatelastupdate", "1*1",
-              "daily.asp", "^S1-ACME|Acme Corp|1|2|3|4|5|6|7|8^P1-ACME^N1|ACME|0|0^D")
+              "daily.asp", "^S1-ACME|Acme's Corp|1|2|3|4|5|6|7|8^P1-ACME^N1|ACME|0|0^D")
         Dim f = Opened(Of frmUpdate)()
         Dim said = Press(f, f.PriceRadio)
-        Assert.Equal("Acme Corp", Database.FtchRcd("fullname", "companies", "name = 'ACME'"))
+        Assert.Equal("Acme's Corp", Database.FtchRcd("fullname", "companies", "name = 'ACME'"))
         Assert.Equal(1, Count("companies"))
         Assert.Contains(said, Function(m) m.Contains("syntax error"))
         f.Close()
