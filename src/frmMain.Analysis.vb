@@ -10,7 +10,7 @@ Partial Public Class frmMain
 
         ' Stays False while the grid is being reloaded, and is set True again whether loading
         ' succeeds or fails.
-        _isDirty = False     'false dhulu, bile siap closeposition bru buleh true , ntah giti dia bleh akses .showValue
+        _isGridReady = False     'false dhulu, bile siap closeposition bru buleh true , ntah giti dia bleh akses .showValue
 
         Dim selectedKey As String = String.Empty
 
@@ -104,7 +104,7 @@ Partial Public Class frmMain
             Catch ex As Exception
             End Try
 
-            _isDirty = True     'YES, allow subroutine ini run .showResults
+            _isGridReady = True     'YES, allow subroutine ini run .showResults
 
             ' Compute returns DBNull when no CLOSE rows match, so that total shows as blank.
             Me.EighthCaptionLabel.Text = CStr(Me.MainResultsGrid.Rows.Count) & " record(s)  Net: " & _dataTable.Compute("SUM(profit)", "type='CLOSE'") & "   Wins: " & _dataTable.Compute("SUM(profit)", "type='CLOSE' AND profit>0") & "   Loss: " & _dataTable.Compute("SUM(profit)", "type='CLOSE' AND profit<0")
@@ -112,7 +112,7 @@ Partial Public Class frmMain
             adapter.Dispose()
 
         Catch ex As Exception
-            _isDirty = True     'YES, allow subroutine ini run .showResults
+            _isGridReady = True     'YES, allow subroutine ini run .showResults
 
             ' Errors are reported only in view mode 0; in the other mode they are silent.
             If My.Forms.frmMainView.ucMainView.ViewMode.SelectedIndex = 0 Then MsgBox(ex.Message, MsgBoxStyle.Critical, "DoAnalysis()")
@@ -158,40 +158,40 @@ Partial Public Class frmMain
         Dim balance As Double = Val(Me.ThirdInputBox.Text), stopLoss As Double = Val(Me.SecondInputBox.Text)
         ' A zero balance, or a zero lot count at either step below, exits without touching
         ' FirstInputBox, so the earlier result stays on screen. A zero stop loss or a zero
-        ' _pageNumber clears it instead.
+        ' _lotSize clears it instead.
         If balance = 0 Then Exit Sub
         If stopLoss = 0 Then GoTo L1
 
         On Error GoTo L1
-        Dim positionNum As Integer, qq, pp As Long
+        Dim positionNum As Integer, risk, leverage As Long
         ' Reads the multiple for the current pair from the Config table. Any error from here down,
         ' including division by zero, ends at L1 and clears the output.
-        _pageNumber = CInt(Val(Database.FtchRcd("periodNum", "Config", "pair='" + ReportName + "';")))
+        _lotSize = CInt(Val(Database.FtchRcd("periodNum", "Config", "pair='" + ReportName + "';")))
 
-        If _pageNumber = 0 Then GoTo L1
+        If _lotSize = 0 Then GoTo L1
 
         ' Integer division rounds both operands to whole numbers first, so a stop loss below 0.5
         ' becomes 0 and the resulting error jumps to L1. The count is then cut down to a whole
-        ' multiple of _pageNumber. For example, balance 1000, stop 30 and _pageNumber 5 give 33,
+        ' multiple of _lotSize. For example, balance 1000, stop 30 and _lotSize 5 give 33,
         ' then 6, then 30 lots.
         positionNum = balance \ stopLoss  'math formula: Pr = n*Pu => n=Pr/Pu(n=number of order; r= return of investment(ROI); 
         If positionNum = 0 Then Exit Sub
-        positionNum = positionNum \ _pageNumber
+        positionNum = positionNum \ _lotSize
         If positionNum = 0 Then Exit Sub
-        positionNum = positionNum * _pageNumber
+        positionNum = positionNum * _lotSize
 
         'return finding value
-        qq = CLng(positionNum * stopLoss)
+        risk = CLng(positionNum * stopLoss)
         ' The leverage share is the risk times _rateFactor, and CLng rounds it. For example, 30
         ' lots at 30 gives a risk of 900; with a factor of 0.1 that adds 90, so 990 is shown as
         ' risk and 10 as balance left.
-        pp = CLng(qq * _rateFactor)
-        qq = qq + pp
+        leverage = CLng(risk * _rateFactor)
+        risk = risk + leverage
 
         Me.FirstInputBox.Text = "" + CStr(positionNum) + " lot(s)" + vbNewLine + _
-            Database.Separator + "Risk: " + CStr(qq) + " USD" + _
-            Database.Separator + "Leverage: " + CStr(pp) + " USD" + _
-            Database.Separator + "Balance: " + CStr(balance - qq) + " USD"
+            Database.Separator + "Risk: " + CStr(risk) + " USD" + _
+            Database.Separator + "Leverage: " + CStr(leverage) + " USD" + _
+            Database.Separator + "Balance: " + CStr(balance - risk) + " USD"
 
         Exit Sub
 L1:
@@ -262,12 +262,12 @@ L1:
             Dim firstIndex, lastIndex As Integer, lastRow As Integer = sourceTable.Rows.Count - 1
             ' The block size is the number in the first two characters of the combo text, for
             ' example "10 rows" gives 10.
-            Dim tmpInteger As Integer = CInt(Val(Me.tickBox.Text.Substring(0, 2).Trim))
-            Dim grandMin, grandMax, highvalue As Double, tmpHighLowNumber As Integer
+            Dim blockSize As Integer = CInt(Val(Me.tickBox.Text.Substring(0, 2).Trim))
+            Dim grandMin, grandMax, lastOpenVal As Double, totalCount As Integer
             Dim tmpDatarow As DataRow
 
             '---------------------------------------------------------------------------
-            For i As Integer = 0 To lastRow Step tmpInteger
+            For i As Integer = 0 To lastRow Step blockSize
                 Try
 
 
@@ -277,11 +277,11 @@ L1:
 
                     grandMax = Database.CurrentRow.Item("openVal")
                     grandMin = Database.CurrentRow.Item("openVal")
-                    tmpHighLowNumber = Database.CurrentRow.Item("TotalCount")
-                    highvalue = Database.CurrentRow.Item("openVal")
+                    totalCount = Database.CurrentRow.Item("TotalCount")
+                    lastOpenVal = Database.CurrentRow.Item("openVal")
                     tmpDatarow("eventDate") = Database.CurrentRow.Item("eventDate")
                     firstIndex = i + 1
-                    lastIndex = i + (tmpInteger - 1)
+                    lastIndex = i + (blockSize - 1)
 
 
                     ' A short final block runs past lastRow, and the error stops the inner loop
@@ -294,9 +294,9 @@ L1:
 
                             grandMax = Math.Max(grandMax, CDbl(Database.CurrentRow.Item("openVal")))
                             grandMin = Math.Min(grandMin, CDbl(Database.CurrentRow.Item("openVal")))
-                            tmpHighLowNumber += Database.CurrentRow.Item("TotalCount")
+                            totalCount += Database.CurrentRow.Item("TotalCount")
 
-                            highvalue = Database.CurrentRow.Item("openVal")
+                            lastOpenVal = Database.CurrentRow.Item("openVal")
 
                             tmpDatarow("eventDate") = Database.CurrentRow.Item("eventDate")
                         Next j
@@ -306,8 +306,8 @@ L1:
 
                     tmpDatarow("Highvalue") = grandMax
                     tmpDatarow("LowValue") = grandMin
-                    tmpDatarow("TotalCount") = tmpHighLowNumber
-                    tmpDatarow("openVal") = highvalue
+                    tmpDatarow("TotalCount") = totalCount
+                    tmpDatarow("openVal") = lastOpenVal
                     groupedTable.Rows.Add(tmpDatarow)
 
 

@@ -71,41 +71,41 @@ Partial Public Class frmMain
                     mysubset = subset2.Clone
                     Dim lastRow As Integer = subset2.Rows.Count - 1
                     Dim r As Integer
-                    Dim rowA As DataRow
-                    Dim rowB As DataRow
-                    Dim rowC As DataRow
+                    Dim prevRow As DataRow
+                    Dim rawRow As DataRow
+                    Dim newRow As DataRow
 
                     ' On an empty result Rows(0) throws, so _isAscending ends False. mysubset is
                     ' then the empty clone, and the zero-row path below clears the chart.
-                    rowB = subset2.Rows(0)
-                    rowC = mysubset.NewRow
-                    rowC.Item(0) = rowB.Item(0)
-                    rowC.Item(1) = rowB.Item(1)
-                    rowC.Item(2) = rowB.Item(2)
+                    rawRow = subset2.Rows(0)
+                    newRow = mysubset.NewRow
+                    newRow.Item(0) = rawRow.Item(0)
+                    newRow.Item(1) = rawRow.Item(1)
+                    newRow.Item(2) = rawRow.Item(2)
                     ' The first row has no predecessor, so it seeds column 3 from its own columns
                     ' 3 and 4. Column 4 is the mean of raw columns 1 to 4: 12, 8, 9, 11 gives 10.
-                    rowC.Item(3) = (rowB.Item(3) + rowB.Item(4)) / 2
-                    rowC.Item(4) = (rowB.Item(1) + rowB.Item(2) + rowB.Item(3) + rowB.Item(4)) / 4
-                    rowC.Item(5) = rowB.Item(5)
-                    mysubset.Rows.Add(rowC)
+                    newRow.Item(3) = (rawRow.Item(3) + rawRow.Item(4)) / 2
+                    newRow.Item(4) = (rawRow.Item(1) + rawRow.Item(2) + rawRow.Item(3) + rawRow.Item(4)) / 4
+                    newRow.Item(5) = rawRow.Item(5)
+                    mysubset.Rows.Add(newRow)
 
                     For r = 1 To lastRow
-                        rowB = subset2.Rows(r)
-                        rowA = mysubset.Rows(r - 1)
-                        rowC = mysubset.NewRow
-                        rowC.Item(0) = rowB.Item(0)
-                        rowC.Item(5) = rowB.Item(5)
+                        rawRow = subset2.Rows(r)
+                        prevRow = mysubset.Rows(r - 1)
+                        newRow = mysubset.NewRow
+                        newRow.Item(0) = rawRow.Item(0)
+                        newRow.Item(5) = rawRow.Item(5)
                         ' Each smoothed row's column 3 is taken from the previous smoothed row
-                        ' (rowA), so rows must be built strictly in order. For example, a previous
+                        ' (prevRow), so rows must be built strictly in order. For example, a previous
                         ' row with 10 and 12 in columns 3 and 4 gives 11.
-                        rowC.Item(3) = (rowA.Item(3) + rowA.Item(4)) / 2
-                        rowC.Item(4) = (rowB.Item(1) + rowB.Item(2) + rowB.Item(3) + rowB.Item(4)) / 4
+                        newRow.Item(3) = (prevRow.Item(3) + prevRow.Item(4)) / 2
+                        newRow.Item(4) = (rawRow.Item(1) + rawRow.Item(2) + rawRow.Item(3) + rawRow.Item(4)) / 4
                         ' Column 1 is widened to cover the new columns 3 and 4, and column 2
                         ' (below) is narrowed to cover them. With raw 1 = 11.5, new 3 = 11 and new
                         ' 4 = 12, column 1 becomes 12.
-                        rowC.Item(1) = Math.Max(rowB.Item(1), Math.Max(rowC.Item(3), rowC.Item(4)))
-                        rowC.Item(2) = Math.Min(rowB.Item(2), Math.Min(rowC.Item(3), rowC.Item(4)))
-                        mysubset.Rows.Add(rowC)
+                        newRow.Item(1) = Math.Max(rawRow.Item(1), Math.Max(newRow.Item(3), newRow.Item(4)))
+                        newRow.Item(2) = Math.Min(rawRow.Item(2), Math.Min(newRow.Item(3), newRow.Item(4)))
+                        mysubset.Rows.Add(newRow)
                     Next r
                     ' Marks that the arrays hold smoothed candles. The settings handlers use it to
                     ' force a reload.
@@ -149,13 +149,13 @@ Partial Public Class frmMain
             Dim rmax As Integer = subset2.Rows.Count - 1
 
             ' number of rows to combine into one bar
-            Dim ival As Integer = CInt(Val(tickBox.Text.Substring(0, 2).Trim))
+            Dim barSize As Integer = CInt(Val(tickBox.Text.Substring(0, 2).Trim))
             Dim i As Integer
             Dim j As Integer
             Dim tClose As Double
-            ' Rows i to i+ival-1 form one bar. With ival 5 the groups are rows 0-4, 5-9, and so
+            ' Rows i to i+barSize-1 form one bar. With barSize 5 the groups are rows 0-4, 5-9, and so
             ' on.
-            For i = 0 To rmax Step ival
+            For i = 0 To rmax Step barSize
                 Try
                     Database.CurrentRow = subset2.Rows(i)
                     Dim trow As DataRow = mySubsets.NewRow
@@ -169,14 +169,14 @@ Partial Public Class frmMain
                     ' CInt overflow here is caught by the outer handler and drops the whole bar.
                     Dim tVolume As Integer = CInt(Database.CurrentRow(StringTable.GetText(-339737289)))
 
-                    Dim bx0 As Integer = i + 1
+                    Dim firstIndex As Integer = i + 1
 
-                    Dim bx9 As Integer = i + (ival - 1)
+                    Dim lastIndex As Integer = i + (barSize - 1)
 
                     ' A final group running past the last row throws here. The exception is
                     ' caught, so the partial bar is still added.
                     Try
-                        For j = bx0 To bx9
+                        For j = firstIndex To lastIndex
                             Database.CurrentRow = subset2.Rows(j)
                             tHigh = Math.Max(tHigh, CDbl(Database.CurrentRow(StringTable.GetText(-339737302))))
                             tLow = Math.Min(tLow, CDbl(Database.CurrentRow(StringTable.GetText(-339737302))))
@@ -283,8 +283,7 @@ Partial Public Class frmMain
     Private Function IsOnOrAfterStart(ByVal d As DateTime) As Boolean
         ' DateSerial drops the time of day, so comparison is by calendar day.
         Dim a As Date = DateSerial(d.Year, d.Month, d.Day)
-        Dim b As Date = _startDate
-        Return (a >= b)
+        Return (a >= _startDate)
     End Function
 
     Protected Sub convertDailyToWeeklyData()
@@ -443,7 +442,7 @@ Partial Public Class frmMain
 
         If sender Is btnShow Or sender Is MainCheckBox Then
             _hasSavedSelection = False
-            _measureStep = -1
+            _selectedPane = -1
         End If
 
         ' Weekly conversion happens only inside getDailyData, so toggling it needs a reload.

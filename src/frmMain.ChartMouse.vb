@@ -109,74 +109,74 @@ Partial Public Class frmMain
             ' and the next one clears it with -1.
             If Not _hasSavedSelection Then
                 ' This exit keeps the divisions below from using a zero pane height.
-                If _endIndex = 0 Then Exit Sub
-                If (_endIndex > 0 And _mainChartHeight > 0) Then
+                If _paneHeight = 0 Then Exit Sub
+                If (_paneHeight > 0 And _mainChartHeight > 0) Then
                     If e.Y < _mainChartHeight Then
                         RenderChart(0)
-                        _measureStep = 0
+                        _selectedPane = 0
                     Else
-                        ' The distance below the main chart is divided by _endIndex, used as one
-                        ' pane's height. With _mainChartHeight 300 and _endIndex 100, a click at
+                        ' The distance below the main chart is divided by _paneHeight, used as one
+                        ' pane's height. With _mainChartHeight 300 and _paneHeight 100, a click at
                         ' Y=450 gives 1.5 and renders pane 2. A ratio above 4.99 matches no case,
                         ' so nothing is redrawn, but the selection is still marked as saved.
-                        Dim ratio As Double = ((e.Y - _mainChartHeight) / _endIndex)
+                        Dim ratio As Double = ((e.Y - _mainChartHeight) / _paneHeight)
                         Select Case ratio
                             Case Is <= 1
                                 RenderChart(1)
-                                _measureStep = 1
+                                _selectedPane = 1
                             Case Is <= 2
                                 RenderChart(2)
-                                _measureStep = 2
+                                _selectedPane = 2
                             Case Is <= 3
                                 RenderChart(3)
-                                _measureStep = 3
+                                _selectedPane = 3
                             Case Is <= 4
                                 RenderChart(4)
-                                _measureStep = 4
+                                _selectedPane = 4
                             Case Is <= 4.99
                                 RenderChart(5)
-                                _measureStep = 5
+                                _selectedPane = 5
                         End Select
                     End If
-                ElseIf (_endIndex > 0 And _mainChartHeight = 0) Then
-                    Dim ratio As Double = (e.Y / _endIndex)
+                ElseIf (_paneHeight > 0 And _mainChartHeight = 0) Then
+                    Dim ratio As Double = (e.Y / _paneHeight)
                     Select Case ratio
                         Case Is <= 1
                             RenderChart(1)
-                            _measureStep = 1
+                            _selectedPane = 1
                         Case Is <= 2
                             RenderChart(2)
-                            _measureStep = 2
+                            _selectedPane = 2
                         Case Is <= 3
                             RenderChart(3)
-                            _measureStep = 3
+                            _selectedPane = 3
                         Case Is <= 4
                             RenderChart(4)
-                            _measureStep = 4
+                            _selectedPane = 4
                         Case Is <= 4.99
                             RenderChart(5)
-                            _measureStep = 5
+                            _selectedPane = 5
                     End Select
                 End If
                 _hasSavedSelection = True
             Else
-                _measureStep = -1
+                _selectedPane = -1
                 _hasSavedSelection = False
                 RenderChart(-1)
             End If
             ' After any right click, the tool goes back to the crosshair.
             cmbDraw.SelectedIndex = 0
         ElseIf e.Button = Windows.Forms.MouseButtons.Left Then
-            _currentFilter = String.Empty
+            _drawingKind = String.Empty
             _dragStart = e.Location
             If cmbDraw.SelectedIndex = 0 Then
                 ' The crosshair spans the whole chart, with one line across at the cursor Y and
                 ' one line down at the cursor X.
-                _crossLineV.StartPoint = New Point(0, e.Y)
-                _crossLineV.EndPoint = New Point(_chartWidth, e.Y)
+                _crosshairHorizontal.StartPoint = New Point(0, e.Y)
+                _crosshairHorizontal.EndPoint = New Point(_chartWidth, e.Y)
                 _crosshairVertical.StartPoint = New Point(e.X, 0)
                 _crosshairVertical.EndPoint = New Point(e.X, _chartHeight)
-                _crossLineV.Visible = True
+                _crosshairHorizontal.Visible = True
                 _crosshairVertical.Visible = True
             Else
                 ' Drawing tools need a main chart height, so without one the tool falls back to
@@ -186,15 +186,15 @@ Partial Public Class frmMain
                     Exit Sub
                 End If
                 If cmbDraw.SelectedIndex = 1 Then
-                    _currentFilter = "TrendLine"
+                    _drawingKind = "TrendLine"
                 ElseIf cmbDraw.SelectedIndex = 2 Then
-                    _currentFilter = "ls"
+                    _drawingKind = "ls"
                 ElseIf cmbDraw.SelectedIndex = 3 Then
-                    _currentFilter = StringTable.GetString(-339703712)
+                    _drawingKind = StringTable.GetString(-339703712)
                 ElseIf cmbDraw.SelectedIndex = 4 Then
-                    _currentFilter = "lhn"
+                    _drawingKind = "lhn"
                 ElseIf cmbDraw.SelectedIndex = 5 Then
-                    _currentFilter = "lvrs"
+                    _drawingKind = "lvrs"
                 End If
                 ' FiboRetrace places its set of level lines at the press point. Every other tool
                 ' starts a single line, which the mouse-move handler stretches.
@@ -213,8 +213,8 @@ Partial Public Class frmMain
         _cursorValueText = PixelToValueText(e.Y)
         If e.Button = Windows.Forms.MouseButtons.Left Then
             If (cmbDraw.SelectedIndex = 0) Then
-                _crossLineV.StartPoint = New Point(0, e.Y)
-                _crossLineV.EndPoint = New Point(_chartWidth, e.Y)
+                _crosshairHorizontal.StartPoint = New Point(0, e.Y)
+                _crosshairHorizontal.EndPoint = New Point(_chartWidth, e.Y)
                 _crosshairVertical.StartPoint = New Point(e.X, 0)
                 _crosshairVertical.EndPoint = New Point(e.X, _chartHeight)
             Else
@@ -258,16 +258,16 @@ Partial Public Class frmMain
             Dim valuePerPixel As Double = (_maxValue - _maxPrice) / (_mainChartHeight - 28)
             ' This reverses PixelToValueText and gives the pixel Y for a value. Using the numbers
             ' there, 105 gives (5 + 2.8) / 0.1 = 78.
-            Dim rowIndex As Double = ((_maxValue - value) + (28 * valuePerPixel)) / valuePerPixel
-            If value = 0 Then rowIndex = 0
-            Return rowIndex
+            Dim pixelY As Double = ((_maxValue - value) + (28 * valuePerPixel)) / valuePerPixel
+            If value = 0 Then pixelY = 0
+            Return pixelY
         Catch ex As Exception
             Return 0
         End Try
     End Function
 
     Private Sub OnChartMouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ShapeHolder.MouseUp
-        _crossLineV.Visible = False
+        _crosshairHorizontal.Visible = False
         _crosshairVertical.Visible = False
         If cmbDraw.SelectedIndex > 0 Then
             _boundsMax = e.Location
@@ -276,7 +276,7 @@ Partial Public Class frmMain
             ' 5) is never deleted this way.
             If cmbDraw.SelectedIndex <> 5 AndAlso ((Math.Abs(_dragStart.X - _boundsMax.X) < 10) And (Math.Abs(_dragStart.Y - _boundsMax.Y) < 10)) Then
                 Try
-                    _currentFilter = String.Empty
+                    _drawingKind = String.Empty
                     ' Removal stops at the first key that is absent, because IndexOfKey then gives
                     ' -1 and RemoveAt throws into the empty Catch, so keep this list in the order
                     ' the shapes are created.
@@ -306,14 +306,14 @@ Partial Public Class frmMain
                 End Try
             Else
                 If Not _baseLine Is Nothing Then
-                    _hoverText = IIf(ThirdRadioButton.Checked, "FiboShapes", ReportName)
+                    _drawingGroup = IIf(ThirdRadioButton.Checked, "FiboShapes", ReportName)
                     ' Saves both end points as a chart index and a price text. Today has no time
                     ' of day, so the stored time is always 00:00:00.
-                    Database.crl(StringTable.GetString(-339702216) & Format(Today, "yyyy/MM/dd HH:mm:ss") & StringTable.GetString(-339726067) & _baseLine.Name & StringTable.GetString(-339702195) & _hoverText & StringTable.GetString(-339702195) & _currentFilter & StringTable.GetString(-339725977) & GetNearestChartIndex(_baseLine.StartPoint.X) & StringTable.GetString(-339733086) & PixelToValueText(_baseLine.StartPoint.Y) & StringTable.GetString(-339733086) & GetNearestChartIndex(_baseLine.EndPoint.X) & StringTable.GetString(-339733086) & PixelToValueText(_baseLine.EndPoint.Y) & StringTable.GetString(-339726005))
+                    Database.crl(StringTable.GetString(-339702216) & Format(Today, "yyyy/MM/dd HH:mm:ss") & StringTable.GetString(-339726067) & _baseLine.Name & StringTable.GetString(-339702195) & _drawingGroup & StringTable.GetString(-339702195) & _drawingKind & StringTable.GetString(-339725977) & GetNearestChartIndex(_baseLine.StartPoint.X) & StringTable.GetString(-339733086) & PixelToValueText(_baseLine.StartPoint.Y) & StringTable.GetString(-339733086) & GetNearestChartIndex(_baseLine.EndPoint.X) & StringTable.GetString(-339733086) & PixelToValueText(_baseLine.EndPoint.Y) & StringTable.GetString(-339726005))
                 End If
                 chrtFin.Refresh()
                 cmbDraw.SelectedIndex = 0
-                _currentFilter = String.Empty
+                _drawingKind = String.Empty
             End If
         End If
     End Sub
@@ -365,7 +365,7 @@ Partial Public Class frmMain
         ' matches parts(index) in the next loop.
         For index = 0 To parts.Length - 1
             columnIndex = Math.Abs(CInt(parts(index)))
-            printGrid.Columns.Add(_columnsByName(columnIndex))
+            printGrid.Columns.Add(_columnsByIndex(columnIndex))
         Next
         For index = 0 To parts.Length - 1
             columnIndex = Math.Abs(CInt(parts(index)))

@@ -26,43 +26,43 @@ Partial Public Class frmMain
         Try
 
             _mainChartHeight = 0
-            _endIndex = 0
+            _paneHeight = 0
 
             '--------------------------------------------------
             'Create a FinanceChart object. 
             '--------------------------------------------------
 
-            Dim m As New ChartDirector.FinanceChart(_chartWidth)
+            Dim finChart As New ChartDirector.FinanceChart(_chartWidth)
             ShapeHolder.Width = _chartWidth
             ShapeHolder.Height = _chartHeight
 
             ' Floor and Ceiling widen the range to whole records, so partly visible bars at either
             ' edge are included.
-            Dim point11 As Integer = Math.Floor(chrtFin.getValueAtViewPort(StringTable.om(-339702852), chrtFin.ViewPortLeft))
-            Dim point22 As Integer = Math.Ceiling(chrtFin.getValueAtViewPort(StringTable.om(-339702852), chrtFin.ViewPortLeft + chrtFin.ViewPortWidth))
+            Dim startIndex As Integer = Math.Floor(chrtFin.getValueAtViewPort(StringTable.om(-339702852), chrtFin.ViewPortLeft))
+            Dim endIndex As Integer = Math.Ceiling(chrtFin.getValueAtViewPort(StringTable.om(-339702852), chrtFin.ViewPortLeft + chrtFin.ViewPortWidth))
             '----------------------------------------------------------------------------------------------
-            'The last n records from the data array to plot the chart. point11 represents the start point;
-            'point22 represents the end point(record number); len represents the length in number of records.
+            'The last n records from the data array to plot the chart. startIndex represents the start point;
+            'endIndex represents the end point(record number); len represents the length in number of records.
             '----------------------------------------------------------------------------------------------
 
-            Dim len As Integer = point22 - point11 + 1
+            Dim len As Integer = endIndex - startIndex + 1
             '-------------------------------------------------
             'Store the viewport parameters in form level variables.
             '-------------------------------------------------
-            _chartOffset = point11
-            _selectedIndex = point22
+            _chartOffset = startIndex
+            _lastVisibleIndex = endIndex
             _pointCount = len
 
             '----------------------------------------------------
             'Extract the values from the data arrays to calculate Y-axis labelling
             '----------------------------------------------------
 
-            Dim ary1() As Double = ChartDirector.Chart.arraySlice(_highValues, point11, len)
+            Dim ary1() As Double = ChartDirector.Chart.arraySlice(_highValues, startIndex, len)
             ' These slices are taken before the range is widened, so the axis marks reflect only
             ' the visible bars. An empty slice makes the index -1 lookups below throw, and the
             ' Catch then shows the message instead of a chart.
-            Dim ary4() As Double = ChartDirector.Chart.arraySlice(_highPrices, point11, len)
-            Dim ary6() As Double = ChartDirector.Chart.arraySlice(_closePrices, point11, len)
+            Dim ary4() As Double = ChartDirector.Chart.arraySlice(_highPrices, startIndex, len)
+            Dim ary6() As Double = ChartDirector.Chart.arraySlice(_closePrices, startIndex, len)
 
             Array.Sort(ary6)
             Array.Sort(ary1)
@@ -76,49 +76,49 @@ Partial Public Class frmMain
             _avgValue = ary6(ary6.Length - 1)
             _minClose = ary6(0)
 
-            Dim posBars As Integer, negBars As Integer, targetBars As Integer
+            Dim firstAvgPeriod As Integer, secondAvgPeriod As Integer, thirdAvgPeriod As Integer
             ' Val gives 0 for text that does not start with a number, so that average is skipped.
             ' Negative entries count as positive, and each period is capped at 120 bars.
-            posBars = Math.Abs(Val(SixthInputBox.Text))
-            negBars = Math.Abs(Val(FifthInputBox.Text))
-            targetBars = Math.Abs(Val(movAvg3.Text))
-            If posBars > 120 Then posBars = 120
-            If negBars > 120 Then negBars = 120
-            If targetBars > 120 Then targetBars = 120
+            firstAvgPeriod = Math.Abs(Val(SixthInputBox.Text))
+            secondAvgPeriod = Math.Abs(Val(FifthInputBox.Text))
+            thirdAvgPeriod = Math.Abs(Val(movAvg3.Text))
+            If firstAvgPeriod > 120 Then firstAvgPeriod = 120
+            If secondAvgPeriod > 120 Then secondAvgPeriod = 120
+            If thirdAvgPeriod > 120 Then thirdAvgPeriod = 120
             '-----------------------------------------------------
             'IF THERE ARE PRIOR TRADING DAYS PLOTTED ON SCREEN PRIOR TO THE FIRST DATE IN THE ARRAY,
             'THEN REDEFINE THE NEG BAR COUNT TO REFLECT THE NUMBER OF PRIOR DATES FOR WHICH
             'DATA IS AVAILABLE.
             '------------------------------------------------------
-            Dim earlierposBars As Integer = Math.Max(0, Math.Max(posBars, Math.Max(negBars, targetBars)))
-            Dim numDisplayBars As Integer = Math.Min(point11, earlierposBars)
-            point11 -= numDisplayBars
+            Dim longestAvgPeriod As Integer = Math.Max(0, Math.Max(firstAvgPeriod, Math.Max(secondAvgPeriod, thirdAvgPeriod)))
+            Dim extraBars As Integer = Math.Min(startIndex, longestAvgPeriod)
+            startIndex -= extraBars
 
             ' len now also counts the extra leading bars, so all six slices stay the same length.
-            len = point22 - point11 + 1
-            Dim ary2() As Double = ChartDirector.Chart.arraySlice(_highValues, point11, len)
-            Dim ary3() As Double = ChartDirector.Chart.arraySlice(_highPrices, point11, len)
-            Dim ary7() As Double = ChartDirector.Chart.arraySlice(_closeValues, point11, len)
-            Dim ary8() As Double = ChartDirector.Chart.arraySlice(_closePrices, point11, len)
-            Dim ary9() As Double = ChartDirector.Chart.arraySlice(_volumes, point11, len)
+            len = endIndex - startIndex + 1
+            Dim ary2() As Double = ChartDirector.Chart.arraySlice(_highValues, startIndex, len)
+            Dim ary3() As Double = ChartDirector.Chart.arraySlice(_highPrices, startIndex, len)
+            Dim ary7() As Double = ChartDirector.Chart.arraySlice(_closeValues, startIndex, len)
+            Dim ary8() As Double = ChartDirector.Chart.arraySlice(_closePrices, startIndex, len)
+            Dim ary9() As Double = ChartDirector.Chart.arraySlice(_volumes, startIndex, len)
             '--------------------------------------------------
             'Set the data arrays to the FinanceChart object.
             '--------------------------------------------------
-            m.setData(ChartDirector.Chart.arraySlice(_dates, point11, len), ary2, ary3, ary7, ary8, ary9, numDisplayBars)
+            finChart.setData(ChartDirector.Chart.arraySlice(_dates, startIndex, len), ary2, ary3, ary7, ary8, ary9, extraBars)
             '--------------------------------------------------
             'Configure the overall plot area parameters of the chart
             '--------------------------------------------------
-            m.setPlotAreaStyle(&HFFFFF0, &HDDDDDD, &HDDDDDD, &HDDDDDD, &HDDDDDD)
-            m.setMargins(40, 0, 45, 20)
-            m.setPlotAreaBorder(0, 0)
+            finChart.setPlotAreaStyle(&HFFFFF0, &HDDDDDD, &HDDDDDD, &HDDDDDD, &HDDDDDD)
+            finChart.setMargins(40, 0, 45, 20)
+            finChart.setPlotAreaBorder(0, 0)
 
             If ThirdRadioButton.Checked = True Then
                 ' The title is placed near the centre. Example: width 800 puts it at x = 355.
-                m.addText(CInt(_chartWidth / 2 - 45), 15, StringTable.om(-339702985), StringTable.om(-339703022), (8), 255)
+                finChart.addText(CInt(_chartWidth / 2 - 45), 15, StringTable.om(-339702985), StringTable.om(-339703022), (8), 255)
             ElseIf SecondRadioButton.Checked = True Then
-                m.addText(CInt(_chartWidth / 2 - 45), 15, StringTable.om(-339702943) & cmbSector.Text, StringTable.om(-339703022), (8), 255)
+                finChart.addText(CInt(_chartWidth / 2 - 45), 15, StringTable.om(-339702943) & cmbSector.Text, StringTable.om(-339703022), (8), 255)
             ElseIf FirstRadioButton.Checked = True Then
-                m.addText(CInt(_chartWidth / 2 - 45), 15, StringTable.om(-339702943) & ReportName, StringTable.om(-339703022), (8), 255)
+                finChart.addText(CInt(_chartWidth / 2 - 45), 15, StringTable.om(-339702943) & ReportName, StringTable.om(-339703022), (8), 255)
             End If
 
 
@@ -138,21 +138,21 @@ Partial Public Class frmMain
             '-------------------------------------------------
 
             Dim mainChartHt As Integer
-            Dim intIndicatorDistributedHeight As Integer
+            Dim volBarHeight As Integer
             Dim blnMainChartPresent As Boolean = False
             Dim blnIndicatorsPresent As Boolean = False
             Dim intIndicatorsForMainChart As Integer = CountActiveIndicators()
 
             ' This mode always draws a close line with volume bars and returns early. Saved
-            ' drawings are not loaded and _endIndex stays 0.
+            ' drawings are not loaded and _paneHeight stays 0.
             If optPV.Checked = True Then
                 mainChartHt = _chartHeight - 20
                 ' Volume bars take 40% of the main chart height. Example: _chartHeight 500 gives a
                 ' main chart of 480 and volume bars of 192.
-                intIndicatorDistributedHeight = CInt(mainChartHt * 0.4)
-                mainChart = m.addMainChart(mainChartHt)
-                m.addCloseLine((&H40))
-                m.addVolBars(intIndicatorDistributedHeight, &H99FF99, &HFF9999, &HC0C0C0)
+                volBarHeight = CInt(mainChartHt * 0.4)
+                mainChart = finChart.addMainChart(mainChartHt)
+                finChart.addCloseLine((&H40))
+                finChart.addVolBars(volBarHeight, &H99FF99, &HFF9999, &HC0C0C0)
 
                 mainChart.yAxis.addMark(_avgValue, 255, _avgValue)
                 mainChart.yAxis.addMark(_minClose, 255, _minClose)
@@ -160,8 +160,8 @@ Partial Public Class frmMain
                 '------------------------------------------------------
                 'Assign the chart to the WinChartViewer
                 '--------------------------------------------------
-                chrtFin.Chart = m
-                chrtFin.ImageMap = m.getHTMLImageMap("", "", StringTable.om(-339702922) & m.getToolTipDateFormat() & StringTable.om(-339702976))
+                chrtFin.Chart = finChart
+                chrtFin.ImageMap = finChart.getHTMLImageMap("", "", StringTable.om(-339702922) & finChart.getToolTipDateFormat() & StringTable.om(-339702976))
                 ' _maxPrice receives the axis minimum and _maxValue the axis maximum.
                 _maxPrice = mainChart.yAxis.getMinValue()
                 _maxValue = mainChart.yAxis.getMaxValue()
@@ -185,26 +185,26 @@ Partial Public Class frmMain
             '----------------------------------------------------
             If (EighthSelectorBox.SelectedIndex > 0) And (intIndicatorsForMainChart = 0) Then
                 mainChartHt = _chartHeight - 20
-                mainChart = m.addMainChart(mainChartHt)
+                mainChart = finChart.addMainChart(mainChartHt)
                 blnMainChartPresent = True
                 '----------------------------------------------------
                 'ADD MAIN CHART ALONG WITH SUB-INDICATORS
                 '----------------------------------------------------
             ElseIf (EighthSelectorBox.SelectedIndex > 0) And (intIndicatorsForMainChart > 0) Then
 
-                ' A saved selection replaces the caller's chartype with _measureStep, so the
+                ' A saved selection replaces the caller's chartype with _selectedPane, so the
                 ' argument is ignored here.
                 If _hasSavedSelection = True Then
-                    chartype = _measureStep
+                    chartype = _selectedPane
                 End If
 
                 ' chartype -1 shows all indicators, each sharing the lower half equally. Example:
                 ' _chartHeight 600 gives a main chart of 300, then (600 - 320) / 4 indicators = 70
-                ' each. _endIndex keeps that per-indicator height.
+                ' each. _paneHeight keeps that per-indicator height.
                 If chartype = -1 Then
                     mainChartHt = CInt(_chartHeight * 0.5)
                     indicatorHeight = CInt((_chartHeight - (mainChartHt + 20)) / intIndicatorsForMainChart)
-                    _endIndex = indicatorHeight
+                    _paneHeight = indicatorHeight
                 ElseIf chartype = 0 Then
                     mainChartHt = _chartHeight - 20
                 Else
@@ -214,7 +214,7 @@ Partial Public Class frmMain
                     indicatorHeight = _chartHeight - (mainChartHt + 20)
                 End If
 
-                mainChart = m.addMainChart(mainChartHt)
+                mainChart = finChart.addMainChart(mainChartHt)
                 blnMainChartPresent = True
                 blnIndicatorsPresent = True
 
@@ -224,14 +224,14 @@ Partial Public Class frmMain
             ElseIf (EighthSelectorBox.SelectedIndex = 0) And (intIndicatorsForMainChart > 0) Then
 
                 If _hasSavedSelection = True Then
-                    chartype = _measureStep
+                    chartype = _selectedPane
                 End If
 
                 If chartype = -1 Then
                     ' With no main chart the indicators share the whole height less 20. Example:
                     ' (600 - 20) / 2 = 290 each.
                     indicatorHeight = CInt((_chartHeight - 20) / intIndicatorsForMainChart)
-                    _endIndex = indicatorHeight
+                    _paneHeight = indicatorHeight
                 Else
                     indicatorHeight = _chartHeight - 20
                 End If
@@ -242,53 +242,53 @@ Partial Public Class frmMain
             ' Moving averages, SAR, price style and bands are overlays and are added only when a
             ' main chart exists.
             If blnMainChartPresent = True Then
-                If (posBars > 0) Then
-                    addMovingAvg(SixthSelectorBox, m, posBars, &HB31416)
+                If (firstAvgPeriod > 0) Then
+                    addMovingAvg(SixthSelectorBox, finChart, firstAvgPeriod, &HB31416)
                 End If
 
-                If (negBars > 0) Then
-                    addMovingAvg(SixthSelectorBox, m, negBars, &HF426A)
+                If (secondAvgPeriod > 0) Then
+                    addMovingAvg(SixthSelectorBox, finChart, secondAvgPeriod, &HF426A)
                 End If
 
-                If (targetBars > 0) Then
-                    addMovingAvg(SixthSelectorBox, m, targetBars, &H28B331)
+                If (thirdAvgPeriod > 0) Then
+                    addMovingAvg(SixthSelectorBox, finChart, thirdAvgPeriod, &H28B331)
                 End If
 
                 ' In percentage mode both marks added at 287 are reassigned to this fixed value in
                 ' place of the price extremes.
                 If (chkPercent.Checked = True) Then
-                    m.setPercentageAxis()
+                    finChart.setPercentageAxis()
                     _bandLower = 50000
                     _bandUpper = 50000
                 End If
 
                 If (chkPara.Checked = True) Then
-                    m.addParabolicSAR(0.02, 0.02, 0.2, 2, 5, &H8800, &H0)
+                    finChart.addParabolicSAR(0.02, 0.02, 0.2, 2, 5, &H8800, &H0)
                 End If
 
                 Select Case EighthSelectorBox.SelectedIndex
                     Case 1, 2
-                        m.addCandleStick(&H33FF33, &HFF3333)
+                        finChart.addCandleStick(&H33FF33, &HFF3333)
                     Case 3
-                        m.addCloseLine(&H40)
+                        finChart.addCloseLine(&H40)
                     Case 4
-                        m.addMedianPrice((&H40))
+                        finChart.addMedianPrice((&H40))
                     Case 5
-                        m.addTypicalPrice((&H40))
+                        finChart.addTypicalPrice((&H40))
                     Case 6
-                        m.addWeightedClose((&H40))
+                        finChart.addWeightedClose((&H40))
                 End Select
 
                 Select Case SeventhSelectorBox.SelectedIndex
                     Case 1
-                        m.addBollingerBand(20, 2, &H9999FF, &HC06666FF)
+                        finChart.addBollingerBand(20, 2, &H9999FF, &HC06666FF)
                     Case 2
-                        m.addDonchianChannel(20, (&H9999FF), &HC06666FF)
+                        finChart.addDonchianChannel(20, (&H9999FF), &HC06666FF)
                     Case 3
-                        m.addEnvelop(20, 0.1, (&H9999FF), &HC06666FF)
+                        finChart.addEnvelop(20, 0.1, (&H9999FF), &HC06666FF)
                 End Select
-                intIndicatorDistributedHeight = CInt(mainChartHt * 0.4)
-                m.addVolBars(intIndicatorDistributedHeight, &H99FF99, &HFF9999, &HC0C0C0)
+                volBarHeight = CInt(mainChartHt * 0.4)
+                finChart.addVolBars(volBarHeight, &H99FF99, &HFF9999, &HC0C0C0)
 
                 ' These marks are placed at the visible-range extremes computed at 91, or both at
                 ' 50000 in percentage mode.
@@ -302,24 +302,24 @@ Partial Public Class frmMain
             ' other value, including 0, adds no indicator panel.
             If blnIndicatorsPresent = True Then
                 If chartype = -1 Then
-                    addIndicator(txtInd1, m, indicatorHeight)
-                    addIndicator(txtInd2, m, indicatorHeight)
-                    addIndicator(txtInd3, m, indicatorHeight)
-                    addIndicator(txtInd4, m, indicatorHeight)
-                    addIndicator(txtInd5, m, indicatorHeight)
+                    addIndicator(txtInd1, finChart, indicatorHeight)
+                    addIndicator(txtInd2, finChart, indicatorHeight)
+                    addIndicator(txtInd3, finChart, indicatorHeight)
+                    addIndicator(txtInd4, finChart, indicatorHeight)
+                    addIndicator(txtInd5, finChart, indicatorHeight)
                 ElseIf chartype = 1 Then
-                    addIndicator(txtInd1, m, indicatorHeight)
+                    addIndicator(txtInd1, finChart, indicatorHeight)
                 ElseIf chartype = 2 Then
-                    addIndicator(txtInd2, m, indicatorHeight)
+                    addIndicator(txtInd2, finChart, indicatorHeight)
                 ElseIf chartype = 3 Then
-                    addIndicator(txtInd3, m, indicatorHeight)
+                    addIndicator(txtInd3, finChart, indicatorHeight)
                 ElseIf chartype = 4 Then
-                    addIndicator(txtInd4, m, indicatorHeight)
+                    addIndicator(txtInd4, finChart, indicatorHeight)
                 ElseIf chartype = 5 Then
-                    addIndicator(txtInd5, m, indicatorHeight)
+                    addIndicator(txtInd5, finChart, indicatorHeight)
                 End If
             End If
-            chrtFin.Chart = m
+            chrtFin.Chart = finChart
 
             ' Without a main chart both stay 0 and _mainChartHeight keeps the 0 set at the start.
             _maxPrice = 0
@@ -347,19 +347,19 @@ Partial Public Class frmMain
     ''' <summary>
     ''' All three averages share one type selector. Index 0 or an unlisted index adds no line.
     ''' </summary>
-    Protected Sub addMovingAvg(ByVal cmbAvgs As ComboBox, ByVal m As ChartDirector.FinanceChart, ByVal avgPeriod As Integer, ByVal color As Integer)
+    Protected Sub addMovingAvg(ByVal cmbAvgs As ComboBox, ByVal finChart As ChartDirector.FinanceChart, ByVal avgPeriod As Integer, ByVal color As Integer)
         '--------------------------------------------------
         'This is a utility to add a moving average line to the chart.
         '--------------------------------------------------
         Select Case (cmbAvgs.SelectedIndex)
             Case 1
-                m.addSimpleMovingAvg(avgPeriod, color)
+                finChart.addSimpleMovingAvg(avgPeriod, color)
             Case 2
-                m.addExpMovingAvg(avgPeriod, color)
+                finChart.addExpMovingAvg(avgPeriod, color)
             Case 3
-                m.addTriMovingAvg(avgPeriod, color)
+                finChart.addTriMovingAvg(avgPeriod, color)
             Case 4
-                m.addWeightedMovingAvg(avgPeriod, color)
+                finChart.addWeightedMovingAvg(avgPeriod, color)
         End Select
     End Sub
 
@@ -390,7 +390,7 @@ Partial Public Class frmMain
     'The indicator's text holds its periods formatted as firstPeriod,secondPeriod,thirdPeriod.
     'The subroutine extracts them into mintfirstperiod, mintsecondperiod and mintthirdperiod.
     '------------------------------------------------------
-    Protected Sub addIndicator(ByVal txtInd As Object, ByVal m As ChartDirector.FinanceChart, ByVal height As Integer)
+    Protected Sub addIndicator(ByVal txtInd As Object, ByVal finChart As ChartDirector.FinanceChart, ByVal height As Integer)
 
         ' A non-numeric case makes CInt throw here. When called from RenderChart, that error ends
         ' up in its Catch message.
@@ -414,39 +414,39 @@ Partial Public Class frmMain
         'Determine which indicator case is selected
         '--------------------------
         Select Case intIndicatorCase
-            Case 1 : m.addAccDist(height, &HFF)
-            Case 2 : m.addAroonOsc(height, mintfirstperiod, &HFF)
-            Case 3 : m.addAroon(height, mintfirstperiod, &H339933, &H333399)
-            Case 4 : m.addADX(height, mintfirstperiod, &H8000, &H800000, &H80)
-            Case 5 : m.addATR(height, mintfirstperiod, &H808080, &HFF)
-            Case 6 : m.addBollingerWidth(height, mintfirstperiod, mintsecondperiod, &HFF)
-            Case 7 : m.addChaikinMoneyFlow(height, mintfirstperiod, &H8000)
-            Case 8 : m.addChaikinOscillator(height, &HFF)
-            Case 9 : m.addChaikinVolatility(height, mintfirstperiod, mintsecondperiod, &HFF)
-            Case 10 : m.addCLV(height, &HFF)
-            Case 11 : m.addCCI(height, mintfirstperiod, &H800080, 100, &HFF6666, &H6666FF)
-            Case 12 : m.addDPO(height, mintfirstperiod, &HFF)
-            Case 13 : m.addDonchianWidth(height, mintfirstperiod, &HFF)
-            Case 14 : m.addEaseOfMovement(height, mintfirstperiod, &H6060, &H606000)
-            Case 15 : m.addFastStochastic(height, mintfirstperiod, mintsecondperiod, &H6060, &H606000)
-            Case 16 : m.addMACD(height, mintfirstperiod, mintsecondperiod, mintthirdperiod, &HFF, &HFF00FF, &H8000)
-            Case 17 : m.addMassIndex(height, &H800080, &HFF6666, &H6666FF)
-            Case 18 : m.addMomentum(height, mintfirstperiod, &HFF)
-            Case 19 : m.addMFI(height, mintfirstperiod, &H800080, 30, &HFF6666, &H6666FF)
-            Case 20 : m.addNVI(height, mintfirstperiod, &HFF, &H883333)
-            Case 21 : m.addOBV(height, &HFF)
-            Case 22 : m.addPerformance(height, &HFF)
-            Case 23 : m.addPPO(height, mintfirstperiod, mintsecondperiod, mintthirdperiod, &HFF, &HFF00FF, &H8000)
-            Case 24 : m.addPVO(height, mintfirstperiod, mintsecondperiod, mintthirdperiod, &HFF, &HFF00FF, &H8000)
-            Case 25 : m.addPVI(height, mintfirstperiod, &HFF, &H883333)
-            Case 26 : m.addPVT(height, &HFF)
-            Case 27 : m.addROC(height, mintfirstperiod, &HFF)
-            Case 28 : m.addRSI(height, mintfirstperiod, &H800080, 20, &HFF6666, &H6666FF)
-            Case 29 : m.addSlowStochastic(height, mintfirstperiod, mintsecondperiod, &H6060, &H606000)
-            Case 30 : m.addStochRSI(height, mintfirstperiod, &H800080, 30, &HFF6666, &H6666FF)
-            Case 31 : m.addTRIX(height, mintfirstperiod, &HFF)
-            Case 32 : m.addUltimateOscillator(height, mintfirstperiod, mintsecondperiod, mintthirdperiod, &H800080, 20, &HFF6666, &H6666FF)
-            Case 33 : m.addWilliamR(height, mintfirstperiod, &H800080, 30, &HFF6666, &H6666FF)
+            Case 1 : finChart.addAccDist(height, &HFF)
+            Case 2 : finChart.addAroonOsc(height, mintfirstperiod, &HFF)
+            Case 3 : finChart.addAroon(height, mintfirstperiod, &H339933, &H333399)
+            Case 4 : finChart.addADX(height, mintfirstperiod, &H8000, &H800000, &H80)
+            Case 5 : finChart.addATR(height, mintfirstperiod, &H808080, &HFF)
+            Case 6 : finChart.addBollingerWidth(height, mintfirstperiod, mintsecondperiod, &HFF)
+            Case 7 : finChart.addChaikinMoneyFlow(height, mintfirstperiod, &H8000)
+            Case 8 : finChart.addChaikinOscillator(height, &HFF)
+            Case 9 : finChart.addChaikinVolatility(height, mintfirstperiod, mintsecondperiod, &HFF)
+            Case 10 : finChart.addCLV(height, &HFF)
+            Case 11 : finChart.addCCI(height, mintfirstperiod, &H800080, 100, &HFF6666, &H6666FF)
+            Case 12 : finChart.addDPO(height, mintfirstperiod, &HFF)
+            Case 13 : finChart.addDonchianWidth(height, mintfirstperiod, &HFF)
+            Case 14 : finChart.addEaseOfMovement(height, mintfirstperiod, &H6060, &H606000)
+            Case 15 : finChart.addFastStochastic(height, mintfirstperiod, mintsecondperiod, &H6060, &H606000)
+            Case 16 : finChart.addMACD(height, mintfirstperiod, mintsecondperiod, mintthirdperiod, &HFF, &HFF00FF, &H8000)
+            Case 17 : finChart.addMassIndex(height, &H800080, &HFF6666, &H6666FF)
+            Case 18 : finChart.addMomentum(height, mintfirstperiod, &HFF)
+            Case 19 : finChart.addMFI(height, mintfirstperiod, &H800080, 30, &HFF6666, &H6666FF)
+            Case 20 : finChart.addNVI(height, mintfirstperiod, &HFF, &H883333)
+            Case 21 : finChart.addOBV(height, &HFF)
+            Case 22 : finChart.addPerformance(height, &HFF)
+            Case 23 : finChart.addPPO(height, mintfirstperiod, mintsecondperiod, mintthirdperiod, &HFF, &HFF00FF, &H8000)
+            Case 24 : finChart.addPVO(height, mintfirstperiod, mintsecondperiod, mintthirdperiod, &HFF, &HFF00FF, &H8000)
+            Case 25 : finChart.addPVI(height, mintfirstperiod, &HFF, &H883333)
+            Case 26 : finChart.addPVT(height, &HFF)
+            Case 27 : finChart.addROC(height, mintfirstperiod, &HFF)
+            Case 28 : finChart.addRSI(height, mintfirstperiod, &H800080, 20, &HFF6666, &H6666FF)
+            Case 29 : finChart.addSlowStochastic(height, mintfirstperiod, mintsecondperiod, &H6060, &H606000)
+            Case 30 : finChart.addStochRSI(height, mintfirstperiod, &H800080, 30, &HFF6666, &H6666FF)
+            Case 31 : finChart.addTRIX(height, mintfirstperiod, &HFF)
+            Case 32 : finChart.addUltimateOscillator(height, mintfirstperiod, mintsecondperiod, mintthirdperiod, &H800080, 20, &HFF6666, &H6666FF)
+            Case 33 : finChart.addWilliamR(height, mintfirstperiod, &H800080, 30, &HFF6666, &H6666FF)
         End Select
     End Sub
 
@@ -464,7 +464,7 @@ Partial Public Class frmMain
 
         ' The crosshair shapes and dots must be recreated because the Clear above removed them.
         ' The dots start hidden.
-        _crossLineV = New LineShape(ShapeHolder)
+        _crosshairHorizontal = New LineShape(ShapeHolder)
         _crosshairVertical = New LineShape(ShapeHolder)
         _startDot = New OvalShape(ShapeHolder)
         _endDot = New OvalShape(ShapeHolder)
@@ -478,14 +478,14 @@ Partial Public Class frmMain
         _endDot.Width = 5
         _startDot.Visible = False
         _endDot.Visible = False
-        _crossLineV.BorderWidth = 1
+        _crosshairHorizontal.BorderWidth = 1
         _crosshairVertical.BorderWidth = 1
-        _crossLineV.BorderColor = Color.SlateBlue
+        _crosshairHorizontal.BorderColor = Color.SlateBlue
         _crosshairVertical.BorderColor = Color.SlateBlue
 
-        Dim divider = New System.Windows.Forms.Label
+        Dim tooltipLabel = New System.Windows.Forms.Label
 
-        With divider
+        With tooltipLabel
             .Visible = False
             .Name = StringTable.om(-339703653)
             .AutoSize = False
@@ -496,17 +496,17 @@ Partial Public Class frmMain
             .Font = New System.Drawing.Font(StringTable.om(-339735501), 8, System.Drawing.FontStyle.Regular)
         End With
 
-        Me.chrtFin.Controls.Add(divider)
+        Me.chrtFin.Controls.Add(tooltipLabel)
 
-        Dim command1 As OleDbDataAdapter
+        Dim adapter As OleDbDataAdapter
         Dim dt As DataTable
 
-        _hoverText = CStr(IIf(ThirdRadioButton.Checked = True, StringTable.om(-339704655), ReportName))
+        _drawingGroup = CStr(IIf(ThirdRadioButton.Checked = True, StringTable.om(-339704655), ReportName))
         ' Quotes in the name are doubled so it stays inside the SQL string literal.
-        command1 = New OleDbDataAdapter(StringTable.om(-339703575) & Replace(_hoverText, "'", "''") & StringTable.om(-339734307), Database.Connection)
+        adapter = New OleDbDataAdapter(StringTable.om(-339703575) & Replace(_drawingGroup, "'", "''") & StringTable.om(-339734307), Database.Connection)
         dt = New DataTable
         dt.Rows.Clear()
-        command1.Fill(dt)
+        adapter.Fill(dt)
         Dim x1, y1, x2, y2 As Integer
         Dim lnLine1 As LineShape
         If dt.Rows.Count <> 0 Then
@@ -559,7 +559,7 @@ Partial Public Class frmMain
 nextline:
             Next dr
 
-            command1.Dispose()
+            adapter.Dispose()
             dt.Dispose()
         End If
 
@@ -603,7 +603,7 @@ nextline:
         ' Events are suppressed only while the text and row filter are cleared. They are
         ' re-enabled before the selector resets, so those changes raise their handlers.
         _suppressEvents = True
-        _isDirty = False
+        _isGridReady = False
         FourthInputBox.Text = String.Empty
 
         _dataTable.DefaultView.RowFilter = String.Empty

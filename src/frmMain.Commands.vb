@@ -115,43 +115,43 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' The sender arrives as e and is matched by reference against each button. Toggle buttons
+    ''' The sender is matched by reference against each button. Toggle buttons
     ''' flip their CheckBox; the others select a fixed radio button or cmbDraw index.
     ''' </summary>
-    Private Sub HandleItemClick(ByVal e As Object, ByVal m As System.EventArgs) Handles c2Button.Click, c3Button.Click, c6Button.Click, c7Button.Click, btnC9.Click, btnC10.Click, ExitButton.Click, c0Button.Click, c13Button.Click, c16Button.Click, c17Button.Click, c18Button.Click, btnC11.Click, c12Button.Click, c19Button.Click, btnC21.Click, c23Button.Click, c24Button.Click, c25Button.Click, c26Button.Click, c27Button.Click, c28Button.Click
-        If e Is c2Button Then
+    Private Sub HandleItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles c2Button.Click, c3Button.Click, c6Button.Click, c7Button.Click, btnC9.Click, btnC10.Click, ExitButton.Click, c0Button.Click, c13Button.Click, c16Button.Click, c17Button.Click, c18Button.Click, btnC11.Click, c12Button.Click, c19Button.Click, btnC21.Click, c23Button.Click, c24Button.Click, c25Button.Click, c26Button.Click, c27Button.Click, c28Button.Click
+        If sender Is c2Button Then
             SecondRadioButton.Checked = True
-        ElseIf e Is c3Button Then
+        ElseIf sender Is c3Button Then
             ThirdRadioButton.Checked = True
-        ElseIf e Is c6Button Then
+        ElseIf sender Is c6Button Then
             FourthRadioButton.Checked = True
-        ElseIf e Is c7Button Then
+        ElseIf sender Is c7Button Then
             FirstRadioButton.Checked = True
-        ElseIf e Is btnC9 Then
+        ElseIf sender Is btnC9 Then
             optPV.Checked = True
-        ElseIf e Is btnC10 Then
+        ElseIf sender Is btnC10 Then
             chkPercent.Checked = Not chkPercent.Checked
-        ElseIf e Is ExitButton Then
+        ElseIf sender Is ExitButton Then
             eodOption.Checked = True
-        ElseIf e Is c0Button Then
+        ElseIf sender Is c0Button Then
             If intraOption.Enabled Then
                 intraOption.Checked = True
             Else
                 MsgBox(StringTable.GetString(-339701946) & Database.Separator & StringTable.GetString(-339702625) & Database.Separator & StringTable.GetString(-339702554), MsgBoxStyle.Information)
             End If
-        ElseIf e Is c13Button Then
+        ElseIf sender Is c13Button Then
             NinthSelectorBox.SelectedIndex = 0
-        ElseIf e Is c16Button Then
+        ElseIf sender Is c16Button Then
             NinthSelectorBox.SelectedIndex = 1
-        ElseIf e Is c17Button Then
+        ElseIf sender Is c17Button Then
             NinthSelectorBox.SelectedIndex = 2
-        ElseIf e Is c18Button Then
+        ElseIf sender Is c18Button Then
             NinthSelectorBox.SelectedIndex = 3
-        ElseIf e Is btnC11 Then
+        ElseIf sender Is btnC11 Then
             chkPara.Checked = Not chkPara.Checked
-        ElseIf e Is c12Button Then
+        ElseIf sender Is c12Button Then
             newsCheck.Checked = Not newsCheck.Checked
-        ElseIf e Is c19Button Then
+        ElseIf sender Is c19Button Then
             ' Skipped entirely while FourthRadioButton is checked. The dots are only hidden,
             ' not removed, so the same two OvalShape instances stay in ShapeHolder and can be
             ' shown again for the next line.
@@ -192,23 +192,23 @@ Partial Public Class frmMain
                 Catch ex As Exception
                 End Try
             End If
-        ElseIf e Is btnC21 Then
+        ElseIf sender Is btnC21 Then
             cmbDraw.SelectedIndex = 1
-        ElseIf e Is c23Button Then
+        ElseIf sender Is c23Button Then
             cmbDraw.SelectedIndex = 2
-        ElseIf e Is c24Button Then
+        ElseIf sender Is c24Button Then
             cmbDraw.SelectedIndex = 3
-        ElseIf e Is c25Button Then
+        ElseIf sender Is c25Button Then
             cmbDraw.SelectedIndex = 4
-        ElseIf e Is c26Button Then
+        ElseIf sender Is c26Button Then
             cmbDraw.SelectedIndex = 5
-        ElseIf e Is c27Button Then
+        ElseIf sender Is c27Button Then
             If adjustOption.Checked Then
                 actualOption.Checked = True
             Else
                 adjustOption.Checked = True
             End If
-        ElseIf e Is c28Button Then
+        ElseIf sender Is c28Button Then
             GetShowDetailsCheckBox.Checked = Not GetShowDetailsCheckBox.Checked
         End If
         ' Runs after every click, including one that matched no button, so the colours always
@@ -216,29 +216,29 @@ Partial Public Class frmMain
         ApplyColorScheme()
     End Sub
 
-    Private Sub HandleMouseUsageClick(ByVal e As Object, ByVal m As System.EventArgs) Handles c29Button.Click, optionButton.Click, CloseButton.Click, ConfirmButton.Click
-        If e Is c29Button Then
+    Private Sub HandleMouseUsageClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles c29Button.Click, optionButton.Click, CloseButton.Click, ConfirmButton.Click
+        If sender Is c29Button Then
             chrtFin.MouseUsage = ChartDirector.WinChartMouseUsage.ZoomIn
             c29Button.BackColor = Color.LightSalmon
             optionButton.BackColor = Color.Honeydew
             ' Zooming clears the draw mode (index 0), so a mouse drag on the chart is not
             ' treated as both a zoom and a drawing.
             cmbDraw.SelectedIndex = 0
-        ElseIf e Is optionButton Then
+        ElseIf sender Is optionButton Then
             chrtFin.MouseUsage = ChartDirector.WinChartMouseUsage.ZoomOut
             c29Button.BackColor = Color.Honeydew
             optionButton.BackColor = Color.LightSalmon
             cmbDraw.SelectedIndex = 0
-        ElseIf e Is CloseButton Then
+        ElseIf sender Is CloseButton Then
             MsgBox(StringTable.GetString(-339702732) & Database.Separator & Database.Separator & StringTable.GetString(-339702701), MsgBoxStyle.Information)
-        ElseIf e Is ConfirmButton Then
+        ElseIf sender Is ConfirmButton Then
             chrtFin.MouseUsage = ChartDirector.WinChartMouseUsage.Default
             c29Button.BackColor = Color.Honeydew
             optionButton.BackColor = Color.Honeydew
         End If
     End Sub
 
-    Private Sub PrintReport(ByVal e As Object, ByVal m As System.EventArgs) Handles printMenuItem.Click
+    Private Sub PrintReport(ByVal sender As Object, ByVal e As System.EventArgs) Handles printMenuItem.Click
         Dim printer As New DataGridPrinter(printGrid)
         With printer
             .SetTitleColor(Color.Red)
@@ -257,9 +257,9 @@ Partial Public Class frmMain
     ''' The maximize layout runs first because the panels below take their heights from Panel2,
     ''' which that layout sizes.
     ''' </summary>
-    Private Sub HandleFormLoad(ByVal e As Object, ByVal m As System.EventArgs) Handles Me.Shown
+    Private Sub HandleFormLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         normalMenuItem.PerformClick()
-        _isExporting = True
+        _isShown = True
         ApplyColorScheme()
         panCCrit.Height = Panel2.Height - 4
         fundPanel.Parent = Panel2
@@ -287,8 +287,8 @@ Partial Public Class frmMain
         ApplyColumnOrder()
     End Sub
 
-    Private Sub HandleViewClick(ByVal e As Object, ByVal m As System.EventArgs) Handles fontMenuItem.Click, fontDefaultMenuItem.Click, smallMenuItem.Click, normalMenuItem.Click, chartMenuItem.Click, gridMenuItem.Click, colSeqMenuItem.Click
-        If e Is fontMenuItem Then
+    Private Sub HandleViewClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles fontMenuItem.Click, fontDefaultMenuItem.Click, smallMenuItem.Click, normalMenuItem.Click, chartMenuItem.Click, gridMenuItem.Click, colSeqMenuItem.Click
+        If sender Is fontMenuItem Then
             fontDialog.ShowDialog()
             ' The same font goes to cells and headers, so header height and row height stay in
             ' step.
@@ -296,20 +296,20 @@ Partial Public Class frmMain
             MainResultsGrid.ColumnHeadersDefaultCellStyle.Font = fontDialog.Font
             Database.SaveSetting(StringTable.GetString(-339708425), fontDialog.Font.Name)
             Database.SaveSetting(StringTable.GetString(-339708479), CStr(fontDialog.Font.Size))
-        ElseIf e Is fontDefaultMenuItem Then
+        ElseIf sender Is fontDefaultMenuItem Then
             Dim f As New Font(StringTable.GetString(-339737619), 8, FontStyle.Regular)
             MainResultsGrid.DefaultCellStyle.Font = f
             MainResultsGrid.ColumnHeadersDefaultCellStyle.Font = f
             Database.SaveSetting(StringTable.GetString(-339708425), f.Name)
             Database.SaveSetting(StringTable.GetString(-339708479), CStr(f.Size))
-        ElseIf e Is smallMenuItem Then
+        ElseIf sender Is smallMenuItem Then
             Dim f As New Font(StringTable.GetString(-339735501), 7, FontStyle.Regular)
             MainResultsGrid.DefaultCellStyle.Font = f
             MainResultsGrid.ColumnHeadersDefaultCellStyle.Font = f
             Database.SaveSetting(StringTable.GetString(-339708425), f.Name)
             Database.SaveSetting(StringTable.GetString(-339708479), CStr(f.Size))
 
-        ElseIf e Is normalMenuItem Then
+        ElseIf sender Is normalMenuItem Then
             ' Screens under 700 px tall get a 100-row-pixel grid, leaving more room for the
             ' chart.
             If My.Computer.Screen.Bounds.Height < 700 Then
@@ -368,7 +368,7 @@ Partial Public Class frmMain
             Catch ex As Exception
             End Try
 
-        ElseIf e Is chartMenuItem Then
+        ElseIf sender Is chartMenuItem Then
             ' Compact layout: a fixed 84 px grid, with the chart redrawn at the new size every
             ' time.
             MainResultsGrid.Height = 84
@@ -405,7 +405,7 @@ Partial Public Class frmMain
                 MainResultsGrid.FirstDisplayedScrollingRowIndex = MainResultsGrid.CurrentRow.Index
             Catch ex As Exception
             End Try
-        ElseIf e Is gridMenuItem Then
+        ElseIf sender Is gridMenuItem Then
             ' Grid-only layout: the chart panel is hidden and the grid fills the form height
             ' less 28 px.
             EighthCaptionLabel.Visible = True
@@ -415,7 +415,7 @@ Partial Public Class frmMain
             chartMenuItem.Checked = False
             normalMenuItem.Checked = False
 
-        ElseIf e Is colSeqMenuItem Then
+        ElseIf sender Is colSeqMenuItem Then
             My.Forms.frmDisplayCol.ShowDialog()
             ' The column order is reapplied after the dialog closes, whatever choice was made
             ' in it.
@@ -423,11 +423,11 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub RefreshColors(ByVal e As Object, ByVal m As System.EventArgs) Handles Me.Activated
+    Private Sub RefreshColors(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ApplyColorScheme()
     End Sub
 
-    Private Sub ActivateMdiChild(ByVal e As Object, ByVal m As System.EventArgs) Handles a1Button.Click
+    Private Sub ActivateMdiChild(ByVal sender As Object, ByVal e As System.EventArgs) Handles a1Button.Click
         ' Every child with a matching Name is brought forward; if none matches, nothing
         ' happens.
         For Each child As Form In My.Forms.frmMDI.MdiChildren

@@ -269,10 +269,10 @@ Partial Public Class frmMain
 
   Private Sub OnGridCellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles MainResultsGrid.CellClick
 
-    ' Clicks are ignored while controls are being reset and until _isDirty is set again.
-    ' OnClearFilter clears _isDirty.
+    ' Clicks are ignored while controls are being reset and until _isGridReady is set again.
+    ' OnClearFilter clears _isGridReady.
     If _suppressEvents = True Then Exit Sub
-    If _isDirty = False Then Exit Sub
+    If _isGridReady = False Then Exit Sub
 
     SelectRow(e.RowIndex)
 
@@ -315,9 +315,9 @@ Partial Public Class frmMain
 
       dTextLabel.Text = String.Empty
 
-      ' The linked panels refresh only while _isExporting is True. Otherwise only ReportName and
+      ' The linked panels refresh only while _isShown is True. Otherwise only ReportName and
       ' the history slot change.
-      If _isExporting = True Then
+      If _isShown = True Then
 
         If FourthRadioButton.Checked = True Then
 
@@ -444,7 +444,7 @@ Partial Public Class frmMain
 
         ' CInt throws when this field is empty or not numeric. The Catch then reports the error,
         ' and ThirdGrid is not rebound.
-        _pageNumber = CInt(Reader(StringTable.GetString(-339723211)))
+        _lotSize = CInt(Reader(StringTable.GetString(-339723211)))
 
       End If
 
@@ -566,7 +566,7 @@ Partial Public Class frmMain
     ' Events are suppressed while the filter text is cleared, so the change does not start a
     ' filter pass of its own. The analysis runs once at the end.
     _suppressEvents = True
-    _isDirty = False
+    _isGridReady = False
 
     FourthInputBox.Text = String.Empty
 

@@ -23,13 +23,13 @@ Partial Public Class frmMain
     Private _isLoaded As Boolean = False
     Private _isBusy As Boolean = False
     Private _suppressEvents As Boolean = False
-    Private _isExporting As Boolean = False
+    Private _isShown As Boolean = False
 
-    Private _isDirty As Boolean = False
+    Private _isGridReady As Boolean = False
 
     Private _lookupMap As New Dictionary(Of String, String)
 
-    Private _codeList As New List(Of String)
+    Private _markerNames As New List(Of String)
 
     ''' <summary>
     ''' Holds four names, indices 0 through 3, since a VB array bound is the upper index.
@@ -40,19 +40,19 @@ Partial Public Class frmMain
 
     Private _hasSavedSelection As Boolean = False
 
-    Private _measureStep As Integer = -1
+    Private _selectedPane As Integer = -1
 
     Private _isAscending As Boolean = False
 
-    Private _columnsByName As New Dictionary(Of String, DataGridViewTextBoxColumn)
+    Private _columnsByIndex As New Dictionary(Of String, DataGridViewTextBoxColumn)
 
     Friend WithEvents ShapeHolder As Microsoft.VisualBasic.PowerPacks.ShapeContainer = New Microsoft.VisualBasic.PowerPacks.ShapeContainer()
 
-    Private _currentFilter As String = String.Empty
+    Private _drawingKind As String = String.Empty
 
     Private _draggingStart As Boolean = False
 
-    Private _isDragging As Boolean = False
+    Private _draggingEnd As Boolean = False
 
     ''' <summary>
     ''' Field initializers run in declaration order, so ShapeHolder must stay declared above this

@@ -7,10 +7,10 @@ Partial Public Class frmMain
 
     Private Sub FilterTextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles FourthInputBox.TextChanged
 
-        ' Returns before _isDirty is touched, so a suppressed change leaves the flag as it was.
+        ' Returns before _isGridReady is touched, so a suppressed change leaves the flag as it was.
         If _suppressEvents Then Return
 
-        _isDirty = False
+        _isGridReady = False
 
         Try
 
@@ -39,7 +39,7 @@ Partial Public Class frmMain
 
             SelectRow(0)
         End Try
-        _isDirty = True
+        _isGridReady = True
     End Sub
 
 
@@ -232,13 +232,13 @@ Partial Public Class frmMain
 
 
     ''' <summary>
-    ''' Creates 39 column definitions with a width of 100 and registers them in _columnsByName. No
+    ''' Creates 39 column definitions with a width of 100 and registers them in _columnsByIndex. No
     ''' column is added to a grid here.
     ''' </summary>
     Private Sub BuildColumns()
         ' Dictionary.Add throws on a duplicate key, so clearing first lets this method run more
         ' than once.
-        _columnsByName.Clear()
+        _columnsByIndex.Clear()
         Dim [Date] As New DataGridViewTextBoxColumn()
         Dim ExecIn As New DataGridViewTextBoxColumn()
         Dim StartTime As New DataGridViewTextBoxColumn()
@@ -638,45 +638,45 @@ Partial Public Class frmMain
         ' 
         ' Register columns by index
         ' 
-        _columnsByName.Add(CStr(0), [Date])
-        _columnsByName.Add(CStr(1), ExecIn)
-        _columnsByName.Add(CStr(2), NameExec)
-        _columnsByName.Add(CStr(3), Point)
-        _columnsByName.Add(CStr(4), ExecTime)
-        _columnsByName.Add(CStr(5), ExecSum)
-        _columnsByName.Add(CStr(6), Currency)
-        _columnsByName.Add(CStr(7), CourseSum)
-        _columnsByName.Add(CStr(8), StartTime)
-        _columnsByName.Add(CStr(9), CurrE)
-        _columnsByName.Add(CStr(10), Zo)
-        _columnsByName.Add(CStr(11), Tzo)
-        _columnsByName.Add(CStr(12), NumOnTypeTable)
-        _columnsByName.Add(CStr(13), NameTo)
-        _columnsByName.Add(CStr(14), TelTo)
-        _columnsByName.Add(CStr(15), Numer)
-        _columnsByName.Add(CStr(16), Rekv)
-        _columnsByName.Add(CStr(17), NumberOfClaim)
-        _columnsByName.Add(CStr(18), MessToPan)
-        _columnsByName.Add(CStr(19), NumOn)
-        _columnsByName.Add(CStr(20), OutCash)
-        _columnsByName.Add(CStr(21), OutCoin)
-        _columnsByName.Add(CStr(22), Tsum)
-        _columnsByName.Add(CStr(23), Charge1)
-        _columnsByName.Add(CStr(24), TypeTable)
-        _columnsByName.Add(CStr(25), ExSum)
-        _columnsByName.Add(CStr(26), NameNklient)
-        _columnsByName.Add(CStr(27), TelNklient)
-        _columnsByName.Add(CStr(28), CASHnumer)
-        _columnsByName.Add(CStr(29), NumerDB)
-        _columnsByName.Add(CStr(30), NumerKR)
-        _columnsByName.Add(CStr(31), Comis)
-        _columnsByName.Add(CStr(32), CourseComis)
-        _columnsByName.Add(CStr(33), Column33)
-        _columnsByName.Add(CStr(34), Column34)
-        _columnsByName.Add(CStr(35), Column35)
-        _columnsByName.Add(CStr(36), Column36)
-        _columnsByName.Add(CStr(37), Column37)
-        _columnsByName.Add(CStr(38), Column38)
+        _columnsByIndex.Add(CStr(0), [Date])
+        _columnsByIndex.Add(CStr(1), ExecIn)
+        _columnsByIndex.Add(CStr(2), NameExec)
+        _columnsByIndex.Add(CStr(3), Point)
+        _columnsByIndex.Add(CStr(4), ExecTime)
+        _columnsByIndex.Add(CStr(5), ExecSum)
+        _columnsByIndex.Add(CStr(6), Currency)
+        _columnsByIndex.Add(CStr(7), CourseSum)
+        _columnsByIndex.Add(CStr(8), StartTime)
+        _columnsByIndex.Add(CStr(9), CurrE)
+        _columnsByIndex.Add(CStr(10), Zo)
+        _columnsByIndex.Add(CStr(11), Tzo)
+        _columnsByIndex.Add(CStr(12), NumOnTypeTable)
+        _columnsByIndex.Add(CStr(13), NameTo)
+        _columnsByIndex.Add(CStr(14), TelTo)
+        _columnsByIndex.Add(CStr(15), Numer)
+        _columnsByIndex.Add(CStr(16), Rekv)
+        _columnsByIndex.Add(CStr(17), NumberOfClaim)
+        _columnsByIndex.Add(CStr(18), MessToPan)
+        _columnsByIndex.Add(CStr(19), NumOn)
+        _columnsByIndex.Add(CStr(20), OutCash)
+        _columnsByIndex.Add(CStr(21), OutCoin)
+        _columnsByIndex.Add(CStr(22), Tsum)
+        _columnsByIndex.Add(CStr(23), Charge1)
+        _columnsByIndex.Add(CStr(24), TypeTable)
+        _columnsByIndex.Add(CStr(25), ExSum)
+        _columnsByIndex.Add(CStr(26), NameNklient)
+        _columnsByIndex.Add(CStr(27), TelNklient)
+        _columnsByIndex.Add(CStr(28), CASHnumer)
+        _columnsByIndex.Add(CStr(29), NumerDB)
+        _columnsByIndex.Add(CStr(30), NumerKR)
+        _columnsByIndex.Add(CStr(31), Comis)
+        _columnsByIndex.Add(CStr(32), CourseComis)
+        _columnsByIndex.Add(CStr(33), Column33)
+        _columnsByIndex.Add(CStr(34), Column34)
+        _columnsByIndex.Add(CStr(35), Column35)
+        _columnsByIndex.Add(CStr(36), Column36)
+        _columnsByIndex.Add(CStr(37), Column37)
+        _columnsByIndex.Add(CStr(38), Column38)
     End Sub
 #End Region
 

@@ -197,60 +197,58 @@ Partial Public Class frmMain
     ''' refresh _lookupMap.
     ''' </summary>
     Private Sub EditTreeNode(ByVal mode As Byte, ByVal node As TreeNode)
-        Dim grCene As String
-        Dim Roditelj As TreeNode
+        Dim stockList As String
+        Dim groupNode As TreeNode
         Dim PrevNode As TreeNode
-        Dim UDP As String
         If mode = 0 Then
             ' Za dodavanje nove grupe
             If node.Level = 1 Then
-                Roditelj = node.Parent
+                groupNode = node.Parent
             Else
-                Roditelj = node
+                groupNode = node
             End If
-            For Each nd As TreeNode In Roditelj.Nodes
+            For Each nd As TreeNode In groupNode.Nodes
                 If nd.Text = SymbolBox.Text Then Exit Sub
             Next
 
-            Roditelj.Nodes.Add(SymbolBox.Text, SymbolBox.Text)
-            PrevNode = Roditelj.LastNode
+            groupNode.Nodes.Add(SymbolBox.Text, SymbolBox.Text)
+            PrevNode = groupNode.LastNode
         Else
             ' Parent and PrevNode are read before Remove, because a removed node no longer has
             ' a parent. Selection later falls back to the previous sibling, which is Nothing
             ' for the first stock.
             PrevNode = node.PrevNode
-            Roditelj = node.Parent
+            groupNode = node.Parent
             node.Remove()
         End If
 
-        grCene = String.Empty
-        If Roditelj.Nodes.Count > 0 Then
+        stockList = String.Empty
+        If groupNode.Nodes.Count > 0 Then
             ' Database.RowIndex is shared state, and this loop leaves it equal to the group's
             ' node count.
-            For Database.RowIndex = 0 To Roditelj.Nodes.Count - 1
-                grCene &= c2 & Roditelj.Nodes.Item(Database.RowIndex).Text
+            For Database.RowIndex = 0 To groupNode.Nodes.Count - 1
+                stockList &= c2 & groupNode.Nodes.Item(Database.RowIndex).Text
             Next
             ' For stocks A and B the loop builds c2 & "A" & c2 & "B", and Substring(1) drops
             ' the leading separator. When the group has no stocks left, the list stays empty
             ' and an empty GroupSet is stored.
-            grCene = grCene.Substring(1)
+            stockList = stockList.Substring(1)
             ' A joined list over 254 characters is not stored, which matches the 254 cap in
             ' LoadFromDatabase.
-            If grCene.Length > 254 Then
+            If stockList.Length > 254 Then
                 MsgBox("++ Too many stocks in group.", MsgBoxStyle.Information)
                 Exit Sub
             End If
         End If
         Database.crl("insert into tblGroups (GroupSet, [Group]) values('" & _
-                    grCene.Replace("'", "''") & "', '" & Roditelj.Text.Replace("'", "''") & "')")
+                    stockList.Replace("'", "''") & "', '" & groupNode.Text.Replace("'", "''") & "')")
         Try
             favTree.SelectedNode = PrevNode
             favTree.Focus()
 
             ' The map value is the same list with c5 in place of c2, wrapped in single quotes.
             ' The indexer adds the key or replaces its value.
-            UDP = "'" & grCene.Replace(c2, c5) & "'"
-            _lookupMap(Roditelj.Text) = UDP
+            _lookupMap(groupNode.Text) = "'" & stockList.Replace(c2, c5) & "'"
 
         Catch exx As Exception
         End Try
@@ -418,22 +416,22 @@ Partial Public Class frmMain
             ' & "S2" & c1 & "G2[End]".
             Database.CommandText = "[GroupSet]" & Database.CommandText & "[End]"
             Database.SetCaption(Me.portButton, "tempCreat")
-            Dim NazSprem As String = Database.ExportName & ".txt"
-            File.WriteAllText(Database.DataFolder & NazSprem, Database.CommandText)
+            Dim fileName As String = Database.ExportName & ".txt"
+            File.WriteAllText(Database.DataFolder & fileName, Database.CommandText)
 
             Try
-                Dim dwTekst As String = Database.getdFromWebS("GroupSet")
+                Dim configReply As String = Database.getdFromWebS("GroupSet")
                 ' Any config reply other than "OK" becomes the error message shown below.
-                If dwTekst <> "OK" Then
-                    Throw New Exception(dwTekst)
+                If configReply <> "OK" Then
+                    Throw New Exception(configReply)
                 End If
                 Database.SetCaption(Me.portButton, "Creating...")
-                Database.ImportFile(NazSprem)
+                Database.ImportFile(fileName)
                 Database.SetCaption(Me.portButton, "Tranfering...")
                 Database.UpdLDR(4)
-                Dim df As String = Database.getdFromWebS("exec ReadUDP_txt " & Database.ExportName, String.Empty, True, String.Empty, True)
+                Dim transferReply As String = Database.getdFromWebS("exec ReadUDP_txt " & Database.ExportName, String.Empty, True, String.Empty, True)
                 ' The transfer counts as done only when the reply contains "UDP_RECEIVED".
-                If df.IndexOf("UDP_RECEIVED") = -1 Then Throw New Exception("UDPstring was not received by IB." & Database.Separator & "Check port and IP address.")
+                If transferReply.IndexOf("UDP_RECEIVED") = -1 Then Throw New Exception("UDPstring was not received by IB." & Database.Separator & "Check port and IP address.")
 
                 MsgBox("GroupSet data successfuly received in IB.", MsgBoxStyle.Information)
             Catch ex As Exception

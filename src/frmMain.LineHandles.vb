@@ -3,9 +3,9 @@ Imports System.Data.OleDb, dProc
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub ShowLineHandles(ByVal e As Object, ByVal m As System.Windows.Forms.MouseEventArgs)
-        _baseLine = e
-        _baseLine.Name = e.name
+    Private Sub ShowLineHandles(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        _baseLine = sender
+        _baseLine.Name = sender.name
         ' Each handle is placed 2 px up and left of its endpoint.
         _startDot.Location = New Point(_baseLine.StartPoint.X - 2, _baseLine.StartPoint.Y - 2)
         _endDot.Location = New Point(_baseLine.EndPoint.X - 2, _baseLine.EndPoint.Y - 2)
@@ -15,7 +15,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub ShowLineTooltip(ByVal e As Object, ByVal m As System.EventArgs)
+    Private Sub ShowLineTooltip(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim lbl As Label = CType(chrtFin.Controls.Item("mousePrice"), Label)
 
         Dim wLoc As Point = chrtFin.PointToClient(MousePosition)
@@ -28,26 +28,26 @@ Partial Public Class frmMain
         lbl.Location = wLoc
         lbl.Visible = True
         lbl.BringToFront()
-        lbl.Text = BuildLineTooltipText(e)
+        lbl.Text = BuildLineTooltipText(sender)
     End Sub
-    Private Sub EnableCanvas(ByVal e As Object, ByVal m As System.EventArgs)
+    Private Sub EnableCanvas(ByVal sender As Object, ByVal e As System.EventArgs)
 
         tipTimer.Enabled = True
 
     End Sub
 
-    Private Function BuildLineTooltipText(ByVal e As Microsoft.VisualBasic.PowerPacks.LineShape) As String
+    Private Function BuildLineTooltipText(ByVal trendLine As Microsoft.VisualBasic.PowerPacks.LineShape) As String
         ' The slots hold start index, start price, end index, end price, high, low and percent
         ' change.
         Dim tarr(6) As Double
-        tarr(0) = GetNearestChartIndex(e.StartPoint.X)
+        tarr(0) = GetNearestChartIndex(trendLine.StartPoint.X)
         ' Val reads only the leading numeric text, so text with no number becomes 0.
-        tarr(1) = Val(PixelToValueText(e.StartPoint.Y))
-        tarr(2) = GetNearestChartIndex(e.EndPoint.X)
-        tarr(3) = Val(PixelToValueText(e.EndPoint.Y))
+        tarr(1) = Val(PixelToValueText(trendLine.StartPoint.Y))
+        tarr(2) = GetNearestChartIndex(trendLine.EndPoint.X)
+        tarr(3) = Val(PixelToValueText(trendLine.EndPoint.Y))
         ' Negative when the line is drawn right to left, which is why Math.Abs is applied when
         ' formatting.
-        Dim d As Integer = DateDiff(DateInterval.Day, _dates(tarr(0)), _dates(tarr(2)))
+        Dim dayCount As Integer = DateDiff(DateInterval.Day, _dates(tarr(0)), _dates(tarr(2)))
 
         ' calculating variations
         tarr(4) = Math.Max(tarr(1), tarr(3))
@@ -58,57 +58,57 @@ Partial Public Class frmMain
         tarr(6) = (tarr(4) - tarr(5)) / tarr(5) * 100
 
         ' return formatted string
-        Return "D: " & Math.Abs(d) & " d   " & Database.Separator & "Ra: " & Format(tarr(4) - tarr(5), "###,###,###,##0.####") & "   " & vbCr & "Rg: " & Format(tarr(6), "###,###,###,##0.####") & "%"
+        Return "D: " & Math.Abs(dayCount) & " d   " & Database.Separator & "Ra: " & Format(tarr(4) - tarr(5), "###,###,###,##0.####") & "   " & vbCr & "Rg: " & Format(tarr(6), "###,###,###,##0.####") & "%"
 
     End Function
 
-    Private Sub OnShapeKeyDown(ByVal e As Object, ByVal m As System.Windows.Forms.KeyEventArgs)
+    Private Sub OnShapeKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
 
-        If m.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete Then
             _startDot.Visible = False
             _endDot.Visible = False
-            ShapeHolder.Shapes.Remove(e)
+            ShapeHolder.Shapes.Remove(sender)
             Try
                 ' The stored record is deleted before any helper shape. If that delete throws,
                 ' none of the shapes below are removed, but the line itself is already gone.
-                Database.crl("delete from trend_lines where name = '" & Replace(e.name, "'", "''") & "'")
+                Database.crl("delete from trend_lines where name = '" & Replace(sender.name, "'", "''") & "'")
                 ' IndexOfKey gives -1 for a missing name, so RemoveAt throws and ends this block.
                 ' The order must keep each helper set a prefix: guide lines are _END, _L, _R;
                 ' highlight lines add _START; the overlay adds _UL, _UR, _LL, _LR.
-                ShapeHolder.Shapes.RemoveAt(ShapeHolder.Shapes.IndexOfKey(e.name & "_END"))
-                ShapeHolder.Shapes.RemoveAt(ShapeHolder.Shapes.IndexOfKey(e.name & "_L"))
-                ShapeHolder.Shapes.RemoveAt(ShapeHolder.Shapes.IndexOfKey(e.name & "_R"))
-                ShapeHolder.Shapes.RemoveAt(ShapeHolder.Shapes.IndexOfKey(e.name & "_START"))
-                ShapeHolder.Shapes.RemoveAt(ShapeHolder.Shapes.IndexOfKey(e.name & "_UL"))
-                ShapeHolder.Shapes.RemoveAt(ShapeHolder.Shapes.IndexOfKey(e.name & "_UR"))
-                ShapeHolder.Shapes.RemoveAt(ShapeHolder.Shapes.IndexOfKey(e.name & "_LL"))
-                ShapeHolder.Shapes.RemoveAt(ShapeHolder.Shapes.IndexOfKey(e.name & "_LR"))
-                ShapeHolder.Shapes.RemoveAt(ShapeHolder.Shapes.IndexOfKey(e.name & StringTable.om(-339702045)))
-                ShapeHolder.Shapes.RemoveAt(ShapeHolder.Shapes.IndexOfKey(e.name & StringTable.om(-339702038)))
+                ShapeHolder.Shapes.RemoveAt(ShapeHolder.Shapes.IndexOfKey(sender.name & "_END"))
+                ShapeHolder.Shapes.RemoveAt(ShapeHolder.Shapes.IndexOfKey(sender.name & "_L"))
+                ShapeHolder.Shapes.RemoveAt(ShapeHolder.Shapes.IndexOfKey(sender.name & "_R"))
+                ShapeHolder.Shapes.RemoveAt(ShapeHolder.Shapes.IndexOfKey(sender.name & "_START"))
+                ShapeHolder.Shapes.RemoveAt(ShapeHolder.Shapes.IndexOfKey(sender.name & "_UL"))
+                ShapeHolder.Shapes.RemoveAt(ShapeHolder.Shapes.IndexOfKey(sender.name & "_UR"))
+                ShapeHolder.Shapes.RemoveAt(ShapeHolder.Shapes.IndexOfKey(sender.name & "_LL"))
+                ShapeHolder.Shapes.RemoveAt(ShapeHolder.Shapes.IndexOfKey(sender.name & "_LR"))
+                ShapeHolder.Shapes.RemoveAt(ShapeHolder.Shapes.IndexOfKey(sender.name & StringTable.om(-339702045)))
+                ShapeHolder.Shapes.RemoveAt(ShapeHolder.Shapes.IndexOfKey(sender.name & StringTable.om(-339702038)))
             Catch ex As Exception
             End Try
             ' Labels live in the viewer's Controls rather than ShapeHolder, so they get their own
             ' Try and are removed even when the shape block stopped early.
             Try
-                chrtFin.Controls.RemoveByKey(e.name & "_UL")
-                chrtFin.Controls.RemoveByKey(e.name & "_UR")
-                chrtFin.Controls.RemoveByKey(e.name & "_LR")
-                chrtFin.Controls.RemoveByKey(e.name & "_LL")
-                chrtFin.Controls.RemoveByKey(e.name & "_R")
-                chrtFin.Controls.RemoveByKey(e.name & "_L")
-                chrtFin.Controls.RemoveByKey(e.name & "_START")
-                chrtFin.Controls.RemoveByKey(e.name & "_END")
+                chrtFin.Controls.RemoveByKey(sender.name & "_UL")
+                chrtFin.Controls.RemoveByKey(sender.name & "_UR")
+                chrtFin.Controls.RemoveByKey(sender.name & "_LR")
+                chrtFin.Controls.RemoveByKey(sender.name & "_LL")
+                chrtFin.Controls.RemoveByKey(sender.name & "_R")
+                chrtFin.Controls.RemoveByKey(sender.name & "_L")
+                chrtFin.Controls.RemoveByKey(sender.name & "_START")
+                chrtFin.Controls.RemoveByKey(sender.name & "_END")
             Catch ex As Exception
             End Try
         End If
 
     End Sub
 
-    Private Function IsPointNearMouse(ByVal e As Point) As Boolean
-        e = chrtFin.PointToScreen(e)
+    Private Function IsPointNearMouse(ByVal pt As Point) As Boolean
+        pt = chrtFin.PointToScreen(pt)
         ' The point counts as near when both screen axes are within 10 px, edges included.
-        If Math.Abs(e.X - MousePosition.X) > 10 Then Return False
-        If Math.Abs(e.Y - MousePosition.Y) > 10 Then Return False
+        If Math.Abs(pt.X - MousePosition.X) > 10 Then Return False
+        If Math.Abs(pt.Y - MousePosition.Y) > 10 Then Return False
         Return True
     End Function
 

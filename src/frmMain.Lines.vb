@@ -24,7 +24,7 @@ Partial Public Class frmMain
             .Cursor = Cursors.SizeAll
             .BorderWidth = 1
             .BorderColor = Color.Blue
-            If _currentFilter = "ls" Then
+            If _drawingKind = "ls" Then
                 .BorderColor = Color.Violet
 
             End If
@@ -39,15 +39,15 @@ Partial Public Class frmMain
         ' Mouse handlers act on _baseLine, so the newest line becomes the one being edited.
         _baseLine = LineF
 
-        If _currentFilter = "lhn" Then
+        If _drawingKind = "lhn" Then
 
             CreateGuideLines()
 
-        ElseIf _currentFilter = "ls" Then
+        ElseIf _drawingKind = "ls" Then
 
             CreateHighlightLines()
 
-        ElseIf _currentFilter = "lvvln" Then
+        ElseIf _drawingKind = "lvvln" Then
 
             CreateMeasurementOverlay()
 
@@ -172,47 +172,47 @@ Partial Public Class frmMain
         If _baseLine.HitTest(MousePosition.X, MousePosition.Y) _
             Or _startDot.HitTest(MousePosition.X, MousePosition.Y) _
             Or _endDot.HitTest(MousePosition.X, MousePosition.Y) Then
-            _crossX = e.X
-            _crossY = e.Y
-            _dragStart2 = _baseLine.StartPoint
-            _dragEnd = _baseLine.EndPoint
+            _pressX = e.X
+            _pressY = e.Y
+            _lineStartAtPress = _baseLine.StartPoint
+            _lineEndAtPress = _baseLine.EndPoint
 
             ' A near endpoint is dragged alone. When neither endpoint is near, both flags are set
             ' and the whole line translates.
-            _draggingStart = IsPointNearMouse(_dragStart2)
-            _isDragging = IsPointNearMouse(_dragEnd)
+            _draggingStart = IsPointNearMouse(_lineStartAtPress)
+            _draggingEnd = IsPointNearMouse(_lineEndAtPress)
 
-            If _draggingStart = False AndAlso _isDragging = False Then
+            If _draggingStart = False AndAlso _draggingEnd = False Then
                 _draggingStart = True
-                _isDragging = True
+                _draggingEnd = True
 
             End If
 
 
             ' The overlay kind is inferred from which suffixed companion shapes exist, checked
             ' from fewest companions to most. Reordering the checks changes the classification. If
-            ' no branch matches, the filter stays empty and only the base line moves.
-            _currentFilter = String.Empty
+            ' no branch matches, the drawing kind stays empty and only the base line moves.
+            _drawingKind = String.Empty
 
             If Not ShapeHolder.Shapes.ContainsKey(_baseLine.Name & "_END") Then
 
-                _currentFilter = StringLookup.om(-339713701)
+                _drawingKind = StringLookup.om(-339713701)
 
             ElseIf Not ShapeHolder.Shapes.ContainsKey(_baseLine.Name & "_START") Then
 
-                _currentFilter = "lhn"
+                _drawingKind = "lhn"
 
             ElseIf Not ShapeHolder.Shapes.ContainsKey(_baseLine.Name & StringLookup.om(-339702081)) Then
 
-                _currentFilter = "ls"
+                _drawingKind = "ls"
 
             ElseIf Not ShapeHolder.Shapes.ContainsKey(_baseLine.Name & StringLookup.om(-339702045)) Then
 
-                _currentFilter = "lvvln"
+                _drawingKind = "lvvln"
 
             ElseIf ShapeHolder.Shapes.ContainsKey(_baseLine.Name & StringLookup.om(-339702038)) Then
 
-                _currentFilter = "lvrs"
+                _drawingKind = "lvrs"
 
             End If
         End If
@@ -221,16 +221,16 @@ Partial Public Class frmMain
 
     Private Sub OnLineMouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles ShapeHolder.MouseMove
 
-        If _currentFilter = "lvrs" Then
+        If _drawingKind = "lvrs" Then
             If _draggingStart Then
                 ' Both branches move the start point horizontally only and keep its original Y, so
                 ' vertical mouse motion is ignored in this mode.
-                Me.PlaceLevelLines(New System.Drawing.Point(_dragStart2.X + e.X - _crossX _
-                                                , _dragStart2.Y))
+                Me.PlaceLevelLines(New System.Drawing.Point(_lineStartAtPress.X + e.X - _pressX _
+                                                , _lineStartAtPress.Y))
             End If
-            If _isDragging Then
-                Me.PlaceLevelLines(New System.Drawing.Point(_dragStart2.X + e.X - _crossX _
-                                                    , _dragStart2.Y))
+            If _draggingEnd Then
+                Me.PlaceLevelLines(New System.Drawing.Point(_lineStartAtPress.X + e.X - _pressX _
+                                                    , _lineStartAtPress.Y))
             End If
             With _startDot
 
@@ -246,12 +246,12 @@ Partial Public Class frmMain
             If _draggingStart Then
                 ' Offsets are taken from positions captured at mouse-down, not accumulated per
                 ' move, so errors do not build up over a long drag.
-                _baseLine.StartPoint = New System.Drawing.Point(_dragStart2.X + e.X - _crossX _
-                                                , _dragStart2.Y + e.Y - _crossY)
+                _baseLine.StartPoint = New System.Drawing.Point(_lineStartAtPress.X + e.X - _pressX _
+                                                , _lineStartAtPress.Y + e.Y - _pressY)
             End If
-            If _isDragging Then
-                _baseLine.EndPoint = New System.Drawing.Point(_dragEnd.X + e.X - _crossX _
-                                                    , _dragEnd.Y + e.Y - _crossY)
+            If _draggingEnd Then
+                _baseLine.EndPoint = New System.Drawing.Point(_lineEndAtPress.X + e.X - _pressX _
+                                                    , _lineEndAtPress.Y + e.Y - _pressY)
             End If
             ' The handles sit 2 pixels up and left of each endpoint and are re-placed after every
             ' move.
@@ -268,17 +268,17 @@ Partial Public Class frmMain
             ' updated after the base line.
             Dim startPnt As System.Drawing.Point = _baseLine.StartPoint
             Dim endPnt As System.Drawing.Point = _baseLine.EndPoint
-            If (_draggingStart = True) Or (_isDragging = True) Then
+            If (_draggingStart = True) Or (_draggingEnd = True) Then
 
-                If (_currentFilter = "ls") Then
+                If (_drawingKind = "ls") Then
 
                     MoveParallelLines(startPnt, endPnt)
 
-                ElseIf (_currentFilter = "lvvln") Then
+                ElseIf (_drawingKind = "lvvln") Then
 
                     DrawRetracement(startPnt, endPnt)
 
-                ElseIf (_currentFilter = "lhn") Then
+                ElseIf (_drawingKind = "lhn") Then
 
                     DrawFibonacciLevels(startPnt, endPnt)
 
@@ -293,9 +293,9 @@ Partial Public Class frmMain
 
     Private Sub OnLineMouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles ShapeHolder.MouseUp
 
-        ' The log line is written only when the filter holds more than one character, which
-        ' excludes an empty filter.
-        If Me._currentFilter.Length > 1 AndAlso (Not _baseLine Is Nothing) Then
+        ' The log line is written only when the drawing kind holds more than one character, which
+        ' excludes an empty one.
+        If Me._drawingKind.Length > 1 AndAlso (Not _baseLine Is Nothing) Then
 
             Database.WriteLog("frmMain.ShapeMouseUp - step 1: " & GetNearestChartIndex(_baseLine.StartPoint.X) _
                                   & StringLookup.om(-339699832) & PixelToValueText(_baseLine.StartPoint.Y) _
@@ -306,16 +306,16 @@ Partial Public Class frmMain
 
         End If
 
-        ' The filter is cleared so the next mouse-down has to classify the line again.
-        _currentFilter = String.Empty
+        ' The drawing kind is cleared so the next mouse-down has to classify the line again.
+        _drawingKind = String.Empty
 
         ' Refresh runs only if a drag began. Mouse-down sets a flag only when the hit test passed.
-        If (_draggingStart = True) Or (_isDragging = True) Then
+        If (_draggingStart = True) Or (_draggingEnd = True) Then
             chrtFin.Refresh()
 
         End If
         _draggingStart = False
-        _isDragging = False
+        _draggingEnd = False
 
     End Sub
     Private Function GetNearestChartIndex(ByVal iX As Integer) As Integer
@@ -339,7 +339,7 @@ Partial Public Class frmMain
 
     End Function
     Private Sub UpdateCrosshairLabel(ByVal cc As MultiChart, ByVal mouseX As Integer, ByVal mouseY As Integer _
-                                    , ByVal bPaint As Boolean)
+                                    , ByVal belowMainChart As Boolean)
 
         Dim msg0 As String = String.Empty
         Dim msg1 As String = String.Empty
@@ -380,7 +380,7 @@ Partial Public Class frmMain
 
                     ' Pixels per bar, for example 800 / 200 = 4. A _pointCount of zero gives
                     ' infinity.
-                    _bandWidth = c.getPlotArea.getWidth / _pointCount
+                    _barWidth = c.getPlotArea.getWidth / _pointCount
 
                     msg0 = "Open=" & Format(yOpen, "0.0000") _
                     & StringLookup.om(-339699753) _
@@ -568,9 +568,9 @@ Partial Public Class frmMain
 
         Next
 
-        ' bPaint selects the short form, showing only tradeX. Otherwise intraOption picks
+        ' belowMainChart selects the short form, showing only tradeX. Otherwise intraOption picks
         ' the date-only or intraday format, and optPV picks msg2 or msg0 with tradeInfo.
-        If Not bPaint Then
+        If Not belowMainChart Then
 
             If intraOption.Checked = True Then
 

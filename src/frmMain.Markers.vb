@@ -4,7 +4,7 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
 
-    Dim dtTChart As DateTime
+    Dim _markerDate As DateTime
 
     ''' <summary>
     ''' Adds a blue 5x5 square for each stored comment that falls in the visible chart window, only
@@ -51,25 +51,25 @@ Partial Public Class frmMain
         Dim TRChart As MultiChart = CType(chrtFin.Chart, MultiChart)
         Dim cc As ChartDirector.XYChart = CType(TRChart.getChart(0), ChartDirector.XYChart)
 
-        Dim xCR0, nX As Double, yCR0 As Double
+        Dim dayIndex, markerX As Double, markerY As Double
         For Each CurrentRow In dt.Rows
             ' Kept in a field because IsSameDay reads it; it must be set before each FindIndex
             ' call.
-            dtTChart = CurrentRow.Item("date_time")
+            _markerDate = CurrentRow.Item("date_time")
 
 
-            Dim tCo As DateTime = dtTChart
-            Dim nCo As Integer = 0
+            Dim commentDate As DateTime = _markerDate
+            Dim daysBack As Integer = 0
 
             ' Steps back one day at a time so a comment on a day with no bar lands on the nearest
             ' earlier visible day; days d through d-6 are tried, then the row is skipped.
             While True
-                xCR0 = Array.FindIndex(slicedTime, New Predicate(Of DateTime)(AddressOf IsSameDay))
+                dayIndex = Array.FindIndex(slicedTime, New Predicate(Of DateTime)(AddressOf IsSameDay))
 
-                If xCR0 < 0 Then
-                    dtTChart = dtTChart.AddDays(-1)
-                    nCo = nCo + 1
-                    If nCo = 7 Then
+                If dayIndex < 0 Then
+                    _markerDate = _markerDate.AddDays(-1)
+                    daysBack = daysBack + 1
+                    If daysBack = 7 Then
                         GoTo NxtRow
                     End If
                 Else
@@ -79,23 +79,23 @@ Partial Public Class frmMain
 
             'then the " rect start " is the same time with the partitioned time
             Try
-                nX = cc.getXCoor(xCR0 + 1)
-                yCR0 = ValueToRowIndex(slicedVal(CInt(xCR0)))
+                markerX = cc.getXCoor(dayIndex + 1)
+                markerY = ValueToRowIndex(slicedVal(CInt(dayIndex)))
 
-                Dim pb As New Microsoft.VisualBasic.PowerPacks.RectangleShape(ShapeHolder)
+                Dim markerShape As New Microsoft.VisualBasic.PowerPacks.RectangleShape(ShapeHolder)
 
-                With pb
+                With markerShape
                     .FillColor = Drawing.Color.Blue
                     .FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
-                    ' tCo keeps the comment's own date even after dtTChart moved back. Rnd keeps
-                    ' names distinct when two rows share a date, and _codeList keeps each name so
+                    ' commentDate keeps the comment's own date even after _markerDate moved back. Rnd keeps
+                    ' names distinct when two rows share a date, and _markerNames keeps each name so
                     ' the shape can later be removed by key.
-                    .Name = tCo & " - " & Rnd()
-                    _codeList.Add(.Name)
+                    .Name = commentDate & " - " & Rnd()
+                    _markerNames.Add(.Name)
                     .Height = 5
                     .Width = 5
 
-                    .Location = New Point(nX - 5, yCR0 - 20)
+                    .Location = New Point(markerX - 5, markerY - 20)
 
                     AddHandler .MouseHover, AddressOf OnMarkerHover
                     AddHandler .MouseLeave, AddressOf OnMarkerLeave
@@ -116,7 +116,7 @@ NxtRow:
     Private Function IsSameDay(ByVal e As DateTime) As Boolean
 
         Dim d1 As Date = DateSerial(e.Year, e.Month, e.Day)
-        Dim d2 As Date = DateSerial(dtTChart.Year, dtTChart.Month, dtTChart.Day)
+        Dim d2 As Date = DateSerial(_markerDate.Year, _markerDate.Month, _markerDate.Day)
 
         If d1 = d2 Then
             Return True
@@ -177,7 +177,7 @@ NxtRow:
         tipTimer.Enabled = False
         On Error Resume Next
 
-        _chartOffset = formatMChart(dtTChart)
+        _chartOffset = formatMChart(_markerDate)
 
         'delete coloring
         chrtFin.Controls.Item("lblCColor").Visible = False
@@ -193,12 +193,12 @@ NxtRow:
         If GetShowDetailsCheckBox.Checked Then
             Call DrawMarkers()
         Else
-            For Each dh In _codeList
+            For Each dh In _markerNames
                 ' The ContainsKey check skips names whose shape is already gone.
                 If ShapeHolder.Shapes.ContainsKey(dh) Then ShapeHolder.Shapes.RemoveAt(ShapeHolder.Shapes.IndexOfKey(dh))
             Next
             chrtFin.Controls.RemoveByKey("pnlCColor")
-            _codeList.Clear()
+            _markerNames.Clear()
         End If
     End Sub
 

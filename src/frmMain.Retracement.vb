@@ -216,8 +216,8 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' Lays out time-zone lines to the right of anchor. Each line is offset from the previous one
-    ''' by the next Fibonacci number of bands (1, 2, 3, 5, 8, 13, 21, 34, 55, 89), giving cumulative
-    ''' offsets of 1, 3, 6, 11, 19, 32, 53, 87, 142 and 231 bands. With _bandWidth 10 and anchor X
+    ''' by the next Fibonacci number of bars (1, 2, 3, 5, 8, 13, 21, 34, 55, 89), giving cumulative
+    ''' offsets of 1, 3, 6, 11, 19, 32, 53, 87, 142 and 231 bars. With _barWidth 10 and anchor X
     ''' 100, the lines fall at 110, 130, 160, 210, 290 and so on.
     ''' </summary>
     Private Sub PlaceLevelLines(anchor As Point)
@@ -225,55 +225,55 @@ Partial Public Class frmMain
         _baseLine.EndPoint = New Point(anchor.X, _mainChartHeight - 10)
 
         Dim line100 As LineShape = DirectCast(ShapeHolder.Shapes.Item(ShapeHolder.Shapes.IndexOfKey(_baseLine.Name & "100")), LineShape)
-        line100.StartPoint = New Point(CInt(anchor.X + 1 * _bandWidth), 28)
-        line100.EndPoint = New Point(CInt(anchor.X + 1 * _bandWidth), _mainChartHeight - 10)
+        line100.StartPoint = New Point(CInt(anchor.X + 1 * _barWidth), 28)
+        line100.EndPoint = New Point(CInt(anchor.X + 1 * _barWidth), _mainChartHeight - 10)
 
         Dim line138 As LineShape = DirectCast(ShapeHolder.Shapes.Item(ShapeHolder.Shapes.IndexOfKey(_baseLine.Name & "138")), LineShape)
         ' anchor is reassigned to the line just placed, so the steps must stay in this order. Each
         ' X is rounded by CInt before the next step reads it.
         anchor = line100.StartPoint
-        line138.StartPoint = New Point(CInt(anchor.X + 2 * _bandWidth), 28)
-        line138.EndPoint = New Point(CInt(anchor.X + 2 * _bandWidth), _mainChartHeight - 10)
+        line138.StartPoint = New Point(CInt(anchor.X + 2 * _barWidth), 28)
+        line138.EndPoint = New Point(CInt(anchor.X + 2 * _barWidth), _mainChartHeight - 10)
 
         Dim line145 As LineShape = DirectCast(ShapeHolder.Shapes.Item(ShapeHolder.Shapes.IndexOfKey(_baseLine.Name & "145")), LineShape)
         anchor = line138.StartPoint
-        line145.StartPoint = New Point(CInt(anchor.X + 3 * _bandWidth), 28)
-        line145.EndPoint = New Point(CInt(anchor.X + 3 * _bandWidth), _mainChartHeight - 10)
+        line145.StartPoint = New Point(CInt(anchor.X + 3 * _barWidth), 28)
+        line145.EndPoint = New Point(CInt(anchor.X + 3 * _barWidth), _mainChartHeight - 10)
 
         Dim line152 As LineShape = DirectCast(ShapeHolder.Shapes.Item(ShapeHolder.Shapes.IndexOfKey(_baseLine.Name & "152")), LineShape)
         anchor = line145.StartPoint
-        line152.StartPoint = New Point(CInt(anchor.X + 5 * _bandWidth), 28)
-        line152.EndPoint = New Point(CInt(anchor.X + 5 * _bandWidth), _mainChartHeight - 10)
+        line152.StartPoint = New Point(CInt(anchor.X + 5 * _barWidth), 28)
+        line152.EndPoint = New Point(CInt(anchor.X + 5 * _barWidth), _mainChartHeight - 10)
 
         Dim line159 As LineShape = DirectCast(ShapeHolder.Shapes.Item(ShapeHolder.Shapes.IndexOfKey(_baseLine.Name & "159")), LineShape)
         anchor = line152.StartPoint
-        line159.StartPoint = New Point(CInt(anchor.X + 8 * _bandWidth), 28)
-        line159.EndPoint = New Point(CInt(anchor.X + 8 * _bandWidth), _mainChartHeight - 10)
+        line159.StartPoint = New Point(CInt(anchor.X + 8 * _barWidth), 28)
+        line159.EndPoint = New Point(CInt(anchor.X + 8 * _barWidth), _mainChartHeight - 10)
 
         Dim line300 As LineShape = DirectCast(ShapeHolder.Shapes.Item(ShapeHolder.Shapes.IndexOfKey(_baseLine.Name & "300")), LineShape)
         anchor = line159.StartPoint
-        line300.StartPoint = New Point(CInt(anchor.X + 13 * _bandWidth), 28)
-        line300.EndPoint = New Point(CInt(anchor.X + 13 * _bandWidth), _mainChartHeight - 10)
+        line300.StartPoint = New Point(CInt(anchor.X + 13 * _barWidth), 28)
+        line300.EndPoint = New Point(CInt(anchor.X + 13 * _barWidth), _mainChartHeight - 10)
 
         Dim line311 As LineShape = DirectCast(ShapeHolder.Shapes.Item(ShapeHolder.Shapes.IndexOfKey(_baseLine.Name & "311")), LineShape)
         anchor = line300.StartPoint
-        line311.StartPoint = New Point(CInt(anchor.X + 21 * _bandWidth), 28)
-        line311.EndPoint = New Point(CInt(anchor.X + 21 * _bandWidth), _mainChartHeight - 10)
+        line311.StartPoint = New Point(CInt(anchor.X + 21 * _barWidth), 28)
+        line311.EndPoint = New Point(CInt(anchor.X + 21 * _barWidth), _mainChartHeight - 10)
 
         Dim line318 As LineShape = DirectCast(ShapeHolder.Shapes.Item(ShapeHolder.Shapes.IndexOfKey(_baseLine.Name & "318")), LineShape)
         anchor = line311.StartPoint
-        line318.StartPoint = New Point(CInt(anchor.X + 34 * _bandWidth), 28)
-        line318.EndPoint = New Point(CInt(anchor.X + 34 * _bandWidth), _mainChartHeight - 10)
+        line318.StartPoint = New Point(CInt(anchor.X + 34 * _barWidth), 28)
+        line318.EndPoint = New Point(CInt(anchor.X + 34 * _barWidth), _mainChartHeight - 10)
 
         Dim line095 As LineShape = DirectCast(ShapeHolder.Shapes.Item(ShapeHolder.Shapes.IndexOfKey(_baseLine.Name & "095")), LineShape)
         anchor = line318.StartPoint
-        line095.StartPoint = New Point(CInt(anchor.X + 55 * _bandWidth), 28)
-        line095.EndPoint = New Point(CInt(anchor.X + 55 * _bandWidth), _mainChartHeight - 10)
+        line095.StartPoint = New Point(CInt(anchor.X + 55 * _barWidth), 28)
+        line095.EndPoint = New Point(CInt(anchor.X + 55 * _barWidth), _mainChartHeight - 10)
 
         Dim line102 As LineShape = DirectCast(ShapeHolder.Shapes.Item(ShapeHolder.Shapes.IndexOfKey(_baseLine.Name & "102")), LineShape)
         anchor = line095.StartPoint
-        line102.StartPoint = New Point(CInt(anchor.X + 89 * _bandWidth), 28)
-        line102.EndPoint = New Point(CInt(anchor.X + 89 * _bandWidth), _mainChartHeight - 10)
+        line102.StartPoint = New Point(CInt(anchor.X + 89 * _barWidth), 28)
+        line102.EndPoint = New Point(CInt(anchor.X + 89 * _barWidth), _mainChartHeight - 10)
 
         ' Redraws the container once, after all lines have moved.
         ShapeHolder.Refresh()

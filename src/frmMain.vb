@@ -304,7 +304,7 @@ Partial Public Class frmMain
     Private _startDate As DateTime
     Private _endDate As DateTime
     Private ReportName As String
-    Private _pageNumber As Integer
+    Private _lotSize As Integer
     Private _filterFrom As String
     Private _filterSecondary As String
     ''' <summary>
@@ -325,17 +325,17 @@ Partial Public Class frmMain
     Private _closeValues() As Double
     Private _closePrices() As Double
     Private _mainChartHeight As Integer
-    Private _endIndex As Integer
+    Private _paneHeight As Integer
     Private _maxPrice As Double
     Private _maxValue As Double
     Private _avgValue As Double
     Private _minClose As Double
     Private _bandUpper As Double
     Private _bandLower As Double
-    Private _bandWidth As Double
+    Private _barWidth As Double
     Private _isDrawing As Boolean
     Private _chartOffset As Integer
-    Private _selectedIndex As Integer
+    Private _lastVisibleIndex As Integer
     Private _pointCount As Integer
 
     ''' <summary>
@@ -346,12 +346,12 @@ Partial Public Class frmMain
     Private _dragStart As Point
     Private _boundsMin As Point
     Private _boundsMax As Point
-    Private _hoverText As String
-    Private _crossX As Integer
-    Private _crossY As Integer
-    Private _dragStart2 As Point
-    Private _dragEnd As Point
-    Private _crossLineV As Microsoft.VisualBasic.PowerPacks.LineShape
+    Private _drawingGroup As String
+    Private _pressX As Integer
+    Private _pressY As Integer
+    Private _lineStartAtPress As Point
+    Private _lineEndAtPress As Point
+    Private _crosshairHorizontal As Microsoft.VisualBasic.PowerPacks.LineShape
     Private _crosshairVertical As Microsoft.VisualBasic.PowerPacks.LineShape
     Private _startDot As Microsoft.VisualBasic.PowerPacks.OvalShape
     Private _endDot As Microsoft.VisualBasic.PowerPacks.OvalShape

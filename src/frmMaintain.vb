@@ -3,7 +3,7 @@ Public Class frmMaintain
     ''' <summary>
     ''' Counts Next presses; each press runs the step for the current count.
     ''' </summary>
-    Private bPress As Integer = 0
+    Private pressCount As Integer = 0
 
     Public Sub New()
         InitializeComponent()
@@ -12,13 +12,13 @@ Public Class frmMaintain
     Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NextButton.Click
         ' Disabled while a step runs so a second press cannot start the next step early.
         NextButton.Enabled = False
-        Select Case bPress
+        Select Case pressCount
             Case 0
-                Dim mT As String = myPath & "\" & Format(Today, "ddMMMyyyy") & ".LOG"
+                Dim logFile As String = myPath & "\" & Format(Today, "ddMMMyyyy") & ".LOG"
                 conConnected()
                 Me.Text = "Find"
                 MainLabel.Text = vbTab & "CONNECTED to the company dB programs by tables that consists of" & vbNewLine & vbNewLine _
-                                             & "> " & Separator & mT & Separator & Separator _
+                                             & "> " & Separator & logFile & Separator & Separator _
                                              & " ..." & vbNewLine _
                                              & "> "
 
@@ -32,7 +32,7 @@ Public Class frmMaintain
             Case 3 : End
         End Select
 
-        bPress = bPress + 1
+        pressCount = pressCount + 1
         NextButton.Enabled = True
     End Sub
 
