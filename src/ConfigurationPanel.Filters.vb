@@ -16,8 +16,8 @@ Partial Public NotInheritable Class ConfigurationPanel
     Private Sub ColorCellsByComparison(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs) Handles DataGrid.CellFormatting
         If GetDataGrid().Columns(e.ColumnIndex).Name = StringTable.om(-339663767) Then
             If GetDataGrid().Item(StringTable.om(-339663811), e.RowIndex).Value > GetDataGrid().Item(StringTable.om(-339663767), e.RowIndex).Value Then
-                e.CellStyle.BackColor = Color.FromArgb(&HFF, CByte(192), CByte(192))
-                e.CellStyle.SelectionBackColor = Color.FromArgb(&HFF, CByte(230), CByte(230))
+                e.CellStyle.BackColor = Color.FromArgb(&HFF, 192, 192)
+                e.CellStyle.SelectionBackColor = Color.FromArgb(&HFF, 230, 230)
             ElseIf GetDataGrid().Item(StringTable.om(-339663811), e.RowIndex).Value < GetDataGrid().Item(StringTable.om(-339663767), e.RowIndex).Value Then
                 e.CellStyle.BackColor = Color.FromArgb(192, &HFF, 192)
                 e.CellStyle.SelectionBackColor = Color.FromArgb(230, &HFF, 230)
@@ -33,8 +33,8 @@ Partial Public NotInheritable Class ConfigurationPanel
 
         If GetDataGrid().Columns(e.ColumnIndex).Name = StringTable.om(-339663557) Then
             If GetDataGrid().Item(StringTable.om(-339663394), e.RowIndex).Value > GetDataGrid().Item(StringTable.om(-339663557), e.RowIndex).Value Then
-                e.CellStyle.BackColor = Color.FromArgb(&HFF, CByte(192), CByte(192))
-                e.CellStyle.SelectionBackColor = Color.FromArgb(&HFF, CByte(230), CByte(230))
+                e.CellStyle.BackColor = Color.FromArgb(&HFF, 192, 192)
+                e.CellStyle.SelectionBackColor = Color.FromArgb(&HFF, 230, 230)
             ElseIf GetDataGrid().Item(StringTable.om(-339663394), e.RowIndex).Value < GetDataGrid().Item(StringTable.om(-339663557), e.RowIndex).Value Then
                 e.CellStyle.BackColor = Color.FromArgb(192, &HFF, 192)
                 e.CellStyle.SelectionBackColor = Color.FromArgb(230, &HFF, 230)
@@ -48,8 +48,8 @@ Partial Public NotInheritable Class ConfigurationPanel
 
         If GetDataGrid().Columns(e.ColumnIndex).Name = StringTable.om(-339662106) Then
             If GetDataGrid().Item(StringTable.om(-339662156), e.RowIndex).Value > GetDataGrid().Item(StringTable.om(-339662106), e.RowIndex).Value Then
-                e.CellStyle.BackColor = Color.FromArgb(&HFF, CByte(192), CByte(192))
-                e.CellStyle.SelectionBackColor = Color.FromArgb(&HFF, CByte(230), CByte(230))
+                e.CellStyle.BackColor = Color.FromArgb(&HFF, 192, 192)
+                e.CellStyle.SelectionBackColor = Color.FromArgb(&HFF, 230, 230)
             ElseIf GetDataGrid().Item(StringTable.om(-339662156), e.RowIndex).Value < GetDataGrid().Item(StringTable.om(-339662106), e.RowIndex).Value Then
                 e.CellStyle.BackColor = Color.FromArgb(192, &HFF, 192)
                 e.CellStyle.SelectionBackColor = Color.FromArgb(230, &HFF, 230)
@@ -63,8 +63,8 @@ Partial Public NotInheritable Class ConfigurationPanel
 
         If GetDataGrid().Columns(e.ColumnIndex).Name = StringTable.om(-339662234) Then
             If GetDataGrid().Item(StringTable.om(-339662279), e.RowIndex).Value > GetDataGrid().Item(StringTable.om(-339662234), e.RowIndex).Value Then
-                e.CellStyle.BackColor = Color.FromArgb(&HFF, CByte(192), CByte(192))
-                e.CellStyle.SelectionBackColor = Color.FromArgb(&HFF, CByte(230), CByte(230))
+                e.CellStyle.BackColor = Color.FromArgb(&HFF, 192, 192)
+                e.CellStyle.SelectionBackColor = Color.FromArgb(&HFF, 230, 230)
             ElseIf GetDataGrid().Item(StringTable.om(-339662279), e.RowIndex).Value < GetDataGrid().Item(StringTable.om(-339662234), e.RowIndex).Value Then
                 e.CellStyle.BackColor = Color.FromArgb(192, &HFF, 192)
                 e.CellStyle.SelectionBackColor = Color.FromArgb(230, &HFF, 230)
@@ -78,8 +78,8 @@ Partial Public NotInheritable Class ConfigurationPanel
 
         If GetDataGrid().Columns(e.ColumnIndex).Name = StringTable.om(-339661901) Then
             If GetDataGrid().Item(StringTable.om(-339662264), e.RowIndex).Value > GetDataGrid().Item(StringTable.om(-339661901), e.RowIndex).Value Then
-                e.CellStyle.BackColor = Color.FromArgb(&HFF, CByte(192), CByte(192))
-                e.CellStyle.SelectionBackColor = Color.FromArgb(&HFF, CByte(230), CByte(230))
+                e.CellStyle.BackColor = Color.FromArgb(&HFF, 192, 192)
+                e.CellStyle.SelectionBackColor = Color.FromArgb(&HFF, 230, 230)
             ElseIf GetDataGrid().Item(StringTable.om(-339662264), e.RowIndex).Value < GetDataGrid().Item(StringTable.om(-339661901), e.RowIndex).Value Then
                 e.CellStyle.BackColor = Color.FromArgb(192, &HFF, 192)
                 e.CellStyle.SelectionBackColor = Color.FromArgb(230, &HFF, 230)
@@ -93,8 +93,8 @@ Partial Public NotInheritable Class ConfigurationPanel
 
         If GetDataGrid().Columns(e.ColumnIndex).Name = StringTable.om(-339662597) Then
             If GetDataGrid().Item(StringTable.om(-339662702), e.RowIndex).Value > GetDataGrid().Item(StringTable.om(-339662597), e.RowIndex).Value Then
-                e.CellStyle.BackColor = Color.FromArgb(&HFF, CByte(192), CByte(192))
-                e.CellStyle.SelectionBackColor = Color.FromArgb(&HFF, CByte(230), CByte(230))
+                e.CellStyle.BackColor = Color.FromArgb(&HFF, 192, 192)
+                e.CellStyle.SelectionBackColor = Color.FromArgb(&HFF, 230, 230)
             ElseIf GetDataGrid().Item(StringTable.om(-339662702), e.RowIndex).Value < GetDataGrid().Item(StringTable.om(-339662597), e.RowIndex).Value Then
                 e.CellStyle.BackColor = Color.FromArgb(192, &HFF, 192)
                 e.CellStyle.SelectionBackColor = Color.FromArgb(230, &HFF, 230)
@@ -108,8 +108,8 @@ Partial Public NotInheritable Class ConfigurationPanel
 
         If GetDataGrid().Columns(e.ColumnIndex).Name = StringTable.om(-339662838) Then
             If GetDataGrid().Item(StringTable.om(-339662814), e.RowIndex).Value > GetDataGrid().Item(StringTable.om(-339662838), e.RowIndex).Value Then
-                e.CellStyle.BackColor = Color.FromArgb(&HFF, CByte(192), CByte(192))
-                e.CellStyle.SelectionBackColor = Color.FromArgb(&HFF, CByte(230), CByte(230))
+                e.CellStyle.BackColor = Color.FromArgb(&HFF, 192, 192)
+                e.CellStyle.SelectionBackColor = Color.FromArgb(&HFF, 230, 230)
             ElseIf GetDataGrid().Item(StringTable.om(-339662814), e.RowIndex).Value < GetDataGrid().Item(StringTable.om(-339662838), e.RowIndex).Value Then
                 e.CellStyle.BackColor = Color.FromArgb(192, &HFF, 192)
                 e.CellStyle.SelectionBackColor = Color.FromArgb(230, &HFF, 230)
@@ -129,7 +129,7 @@ Partial Public NotInheritable Class ConfigurationPanel
     ''' </summary>
     Public Sub ApplyRowFilter()
 
-        Dim wConditioncwGridProFx As String = String.Empty
+        Dim filterText As String = String.Empty
         ' There are fourteen slots, 0 to 13. Slot 13 is never filled, and empty slots are skipped
         ' when the clauses are joined.
         Dim conditionsList(13) As String
@@ -200,18 +200,18 @@ Partial Public NotInheritable Class ConfigurationPanel
         End Select
 
         For Database.RowIndex = 0 To 13
-            If Not conditionsList(Database.RowIndex) = String.Empty Then wConditioncwGridProFx += " AND " & conditionsList(Database.RowIndex)
+            If Not conditionsList(Database.RowIndex) = String.Empty Then filterText += " AND " & conditionsList(Database.RowIndex)
         Next
 
         ' Each clause is prefixed with " AND ", which is five characters, so cutting five strips
         ' the leading one. With no clauses the filter stays empty and the view shows every row.
-        If wConditioncwGridProFx.Length >= 5 Then
-            wConditioncwGridProFx = wConditioncwGridProFx.Substring(5)
+        If filterText.Length >= 5 Then
+            filterText = filterText.Substring(5)
         End If
 
         ' Every column named in the clauses must exist in ResultTable, or setting RowFilter
         ' throws.
-        ResultTable.DefaultView.RowFilter = wConditioncwGridProFx
+        ResultTable.DefaultView.RowFilter = filterText
 
     End Sub
 
@@ -273,9 +273,9 @@ Partial Public NotInheritable Class ConfigurationPanel
     ''' difference, and a smoothed signal of that difference, using the three periods typed by the
     ''' user.
     ''' </summary>
-    Private Sub ComputeSmoothing(ByVal strTabName As String)
+    Private Sub ComputeSmoothing(ByVal symbDesc As String)
 
-        Dim volatvariables() As Double
+        Dim macdValues() As Double
         Dim k() As Double
 
         Try
@@ -292,7 +292,7 @@ Partial Public NotInheritable Class ConfigurationPanel
             k(0) = 2 / (Period + 1)
             k(1) = 2 / (MediumPeriod + 1)
             k(2) = 2 / (LongPeriod + 1)
-            ReDim volatvariables(5)
+            ReDim macdValues(5)
             Momentum = 0
             Baseline = 0
             Deviation = 0
@@ -302,22 +302,22 @@ Partial Public NotInheritable Class ConfigurationPanel
             If HistoryRows.Length > (MediumPeriod + LongPeriod + Period) Then
 
                 For Database.RowCount = 0 To 5
-                    volatvariables(Database.RowCount) = 0
+                    macdValues(Database.RowCount) = 0
                 Next
                 For Database.RowCount = 0 To Period - 1
-                    volatvariables(0) = volatvariables(0) + HistoryRows(Database.RowCount).Item("HIGH")
+                    macdValues(0) = macdValues(0) + HistoryRows(Database.RowCount).Item("HIGH")
                 Next
                 For Database.RowCount = 0 To MediumPeriod - 1
-                    volatvariables(1) = volatvariables(1) + HistoryRows(Database.RowCount).Item("HIGH")
+                    macdValues(1) = macdValues(1) + HistoryRows(Database.RowCount).Item("HIGH")
                 Next
                 ' Both averages start as plain means, of the first Period highs and the first
                 ' MediumPeriod highs.
-                volatvariables(0) = volatvariables(0) / Period
-                volatvariables(1) = volatvariables(1) / MediumPeriod
+                macdValues(0) = macdValues(0) / Period
+                macdValues(1) = macdValues(1) / MediumPeriod
                 ' Carries the short average forward so it reaches the same row as the medium one.
                 ' When Period is not below MediumPeriod this loop does not run.
                 For Database.RowCount = Period To MediumPeriod - 1
-                    volatvariables(0) = ((HistoryRows(Database.RowCount).Item("HIGH") - volatvariables(0)) * k(0)) + volatvariables(0)
+                    macdValues(0) = ((HistoryRows(Database.RowCount).Item("HIGH") - macdValues(0)) * k(0)) + macdValues(0)
                 Next
 
                 ' With MediumPeriod 26 and LongPeriod 9, LastIndex is 33. The loop below then
@@ -326,44 +326,44 @@ Partial Public NotInheritable Class ConfigurationPanel
                 LastIndex = MediumPeriod + LongPeriod - 2
                 ' Slot 3 was zeroed above, so this adds the first of LongPeriod differences
                 ' between the short and medium averages.
-                volatvariables(3) = volatvariables(3) + (volatvariables(0) - volatvariables(1))
+                macdValues(3) = macdValues(3) + (macdValues(0) - macdValues(1))
 
                 For Database.RowCount = MediumPeriod To LastIndex
-                    volatvariables(0) = ((HistoryRows(Database.RowCount).Item("HIGH") - volatvariables(0)) * k(0)) + volatvariables(0)
-                    volatvariables(1) = ((HistoryRows(Database.RowCount).Item("HIGH") - volatvariables(1)) * k(1)) + volatvariables(1)
-                    volatvariables(3) = volatvariables(3) + (volatvariables(0) - volatvariables(1))
+                    macdValues(0) = ((HistoryRows(Database.RowCount).Item("HIGH") - macdValues(0)) * k(0)) + macdValues(0)
+                    macdValues(1) = ((HistoryRows(Database.RowCount).Item("HIGH") - macdValues(1)) * k(1)) + macdValues(1)
+                    macdValues(3) = macdValues(3) + (macdValues(0) - macdValues(1))
                 Next
 
                 ' Turns the sum of LongPeriod differences into their mean, which seeds the signal
                 ' average that the next loop smooths with k(2).
-                volatvariables(3) = volatvariables(3) / LongPeriod
+                macdValues(3) = macdValues(3) / LongPeriod
 
                 ' SeriesStart marks the first row after the signal seed. LastIndex is then reused
                 ' as the last row of the history.
                 SeriesStart = LastIndex + 1
                 LastIndex = HistoryRows.Length - 1
-                volatvariables(2) = volatvariables(0) - volatvariables(1)
-                volatvariables(4) = volatvariables(2) - volatvariables(3)
+                macdValues(2) = macdValues(0) - macdValues(1)
+                macdValues(4) = macdValues(2) - macdValues(3)
 
                 For Database.RowCount = MediumPeriod To LastIndex
-                    volatvariables(0) = ((HistoryRows(Database.RowCount).Item("HIGH") - volatvariables(0)) * k(0)) + volatvariables(0)
-                    volatvariables(1) = ((HistoryRows(Database.RowCount).Item("HIGH") - volatvariables(1)) * k(1)) + volatvariables(1)
+                    macdValues(0) = ((HistoryRows(Database.RowCount).Item("HIGH") - macdValues(0)) * k(0)) + macdValues(0)
+                    macdValues(1) = ((HistoryRows(Database.RowCount).Item("HIGH") - macdValues(1)) * k(1)) + macdValues(1)
                     ' Slot 5 keeps the difference from the previous row, so after the loop it
                     ' holds the next-to-last value.
-                    volatvariables(5) = volatvariables(2)
+                    macdValues(5) = macdValues(2)
 
-                    volatvariables(2) = volatvariables(0) - volatvariables(1)
-                    volatvariables(3) = ((volatvariables(2) - volatvariables(3)) * k(2)) + volatvariables(3)
-                    volatvariables(4) = volatvariables(2) - volatvariables(3)
+                    macdValues(2) = macdValues(0) - macdValues(1)
+                    macdValues(3) = ((macdValues(2) - macdValues(3)) * k(2)) + macdValues(3)
+                    macdValues(4) = macdValues(2) - macdValues(3)
                 Next
 
                 ' Momentum is the last difference, Baseline the one before it, and Deviation the
                 ' last gap between the difference and its signal.
-                Momentum = CSng(volatvariables(2))
+                Momentum = CSng(macdValues(2))
 
-                Baseline = CSng(volatvariables(5))
+                Baseline = CSng(macdValues(5))
 
-                Deviation = CSng(volatvariables(4))
+                Deviation = CSng(macdValues(4))
 
             End If
 

@@ -137,9 +137,9 @@ Partial Public NotInheritable Class ConfigurationPanel
     Private Sub CalculateBollinger(ByVal symbDesc As String)
         ' Local Variable
         Dim bandWidth As Single
-        Dim rata2 As Single
+        Dim mean As Single
         Dim lastPrice As Single
-        Dim stdDev As Single
+        Dim sumOfSquares As Single
         Dim row As DataRow
         Dim i As Integer
         Try
@@ -147,8 +147,8 @@ Partial Public NotInheritable Class ConfigurationPanel
             Period = CInt(Val(TextBox9.Text))
 
             ' initiations
-            rata2 = 0
-            stdDev = 0
+            mean = 0
+            sumOfSquares = 0
             lastPrice = 0
             bandWidth = 0
             Spread1 = 0
@@ -162,9 +162,9 @@ Partial Public NotInheritable Class ConfigurationPanel
                 ' count average for days period
                 For i = SeriesStart To LastIndex
                     row = HistoryRows(i)
-                    rata2 = rata2 + row("Price Day-1")
+                    mean = mean + row("Price Day-1")
                 Next
-                rata2 /= Period
+                mean /= Period
 
                 row = HistoryRows(HistoryRows.Length - 1)
                 lastPrice = row("Price Day-1")
@@ -173,18 +173,18 @@ Partial Public NotInheritable Class ConfigurationPanel
                 LastIndex = SeriesStart + (Period - 1)
                 For Database.RowCount = SeriesStart To LastIndex
                     row = HistoryRows(Database.RowCount)
-                    stdDev = stdDev + (row("Price Day-1") - rata2) ^ 2
+                    sumOfSquares = sumOfSquares + (row("Price Day-1") - mean) ^ 2
                 Next
                 ' This is twice the population standard deviation, divided by Period rather than
                 ' Period-1.
-                Spread1 = 2 * Math.Sqrt(stdDev / Period)
+                Spread1 = 2 * Math.Sqrt(sumOfSquares / Period)
 
                 ' Flat prices give a zero spread. Skipping this block avoids dividing by it.
                 If Spread1 > 0 Then
                     ' This is %B, the last price's place in the band: 0 at the lower band, 100 at
                     ' the upper. For example, mean 100, Spread1 4 and last price 102 give
                     ' (102-96)/8*100 = 75.
-                    Change1 = (lastPrice - (rata2 - Spread1)) / (Spread1 * 2) * 100
+                    Change1 = (lastPrice - (mean - Spread1)) / (Spread1 * 2) * 100
                     ' This is half the band width as a percent of the last price. For example,
                     ' 4/102*100 is about 3.9.
                     Change2 = Spread1 / lastPrice * 100
@@ -240,7 +240,7 @@ Partial Public NotInheritable Class ConfigurationPanel
 #End Region
 
 #Region " calcMFI "
-    Private Sub CalculateRsi(ByVal symbDesc As String)
+    Private Sub CalculateMoneyFlowIndex(ByVal symbDesc As String)
         ' Local Variable
         Dim positiveFlow As Single
         Dim negativeFlow As Single
@@ -483,7 +483,7 @@ Partial Public NotInheritable Class ConfigurationPanel
 
         If CheckBox52.Checked = True Then CalculateWilliamsR(symbDesc)
 
-        If CheckBox42.Checked = True Then CalculateRsi(symbDesc)
+        If CheckBox42.Checked = True Then CalculateMoneyFlowIndex(symbDesc)
 
         If CheckBox2.Checked = True Then ComputeSmoothing(symbDesc)
 
