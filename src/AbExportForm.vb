@@ -7,11 +7,11 @@ Imports OleDb = System.Data.OleDb
 Public Class AbExportForm
 
 #Region "Variable"
-    Dim certaindate As Boolean = False
+    Dim exportChosenScrip As Boolean = False
     Dim ScriptName As String
-    Dim chkdet As String
-    Dim chkProc As Boolean
-    Dim InsertAll As Boolean
+    Dim chosenScrip As String
+    Dim directExport As Boolean
+    Dim useAdjusted As Boolean
     Dim ExFrom As Date
     Dim ExTo As Date
     Dim ExSector As Boolean
@@ -71,7 +71,7 @@ Public Class AbExportForm
 #End Region
 #Region "BWAbEOD"
     Private Sub BWAbEOD_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BWAbEOD.DoWork
-        ResultCallBck()
+        ExportDateRange()
     End Sub
 
     Private Sub BWAbEOD_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles BWAbEOD.ProgressChanged
@@ -90,7 +90,7 @@ Public Class AbExportForm
         Me.Cursor = Cursors.WaitCursor
         ' Copied on the UI thread before the worker starts, so the worker reads this field instead
         ' of the check box.
-        chkProc = chkDirect.Checked
+        directExport = chkDirect.Checked
         ExFrom = dtpFrom.Value
         ExTo = dtpTo.Value
         ExSector = chkSector.Checked
@@ -105,11 +105,11 @@ Public Class AbExportForm
             Loop
 
         ElseIf optScrip.Checked = True Then
-            chkdet = cmbECNam.Text
+            chosenScrip = cmbECNam.Text
             ' The "<All Script>" entry becomes "<ALL SCRIPT>", and that text is both the SCRIPNAME
             ' filter and the CSV name key.
-            If cmbECNam.Text = "<All Script>" Then chkdet = "<ALL SCRIPT>"
-            InsertAll = chkAdjust.Checked
+            If cmbECNam.Text = "<All Script>" Then chosenScrip = "<ALL SCRIPT>"
+            useAdjusted = chkAdjust.Checked
             bwCEOD.RunWorkerAsync()
             Do While bwCEOD.IsBusy
                 Application.DoEvents()
@@ -123,10 +123,10 @@ Public Class AbExportForm
 #Region "Backtest"
 
 
-    Private Sub ResultCallBck()
+    Private Sub ExportDateRange()
         If Database.crrConDialog(True, True) = 9 Then Exit Sub
         Dim strFDTE As String
-        Dim retSSQL As String
+        Dim lastExportedDate As String
         Dim r As DataRow
         Dim i As Integer
         Dim strData As String
@@ -163,7 +163,7 @@ Public Class AbExportForm
                 Database.crrConDialog(1)
             Else
 
-                retSSQL = strDTES
+                lastExportedDate = strDTES
 
                 For Each r In ds.Rows
                     ' Columns 0 and 6 are written as they are, column 1 as a date, and columns 2
@@ -222,7 +222,7 @@ Public Class AbExportForm
                 ' Cuts the last two characters, the trailing Database.Separator, so Separator must
                 ' be exactly two characters long.
                 strData = strData.Substring(0, strData.Length - 2)
-                Database.crrSqlCsv(strData, strDTES, chkProc)
+                Database.crrSqlCsv(strData, strDTES, directExport)
 
                 ' For example, day 2 of 8 reports 25 percent.
                 BWAbEOD.ReportProgress(CInt((xDay / DiffDays) * 100), ("Processing AB: " & strDTES & "% done"))
@@ -231,10 +231,10 @@ Public Class AbExportForm
         Next
         ' Stores the date of the last day that was exported. frmAB_Load reads it back with CDate,
         ' so gDTFRM must produce a value CDate can parse. Otherwise the load falls back to Today.
-        If retSSQL IsNot Nothing Then Database.SaveSetting("dtpFrom", retSSQL.Replace("TFSEC", "TFsector"))
+        If lastExportedDate IsNot Nothing Then Database.SaveSetting("dtpFrom", lastExportedDate.Replace("TFSEC", "TFsector"))
     End Sub
 
-    Private Sub ResultCallBack()
+    Private Sub ExportScrip()
         If Database.crrConDialog(False, True) = 9 Then Exit Sub
         Dim ds As New DataTable
         Dim da As OleDb.OleDbDataAdapter
@@ -248,13 +248,13 @@ Public Class AbExportForm
         strData = String.Empty
         strQ = gSQL5
         ' When chkAdjust is checked the query uses gSQL5, otherwise gSQL4.
-        If InsertAll = False Then
+        If useAdjusted = False Then
             strQ = gSQL4
 
         End If
 
         ' Doubling single quotes keeps a scrip name with an apostrophe inside the SQL literal.
-        strq2 = "Select* from " & strQ & " Where SCRIPNAME ='" & chkdet.Replace("'", "''") & "' Order by Id"
+        strq2 = "Select* from " & strQ & " Where SCRIPNAME ='" & chosenScrip.Replace("'", "''") & "' Order by Id"
 
         strData = gCRRVALDes & Database.Separator
 
@@ -283,12 +283,12 @@ Public Class AbExportForm
             strData = strData & Database.Separator
         Next
         strData = strData.Substring(0, strData.Length - 2)
-        Database.crrSqlCsv(strData, chkdet, chkProc)
+        Database.crrSqlCsv(strData, chosenScrip, directExport)
 
     End Sub
 
     Private Sub bwCEOD_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bwCEOD.DoWork
-        ResultCallBack()
+        ExportScrip()
     End Sub
 
     Private Sub bwCEOD_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bwCEOD.RunWorkerCompleted
@@ -305,11 +305,11 @@ Public Class AbExportForm
         Dim r As DataRow
         ds.Clear()
         Dim strdate As String = Format(Today, gDTFRM)
-        Dim strdtes As String = gCRRVALDes & Database.Separator
+        Dim strData As String = gCRRVALDes & Database.Separator
         Dim sqlcmd As String = gSQL7
 
-        If certaindate = True Then
-            certaindate = False
+        If exportChosenScrip = True Then
+            exportChosenScrip = False
             ' Doubling "]" keeps the name inside the bracketed table identifier. The flag is
             ' cleared first, so the next run without btnExAll uses gSQL7.
             sqlcmd = "SELECT * FROM [Intraday" & ScriptName.Replace("]", "]]") & "2012] Order by Date Desc,ID Desc"
@@ -323,13 +323,13 @@ Public Class AbExportForm
             Exit Sub
         End If
         For Each r In ds.Rows
-            strdtes = strdtes & r("Ticker") & gDC & Format(DateValue(CDate(r("Date Time"))), "dd-MMM-yyyy") & gDC & Format(TimeValue(CDate(r("Date Time"))), gTMF) & gDC & r("Open") & gDC & r("Close") & Database.Separator
+            strData = strData & r("Ticker") & gDC & Format(DateValue(CDate(r("Date Time"))), "dd-MMM-yyyy") & gDC & Format(TimeValue(CDate(r("Date Time"))), gTMF) & gDC & r("Open") & gDC & r("Close") & Database.Separator
         Next
-        strdtes = strdtes.Substring(0, strdtes.Length - 2)
+        strData = strData.Substring(0, strData.Length - 2)
 
         ' The intraday file is keyed by today's date, so a later run on the same day uses the same
         ' key.
-        Database.crrSqlCsv(strdtes, strdate, chkProc)
+        Database.crrSqlCsv(strData, strdate, directExport)
 
     End Sub
 #End Region
@@ -343,7 +343,7 @@ Public Class AbExportForm
                 Application.DoEvents()
             End While
             btnExAll.Enabled = False
-            chkProc = chkDirect.Checked
+            directExport = chkDirect.Checked
             Me.bwAbIntra.RunWorkerAsync()
             While bwAbIntra.IsBusy
                 Application.DoEvents()
@@ -382,14 +382,14 @@ Public Class AbExportForm
     End Sub
     'Select scrip form list dBase
     Private Sub btnExAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExAll.Click
-        certaindate = True
+        exportChosenScrip = True
         ScriptName = cmbCNam.Text
         If cmbCNam.Text = "<All Script>" Then ScriptName = "<ALL SCRIPT>"
         While bwAbIntra.IsBusy
             Application.DoEvents()
         End While
         btnExAll.Enabled = False
-        chkProc = chkDirect.Checked
+        directExport = chkDirect.Checked
         bwAbIntra.RunWorkerAsync()
         While bwAbIntra.IsBusy
             Application.DoEvents()

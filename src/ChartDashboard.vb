@@ -4,7 +4,7 @@ Imports ChartDirector
 Public Class ChartDashboard
 
 #Region "Methods"
-    Private Sub Plotchartpe(ByVal stockCode As String)
+    Private Sub PlotEpsForecast(ByVal stockCode As String)
         Try
 
             Dim mySqlDA As New OleDbDataAdapter("SELECT [Bidāyat al-fitra al-māliyya],Contract,EPS FROM ForCharts WHERE StockCode=? ORDER BY Contract, ID", Database.Connection)
@@ -23,15 +23,15 @@ Public Class ChartDashboard
             dt2.Columns.Add(New DataColumn("Bāʿā", Type.GetType("System.Decimal")))
             dt2.Columns.Add(New DataColumn("Sahm al-jamāhīriyya", Type.GetType("System.Decimal")))
 
-            Dim R As Integer = dt.Rows.Count - 1
-            Dim xData(((R / 5) - 1)) As DateTime
-            Dim yData0(((R / 5) - 1)) As Double
-            Dim yData1(((R / 5) - 1)) As Double
-            Dim yData2(((R / 5) - 1)) As Double
-            Dim yData3(((R / 5) - 1)) As Double
-            Dim yData4(((R / 5) - 1)) As Double
+            Dim lastRow As Integer = dt.Rows.Count - 1
+            Dim xData(((lastRow / 5) - 1)) As DateTime
+            Dim yData0(((lastRow / 5) - 1)) As Double
+            Dim yData1(((lastRow / 5) - 1)) As Double
+            Dim yData2(((lastRow / 5) - 1)) As Double
+            Dim yData3(((lastRow / 5) - 1)) As Double
+            Dim yData4(((lastRow / 5) - 1)) As Double
 
-            For i = 0 To R Step 5
+            For i = 0 To lastRow Step 5
                 Database.CurrentRow = dt2.NewRow()
                 Database.CurrentRow("Bidāyat al-fitra al-māliyya") = dt.Rows(i)("Bidāyat al-fitra al-māliyya")
                 Database.CurrentRow("Contract") = dt.Rows(i)("Contract")
@@ -92,7 +92,7 @@ Public Class ChartDashboard
         End Try
     End Sub
 
-    Private Sub PlotchartY(ByVal stockCode As String)
+    Private Sub PlotYearlyEps(ByVal stockCode As String)
         Dim mySqlDA As New OleDbDataAdapter("SELECT Contract,EPS from ForCharts where StockCode = ? ORDER BY ID", Database.Connection)
         mySqlDA.SelectCommand.Parameters.AddWithValue("StockCode", stockCode)
         Dim W As Integer = LpeChart.Width
@@ -101,14 +101,14 @@ Public Class ChartDashboard
         Dim dt1 As New DataTable
         dt1.Rows.Clear()
         mySqlDA.Fill(dt1)
-        Dim vExpensesData As Double()
+        Dim epsData As Double()
         Dim t As New DBTable(dt1)
-        vExpensesData = t.getCol(1)
+        epsData = t.getCol(1)
         Dim labels() As DateTime = t.getColAsDateTime(0)
         Dim c As XYChart = New XYChart(W, H)
         c.addTitle("Yearly EPS", "Verdana", 10)
         c.setPlotArea(25, 16, W - 27, H - 50, &HFFFFFF, &HF8F8F8, 0, c.dashLineColor(&HCCCCCC, &H202), c.dashLineColor(&HCCCCCC, &H202))
-        c.addBarLayer3(vExpensesData).setBarShape(Chart.CircleShape)
+        c.addBarLayer3(epsData).setBarShape(Chart.CircleShape)
         c.xAxis().setLabels(labels)
         c.xAxis().setLabelStyle().setFontAngle(35)
         c.xAxis().setLabelFormat("{value|MMM'-'yy}")
@@ -120,7 +120,7 @@ Public Class ChartDashboard
 
     End Sub
 
-    Private Sub PlotchartS(ByVal stockCode As String)
+    Private Sub PlotShares(ByVal stockCode As String)
         Dim mySqlDA As New OleDbDataAdapter("SELECT Contract, Share from ForCharts where StockCode = ? ORDER BY ID", Database.Connection)
         mySqlDA.SelectCommand.Parameters.AddWithValue("StockCode", stockCode)
         Dim W As Integer = YearlyChart.Width
@@ -130,14 +130,14 @@ Public Class ChartDashboard
         dt1.Rows.Clear()
         mySqlDA.Fill(dt1)
 
-        Dim vExpensesData As Double()
+        Dim shareData As Double()
         Dim t As New DBTable(dt1)
-        vExpensesData = t.getCol(1)
+        shareData = t.getCol(1)
         Dim labels() As DateTime = t.getColAsDateTime(0)
         Dim c0 As XYChart = New XYChart(W, H)
         c0.addTitle("Share", "Verdana", 10)
         c0.setPlotArea(25, 16, W - 27, H - 50, &HFFFFFF, &HF8F8F8, &H0, c0.dashLineColor(&HCCCCCC, &H202), c0.dashLineColor(&HCCCCCC, &H202))
-        c0.addBarLayer3(vExpensesData).setBarShape(Chart.CircleShape)
+        c0.addBarLayer3(shareData).setBarShape(Chart.CircleShape)
         c0.xAxis().setLabels(labels)
         c0.xAxis().setLabelStyle().setFontAngle(35)
         c0.xAxis().setLabelFormat("{value|MMM'-'yy}")
@@ -152,9 +152,9 @@ Public Class ChartDashboard
     Public Sub LoadCharts(ByVal stockCode As String)
 
 
-        Plotchartpe(stockCode)
-        PlotchartY(stockCode)
-        PlotchartS(stockCode)
+        PlotEpsForecast(stockCode)
+        PlotYearlyEps(stockCode)
+        PlotShares(stockCode)
         TitleLabel.Text = "Yearly EPS - Recurring Only"
         CustomerLabel.Text = stockCode
     End Sub

@@ -1,28 +1,28 @@
 Imports System.IO
 
 Public Class ChartEditorControl
-    Dim layb As String
-    Dim cps, cpe As Integer
-    Dim rndc As Long = 0
+    Dim layoutText As String
+    Dim symbolStart, symbolEnd As Integer
+    Dim renderCount As Long = 0
     Dim cpl As Integer
     Dim wkbchrt As Object
-    Private tempc As String = My.Computer.FileSystem.SpecialDirectories.Temp & IO.Path.DirectorySeparatorChar & "zzchart"
+    Private tempPrefix As String = My.Computer.FileSystem.SpecialDirectories.Temp & IO.Path.DirectorySeparatorChar & "zzchart"
     Public CurrentPath As String = String.Empty
     Public CurrentDays As Integer
 
     Public Sub LoadSourceText()
         txtLay.Text = Database.ReadSetting("Document files", "*.aflProject|*.aflProject|All files|*.*") 'Layout esextensão
         If File.Exists(txtLay.Text) Then
-            layb = IO.File.ReadAllText(txtLay.Text)
-            cpl = layb.IndexOf(Database.Separator)
-            cpl = layb.IndexOf(Database.Separator, cpl + 1)
-            cpe = layb.IndexOf(Database.Separator, cpl + 1)
-            cps = cpl + 2
-            cpl = layb.IndexOf(Database.Separator, cps)
-            cpl = layb.IndexOf(Database.Separator, cpl + 1)
+            layoutText = IO.File.ReadAllText(txtLay.Text)
+            cpl = layoutText.IndexOf(Database.Separator)
+            cpl = layoutText.IndexOf(Database.Separator, cpl + 1)
+            symbolEnd = layoutText.IndexOf(Database.Separator, cpl + 1)
+            symbolStart = cpl + 2
+            cpl = layoutText.IndexOf(Database.Separator, symbolStart)
+            cpl = layoutText.IndexOf(Database.Separator, cpl + 1)
             ' Overwrites the two characters at cpl + 2 and cpl + 3 with the chart height
             ' attribute; the earlier separator searches fix that position.
-            layb = layb.Substring(0, cpl + 2) & "chart height=""1""" & layb.Substring(cpl + 4)
+            layoutText = layoutText.Substring(0, cpl + 2) & "chart height=""1""" & layoutText.Substring(cpl + 4)
         End If
     End Sub
 
@@ -30,27 +30,27 @@ Public Class ChartEditorControl
         Database.SaveSetting("Document files", txtLay.Text)
     End Sub
 
-    Public Sub RenderChart(ByVal syms As String, ByVal per As Integer) 'Mostra o chart
+    Public Sub RenderChart(ByVal symbol As String, ByVal dayOffset As Integer) 'Mostra o chart
 
         If picChart.Image IsNot Nothing Then picChart.Image.Dispose() : picChart.Image = Nothing
         If txtLay.Text = String.Empty Then Exit Sub
         If Not File.Exists(txtLay.Text) Then MsgBox("Layout projet file not found", MsgBoxStyle.Information, vbNullString) : Exit Sub
 
         If Database.crrConDialog(False, False) = 9 Then Exit Sub
-        If CurrentPath <> syms Then
+        If CurrentPath <> symbol Then
 
-            ' cps and cpe are set by LoadSourceText, so it must run before the first render; the
+            ' symbolStart and symbolEnd are set by LoadSourceText, so it must run before the first render; the
             ' symbol replaces the text between them.
-            Dim n As String = layb.Substring(0, cps) & syms & layb.Substring(cpe)
+            Dim n As String = layoutText.Substring(0, symbolStart) & symbol & layoutText.Substring(symbolEnd)
 
             System.IO.File.WriteAllText(txtLay.Text, n)
             Database.Timeout(txtLay.Text, 500, 100)
             Database.ChartEngine.openlayout(txtLay.Text)
             Database.ChartEngine.Refresh()
 
-            CurrentPath = syms
+            CurrentPath = symbol
         End If
-        CurrentDays = per
+        CurrentDays = dayOffset
 
         wkbchrt = Database.ChartEngine.wrk
         cpl = 0
@@ -67,23 +67,23 @@ Public Class ChartEditorControl
             cpl = 4
         End If
 
-        rndc += 1
+        renderCount += 1
 
         wkbchrt.Worksheets(0).Chart.RenderMode = cpl
 
-        ' per is added to today, so -30 starts the chart 30 days back.
-        wkbchrt.Worksheets(0).Chart.SetPeriod(Format(Today.AddDays(per), "dd-MMM-yyyy"), Format(Today, "dd-MMM-yyyy"))
-        wkbchrt.Worksheets(0).Chart.PictureAlt3D(tempc & CStr(rndc) & ".png", picChart.Width, picChart.Height)
+        ' dayOffset is added to today, so -30 starts the chart 30 days back.
+        wkbchrt.Worksheets(0).Chart.SetPeriod(Format(Today.AddDays(dayOffset), "dd-MMM-yyyy"), Format(Today, "dd-MMM-yyyy"))
+        wkbchrt.Worksheets(0).Chart.PictureAlt3D(tempPrefix & CStr(renderCount) & ".png", picChart.Width, picChart.Height)
 
-        Database.Timeout(tempc & CStr(rndc) & ".png", 500, 100)
+        Database.Timeout(tempPrefix & CStr(renderCount) & ".png", 500, 100)
 
         Try
-            picChart.Image = Image.FromFile(tempc & CStr(rndc) & ".png")
+            picChart.Image = Image.FromFile(tempPrefix & CStr(renderCount) & ".png")
             ' Image.FromFile keeps the current file locked, so only the three earlier renders are
-            ' removed; rndc gives each render a new file name.
-            File.Delete(tempc & CStr(rndc - 3) & ".png")
-            File.Delete(tempc & CStr(rndc - 2) & ".png")
-            File.Delete(tempc & CStr(rndc - 1) & ".png")
+            ' removed; renderCount gives each render a new file name.
+            File.Delete(tempPrefix & CStr(renderCount - 3) & ".png")
+            File.Delete(tempPrefix & CStr(renderCount - 2) & ".png")
+            File.Delete(tempPrefix & CStr(renderCount - 1) & ".png")
         Catch er As Exception
         End Try
     End Sub

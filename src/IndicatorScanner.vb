@@ -1,5 +1,5 @@
 ''' <summary>
-''' The "Price Scan" tab of the scan window. The first commit has no class behind it, so this one
+''' The "Price Scan" tab of the scan window. This class
 ''' holds only what frmScans calls: the result grid, the pick of a row, the completion event and
 ''' the settings and find-panel calls, which have no criteria or panel to act on here.
 ''' </summary>

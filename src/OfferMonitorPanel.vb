@@ -1,10 +1,10 @@
 Public NotInheritable Class OfferMonitorPanel
-    Dim _DStr As String
-    Dim _CStr As String
+    Dim _dOfferData As String
+    Dim _cOfferData As String
     Dim _ScripName As String
-    Dim _Upt As String
-    Dim _tTime As String
-    Dim _tClr As System.Drawing.Color
+    Dim _hoverText As String
+    Dim _savedText As String
+    Dim _savedColor As System.Drawing.Color
 
     ''' <summary>
     ''' Both selections at index 0 need non-empty lists. Setting ScripComboBox also sets _ScripName
@@ -25,24 +25,24 @@ Public NotInheritable Class OfferMonitorPanel
     End Sub
 
     ''' <summary>
-    ''' Runs off the UI thread and only writes _DStr. btnRefresh reads _DStr after IsBusy turns
+    ''' Runs off the UI thread and only writes _dOfferData. RefreshOffers reads _dOfferData after IsBusy turns
     ''' false.
     ''' </summary>
     Private Sub DataWorker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles DataWorker.DoWork
-        _DStr = String.Empty
+        _dOfferData = String.Empty
         Dim dP As New dProc.dProc
-        _DStr = dP.ProcessDOffer(StringTable.om(-339727162), CStr(e.Argument))
+        _dOfferData = dP.ProcessDOffer(StringTable.om(-339727162), CStr(e.Argument))
         dP = Nothing
 
     End Sub
 
     ''' <summary>
-    ''' Same as DataWorker_DoWork, but for the other exchange, writing _CStr.
+    ''' Same as DataWorker_DoWork, but for the other exchange, writing _cOfferData.
     ''' </summary>
     Private Sub BWC_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BWC.DoWork
-        _CStr = String.Empty
+        _cOfferData = String.Empty
         Dim dP As New dProc.dProc
-        _CStr = dP.ProcessCOffer(StringTable.om(-339727162), CStr(e.Argument))
+        _cOfferData = dP.ProcessCOffer(StringTable.om(-339727162), CStr(e.Argument))
         dP = Nothing
 
 
@@ -50,24 +50,24 @@ Public NotInheritable Class OfferMonitorPanel
 
     Private Sub ShowButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowButton.Click
 
-        Call btnRefresh()
+        Call RefreshOffers()
     End Sub
 
     Private Sub RefreshTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshTimer.Tick
-        Call btnRefresh()
+        Call RefreshOffers()
     End Sub
 
     ''' <summary>
     ''' Runs one fetch and redraws the panel. The button and timer stay off until the end so a click
     ''' or tick cannot start a second fetch while the wait loops below pump messages.
     ''' </summary>
-    Private Sub btnRefresh()
+    Private Sub RefreshOffers()
         ShowButton.Enabled = False
         RefreshTimer.Enabled = False
         UpdateLabel.ForeColor = System.Drawing.Color.Black
         UpdateLabel.Text = String.Empty
-        _tTime = String.Empty
-        _Upt = String.Empty
+        _savedText = String.Empty
+        _hoverText = String.Empty
         UpdateLabel.Refresh()
         Try
             If ExchangeComboBox.SelectedIndex = 0 Then
@@ -78,20 +78,20 @@ Public NotInheritable Class OfferMonitorPanel
                 Loop
                 Dim scrip As String = _ScripName
                 DataWorker.RunWorkerAsync(scrip)
-                ' Pump messages until DoWork has written _DStr. The fields below read _DStr and
+                ' Pump messages until DoWork has written _dOfferData. The fields below read _dOfferData and
                 ' must not run before this loop ends.
                 Do While DataWorker.IsBusy
                     System.Windows.Forms.Application.DoEvents()
                 Loop
-                Dim ds As String
-                Dim cs As String
+                Dim priceBlock As String
+                Dim offerBlock As String
 
                 Try
-                    cs = Database.getdBlock(_DStr, 0, StringTable.om(-339727335) + Database.Separator, StringTable.om(-339727259), String.Empty, False, False, False)
-                    ds = Database.getdBlock(_DStr, 0, StringTable.om(-339649580), StringTable.om(-339688420), String.Empty, False, False, False)
+                    offerBlock = Database.getdBlock(_dOfferData, 0, StringTable.om(-339727335) + Database.Separator, StringTable.om(-339727259), String.Empty, False, False, False)
+                    priceBlock = Database.getdBlock(_dOfferData, 0, StringTable.om(-339649580), StringTable.om(-339688420), String.Empty, False, False, False)
                     ' This exchange's quote fields are comma-separated. The other exchange's are
                     ' pipe-separated.
-                    Dim ary() As String = cs.Split(","c)
+                    Dim offerFields() As String = offerBlock.Split(","c)
                     Dim dt As New DataTable()
                     dt.Rows.Clear()
                     dt.Columns.Add(New DataColumn(StringTable.om(-339651292), Type.GetType(StringTable.om(-339735689))))
@@ -103,17 +103,17 @@ Public NotInheritable Class OfferMonitorPanel
                     ' text.
                     For Database.RowIndex = 0 To 19 Step 4
                         Database.CurrentRow = dt.NewRow
-                        Database.CurrentRow.Item(StringTable.om(-339651292)) = ary(Database.RowIndex)
-                        Database.CurrentRow.Item(StringTable.om(-339651309)) = ary(Database.RowIndex + 1)
-                        Database.CurrentRow.Item(StringTable.om(-339651223)) = ary(Database.RowIndex + 2)
-                        Database.CurrentRow.Item(StringTable.om(-339651241)) = ary(Database.RowIndex + 3)
+                        Database.CurrentRow.Item(StringTable.om(-339651292)) = offerFields(Database.RowIndex)
+                        Database.CurrentRow.Item(StringTable.om(-339651309)) = offerFields(Database.RowIndex + 1)
+                        Database.CurrentRow.Item(StringTable.om(-339651223)) = offerFields(Database.RowIndex + 2)
+                        Database.CurrentRow.Item(StringTable.om(-339651241)) = offerFields(Database.RowIndex + 3)
                         dt.Rows.Add(Database.CurrentRow)
                     Next
                     DOfferGrid.DataSource = dt
 
                     ' Kept for the hover text on UpdateLabel. It is set only when the fetch gets
                     ' this far.
-                    _Upt = scrip + StringTable.om(-339699963) + Format(Now, StringTable.om(-339704733))
+                    _hoverText = scrip + StringTable.om(-339699963) + Format(Now, StringTable.om(-339704733))
                     Dim totReq = CInt(dt.Compute(StringTable.om(-339649760), String.Empty))
                     Dim totMat = CInt(dt.Compute(StringTable.om(-339649743), String.Empty))
                     Dim diff1 As Single = 0.0
@@ -141,13 +141,13 @@ Public NotInheritable Class OfferMonitorPanel
 
                     ' Needs at least six pipe-separated fields: open, high, low, last, trades,
                     ' volume.
-                    Dim ary1() As String = ds.Split("|"c)
-                    OpenLabel.Text = ary1(0)
-                    HighLabel.Text = ary1(1)
-                    lblLow.Text = ary1(2)
-                    LtpLabel.Text = ary1(3)
-                    TradeLabel.Text = ary1(4)
-                    VolumeLabel.Text = ary1(5)
+                    Dim priceFields() As String = priceBlock.Split("|"c)
+                    OpenLabel.Text = priceFields(0)
+                    HighLabel.Text = priceFields(1)
+                    lblLow.Text = priceFields(2)
+                    LtpLabel.Text = priceFields(3)
+                    TradeLabel.Text = priceFields(4)
+                    VolumeLabel.Text = priceFields(5)
                 Catch ex As Exception
                     UpdateLabel.Text = StringTable.om(-339649715) + scrip
                     UpdateLabel.ForeColor = System.Drawing.Color.Red
@@ -170,13 +170,13 @@ Public NotInheritable Class OfferMonitorPanel
                     System.Windows.Forms.Application.DoEvents()
                 Loop
                 Try
-                    Dim ds As String
-                    Dim cs As String
-                    cs = Database.getdBlock(_CStr, 0, StringTable.om(-339725663), StringTable.om(-339650395), String.Empty, False, False, False)
-                    ds = Database.getdBlock(_CStr, 0, StringTable.om(-339649580), StringTable.om(-339688420), String.Empty, False, False, False)
+                    Dim priceBlock As String
+                    Dim offerBlock As String
+                    offerBlock = Database.getdBlock(_cOfferData, 0, StringTable.om(-339725663), StringTable.om(-339650395), String.Empty, False, False, False)
+                    priceBlock = Database.getdBlock(_cOfferData, 0, StringTable.om(-339649580), StringTable.om(-339688420), String.Empty, False, False, False)
 
 
-                    Dim ary() As String = cs.Split("|"c)
+                    Dim offerFields() As String = offerBlock.Split("|"c)
                     Dim dt As New DataTable()
                     dt.Rows.Clear()
                     dt.Columns.Add(New DataColumn(StringTable.om(-339651292), Type.GetType(StringTable.om(-339735689))))
@@ -185,16 +185,16 @@ Public NotInheritable Class OfferMonitorPanel
                     dt.Columns.Add(New DataColumn(StringTable.om(-339651241), Type.GetType(StringTable.om(-339735689))))
                     For Database.RowIndex = 0 To 19 Step 4
                         Database.CurrentRow = dt.NewRow
-                        Database.CurrentRow.Item(StringTable.om(-339651292)) = ary(Database.RowIndex)
-                        Database.CurrentRow.Item(StringTable.om(-339651309)) = ary(Database.RowIndex + 1)
-                        Database.CurrentRow.Item(StringTable.om(-339651223)) = ary(Database.RowIndex + 2)
-                        Database.CurrentRow.Item(StringTable.om(-339651241)) = ary(Database.RowIndex + 3)
+                        Database.CurrentRow.Item(StringTable.om(-339651292)) = offerFields(Database.RowIndex)
+                        Database.CurrentRow.Item(StringTable.om(-339651309)) = offerFields(Database.RowIndex + 1)
+                        Database.CurrentRow.Item(StringTable.om(-339651223)) = offerFields(Database.RowIndex + 2)
+                        Database.CurrentRow.Item(StringTable.om(-339651241)) = offerFields(Database.RowIndex + 3)
                         dt.Rows.Add(Database.CurrentRow)
                     Next
                     DOfferGrid.DataSource = dt
 
 
-                    _Upt = scrip + StringTable.om(-339699963) + Format(Now, StringTable.om(-339704733))
+                    _hoverText = scrip + StringTable.om(-339699963) + Format(Now, StringTable.om(-339704733))
                     Dim totReq = CInt(dt.Compute(StringTable.om(-339649760), String.Empty))
                     Dim totMat = CInt(dt.Compute(StringTable.om(-339649743), String.Empty))
                     Dim diff1 As Single = 0.0
@@ -214,13 +214,13 @@ Public NotInheritable Class OfferMonitorPanel
 
                     UpdateLabel.Text = StringTable.om(-339649690) + Format(diff1, StringTable.om(-339736699)) + StringTable.om(-339649670) + Format(diff2, StringTable.om(-339730554)) + StringTable.om(-339736249)
 
-                    Dim ary1() As String = ds.Split("|"c)
-                    OpenLabel.Text = ary1(0)
-                    HighLabel.Text = ary1(1)
-                    lblLow.Text = ary1(2)
-                    LtpLabel.Text = ary1(3)
-                    TradeLabel.Text = ary1(4)
-                    VolumeLabel.Text = ary1(5)
+                    Dim priceFields() As String = priceBlock.Split("|"c)
+                    OpenLabel.Text = priceFields(0)
+                    HighLabel.Text = priceFields(1)
+                    lblLow.Text = priceFields(2)
+                    LtpLabel.Text = priceFields(3)
+                    TradeLabel.Text = priceFields(4)
+                    VolumeLabel.Text = priceFields(5)
 
                 Catch ex As Exception
                     UpdateLabel.Text = StringTable.om(-339650384) + scrip
@@ -266,21 +266,21 @@ Public NotInheritable Class OfferMonitorPanel
     ''' MouseLeave can restore them.
     ''' </summary>
     Private Sub UpdateLabel_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpdateLabel.MouseEnter
-        If _Upt = String.Empty Then Exit Sub
-        _tTime = UpdateLabel.Text
-        _tClr = UpdateLabel.ForeColor
-        UpdateLabel.Text = _Upt
+        If _hoverText = String.Empty Then Exit Sub
+        _savedText = UpdateLabel.Text
+        _savedColor = UpdateLabel.ForeColor
+        UpdateLabel.Text = _hoverText
         UpdateLabel.ForeColor = System.Drawing.Color.Black
         TipLabel.Visible = True
 
     End Sub
 
     Private Sub UpdateLabel_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpdateLabel.MouseLeave
-        ' _tTime is cleared on every refresh, so leaving after a refresh does not restore older
+        ' _savedText is cleared on every refresh, so leaving after a refresh does not restore older
         ' text.
         TipLabel.Visible = False
-        If _tTime = String.Empty Then Exit Sub
-        UpdateLabel.Text = _tTime
-        UpdateLabel.ForeColor = _tClr
+        If _savedText = String.Empty Then Exit Sub
+        UpdateLabel.Text = _savedText
+        UpdateLabel.ForeColor = _savedColor
     End Sub
 End Class

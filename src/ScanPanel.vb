@@ -7,11 +7,11 @@ Public NotInheritable Class ScanPanel
     ''' <summary>
     ''' Only the keys are used, as the set of watch-listed titles. The values are always 0.
     ''' </summary>
-    Private colls As New Dictionary(Of String, Integer)
+    Private watchTitles As New Dictionary(Of String, Integer)
 
-    Private dtaa As New DataTable
+    Private resultTable As New DataTable
 
-    Private tmp As String = My.Computer.FileSystem.SpecialDirectories.Temp + IO.Path.DirectorySeparatorChar
+    Private tempFolder As String = My.Computer.FileSystem.SpecialDirectories.Temp + IO.Path.DirectorySeparatorChar
 
     Public SelectedValue As String = String.Empty
 
@@ -31,40 +31,40 @@ Public NotInheritable Class ScanPanel
 
         '''''''''''''''''
         'Check Folder or List of Collumn
-        colls.Clear()
+        watchTitles.Clear()
         Reader = dy("select * from list")
         Do While Reader.Read()
             ' Dictionary.Add throws on a duplicate key, so every title in the list table must be
             ' unique and differ from the fixed entry added below.
-            colls.Add(Reader("Title"), 0)
+            watchTitles.Add(Reader("Title"), 0)
         Loop
-        colls.Add("KLOSE.MT", 0)
+        watchTitles.Add("KLOSE.MT", 0)
         Reader.Close()
         '''''''''''''''''
 
         '''''''''''''''''
         'Get Latest Folder Loaded, if it's the first time or not found Pass "Latest Loaded Folder" Item in Setting Table
-        Dim lstDsetVal() As String
+        Dim settingParts() As String
         Try
-            lstDsetVal = ReadSetting("afFolder", "lastDashLayout").Split(",")
-            AflTextBox.Text = lstDsetVal(0)
-            DayTextBox.Text = Val(lstDsetVal(1))
+            settingParts = ReadSetting("afFolder", "lastDashLayout").Split(",")
+            AflTextBox.Text = settingParts(0)
+            DayTextBox.Text = Val(settingParts(1))
         Catch ex As Exception
-            lstDsetVal = "lastDashLayout,".Split(",")
-            AflTextBox.Text = lstDsetVal(0)
-            DayTextBox.Text = Val(lstDsetVal(1))
+            settingParts = "lastDashLayout,".Split(",")
+            AflTextBox.Text = settingParts(0)
+            DayTextBox.Text = Val(settingParts(1))
         End Try
         '''''''''''''''''
 
         '''''''''''''''''
         'Define DataTable
-        dtaa.Columns.Add(New DataColumn("Title", System.Type.GetType("System.String")))
+        resultTable.Columns.Add(New DataColumn("Title", System.Type.GetType("System.String")))
         ' The table is built once here and LoadSettings must run only once per panel, because
         ' adding these columns again throws. The names match the grid columns' DataPropertyName
         ' values.
-        dtaa.Columns.Add(New DataColumn("BS", System.Type.GetType("System.String")))
-        dtaa.Columns.Add(New DataColumn("DataTime", System.Type.GetType("System.DateTime")))
-        dtaa.Columns.Add(New DataColumn("Price", System.Type.GetType("System.Double")))
+        resultTable.Columns.Add(New DataColumn("BS", System.Type.GetType("System.String")))
+        resultTable.Columns.Add(New DataColumn("DataTime", System.Type.GetType("System.DateTime")))
+        resultTable.Columns.Add(New DataColumn("Price", System.Type.GetType("System.Double")))
         '''''''''''''''''
 
     End Sub
@@ -72,8 +72,7 @@ Public NotInheritable Class ScanPanel
     Public Sub SaveSettings()
 
         ' This is the "path,days" format that LoadSettings splits on the comma.
-        Dim sg As String = AflTextBox.Text + "," + DayTextBox.Text
-        SaveSetting("afFolder", sg)
+        SaveSetting("afFolder", AflTextBox.Text + "," + DayTextBox.Text)
 
     End Sub
 
@@ -171,10 +170,10 @@ Public NotInheritable Class ScanPanel
         'Clean UP & Clear Data
         Me.Cursor = Cursors.WaitCursor
         Try
-            dtaa.Rows.Clear()
+            resultTable.Rows.Clear()
             ' The old export is removed first so that the File.Exists check after the run cannot
             ' load results left over from an earlier scan.
-            File.Delete(tmp + "__rslt.csv")
+            File.Delete(tempFolder + "__rslt.csv")
         Catch ex As Exception
 
         End Try
@@ -204,41 +203,41 @@ Public NotInheritable Class ScanPanel
         AB.pDataDayLen = Val(DayTextBox.Text)
         ChartEngine.pOnlySaveWarning = False
         AB.Run()
-        AB.ExportTo(tmp + "__rslt.csv")
+        AB.ExportTo(tempFolder + "__rslt.csv")
 
         '''''''''''''''''
         'Import to ResultGrid
 
-        Timeout(tmp + "__rslt.csv", 500, 100)
+        Timeout(tempFolder + "__rslt.csv", 500, 100)
 
         ' If the export never appears, the grid binds to the cleared table and shows no rows.
-        If File.Exists(tmp + "__rslt.csv") Then
+        If File.Exists(tempFolder + "__rslt.csv") Then
 
-            Dim s10 As String = File.ReadAllText(tmp + "__rslt.csv")
-            Dim str0 As String() = s10.Split(LineSeparators, StringSplitOptions.RemoveEmptyEntries)
+            Dim csvText As String = File.ReadAllText(tempFolder + "__rslt.csv")
+            Dim csvLines As String() = csvText.Split(LineSeparators, StringSplitOptions.RemoveEmptyEntries)
             ' Row 0 is the header, so reading starts at 1. Each row needs at least four
             ' comma-separated fields, or the indexing below throws.
-            For i As Integer = 1 To str0.Length - 1
-                Dim _str As String() = str0(i).Split(",")
-                If colls.ContainsKey(_str(0)) Then
-                    CurrentRow = dtaa.NewRow
+            For i As Integer = 1 To csvLines.Length - 1
+                Dim fields As String() = csvLines(i).Split(",")
+                If watchTitles.ContainsKey(fields(0)) Then
+                    CurrentRow = resultTable.NewRow
                     ' Only the signal field is trimmed and lower-cased, so " Buy " becomes "BUY".
                     ' The title is compared exactly and is case-sensitive.
-                    _str(1) = _str(1).ToLower.Trim
-                    If _str(1) = "buy" Then _str(1) = "BUY"
-                    If _str(1) = "sell" Then _str(1) = "SELL"
-                    CurrentRow("Title") = _str(0)
-                    CurrentRow("BS") = _str(1)
+                    fields(1) = fields(1).ToLower.Trim
+                    If fields(1) = "buy" Then fields(1) = "BUY"
+                    If fields(1) = "sell" Then fields(1) = "SELL"
+                    CurrentRow("Title") = fields(0)
+                    CurrentRow("BS") = fields(1)
                     ' The table converts these strings to DateTime and Double, and text that does
                     ' not parse throws.
-                    CurrentRow("DataTime") = _str(2)
-                    CurrentRow("Price") = _str(3)
-                    dtaa.Rows.Add(CurrentRow)
+                    CurrentRow("DataTime") = fields(2)
+                    CurrentRow("Price") = fields(3)
+                    resultTable.Rows.Add(CurrentRow)
                 End If
             Next
         End If
 
-        ResultGrid.DataSource = dtaa
+        ResultGrid.DataSource = resultTable
         '''''''''''''''''
 
         '''''''''''''''''

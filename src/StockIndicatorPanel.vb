@@ -11,7 +11,7 @@ Public NotInheritable Class StockIndicatorPanel
     ''' True while PopulateOptions sets the combo selections. Those SelectedIndex changes raise the
     ''' change handlers, and this flag stops them from loading data halfway through setup.
     ''' </summary>
-    Private MU_Load As Boolean = False
+    Private _isPopulating As Boolean = False
 
     Private days As Integer
     Private chartW As Integer
@@ -41,7 +41,7 @@ Public NotInheritable Class StockIndicatorPanel
     ''' </summary>
     Public Sub PopulateOptions()
 
-        MU_Load = True
+        _isPopulating = True
         Call Database.FillComboBox(ScripCombo, Database.Connection, "MarketCode", False, True)
         ' Needs at least one item from FillCombo, otherwise inserting at position 1 throws.
         ScripCombo.Items.Insert(1, "Benchmark")
@@ -100,14 +100,14 @@ Public NotInheritable Class StockIndicatorPanel
         ' the range combo.
         IndicatorCombo.Visible = False
         RangeCombo.Visible = False
-        MU_Load = False
+        _isPopulating = False
 
     End Sub
 
     ''' <summary>
     ''' Builds the chart from the loaded arrays at the size recorded by the last Resize.
     ''' </summary>
-    Private Sub chartfin()
+    Private Sub DrawChart()
 
         Dim c As FinanceChart = New FinanceChart(chartW)
 
@@ -123,7 +123,7 @@ Public NotInheritable Class StockIndicatorPanel
 
         c.setPlotAreaBorder(0, 0)
 
-        Dim isB As Boolean = False
+        Dim addIndicatorPane As Boolean = False
         Dim iInd As Integer = 0
         If IndicatorCombo.SelectedIndex > 0 Then
             iInd = 1
@@ -139,7 +139,7 @@ Public NotInheritable Class StockIndicatorPanel
             Else
                 mainHeight = CInt(chartH * 0.75)
                 indicatorHeight = chartH - (mainHeight + 20)
-                isB = True
+                addIndicatorPane = True
             End If
         Else
             mainHeight = chartH - 20
@@ -162,7 +162,7 @@ Public NotInheritable Class StockIndicatorPanel
         c.addVolBars(volHeight, &H99FF99, &HFF9999, &HC0C0C0)
 
         ' An indicator pane is only added for candlestick charts.
-        If isB And TypeCombo.SelectedIndex = 0 Then
+        If addIndicatorPane And TypeCombo.SelectedIndex = 0 Then
             AddIndicator(IndicatorCombo, c, indicatorHeight)
         End If
 
@@ -181,7 +181,7 @@ Public NotInheritable Class StockIndicatorPanel
     Protected Sub AddIndicator(ByVal sender As Object, ByVal baseChart As FinanceChart, ByVal chartHeight As Integer)
 
         ' The indicator number is looked up from the selected text.
-        Dim i As Integer = Val(Database.getdBlock((sender.Text), 0, "", "IndicatorNo", "", False, False, False))
+        Dim indicatorNo As Integer = Val(Database.getdBlock((sender.Text), 0, "", "IndicatorNo", "", False, False, False))
 
         ' The parameters are looked up as a comma separated list; invalid ones are ignored.
         Dim param1 As Integer
@@ -201,7 +201,7 @@ Public NotInheritable Class StockIndicatorPanel
         End Try
 
         ' Add the chart
-        Select Case i
+        Select Case indicatorNo
             Case 1
                 baseChart.addAccDist(chartHeight, &HFF)
             Case 2
@@ -400,7 +400,7 @@ Public NotInheritable Class StockIndicatorPanel
         If TimeStamps.Length = 0 Then
             ChartViewer.Image = Nothing ' show a blank chart (if there is no data)
         Else
-            chartfin()
+            DrawChart()
         End If
 
     End Sub
@@ -411,7 +411,7 @@ Public NotInheritable Class StockIndicatorPanel
     ''' </summary>
     Private Sub cmbType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ScripCombo.SelectedIndexChanged, TypeCombo.SelectedIndexChanged, IntraCombo.SelectedIndexChanged, RangeCombo.SelectedIndexChanged
 
-        If MU_Load = True Then Exit Sub
+        If _isPopulating = True Then Exit Sub
 
         If sender Is IntraCombo Then
             If IntraCombo.SelectedIndex = 0 Then
@@ -439,7 +439,7 @@ Public NotInheritable Class StockIndicatorPanel
     ''' </summary>
     Private Sub cmbScrip_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles IndicatorCombo.SelectedIndexChanged, TypeCombo.SelectedIndexChanged
 
-        If MU_Load = True Then Exit Sub
+        If _isPopulating = True Then Exit Sub
 
         If ScripCombo.SelectedIndex = 0 Then Exit Sub
         Call LoadData()

@@ -14,7 +14,7 @@ Public NotInheritable Class StockSearchPanel
     ''' Grid column index painted by clLinFoc; stays 0, the code column, until the first search sets
     ''' it.
     ''' </summary>
-    Dim nMscl As Integer
+    Dim highlightColumn As Integer
     Public Sub ReloadDates()
         cmbCrit.SelectedIndex = 0
         cmbEx.SelectedIndex = 0
@@ -39,21 +39,21 @@ Public NotInheritable Class StockSearchPanel
         btnFind.Enabled = False
         ' Both Substring calls throw on empty text, so ReloadDates must have selected these combos
         ' before the button is used.
-        Dim cA = cmbEx.Text.Substring(0, 1) : Dim cOrd = cmbCrit.Text.Substring(0, 1)
+        Dim exchangeLetter = cmbEx.Text.Substring(0, 1) : Dim cOrd = cmbCrit.Text.Substring(0, 1)
         Dim csExcl = " AND NOT INSTR(code, ""%"") "
         ' Only the trades criterion keeps codes containing "%".
         If cmbCrit.SelectedIndex = 1 Then csExcl = String.Empty
         Dim csOrd As String = String.Empty
         ' Volume and trades both order by mar.
         If cmbCrit.SelectedIndex < 2 Then
-            csOrd = " ORDER BY [mar] DESC; " : nMscl = 2
+            csOrd = " ORDER BY [mar] DESC; " : highlightColumn = 2
         ElseIf cmbCrit.SelectedIndex = 2 Then
-            csOrd = " ORDER BY [feb] DESC; " : nMscl = 3
+            csOrd = " ORDER BY [feb] DESC; " : highlightColumn = 3
         ElseIf cmbCrit.SelectedIndex = 3 Then
-            csOrd = " ORDER BY [day] DESC; " : nMscl = 4
+            csOrd = " ORDER BY [day] DESC; " : highlightColumn = 4
         End If
         ' The date text, in the dd-MMM-yy form from ReloadDates, goes inside a #...# date literal.
-        Database.CommandText = "Select * from webA WHERE ((MID(mE,1,1)='" & cA & "') or (MID(mE,2,1)='" & cA & "')) and " &
+        Database.CommandText = "Select * from webA WHERE ((MID(mE,1,1)='" & exchangeLetter & "') or (MID(mE,2,1)='" & exchangeLetter & "')) and " &
             "(mar > " & cOrd & ") " & " AND bot = #" & cmbDate.Text & "# " & csExcl & csOrd
         Dim da As New OleDb.OleDbDataAdapter(Database.CommandText, Database.Connection)
         Dim dt As New DataTable : da.Fill(dt)
@@ -77,7 +77,7 @@ Public NotInheritable Class StockSearchPanel
 
     Private Sub clLinFoc(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles DGA.CellFormatting
         Try
-            If e.ColumnIndex = nMscl Then
+            If e.ColumnIndex = highlightColumn Then
                 e.CellStyle.ForeColor = Color.Blue : e.CellStyle.BackColor = Color.PapayaWhip
                 e.CellStyle.SelectionForeColor = Color.Blue : e.CellStyle.SelectionBackColor = Color.PapayaWhip
             End If

@@ -156,7 +156,7 @@ Public Class StockTrendSearch
         'getting change criteria and t-dates differences
         dblChPr = 0
         dblChPAd = 0
-        Dim i As Integer = 1
+        Dim streak As Integer = 1
         Dim drwsAct() As DataRow = dtChpr.Select(StringTable.om(-339689792) + strTick + StringTable.om(-339734307), StringTable.om(-339704642))
         ' With fewer than two rows, both results stay 0, so the grid shows 0 and no colour.
         If drwsAct.Length < 2 Then
@@ -165,7 +165,7 @@ Public Class StockTrendSearch
             Dim refChp As Double
             Dim dpos As Boolean
             Dim chP, nextChP As Double
-            Dim Ival As Integer = drwsAct.Length - 1
+            Dim lastIndex As Integer = drwsAct.Length - 1
             Dim drw0 As DataRow = drwsAct(0)
             Dim drw1 As DataRow = drwsAct(1)
             refChp = drw0.Item(StringTable.om(-339737302))
@@ -178,7 +178,7 @@ Public Class StockTrendSearch
             ' rows keep moving the same way.
             dpos = refChp > chP
 
-            If Ival = 1 Then
+            If lastIndex = 1 Then
                 ' & binds looser than +, so the sign text is prefixed to the whole sum, and the
                 ' result converts back to Double. With exactly two rows the streak stays 1.
                 dblChPr = IIf(dpos, StringTable.om(-339670039), StringTable.om(-339737398)) & 1 + Math.Abs(refChp - chP) / chP
@@ -186,12 +186,12 @@ Public Class StockTrendSearch
                 Dim i2 As Integer
                 ' Equal neighbours extend the streak in either direction. The first row that
                 ' breaks the run ends it.
-                For i2 = 2 To Ival
+                For i2 = 2 To lastIndex
                     drw1 = drwsAct(i2)
                     nextChP = drw1.Item(StringTable.om(-339737302))
                     If dpos Then
                         If chP >= nextChP Then
-                            i = i + 1
+                            streak = streak + 1
                             chP = nextChP
                         Else
                             Exit For
@@ -199,7 +199,7 @@ Public Class StockTrendSearch
                     Else
                         If chP <= nextChP Then
                             chP = nextChP
-                            i = i + 1
+                            streak = streak + 1
                         Else
                             Exit For
                         End If
@@ -207,7 +207,7 @@ Public Class StockTrendSearch
                 Next
                 ' Integer part is the streak length, fraction is the relative move to where it
                 ' ended, e.g. 110 over 100 after 3 steps gives 3.1 after the prefix.
-                dblChPr = IIf(dpos, StringTable.om(-339670039), StringTable.om(-339737398)) & i + Math.Abs(refChp - chP) / chP
+                dblChPr = IIf(dpos, StringTable.om(-339670039), StringTable.om(-339737398)) & streak + Math.Abs(refChp - chP) / chP
             End If
         End If
     End Sub

@@ -29,13 +29,13 @@ Public Class frmIndList
             ThirdTextBox.Enabled = True
 
             Dim ParC As String
-            ' When fewer than three comma-separated values come back, a(1) or a(2) throws and is
+            ' When fewer than three comma-separated values come back, parValues(1) or parValues(2) throws and is
             ' swallowed, leaving the remaining boxes empty.
             ParC = Database.getdBlock(IndList.SelectedItem, 0, "<PAR>", "</PAR>", String.Empty, False, False, False)
-            Dim a() As String = ParC.Split(","c)
-            FirstTextBox.Text = a(0)
-            SecondTextBox.Text = a(1)
-            ThirdTextBox.Text = a(2)
+            Dim parValues() As String = ParC.Split(","c)
+            FirstTextBox.Text = parValues(0)
+            SecondTextBox.Text = parValues(1)
+            ThirdTextBox.Text = parValues(2)
         Catch ex As Exception
         End Try
 
@@ -61,7 +61,7 @@ Public Class frmIndList
 
     Private Sub SelectButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectButton.Click
 
-        Dim sI As String
+        Dim choice As String
         If IndList.SelectedIndex < 0 Then
             MsgBox("Selectați un Indicator", vbInformation)
             Exit Sub
@@ -94,23 +94,23 @@ Public Class frmIndList
             End If
         End If
 
-        sI = Database.getdBlock(IndList.SelectedItem, 0, String.Empty, "<PAR>", String.Empty, False, False, False)
-        sI = sI & "<PAR>"
+        choice = Database.getdBlock(IndList.SelectedItem, 0, String.Empty, "<PAR>", String.Empty, False, False, False)
+        choice = choice & "<PAR>"
 
         ' For example, 14, 3 and a blank third box append "<PAR>14,3</PAR>".
         If Val(FirstTextBox.Text) > 2 Then
-            sI = sI & FirstTextBox.Text
+            choice = choice & FirstTextBox.Text
         End If
 
         If Val(SecondTextBox.Text) > 2 Then
-            sI = sI & "," & SecondTextBox.Text
+            choice = choice & "," & SecondTextBox.Text
         End If
 
         If Val(ThirdTextBox.Text) > 2 Then
-            sI = sI & "," & ThirdTextBox.Text
+            choice = choice & "," & ThirdTextBox.Text
         End If
-        sI = sI & "</PAR>"
-        CommandText = sI
+        choice = choice & "</PAR>"
+        CommandText = choice
         Me.Close()
     End Sub
 
