@@ -4,7 +4,7 @@ Public NotInheritable Class PeriodSearchControl
     ''' <summary>
     ''' Moves the panel (247 wide) fully past the left edge. Left 0 shows it over the grid.
     ''' </summary>
-    Dim pLft As Integer = -400
+    Dim hiddenPanelLeft As Integer = -400
     Public Event Searching As RefreshRequestedHandler
     Public Event Clicked As ValueSelectedHandler
 
@@ -22,7 +22,7 @@ Public NotInheritable Class PeriodSearchControl
         RaiseEvent Clicked(SelectedValue)
     End Sub
 
-    Private Sub DGA_CellFormating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles PriceGrid.CellFormatting
+    Private Sub PriceGrid_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles PriceGrid.CellFormatting
         ' These column names must match the Name values set in the designer. Below zero is red,
         ' above zero green, zero blue.
         If PriceGrid.Columns(e.ColumnIndex).Name = "PChg" Then
@@ -83,9 +83,9 @@ Public NotInheritable Class PeriodSearchControl
         End If
         Select Case SetSelector.SelectedIndex
             Case 0
-                PeriodStartPicker.Value = lDayP(Date.Today, "")
-                CompareEndPicker.Value = lDayP(PeriodStartPicker.Value, "")
-                CompareStartPicker.Value = lDayP(CompareEndPicker.Value, "")
+                PeriodStartPicker.Value = LastDayNamed(Date.Today, "")
+                CompareEndPicker.Value = LastDayNamed(PeriodStartPicker.Value, "")
+                CompareStartPicker.Value = LastDayNamed(CompareEndPicker.Value, "")
                 PeriodGroup.Enabled = False
                 CompareGroup.Enabled = False
             Case 1
@@ -112,16 +112,16 @@ Public NotInheritable Class PeriodSearchControl
     End Sub
 
     ''' <summary>
-    ''' Steps back one day at a time, starting at Dat itself, and returns the first date whose
-    ''' current-culture abbreviated day name contains Dct.
+    ''' Steps back one day at a time, starting at fromDate itself, and returns the first date whose
+    ''' current-culture abbreviated day name contains dayName.
     ''' </summary>
-    Private Function lDayP(ByVal Dat As Date, ByVal Dct As String) As Date
-        Dim lDy As Integer = -1
+    Private Function LastDayNamed(ByVal fromDate As Date, ByVal dayName As String) As Date
+        Dim daysBack As Integer = -1
         Do While True
-            lDy += 1
-            Dim s As String = Format(Dat.AddDays(-lDy), "ddd")
-            If s.IndexOf(Dct) >= 0 Then
-                lDayP = Dat.AddDays(-lDy) : Exit Function
+            daysBack += 1
+            Dim s As String = Format(fromDate.AddDays(-daysBack), "ddd")
+            If s.IndexOf(dayName) >= 0 Then
+                LastDayNamed = fromDate.AddDays(-daysBack) : Exit Function
             End If
         Loop
     End Function
@@ -133,23 +133,23 @@ Public NotInheritable Class PeriodSearchControl
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub Find_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchButton.MouseEnter
+    Private Sub SearchButton_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchButton.MouseEnter
         FindPanel.Left = 0
     End Sub
 
-    Private Sub Find_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles PriceGrid.MouseEnter, StatusLabel.MouseEnter
-        FindPanel.Left = pLft
+    Private Sub PriceGrid_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles PriceGrid.MouseEnter, StatusLabel.MouseEnter
+        FindPanel.Left = hiddenPanelLeft
     End Sub
 
     Public Sub ResetSelection()
         ' SelectedIndexChanged fires only if the index actually changes, so the dates are not
         ' refilled when 0 is already selected.
         SetSelector.SelectedIndex = 0
-        FindPanel.Left = pLft
+        FindPanel.Left = hiddenPanelLeft
     End Sub
 
     Public Sub HideFindPanel()
-        FindPanel.Left = pLft
+        FindPanel.Left = hiddenPanelLeft
     End Sub
 
     Public Delegate Sub RefreshRequestedHandler()

@@ -6,7 +6,7 @@ Public NotInheritable Class ProductSearchControl
     ''' This offset is wider than the panel, which is 246 pixels, so the panel sits fully off the
     ''' left edge until the Search button is hovered.
     ''' </summary>
-    Private shwhide As Integer = -400
+    Private hiddenPanelLeft As Integer = -400
 
     Public Sub New()
         InitializeComponent()
@@ -20,7 +20,7 @@ Public NotInheritable Class ProductSearchControl
     ''' Call this once before the first search. Adding the same column names a second time throws.
     ''' </summary>
     Public Sub LoadColumns()
-        FindPanel.Left = shwhide
+        FindPanel.Left = hiddenPanelLeft
         tblORG.Columns.Add(New DataColumn("CNam", Type.GetType("System.String")))
         tblORG.Columns.Add(New DataColumn("DLTP", Type.GetType("System.Double")))
         tblORG.Columns.Add(New DataColumn("LPE", Type.GetType("System.Double")))
@@ -33,7 +33,7 @@ Public NotInheritable Class ProductSearchControl
     End Sub
 
     Public Sub ResetPanelPosition()
-        FindPanel.Left = shwhide
+        FindPanel.Left = hiddenPanelLeft
     End Sub
 
     Private Sub prShow(ByVal sender As Object, ByVal e As EventArgs) Handles SearchButton.MouseEnter
@@ -41,7 +41,7 @@ Public NotInheritable Class ProductSearchControl
     End Sub
 
     Private Sub prHide(ByVal sender As Object, ByVal e As EventArgs) Handles ResultsGrid.MouseEnter, StatusLabel.MouseEnter
-        FindPanel.Left = shwhide
+        FindPanel.Left = hiddenPanelLeft
     End Sub
 
     Private Sub ResultsGrid_CellEnter(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles ResultsGrid.CellEnter
@@ -98,46 +98,46 @@ Public NotInheritable Class ProductSearchControl
         Dim dtbX As New DataTable
         daX.Fill(dtbX)
 
-        Dim _f1 As String = RetField(FilterCombo1.SelectedIndex)
-        Dim _f2 As String = RetField(FilterCombo2.SelectedIndex)
-        Dim _f3 As String = RetField(FilterCombo3.SelectedIndex)
+        Dim field1 As String = RetField(FilterCombo1.SelectedIndex)
+        Dim field2 As String = RetField(FilterCombo2.SelectedIndex)
+        Dim field3 As String = RetField(FilterCombo3.SelectedIndex)
 
-        Dim daT As New System.Data.OleDb.OleDbDataAdapter("Select * from ""ART"" where """ + _f1 + """ is not null and """ + _
-        _f2 + """ is not null and """ + _f3 + """ is not null order by 1 desc", Connection)
+        Dim daT As New System.Data.OleDb.OleDbDataAdapter("Select * from ""ART"" where """ + field1 + """ is not null and """ + _
+        field2 + """ is not null and """ + field3 + """ is not null order by 1 desc", Connection)
         tblDET.Rows.Clear()
         daT.Fill(tblDET)
 
-        Dim __org As String
+        Dim itemName As String
         For RowIndex = 0 To dtbX.Rows.Count - 1
-            __org = dtbX.Rows(RowIndex).Item(0)
-            SetCaption(StatusLabel, "Checking for Matched Records " + __org)
+            itemName = dtbX.Rows(RowIndex).Item(0)
+            SetCaption(StatusLabel, "Checking for Matched Records " + itemName)
 
-            Dim f1_ As String = String.Empty
-            Dim f2_ As String = String.Empty
-            Dim f3_ As String = String.Empty
+            Dim match1 As String = String.Empty
+            Dim match2 As String = String.Empty
+            Dim match3 As String = String.Empty
 
-            If _f1 <> String.Empty Then
-                f1_ = RetSearchString(__org, _f1, CategoryCombo1.Text)
+            If field1 <> String.Empty Then
+                match1 = RetSearchString(itemName, field1, CategoryCombo1.Text)
             Else
-                f1_ = __org
+                match1 = itemName
             End If
 
-            If _f2 <> String.Empty Then
-                f2_ = RetSearchString(__org, _f2, CategoryCombo2.Text)
+            If field2 <> String.Empty Then
+                match2 = RetSearchString(itemName, field2, CategoryCombo2.Text)
             Else
-                f2_ = __org
+                match2 = itemName
             End If
 
-            If _f3 <> String.Empty Then
-                f3_ = RetSearchString(__org, _f3, CategoryCombo3.Text)
+            If field3 <> String.Empty Then
+                match3 = RetSearchString(itemName, field3, CategoryCombo3.Text)
             Else
-                f3_ = __org
+                match3 = itemName
             End If
 
             ' An unused field yields the customer value itself. A used field yields the customer
             ' value on a match and an empty string otherwise. All three are equal only when every
             ' chosen field matched. The length check also drops empty and single-character values.
-            If (f1_ = f2_ And f2_ = f3_) AndAlso f1_.Length > 1 Then
+            If (match1 = match2 And match2 = match3) AndAlso match1.Length > 1 Then
                 Dim r As DataRow = tblORG.NewRow
                 r.Item("CNam") = dtbX.Rows(RowIndex).Item(0)
                 r.Item("DLTP") = dtbX.Rows(RowIndex).Item(1)
@@ -159,25 +159,25 @@ Public NotInheritable Class ProductSearchControl
         FindButton.Enabled = True
     End Sub
 
-    Private Function RetSearchString(ByVal _cusid As String, ByVal _field As String, ByVal _comp As String) As String
+    Private Function RetSearchString(ByVal itemName As String, ByVal field As String, ByVal comparison As String) As String
         ' Single quotes in the customer value are doubled so the filter literal stays intact. The
         ' field name is inserted without quoting, so it must be a plain column name such as those
         ' from RetField.
-        Dim _c() As DataRow = tblDET.Select("F15 = '" + Replace(_cusid, "'", "''") + "' AND " + _field + " is not null")
+        Dim matches() As DataRow = tblDET.Select("F15 = '" + Replace(itemName, "'", "''") + "' AND " + field + " is not null")
         ' Fewer than two matching rows means there is nothing to compare, so the customer does not
         ' match.
-        If _c.Length > 1 Then
-            If _comp = ">" Then
+        If matches.Length > 1 Then
+            If comparison = ">" Then
                 ' Only the first two rows returned by Select are compared, using their Amount
                 ' values. Equal amounts fail both ">" and "<".
-                If _c(0)("Amount") > _c(1)("Amount") Then
-                    RetSearchString = _cusid
+                If matches(0)("Amount") > matches(1)("Amount") Then
+                    RetSearchString = itemName
                 Else
                     RetSearchString = String.Empty
                 End If
-            ElseIf _comp = "<" Then
-                If _c(0)("Amount") < _c(1)("Amount") Then
-                    RetSearchString = _cusid
+            ElseIf comparison = "<" Then
+                If matches(0)("Amount") < matches(1)("Amount") Then
+                    RetSearchString = itemName
                 Else
                     RetSearchString = String.Empty
                 End If

@@ -7,8 +7,8 @@ Imports System.Data.OleDb
 Public NotInheritable Class SalesFilterControl
     Public Delegate Sub RefreshHandler()
     Public Event StartSearch As RefreshHandler
-    Private SQ As String = String.Empty '.............Condition clause for the query
-    Private FQ As String = String.Empty '.............Field Filter
+    Private whereClause As String = String.Empty '.............Condition clause for the query
+    Private gainFilter As String = String.Empty '.............Field Filter
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -45,16 +45,16 @@ Public NotInheritable Class SalesFilterControl
         Me.ResultsGrid.Columns(2).HeaderText = Me.MonthCombo.Text & " of " & Today.Year - 2
         Me.ResultsGrid.Columns(3).HeaderText = Me.MonthCombo.Text & " of " & Today.Year - 3
 
-        Dim DT(2) As Date
-        ' Day 15 keeps AddMonths away from month-end clamping. With January selected, DT(0) is
-        ' January of last year and DT(1) is December of the year before, so each month/year pair
+        Dim monthDates(2) As Date
+        ' Day 15 keeps AddMonths away from month-end clamping. With January selected, monthDates(0) is
+        ' January of last year and monthDates(1) is December of the year before, so each month/year pair
         ' is taken from its own date.
-        DT(0) = DateSerial(Today.Year - 1, Me.MonthCombo.SelectedIndex + 1, 15)
-        DT(1) = DT(0).AddMonths(-1)
-        DT(2) = DT(1).AddMonths(-1)
+        monthDates(0) = DateSerial(Today.Year - 1, Me.MonthCombo.SelectedIndex + 1, 15)
+        monthDates(1) = monthDates(0).AddMonths(-1)
+        monthDates(2) = monthDates(1).AddMonths(-1)
 
         BuildCategoryClause()
-        ' AM (index 0) covers two months (DT(0), DT(1)); PM covers three. The NetSales branch
+        ' AM (index 0) covers two months (monthDates(0), monthDates(1)); PM covers three. The NetSales branch
         ' repeats the same months one and two years earlier.
         If Me.PmCombo.SelectedIndex = 0 Then
             ' AND binds tighter than OR, so each month/year pair is one term. The UNION branch
@@ -73,14 +73,14 @@ Public NotInheritable Class SalesFilterControl
                        & "FROM ((Sales INNER JOIN Agents " _
                        & "ON Agents.ID = Sales.LabelName) " _
                        & "INNER JOIN Costvalue " _
-                       & "ON Sales.Code = Costvalue.Code)" & SQ _
-                       & ") WHERE month(Date)=" & DT(0).Month & " And year(Date)=" & DT(0).Year _
-                       & " Or month(Date)=" & DT(1).Month & " And year(Date)=" & DT(1).Year _
+                       & "ON Sales.Code = Costvalue.Code)" & whereClause _
+                       & ") WHERE month(Date)=" & monthDates(0).Month & " And year(Date)=" & monthDates(0).Year _
+                       & " Or month(Date)=" & monthDates(1).Month & " And year(Date)=" & monthDates(1).Year _
                        & " UNION Select *, '****Net', 0, 0, 0, 0" _
-                       & " FROM NetSales WHERE month(Date)=" & DT(0).Month & " And year(Date)=" & DT(0).Year - 1 _
-                       & " OR Month(date)=" & DT(1).Month & " And year(Date)=" & DT(1).Year - 1 _
-                       & " OR month(Date)=" & DT(0).Month & " And year(Date)=" & DT(0).Year - 2 _
-                       & " OR month(date)=" & DT(1).Month & " And year(Date)=" & DT(1).Year - 2 & ") " _
+                       & " FROM NetSales WHERE month(Date)=" & monthDates(0).Month & " And year(Date)=" & monthDates(0).Year - 1 _
+                       & " OR Month(date)=" & monthDates(1).Month & " And year(Date)=" & monthDates(1).Year - 1 _
+                       & " OR month(Date)=" & monthDates(0).Month & " And year(Date)=" & monthDates(0).Year - 2 _
+                       & " OR month(date)=" & monthDates(1).Month & " And year(Date)=" & monthDates(1).Year - 2 & ") " _
                        & "GROUP BY [Name] ORDER BY [Name];"
         Else
             ' CostHundredN is Amount*RatioN when NameN is empty. Otherwise a positive Amount is
@@ -97,17 +97,17 @@ Public NotInheritable Class SalesFilterControl
                         & "FROM ((Sales INNER JOIN Agents " _
                         & "ON Agents.ID = Sales.LabelName) " _
                         & "INNER JOIN Costvalue " _
-                        & "ON Sales.Code=Costvalue.Code)" & SQ _
-                        & ") WHERE month(Date)=" & DT(0).Month & " And year(Date)=" & DT(0).Year _
-                        & " Or month(Date)=" & DT(1).Month & " And year(Date)=" & DT(1).Year _
-                        & " Or month(Date)=" & DT(2).Month & " And year(Date)=" & DT(2).Year _
+                        & "ON Sales.Code=Costvalue.Code)" & whereClause _
+                        & ") WHERE month(Date)=" & monthDates(0).Month & " And year(Date)=" & monthDates(0).Year _
+                        & " Or month(Date)=" & monthDates(1).Month & " And year(Date)=" & monthDates(1).Year _
+                        & " Or month(Date)=" & monthDates(2).Month & " And year(Date)=" & monthDates(2).Year _
                         & " UNION Select *, '****Net', 0, 0, 0, 0" _
-                        & " FROM NetSales WHERE month(Date)=" & DT(0).Month & " And year(Date)=" & DT(0).Year - 1 _
-                        & " OR month(Date)=" & DT(1).Month & " And year(Date)=" & DT(1).Year - 1 _
-                        & " OR month(date)=" & DT(2).Month & " And year(Date)=" & DT(2).Year - 1 _
-                        & " OR month(date) = " & DT(0).Month & " And year(Date)=" & DT(0).Year - 2 _
-                        & " OR month([date])=" & DT(1).Month & " And year(Date)=" & DT(1).Year - 2 _
-                        & " OR month([Date])=" & DT(2).Month & " And year(Date)=" & DT(2).Year - 2 & ") " _
+                        & " FROM NetSales WHERE month(Date)=" & monthDates(0).Month & " And year(Date)=" & monthDates(0).Year - 1 _
+                        & " OR month(Date)=" & monthDates(1).Month & " And year(Date)=" & monthDates(1).Year - 1 _
+                        & " OR month(date)=" & monthDates(2).Month & " And year(Date)=" & monthDates(2).Year - 1 _
+                        & " OR month(date) = " & monthDates(0).Month & " And year(Date)=" & monthDates(0).Year - 2 _
+                        & " OR month([date])=" & monthDates(1).Month & " And year(Date)=" & monthDates(1).Year - 2 _
+                        & " OR month([Date])=" & monthDates(2).Month & " And year(Date)=" & monthDates(2).Year - 2 & ") " _
                         & "GROUP BY [Name] ORDER BY [Name]"
         End If
         Dim ads As New OleDbDataAdapter(Database.CommandText, Database.Connection)
@@ -137,8 +137,8 @@ Public NotInheritable Class SalesFilterControl
         ' Must run after Score exists, because the filter can name Score and RowFilter rejects
         ' unknown columns.
         BuildRowFilter()
-        ' An empty FQ shows every row.
-        dt1.DefaultView.RowFilter = FQ
+        ' An empty gainFilter shows every row.
+        dt1.DefaultView.RowFilter = gainFilter
         Me.ResultsGrid.DataSource = dt1
         ' RowCount counts the filtered view, not every fetched row.
         StatusLabel.Text = "Found " & Me.ResultsGrid.RowCount & " transaction(s)." : Me.Cursor = Cursors.Default
@@ -210,7 +210,7 @@ Public NotInheritable Class SalesFilterControl
     ''' Only temp(0) (cost) and temp(2) (setting) are ever filled.
     ''' </summary>
     Public Sub BuildCategoryClause()
-        SQ = String.Empty
+        whereClause = String.Empty
         Dim temp(3) As String
         For Database.RowIndex = 0 To 3 : temp(Database.RowIndex) = String.Empty : Next
         Select Case Me.CategoryCombo.Text
@@ -230,14 +230,14 @@ Public NotInheritable Class SalesFilterControl
             Case 7 : temp(2) = " Costvalue.Setting = 7"
         End Select
         For Database.RowIndex = 0 To 3
-            If temp(Database.RowIndex) <> String.Empty Then SQ = SQ & " AND " & temp(Database.RowIndex)
+            If temp(Database.RowIndex) <> String.Empty Then whereClause = whereClause & " AND " & temp(Database.RowIndex)
         Next
-        ' Drops the leading " AND " (5 characters) before prefixing WHERE. With no conditions, SQ
+        ' Drops the leading " AND " (5 characters) before prefixing WHERE. With no conditions, whereClause
         ' stays empty.
-        If SQ.Length > 5 Then SQ = SQ.Substring(5) : SQ = " WHERE" & SQ
+        If whereClause.Length > 5 Then whereClause = whereClause.Substring(5) : whereClause = " WHERE" & whereClause
     End Sub 'Generate SQL chunk. For use in Search button and other functions
     Public Sub BuildRowFilter()
-        FQ = String.Empty
+        gainFilter = String.Empty
         Dim temp(3) As String
         For Database.RowIndex = 0 To 3 : temp(Database.RowIndex) = String.Empty : Next
 
@@ -258,13 +258,13 @@ Public NotInheritable Class SalesFilterControl
             temp(3) = "Score" & Me.Comp4Combo.Text & Me.Gain4Combo.Text
         End If
         For Database.RowIndex = 0 To 3
-            If temp(Database.RowIndex) <> String.Empty Then FQ = FQ & " AND " & temp(Database.RowIndex)
+            If temp(Database.RowIndex) <> String.Empty Then gainFilter = gainFilter & " AND " & temp(Database.RowIndex)
         Next
         ' Drops the leading " AND " so the terms join as "A AND B".
-        If FQ.Length >= 5 Then FQ = FQ.Substring(5)
-    End Sub 'Generate FQ chunk: Field Filter. For use in DataGridView
+        If gainFilter.Length >= 5 Then gainFilter = gainFilter.Substring(5)
+    End Sub 'Generate gainFilter chunk: Field Filter. For use in DataGridView
 
-    Private Sub CC(ByVal Sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Gain1Combo.KeyPress, Gain2Combo.KeyPress, Gain3Combo.KeyPress, Gain4Combo.KeyPress
+    Private Sub GainCombo_KeyPress(ByVal Sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Gain1Combo.KeyPress, Gain2Combo.KeyPress, Gain3Combo.KeyPress, Gain4Combo.KeyPress
         Database.KeyTab(e)
     End Sub
 

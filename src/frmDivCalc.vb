@@ -3,11 +3,11 @@ Public Class frmDivCalc
     ''' <summary>
     ''' The brokerage percentage as a fraction, so 0.5 becomes 0.005.
     ''' </summary>
-    Dim msTax As Single
+    Dim msBrokRate As Single
     ''' <summary>
     ''' Holds the whole-number value shown in lblFV and is refreshed on each company change.
     ''' </summary>
-    Dim miDay As Integer
+    Dim miFaceValue As Integer
 
     Private Sub btnCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalc.Click
         ' Clearing first means a failed check leaves zeros rather than the previous result.
@@ -71,15 +71,15 @@ Public Class frmDivCalc
     End Sub
 
     Sub DivCalculate()
-        Dim SQ As Long, crate As Double, Qty As Long, RtQty As Long
-        Dim iCash As Single, istock As Single, irurange As Single, ilrprice As Single, irurams As Single
-        SQ = Val(txtAmount.Text)
+        Dim ShareQty As Long, crate As Double, Qty As Long, RtQty As Long
+        Dim iCash As Single, istock As Single, irurange As Single, ilrprice As Single, irPrem As Single
+        ShareQty = Val(txtAmount.Text)
         crate = Val(txtRate.Text)
         iCash = Val(txtCash.Text)
         istock = Val(txtStock.Text)
         irurange = Val(txtURt.Text)
         ilrprice = Val(txtLRt.Text)
-        irurams = Val(txtPrem.Text)
+        irPrem = Val(txtPrem.Text)
 
         Dim lp As Double
         Dim ctax As Single
@@ -87,64 +87,64 @@ Public Class frmDivCalc
         Dim iNetPP As Double
         Dim iTotPrc As Double
         Dim iTotStock As Double
-        Dim iNetAsset As Single
-        Dim So As Double, fvalue As Double
+        Dim iBrokerage As Single
+        Dim netAsset As Double, profit As Double
         Dim ipayPrice As Double, ipayCom As Long
         Dim isellprc As Double, pcash As Double, crdiv As Double
-        Dim rprc As Double, irstockprec As Double, irCp As Double, rsnewprc As Double
+        Dim rprc As Double, iDivTax As Double, irCp As Double, rsnewprc As Double
 
         ctax = Val(txtTax.Text)
         lp = Val(txtLTP.Text)
-        msTax = Val(txtCom.Text) / 100
+        msBrokRate = Val(txtCom.Text) / 100
 
-        ' For example, SQ 1000, crate 20 and brokerage 0.5 give ipayCom 100 and iTotPrc 20100.
+        ' For example, ShareQty 1000, crate 20 and brokerage 0.5 give ipayCom 100 and iTotPrc 20100.
         ' When ticked, no brokerage is added.
         If chkCom.Checked = True Then
-            iTotPrc = SQ * crate
+            iTotPrc = ShareQty * crate
             ipayCom = 0
         Else
-            ipayCom = SQ * crate * msTax
-            iTotPrc = SQ * crate + ipayCom
+            ipayCom = ShareQty * crate * msBrokRate
+            iTotPrc = ShareQty * crate + ipayCom
         End If
-        ipayPrice = lp * SQ
+        ipayPrice = lp * ShareQty
 
         If chkCash.Checked = True Then
             ' For example, 1000 shares, value 10 and 15% give 1500. At 10% tax that is 150,
             ' leaving 1350.
-            rprc = (SQ * miDay) * (iCash / 100)
-            irstockprec = rprc * (ctax / 100)
-            irCp = rprc - irstockprec
+            rprc = (ShareQty * miFaceValue) * (iCash / 100)
+            iDivTax = rprc * (ctax / 100)
+            irCp = rprc - iDivTax
         End If
 
         If chkStock.Checked = True Then
             ' Assigning to Long rounds to the nearest share, with halves going to even: 150 at 5%
             ' is 7.5, which becomes 8.
-            Qty = SQ * (istock / 100)
+            Qty = ShareQty * (istock / 100)
             isellprc = Qty * lp
         End If
 
         If chkRt.Checked = True Then
             ' For example, txtURt 1 and txtLRt 2 on 1000 shares give 500. At value 10 plus premium
             ' 5, rsnewprc is 7500.
-            RtQty = irurange / ilrprice * SQ
-            rsnewprc = RtQty * (miDay + irurams)
+            RtQty = irurange / ilrprice * ShareQty
+            rsnewprc = RtQty * (miFaceValue + irPrem)
             pcash = RtQty * lp
             crdiv = pcash - rsnewprc
         End If
         ' Unticked dividend types leave their locals at the default 0, so these sums cover only
         ' ticked terms.
-        iTotStock = SQ + Qty + RtQty
+        iTotStock = ShareQty + Qty + RtQty
         iNetPP = ipayPrice + irCp + isellprc + crdiv
         ' Brokerage applies to everything except the net cash dividend.
-        iNetAsset = (iNetPP - irCp) * msTax
-        So = iNetPP - iNetAsset
-        fvalue = So - iTotPrc
+        iBrokerage = (iNetPP - irCp) * msBrokRate
+        netAsset = iNetPP - iBrokerage
+        profit = netAsset - iTotPrc
 
         lblBPrc.Text = Format(iTotPrc, "#,##0")
         lblBCom.Text = Format(ipayCom, "#,##0")
         lblCPrc.Text = Format(ipayPrice, "#,##0")
         lblCashDiv.Text = Format(rprc, "#,##0")
-        lblTTax.Text = Format(irstockprec, "#,##0")
+        lblTTax.Text = Format(iDivTax, "#,##0")
         lblPayCashDiv.Text = Format(irCp, "#,##0")
         lblStockNo.Text = Qty
         lblSCPrc.Text = Format(isellprc, "#,##0")
@@ -154,11 +154,11 @@ Public Class frmDivCalc
         lblRtBalance.Text = Format(crdiv, "#,##0")
         lblTotStock.Text = iTotStock
         lblAsset.Text = Format(iNetPP, "#,##0")
-        lblBrok.Text = Format(iNetAsset, "#,##0")
-        lblNetAsset.Text = Format(So, "#,##0")
-        lblProfit.Text = Format(fvalue, "#,##0")
+        lblBrok.Text = Format(iBrokerage, "#,##0")
+        lblNetAsset.Text = Format(netAsset, "#,##0")
+        lblProfit.Text = Format(profit, "#,##0")
 
-        If fvalue > 0 Then
+        If profit > 0 Then
             lblProfitLoss.Text = "Profit"
             lblProfitLoss.ForeColor = Color.Green
             lblProfit.ForeColor = Color.Green
@@ -171,21 +171,21 @@ Public Class frmDivCalc
         ' Finds the break-even price by stepping down from the buy price (crate), not from the
         ' market price, in steps of 0.01. It stops at the first price where profit is 1 or less.
         ' Only price-driven terms are recomputed; quantities, net cash dividend, rights cost and
-        ' iTotPrc stay fixed. For example, SQ 1000, buy 20, brokerage 0.5% and a net cash dividend
+        ' iTotPrc stay fixed. For example, ShareQty 1000, buy 20, brokerage 0.5% and a net cash dividend
         ' of 1350 give profit = 995*lp + 1350 - 20100, so the loop stops near 18.84. If profit at
         ' crate - 0.01 is already 1 or less, it runs once.
         Do While True
             crate = crate - 0.01
             lp = crate
-            ipayPrice = lp * SQ
+            ipayPrice = lp * ShareQty
             isellprc = Qty * lp
             pcash = RtQty * lp
             crdiv = pcash - rsnewprc
             iNetPP = ipayPrice + irCp + isellprc + crdiv
-            iNetAsset = (iNetPP - irCp) * msTax
-            So = iNetPP - iNetAsset
-            fvalue = So - iTotPrc
-            If fvalue <= 1 Then Exit Do
+            iBrokerage = (iNetPP - irCp) * msBrokRate
+            netAsset = iNetPP - iBrokerage
+            profit = netAsset - iTotPrc
+            If profit <= 1 Then Exit Do
         Loop
 
         ' The "#,##0" format rounds to a whole unit, so 18.84 shows as 19.
@@ -195,7 +195,7 @@ Public Class frmDivCalc
     Private Sub frmDivCalc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Database.FillComboBox(cmbCNam, Database.Connection, "cname", False, False)
         txtCom.Text = Val("" & Database.FtchRcd("rate", "commission", "where id=1"))
-        ' This fires cmbCNam_SelectedIndexChanged, which fills lblFV, txtLTP and miDay. An empty
+        ' This fires cmbCNam_SelectedIndexChanged, which fills lblFV, txtLTP and miFaceValue. An empty
         ' list throws here.
         cmbCNam.SelectedIndex = 0
     End Sub
@@ -207,7 +207,7 @@ Public Class frmDivCalc
                                  "' And Date=(select max(date) from syreren where cname='" & cmbCNam.Text.Replace("'", "''") & "')")), "#,##0.00")
         txtAmount.Text = String.Empty
         txtRate.Text = String.Empty
-        miDay = CInt(Val(lblFV.Text))
+        miFaceValue = CInt(Val(lblFV.Text))
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

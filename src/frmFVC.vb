@@ -61,22 +61,22 @@ Public Class frmFVC
         ' Val reads leading digits only, so "abc" counts as 0 (missing) and "12x" as 12. Both face
         ' values must be non-zero multiples of 10.
         If Val(NewFileValueBox.Text) = 0 Then
-            MsgBox("Insert New Face Value Itself", 64)
+            MsgBox("Insert New Face Value Itself", MsgBoxStyle.Information)
             Exit Sub
         ElseIf Val(CurrentFileValueBox.Text) = 0 Then
-            MsgBox("Insert Current Face Value", 64)
+            MsgBox("Insert Current Face Value", MsgBoxStyle.Information)
             Exit Sub
         ElseIf ScripComboBox.SelectedIndex < 0 Then
-            MsgBox("Select ScripName", 64)
+            MsgBox("Select ScripName", MsgBoxStyle.Information)
             Exit Sub
         ElseIf Val(NewFileValueBox.Text) Mod 10 <> 0 Then
-            MsgBox("Only Top of The 10 Multiple Are Permited", 64)
+            MsgBox("Only Top of The 10 Multiple Are Permited", MsgBoxStyle.Information)
             Exit Sub
         ElseIf Val(CurrentFileValueBox.Text) Mod 10 <> 0 Then
-            MsgBox("Only Top of The 10 Multiple Are Permited", 64)
+            MsgBox("Only Top of The 10 Multiple Are Permited", MsgBoxStyle.Information)
             Exit Sub
         ElseIf Val(MonthlyLimitBox.Text) = 0 Then
-            MsgBox("Insert Multiplication Level", 64)
+            MsgBox("Insert Multiplication Level", MsgBoxStyle.Information)
             Exit Sub
         End If
 
@@ -111,12 +111,12 @@ Public Class frmFVC
         If Scrip2ComboBox.Text.Length < 2 Or Scrip2ComboBox.Text.Length > 13 Then
             Scrip2ComboBox.Text = String.Empty
             Scrip2ComboBox.Focus()
-            MsgBox("Please insert from minimum 2 to 13 characters in the textbox!", 64)
+            MsgBox("Please insert from minimum 2 to 13 characters in the textbox!", MsgBoxStyle.Information)
             Exit Sub
         ElseIf NewNameBox.TextLength < 2 Or NewNameBox.TextLength > 13 Then
             NewNameBox.Text = String.Empty
             NewNameBox.Focus()
-            MsgBox("Please insert from minimum 2 to 13 characters in the textbox!", 64)
+            MsgBox("Please insert from minimum 2 to 13 characters in the textbox!", MsgBoxStyle.Information)
             Exit Sub
         End If
 
@@ -139,27 +139,27 @@ Public Class frmFVC
         crl("Update PSP SET Scrip_Name=('" & SqlText(NewNameBox.Text) & "') Where Scrip_Name=('" & SqlText(Scrip2ComboBox.Text) & "')" & CS2)
         crl("Update PTD SET Scrip_Name=('" & SqlText(NewNameBox.Text) & "') Where Scrip_Name=('" & SqlText(Scrip2ComboBox.Text) & "')" & CS2)
 
-        MsgBox("Change is Successful", 64)
+        MsgBox("Change is Successful", MsgBoxStyle.Information)
     End Sub
 
     Private Sub AutoButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AutoButton.Click
         If Val(NewFileValueBox.Text) = 0 Then
-            MsgBox("Insert New Face Value Itself", 64)
+            MsgBox("Insert New Face Value Itself", MsgBoxStyle.Information)
             Exit Sub
         ElseIf Val(CurrentFileValueBox.Text) = 0 Then
-            MsgBox("Insert Current Face Value", 64)
+            MsgBox("Insert Current Face Value", MsgBoxStyle.Information)
             Exit Sub
         ElseIf ScripComboBox.SelectedIndex < 0 Then
-            MsgBox("Select ScripName", 64)
+            MsgBox("Select ScripName", MsgBoxStyle.Information)
             Exit Sub
         ElseIf Val(NewFileValueBox.Text) Mod 10 <> 0 Then
-            MsgBox("Only Top of The 10 Multiple Are Permited", 64)
+            MsgBox("Only Top of The 10 Multiple Are Permited", MsgBoxStyle.Information)
             Exit Sub
         ElseIf Val(CurrentFileValueBox.Text) Mod 10 <> 0 Then
-            MsgBox("Only Top of The 10 Multiple Are Permited", 64)
+            MsgBox("Only Top of The 10 Multiple Are Permited", MsgBoxStyle.Information)
             Exit Sub
         ElseIf Val(MonthlyLimitBox.Text) = 0 Then
-            MsgBox("Insert Multiplication Level", 64)
+            MsgBox("Insert Multiplication Level", MsgBoxStyle.Information)
             Exit Sub
         End If
 
@@ -169,10 +169,10 @@ Public Class frmFVC
         Mul = Val(CurrentFileValueBox.Text) / Val(NewFileValueBox.Text) - 2
 
         ' Rows are ordered by PDate so each row and the next are adjacent in date.
-        Dim PClose As New OleDbDataAdapter("Select * From PLD Where Scrip_Name=('" & SqlText(ScripComboBox.Text) & "') Order By PDate", Connection)
-        Dim PCloseset As New DataTable
+        Dim PldAdapter As New OleDbDataAdapter("Select * From PLD Where Scrip_Name=('" & SqlText(ScripComboBox.Text) & "') Order By PDate", Connection)
+        Dim PldTable As New DataTable
 
-        PClose.Fill(PCloseset)
+        PldAdapter.Fill(PldTable)
         ' Starts at -1 because the loop increments before its first read, so row 0 is read first.
         RowCount = -1
 
@@ -182,19 +182,19 @@ Public Class frmFVC
         While (True)
             Try
                 RowCount += 1
-                Dim cRow As DataRow = PCloseset.Rows(RowCount)  'current
-                Dim nRow As DataRow = PCloseset.Rows(RowCount + 1)  'next
+                Dim cRow As DataRow = PldTable.Rows(RowCount)  'current
+                Dim nRow As DataRow = PldTable.Rows(RowCount + 1)  'next
 
                 If (nRow("Close") / cRow("Close")) > Mul Then
 
                     ' The date taken is the earlier row of the pair.
                     EntryDatePicker.Value = cRow("Pdate")
-                    MsgBox("Set properly", 64)
+                    MsgBox("Set properly", MsgBoxStyle.Information)
                     Exit While
 
                 End If
             Catch ex As Exception
-                MsgBox("Oops!", 16)
+                MsgBox("Oops!", MsgBoxStyle.Critical)
                 Exit While
             End Try
         End While
@@ -202,7 +202,7 @@ Public Class frmFVC
 
     Private Sub DeleteButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteButton.Click
         If ScripComboBox.SelectedIndex < 0 Then
-            MsgBox("Select ScripName", 64)
+            MsgBox("Select ScripName", MsgBoxStyle.Information)
             Exit Sub
         End If
 
@@ -216,7 +216,7 @@ Public Class frmFVC
             crl("Delete From PBn Where Scrip_Name=('" & SqlText(ScripComboBox.Text) & "')" & CS2)
             crl("Delete From PSR Where Scrip_Name=('" & SqlText(ScripComboBox.Text) & "')" & CS2)
 
-            MsgBox("Deletion is Successful", 64)
+            MsgBox("Deletion is Successful", MsgBoxStyle.Information)
         End If
 
     End Sub
@@ -235,12 +235,12 @@ Public Class frmFVC
         If Scrip3ComboBox.Text.Length < 2 Or Scrip3ComboBox.Text.Length > 13 Then
             Scrip3ComboBox.Text = String.Empty
             Scrip3ComboBox.Focus()
-            MsgBox("Please insert from minimum 2 to 13 characters in the textbox!", 64)
+            MsgBox("Please insert from minimum 2 to 13 characters in the textbox!", MsgBoxStyle.Information)
             Exit Sub
         ElseIf Scrip4ComboBox.Text.Length < 2 Or Scrip4ComboBox.Text.Length > 13 Then
             Scrip4ComboBox.Text = String.Empty
             Scrip4ComboBox.Focus()
-            MsgBox("Please insert from minimum 2 to 13 characters in the textbox!", 64)
+            MsgBox("Please insert from minimum 2 to 13 characters in the textbox!", MsgBoxStyle.Information)
             Exit Sub
         End If
 
@@ -251,7 +251,7 @@ Public Class frmFVC
 
         crl("Update PSN SET NNam=('" & SqlText(Scrip4ComboBox.Text) & "') Where NNam=('" & SqlText(Scrip3ComboBox.Text) & "')" & CS2)
 
-        MsgBox("Change is Successful", 64)
+        MsgBox("Change is Successful", MsgBoxStyle.Information)
 
     End Sub
 

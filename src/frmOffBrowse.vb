@@ -3,7 +3,7 @@ Public Class frmOffBrowse
     Public Sub DrawLabels()
         Me.Controls.Clear()
         ' Параметры сетки
-        Dim ArgZoom As Integer = 1
+        Dim ArgVGap As Integer = 1
         Dim ArgMarg As Integer = 2
         Dim ArgWdth As Integer = 250
         Dim ArgHigh As Integer = 177
@@ -12,14 +12,14 @@ Public Class frmOffBrowse
         ' Переменные сетки
         Dim IndexI As Integer
         Dim IndexJ As Integer
-        Dim CCount As Integer
-        Dim LastX As Integer
+        Dim ColumnLeft As Integer
+        Dim ChildIndex As Integer
         ' Counts are floored: a 1370x748 window gives Int(748/178) = 4 rows and Int(1370/252) = 5
         ' columns.
-        Dim RCount As Integer = Int(Me.Bounds.Height / (ArgHigh + ArgZoom))
-        Dim MCount As Integer = Int(Me.Bounds.Width / (ArgWdth + ArgMarg))
-        If (Me.Bounds.Width < ArgWdth * MCount) Then MCount -= 1
-        Dim LeftG As Integer = Int((Me.Bounds.Width - ArgWdth * MCount) / 2)
+        Dim RCount As Integer = Int(Me.Bounds.Height / (ArgHigh + ArgVGap))
+        Dim ColCount As Integer = Int(Me.Bounds.Width / (ArgWdth + ArgMarg))
+        If (Me.Bounds.Width < ArgWdth * ColCount) Then ColCount -= 1
+        Dim LeftG As Integer = Int((Me.Bounds.Width - ArgWdth * ColCount) / 2)
         Dim TopG As Integer
         If (Me.Bounds.Height < ArgHigh * RCount) Then
             RCount -= 1
@@ -29,17 +29,17 @@ Public Class frmOffBrowse
         End If
 
         ' Starts at -1 so the first panel gets child index 0.
-        LastX = -1 ' Счетчик выводимых ярлыков
-        CCount = LeftG
-        For IndexI = 0 To MCount - 1 ' Ea. column
+        ChildIndex = -1 ' Счетчик выводимых ярлыков
+        ColumnLeft = LeftG
+        For IndexI = 0 To ColCount - 1 ' Ea. column
             For IndexJ = 0 To RCount - 1 ' Ea. row
-                Dim TmpLabel As New OfferMonitorPanel
-                TmpLabel.Location = New Point(CCount, TopG + IndexJ * (ArgHigh + ArgZoom))
-                Me.Controls.Add(TmpLabel) ' ...and add to the controls collection
-                LastX += 1
-                Me.Controls.SetChildIndex(TmpLabel, LastX)
+                Dim OfferPanel As New OfferMonitorPanel
+                OfferPanel.Location = New Point(ColumnLeft, TopG + IndexJ * (ArgHigh + ArgVGap))
+                Me.Controls.Add(OfferPanel) ' ...and add to the controls collection
+                ChildIndex += 1
+                Me.Controls.SetChildIndex(OfferPanel, ChildIndex)
             Next IndexJ
-            CCount += ArgWdth + ArgMarg
+            ColumnLeft += ArgWdth + ArgMarg
         Next IndexI
 
         ' After the Clear above every control is a panel; any other control on the form would make

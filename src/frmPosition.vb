@@ -46,11 +46,11 @@ Public Class frmPosition
         End If
         ' Position value whose loss at the stop equals the risked capital: 100000 × 1.5% / 8% =
         ' 18750.
-        Dim MoneyCanRisk As Long = CLng(((Val(TakeProfitTextBox.Text)) * ((Val(RiskTextBox.Text) / 100))) / ((Val(StopTextBox.Text)) / 100))
+        Dim PositionValue As Long = CLng(((Val(TakeProfitTextBox.Text)) * ((Val(RiskTextBox.Text) / 100))) / ((Val(StopTextBox.Text)) / 100))
         ' Integer conversion rounds to nearest rather than down: 18750 / 95 = 197.4 gives 197.
-        Dim NumOfShares As Integer = MoneyCanRisk / Val(PriceTextBox.Text)
+        Dim NumOfShares As Integer = PositionValue / Val(PriceTextBox.Text)
         SharesTextBox.Text = NumOfShares
-        RequiredTextBox.Text = MoneyCanRisk
+        RequiredTextBox.Text = PositionValue
         ' Subtracts the rounded position value, not shares times price.
         BalanceTextBox.Text = (CDbl(TakeProfitTextBox.Text) - CDbl(RequiredTextBox.Text))
     End Sub

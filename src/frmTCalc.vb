@@ -2,16 +2,16 @@ Public Class frmTCalc
 
     Dim DTPrice As New DataTable
 
-    Private Sub VC(ByVal sender As Object, ByVal e As System.EventArgs) Handles SellRateBox.GotFocus, BuyRateBox.GotFocus, BuyQuantityBox.GotFocus, InvestmentBox.GotFocus, LastTradePriceBox.GotFocus, LotBox.GotFocus, SecondValueBox.GotFocus, FirstValueBox.GotFocus, SellQuantityBox.GotFocus
+    Private Sub Box_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles SellRateBox.GotFocus, BuyRateBox.GotFocus, BuyQuantityBox.GotFocus, InvestmentBox.GotFocus, LastTradePriceBox.GotFocus, LotBox.GotFocus, SecondValueBox.GotFocus, FirstValueBox.GotFocus, SellQuantityBox.GotFocus
         ' Entering a box selects its text, so typing replaces it.
         sender.SelectAll()
     End Sub
 
-    Private Sub VC(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SellRateBox.KeyPress, BuyRateBox.KeyPress, CommissionBox.KeyPress, LastTradePriceBox.KeyPress, SecondValueBox.KeyPress, FirstValueBox.KeyPress
+    Private Sub DecimalBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SellRateBox.KeyPress, BuyRateBox.KeyPress, CommissionBox.KeyPress, LastTradePriceBox.KeyPress, SecondValueBox.KeyPress, FirstValueBox.KeyPress
         Database.NumberKey(e)
     End Sub
 
-    Private Sub VND(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles BuyQuantityBox.KeyPress, InvestmentBox.KeyPress, LotBox.KeyPress, SellQuantityBox.KeyPress
+    Private Sub WholeNumberBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles BuyQuantityBox.KeyPress, InvestmentBox.KeyPress, LotBox.KeyPress, SellQuantityBox.KeyPress
         Database.NumbersOnly(e)
     End Sub
 
@@ -19,7 +19,7 @@ Public Class frmTCalc
     ''' Only the balances and the lot figures are recomputed here. Buy and sell brokerage keep the
     ''' old commission until the next Add.
     ''' </summary>
-    Private Sub VND(ByVal sender As Object, ByVal e As System.EventArgs) Handles CommissionBox.TextChanged, InvestmentBox.TextChanged, LastTradePriceBox.TextChanged, LotBox.TextChanged
+    Private Sub RecomputeBalances(ByVal sender As Object, ByVal e As System.EventArgs) Handles CommissionBox.TextChanged, InvestmentBox.TextChanged, LastTradePriceBox.TextChanged, LotBox.TextChanged
         Dim AmntInv As Double
         Dim PerCom As Single
         Dim LTP As Double
@@ -40,9 +40,9 @@ Public Class frmTCalc
 
         If LTP > 0 And AmntInv > 0 Then
 
-            Dim NoOfLots As Integer
-            Dim MLot As Double
-            MLot = Val(LotBox.Text)
+            Dim NoOfShares As Integer
+            Dim LotSize As Double
+            LotSize = Val(LotBox.Text)
             ' The lot results are blanked first, so they stay empty when the investment cannot buy
             ' a single whole lot.
             LastQuantityBox.Text = String.Empty
@@ -51,32 +51,32 @@ Public Class frmTCalc
             LastBrokerageBox.Text = String.Empty
 
             ' A lot size that is blank or zero falls back to 50, the same as the designer default.
-            If MLot = 0 Then
-                MLot = 50
+            If LotSize = 0 Then
+                LotSize = 50
             End If
 
             ' \ rounds both Doubles to whole numbers before it divides. For example, 10000 \ 95.5
             ' becomes 10000 \ 96, which gives 104 shares.
-            NoOfLots = AmntInv \ LTP
+            NoOfShares = AmntInv \ LTP
 
-            If NoOfLots > 0 Then
+            If NoOfShares > 0 Then
                 ' Rounds the share count down to whole lots. With a lot of 50, 104 \ 50 * 50 gives
                 ' 100 shares.
-                NoOfLots = NoOfLots \ MLot
-                NoOfLots = NoOfLots * MLot
+                NoOfShares = NoOfShares \ LotSize
+                NoOfShares = NoOfShares * LotSize
 
-                If NoOfLots > 0 Then
+                If NoOfShares > 0 Then
                     ' These are Long, so the lot cost and the commission are rounded to whole
                     ' units before display. For example, 100 shares at 95.5 cost 9550, and 0.5% of
                     ' that is 47.75, which is held as 48.
                     Dim AmntComm As Long
                     Dim AmntLots As Long
 
-                    AmntLots = NoOfLots * LTP
+                    AmntLots = NoOfShares * LTP
                     AmntComm = AmntLots * PerCom
                     AmntLots += AmntComm
 
-                    LastQuantityBox.Text = NoOfLots
+                    LastQuantityBox.Text = NoOfShares
                     LastKeyBox.Text = Format(AmntLots, "F2")
                     LastBrokerageBox.Text = Format(AmntComm, "F2")
                     LastBalanceBox.Text = Format(AmntInv - AmntLots, "F2")
@@ -86,7 +86,7 @@ Public Class frmTCalc
         End If
     End Sub
 
-    Private Sub DHB(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitButton.Click
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitButton.Click
         Me.Close()
     End Sub
 
@@ -106,7 +106,7 @@ Public Class frmTCalc
 
     End Sub
 
-    Private Sub chkBrok1_CheckedChanged(ByVal e As Object, ByVal ev As System.EventArgs) Handles TopMostCheck.CheckedChanged
+    Private Sub TopMostCheck_CheckedChanged(ByVal e As Object, ByVal ev As System.EventArgs) Handles TopMostCheck.CheckedChanged
         Me.TopMost = TopMostCheck.Checked
     End Sub
 
@@ -126,12 +126,12 @@ Public Class frmTCalc
         End If
     End Sub
 
-    Private Sub btnMem(ByVal sender As Object, ByVal e As System.EventArgs) Handles MemoryFirstButton.Click
+    Private Sub MemoryAdd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MemoryFirstButton.Click
         ' A blank memory reads as 0 through Val.
         MemoryBox.Text = Val(ResultBox.Text) + Val(MemoryBox.Text)
     End Sub
 
-    Private Sub btnMe(ByVal sender As Object, ByVal e As System.EventArgs) Handles MemorySecondButton.Click
+    Private Sub MemorySubtract(ByVal sender As Object, ByVal e As System.EventArgs) Handles MemorySecondButton.Click
         MemoryBox.Text = Val(MemoryBox.Text) - Val(ResultBox.Text)
     End Sub
 
@@ -166,7 +166,7 @@ Public Class frmTCalc
     ''' <summary>
     ''' The profit, the sell side and the log are left untouched.
     ''' </summary>
-    Private Sub btncl(ByVal sender As Object, ByVal e As System.EventArgs) Handles BuyClearButton.Click
+    Private Sub BuyClearButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BuyClearButton.Click
 
         TotalBoughtBox.Text = String.Empty
         BoughtAverageBox.Text = String.Empty
@@ -178,7 +178,7 @@ Public Class frmTCalc
 
     End Sub
 
-    Private Sub ClearHold(ByVal sender As Object, ByVal e As System.EventArgs) Handles SellClearButton.Click
+    Private Sub SellClearButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SellClearButton.Click
 
         TotalSoldBox.Text = String.Empty
         SoldAverageBox.Text = String.Empty
@@ -190,8 +190,8 @@ Public Class frmTCalc
 
     End Sub
 
-    Private Sub btnacc(ByVal sender As Object, ByVal e As System.EventArgs) Handles BuyAddButton.Click
-        Dim NQt As Double
+    Private Sub BuyAddButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BuyAddButton.Click
+        Dim BRate As Double
         Dim PerR As Single
         Dim AmntA As Double
 
@@ -214,9 +214,9 @@ Public Class frmTCalc
         ' This running weighted average reads the old total and average, so it must run before
         ' 1347 overwrites them. For example, 100 shares at 10 plus 50 at 13 gives (1000 + 650) /
         ' 150 = 11.00.
-        NQt = (Val(BuyQuantityBox.Text) * Val(BuyRateBox.Text) + Val(TotalBoughtBox.Text) * Val(BoughtAverageBox.Text)) / (Val(BuyQuantityBox.Text) + Val(TotalBoughtBox.Text))
+        BRate = (Val(BuyQuantityBox.Text) * Val(BuyRateBox.Text) + Val(TotalBoughtBox.Text) * Val(BoughtAverageBox.Text)) / (Val(BuyQuantityBox.Text) + Val(TotalBoughtBox.Text))
         TotalBoughtBox.Text = Val(TotalBoughtBox.Text) + Val(BuyQuantityBox.Text)
-        BoughtAverageBox.Text = Format(NQt, "F2")
+        BoughtAverageBox.Text = Format(BRate, "F2")
 
         ' When the box is checked, brokerage is set to zero and the average rate equals the plain
         ' average.
@@ -259,7 +259,7 @@ Public Class frmTCalc
         DTPrice.Rows.Add(Database.CurrentRow)
     End Sub
 
-    Private Sub btnaccs(ByVal sender As Object, ByVal e As System.EventArgs) Handles SellAddButton.Click
+    Private Sub SellAddButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SellAddButton.Click
         Dim PerR As Single
         Dim SRate As Double
         Dim AmntA As Double
@@ -320,7 +320,7 @@ Public Class frmTCalc
 
     End Sub
 
-    Private Sub BtnCG(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridClearButton.Click
+    Private Sub GridClearButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridClearButton.Click
         ' This clears only the log. The buy and sell totals stay as they are.
         DTPrice.Rows.Clear()
     End Sub
