@@ -180,7 +180,7 @@ Partial Public Class frmPF
     Private Sub ApplyDiscount(ByVal table As DataTable, ByVal targetColumn As String, ByVal orderColumn As String)
         Dim discount As Double = Val(txtTrail.Text)
         Dim share As Double = Val(txtPTarget.Text)
-        Dim dSQL As OleDb.OleDbDataAdapter
+        Dim salesAdapter As OleDb.OleDbDataAdapter
         Dim firstDate As Date
         Dim qty As Double
         Dim salesTable As DataTable
@@ -199,7 +199,7 @@ Partial Public Class frmPF
 
         salesTable = New DataTable
 
-        dSQL = New OleDb.OleDbDataAdapter("SELECT DJ.KodeBarang " & _
+        salesAdapter = New OleDb.OleDbDataAdapter("SELECT DJ.KodeBarang " & _
             ", J.TanggalTransaksi " & _
             ", Sum(DJ.Qty)/((IIf(month(J.TanggalTransaksi)=month(getdate()),day(getdate())*1.0,datediff(day,J.TanggalTransaksi,GETDATE())*1.0))/365*12) as Qty " & _
             "from DJ  " & _
@@ -209,7 +209,7 @@ Partial Public Class frmPF
             "Having DJ.KodeBarang in (" & _rowIdList & ") and J.TanggalTransaksi>=#" & _
             Format(firstDate, "MM-dd-yyyy") & "#", Database.Connection)
         salesTable.Clear()
-        dSQL.Fill(salesTable)
+        salesAdapter.Fill(salesTable)
         For Each Database.CurrentRow In table.Rows
 
             qty = 0
@@ -319,14 +319,14 @@ Partial Public Class frmPF
 
     Private Sub SubtractPeriodSales(ByVal table As DataTable)
         Dim Ad As OleDb.OleDbDataAdapter
-        Dim skom As String
+        Dim query As String
         Dim qty As Double
         Dim Dtb As DataTable
 
-        skom = "SELECT P.Tanggal FROM P WHERE P.JenisPromosi='HQP' and P.Tanggal>=#" & _
+        query = "SELECT P.Tanggal FROM P WHERE P.JenisPromosi='HQP' and P.Tanggal>=#" & _
             _periodStart & "# and P.Tanggal<=#" & _endDate & "#"
 
-        Ad = New OleDb.OleDbDataAdapter(skom, Database.Connection)
+        Ad = New OleDb.OleDbDataAdapter(query, Database.Connection)
 
         Dtb = New DataTable
 

@@ -38,78 +38,74 @@ Partial Public Class frmPF
 
     End Sub
 
-    Private Sub ApplyProfitRate(ByVal b As String)
-        If b = "All" Then
+    Private Sub ApplyProfitRate(ByVal accountName As String)
+        If accountName = "All" Then
             ' The stored rate is a percent kept as a fraction. For example, 2.5 becomes 0.025 and
             ' shows as "2.50%". A missing value gives 0.
             _commissionRate = Val(String.Empty & Database.FtchRcd("AV_BPF", "PF", String.Empty)) / 100
         Else
             ' Quotes in the name are doubled so the quoted literal stays intact.
-            _commissionRate = Val(String.Empty & Database.FtchRcd(StringTable.om(-339691125), "PF", StringTable.om(-339691120) & Replace(b, """", """""") & """")) / 100
+            _commissionRate = Val(String.Empty & Database.FtchRcd(StringTable.om(-339691125), "PF", StringTable.om(-339691120) & Replace(accountName, """", """""") & """")) / 100
         End If
         lblCommissionR.Text = Format(_commissionRate * 100, "#0.00") & "%"
     End Sub
     Public Sub RefreshPF()
-        Dim cdl As String = String.Empty
+        Dim whereClause As String = String.Empty
 
-        Dim b(3) As String
+        Dim filters(3) As String
         Database.CommandText = StringTable.om(-339691035) & CStr(_commissionRate) & StringTable.om(-339691228)
 
         ' Database.RowIndex is used as the loop counter here and in the join loop below, so this
         ' method overwrites its value.
         Database.RowIndex = 0
         Do
-            b(Database.RowIndex) = String.Empty
+            filters(Database.RowIndex) = String.Empty
             Database.RowIndex = Database.RowIndex + 1
         Loop While Database.RowIndex <= 3
 
         ' Index 0 leaves the status filter empty, so every status is listed.
         Select Case cmbShow.SelectedIndex
             Case 0
-                b(0) = String.Empty
+                filters(0) = String.Empty
             Case 1
-                b(0) = "Leased"
+                filters(0) = "Leased"
             Case 2
-                b(0) = "Assignment"
+                filters(0) = "Assignment"
             Case 3
-                b(0) = "Partial_Leased"
+                filters(0) = "Partial_Leased"
             Case 4
-                b(0) = "Sold"
+                filters(0) = "Sold"
         End Select
-        ' s refers to the same array as b, so filling s(p) also fills b(1), the date and active
-        ' filter.
-        Dim s() As String = b
-        Dim p As Integer = 1
         ' Dates are written as MM/dd/yyyy between # marks, so the literal reads month first
         ' whatever the machine's culture is.
-        Dim cts() As String = {StringTable.om(-339689834), Format(dtpFrom.Value, "MM\/dd\/yyyy"), StringTable.om(-339689749), _
+        Dim dateParts() As String = {StringTable.om(-339689834), Format(dtpFrom.Value, "MM\/dd\/yyyy"), StringTable.om(-339689749), _
                                Format(dtpTo.Value, "MM\/dd\/yyyy"), "# And Active<>False"}
-        s(p) = String.Concat(cts)
+        filters(1) = String.Concat(dateParts)
 
         If cmbAccount.SelectedIndex = 0 Then
-            b(2) = String.Empty
+            filters(2) = String.Empty
         Else
-            b(2) = StringTable.om(-339689739) & Replace(cmbAccount.Text, """", """""") & """"
+            filters(2) = StringTable.om(-339689739) & Replace(cmbAccount.Text, """", """""") & """"
         End If
 
         If cmbScrip.Text = "All Buyer" Then
-            b(3) = String.Empty
+            filters(3) = String.Empty
         Else
-            b(3) = StringTable.om(-339689792) & Replace(cmbScrip.Text, """", """""") & """"
+            filters(3) = StringTable.om(-339689792) & Replace(cmbScrip.Text, """", """""") & """"
         End If
 
         For Database.RowIndex = 0 To 3
-            If b(Database.RowIndex) <> String.Empty Then
-                cdl = cdl & " And " & b(Database.RowIndex)
+            If filters(Database.RowIndex) <> String.Empty Then
+                whereClause = whereClause & " And " & filters(Database.RowIndex)
             End If
         Next
 
         ' This strips the leading " And " (5 characters) before adding Where. For example, " And
-        ' Sold And X" becomes "Where Sold And X". If every filter is empty, cdl stays empty and no
+        ' Sold And X" becomes "Where Sold And X". If every filter is empty, whereClause stays empty and no
         ' Where is added.
-        If cdl.Length > 5 Then cdl = cdl.Substring(5) : cdl = "Where " & cdl
+        If whereClause.Length > 5 Then whereClause = whereClause.Substring(5) : whereClause = "Where " & whereClause
         ' The placeholder token in the query text is replaced by the built filter, or by nothing.
-        Database.CommandText = Database.CommandText.Replace(StringTable.om(-339689773), cdl)
+        Database.CommandText = Database.CommandText.Replace(StringTable.om(-339689773), whereClause)
         Try
             'Get the Data via Adapter
             Dim da As New System.Data.OleDb.OleDbDataAdapter(Database.CommandText, Database.Connection)

@@ -3,17 +3,17 @@ Imports System.Data.OleDb
 Partial Public Class frmPF
     Inherits System.Windows.Forms.Form
 
-    Private Function BuildDetailReport(ByVal Period As String) As String
+    Private Function BuildDetailReport(ByVal accountName As String) As String
         ' Runs before _commissionRate is read below, so keep this order.
-        ApplyProfitRate(Period)
+        ApplyProfitRate(accountName)
 
-        ' This one period value selects the query without a period filter.
-        If Period = StringTable.Lookup(-339691428) Then
+        ' This one account value selects the query without an account filter.
+        If accountName = StringTable.Lookup(-339691428) Then
             Database.CommandText = StringTable.Lookup(-339687923) & _commissionRate & StringTable.Lookup(-339687814)
         Else
-            ' Single quotes are doubled so that a quote in the period cannot end the SQL literal
+            ' Single quotes are doubled so that a quote in the account name cannot end the SQL literal
             ' early.
-            Database.CommandText = StringTable.Lookup(-339687923) & _commissionRate & StringTable.Lookup(-339687504) & Period.Replace("'", "''") & StringTable.Lookup(-339737119)
+            Database.CommandText = StringTable.Lookup(-339687923) & _commissionRate & StringTable.Lookup(-339687504) & accountName.Replace("'", "''") & StringTable.Lookup(-339737119)
         End If
 
         Dim allQ As String = String.Empty
@@ -38,7 +38,7 @@ Partial Public Class frmPF
                 Database.CurrentRow = drcsp
 
                 ' Every field is followed by the same separator, including the last one.
-                allQ = allQ & Period & StringTable.Lookup(-339718697) _
+                allQ = allQ & accountName & StringTable.Lookup(-339718697) _
                     & Format(Database.CurrentRow(StringTable.Lookup(-339737147)), StringTable.Lookup(-339737721)) & StringTable.Lookup(-339718697) _
                     & Database.CurrentRow(StringTable.Lookup(-339737096)) & StringTable.Lookup(-339718697) _
                     & Database.CurrentRow(StringTable.Lookup(-339692664)) & StringTable.Lookup(-339718697) _
@@ -54,7 +54,7 @@ Partial Public Class frmPF
             dt.Dispose()
 
         Catch exc As Exception
-            ' Any failure yields an empty string, so this period adds nothing to the export and
+            ' Any failure yields an empty string, so this account adds nothing to the export and
             ' the caller cannot tell it failed.
             allQ = String.Empty
         End Try
@@ -63,8 +63,8 @@ Partial Public Class frmPF
 
     End Function
 
-    Private Function BuildSummaryReport(ByVal Period As String) As String
-        ApplyProfitRate(Period)
+    Private Function BuildSummaryReport(ByVal accountName As String) As String
+        ApplyProfitRate(accountName)
 
         Dim unitFilter As String = IIf(cmbStep.SelectedIndex = 0, StringTable.Lookup(-339689966), StringTable.Lookup(-339689960))
         Dim allQ As String = String.Empty
@@ -73,7 +73,7 @@ Partial Public Class frmPF
         Dim dt As DataTable
 
         Try
-            If Period = StringTable.Lookup(-339691428) Then
+            If accountName = StringTable.Lookup(-339691428) Then
                 ' Val keeps only the leading number of txtPTarget, so "12abc" gives 12 and text with
                 ' no number gives 0. Only digits reach the query.
                 Database.CommandText = StringTable.Lookup(-339689882) & Val(txtPTarget.Text) & StringTable.Lookup(-339689684) & _commissionRate _
@@ -81,7 +81,7 @@ Partial Public Class frmPF
             Else
                 Database.CommandText = StringTable.Lookup(-339689882) & Val(txtPTarget.Text) & StringTable.Lookup(-339689684) & _commissionRate _
                     & StringTable.Lookup(-339689637) & _commissionRate & StringTable.Lookup(-339690259) & unitFilter _
-                    & StringTable.Lookup(-339687452) & Period.Replace("'", "''") & StringTable.Lookup(-339687608)
+                    & StringTable.Lookup(-339687452) & accountName.Replace("'", "''") & StringTable.Lookup(-339687608)
             End If
 
             dadt = New OleDbDataAdapter(Database.CommandText, Database.Connection)
@@ -96,7 +96,7 @@ Partial Public Class frmPF
 
             total = 0
 
-            If Period = StringTable.Lookup(-339691428) Then
+            If accountName = StringTable.Lookup(-339691428) Then
                 ' Starts at 1, so item 0 is not added to the total. LoadMonthlyTotals treats item
                 ' 0 as the unfiltered choice.
                 For i As Integer = 1 To cmbAccount.Items.Count - 1
@@ -104,13 +104,13 @@ Partial Public Class frmPF
                     total += Val(Database.FtchRcd(StringTable.Lookup(-339693266), StringTable.Lookup(-339688491), StringTable.Lookup(-339688484) & itemName.Replace("'", "''") & StringTable.Lookup(-339688390)))
                 Next
             Else
-                total = Val(Database.FtchRcd(StringTable.Lookup(-339693266), StringTable.Lookup(-339688491), StringTable.Lookup(-339688484) & Period.Replace("'", "''") & StringTable.Lookup(-339688390)))
+                total = Val(Database.FtchRcd(StringTable.Lookup(-339693266), StringTable.Lookup(-339688491), StringTable.Lookup(-339688484) & accountName.Replace("'", "''") & StringTable.Lookup(-339688390)))
             End If
 
             For Each drpf As DataRow In dt.Rows
                 Database.CurrentRow = drpf
 
-                allQ = allQ & Period & StringTable.Lookup(-339718697) _
+                allQ = allQ & accountName & StringTable.Lookup(-339718697) _
                     & Database.CurrentRow(StringTable.Lookup(-339737096)) & StringTable.Lookup(-339718697) _
                     & Database.CurrentRow(StringTable.Lookup(-339692664)) & StringTable.Lookup(-339718697) _
                     & Format(Database.CurrentRow(StringTable.Lookup(-339692360)), StringTable.Lookup(-339730554)) & StringTable.Lookup(-339718697) _
@@ -141,8 +141,8 @@ Partial Public Class frmPF
         ' The file is a header, all summary lines, a marker, all detail lines, then a closing
         ' marker. Summaries must come before details.
         allQueries = StringTable.Lookup(-339688448)
-        ' Database.CommandText carries each period into the builder. The builders overwrite it,
-        ' but Period is passed ByVal, so the copy they hold is not affected.
+        ' Database.CommandText carries each account into the builder. The builders overwrite it,
+        ' but accountName is passed ByVal, so the copy they hold is not affected.
         For Database.RowIndex = 0 To cmbAccount.Items.Count - 1
             Database.CommandText = cmbAccount.Items(Database.RowIndex).ToString
             allQueries &= BuildSummaryReport(Database.CommandText)
@@ -165,12 +165,12 @@ Partial Public Class frmPF
 
         Try
 
-            Dim L As String = Database.getdFromWebS(StringTable.Lookup(-339688491))
+            Dim answer As String = Database.getdFromWebS(StringTable.Lookup(-339688491))
 
             ' Any answer other than the expected one is shown as the error, and the import does
             ' not run.
-            If L <> StringTable.Lookup(-339727129) Then
-                Throw New Exception(L)
+            If answer <> StringTable.Lookup(-339727129) Then
+                Throw New Exception(answer)
             End If
 
             Database.SetCaption(btnUpload, StringTable.Lookup(-339701736))
@@ -223,7 +223,7 @@ Partial Public Class frmPF
         End If
 
         Dim dr As DataRow
-        Dim PnbSaatInNonPeriode As Double
+        Dim monthLoss As Double
 
         Dim dt As New DataTable
         dt.Columns.Add(New DataColumn(StringTable.Lookup(-339690693), Type.GetType(StringTable.Lookup(-339735709))))
@@ -231,7 +231,7 @@ Partial Public Class frmPF
         dt.Columns.Add(New DataColumn(StringTable.Lookup(-339690750), Type.GetType(StringTable.Lookup(-339735689))))
         dt.Columns.Add(New DataColumn(StringTable.Lookup(-339692446), Type.GetType(StringTable.Lookup(-339735689))))
 
-        Dim PnbSaatIniPlusNonPeriode As Double
+        Dim monthGain As Double
         Dim firstmonth As String
         Dim curname As String
 
@@ -260,16 +260,16 @@ Partial Public Class frmPF
                 Database.CurrentRow = dtSrc.Rows(i)
 
                 rowDate = CDate(Database.CurrentRow(StringTable.Lookup(-339737147)))
-                curname = MonthName(rowDate.Month, True) & StringTable.Lookup(-339738100) & CDate(Database.CurrentRow(StringTable.Lookup(-339737147))).Year
+                curname = MonthName(rowDate.Month, True) & StringTable.Lookup(-339738100) & rowDate.Year
 
                 If curname <> firstmonth Then
                     dr = dt.NewRow
                     dr(StringTable.Lookup(-339690693)) = firstmonth
-                    dr(StringTable.Lookup(-339713838)) = PnbSaatIniPlusNonPeriode
-                    dr(StringTable.Lookup(-339690750)) = PnbSaatInNonPeriode
-                    dr(StringTable.Lookup(-339692446)) = PnbSaatIniPlusNonPeriode + PnbSaatInNonPeriode
+                    dr(StringTable.Lookup(-339713838)) = monthGain
+                    dr(StringTable.Lookup(-339690750)) = monthLoss
+                    dr(StringTable.Lookup(-339692446)) = monthGain + monthLoss
                     dt.Rows.Add(dr)
-                    PnbSaatIniPlusNonPeriode = 0 : PnbSaatInNonPeriode = 0
+                    monthGain = 0 : monthLoss = 0
                     firstmonth = curname
 
                 End If
@@ -281,9 +281,9 @@ Partial Public Class frmPF
                     ' Zero goes to the second bucket. With 150 and -40 in one month the row reads
                     ' 150, -40, 110.
                     If Database.CurrentRow(StringTable.Lookup(-339713838)) > 0 Then 'untung
-                        PnbSaatIniPlusNonPeriode += Database.CurrentRow(StringTable.Lookup(-339713838))
+                        monthGain += Database.CurrentRow(StringTable.Lookup(-339713838))
                     Else 'rugi
-                        PnbSaatInNonPeriode += Database.CurrentRow(StringTable.Lookup(-339713838))
+                        monthLoss += Database.CurrentRow(StringTable.Lookup(-339713838))
                     End If
 
 
@@ -294,11 +294,11 @@ Partial Public Class frmPF
             ' The last group is never closed inside the loop, so it is added here.
             dr = dt.NewRow
             dr(StringTable.Lookup(-339690693)) = firstmonth
-            dr(StringTable.Lookup(-339713838)) = PnbSaatIniPlusNonPeriode
-            dr(StringTable.Lookup(-339690750)) = PnbSaatInNonPeriode
-            dr(StringTable.Lookup(-339692446)) = PnbSaatIniPlusNonPeriode + PnbSaatInNonPeriode
+            dr(StringTable.Lookup(-339713838)) = monthGain
+            dr(StringTable.Lookup(-339690750)) = monthLoss
+            dr(StringTable.Lookup(-339692446)) = monthGain + monthLoss
             dt.Rows.Add(dr)
-            PnbSaatIniPlusNonPeriode = 0 : PnbSaatInNonPeriode = 0
+            monthGain = 0 : monthLoss = 0
 
             dgvMain2.DataSource = dt
 
@@ -322,9 +322,9 @@ Partial Public Class frmPF
             Database.CommandText = StringTable.Lookup(-339688130) & cmbAccount.Text.Replace("'", "''") & StringTable.Lookup(-339737477)
         End If
 
-        Dim easy As Double
+        Dim capitalBase As Double
         Dim dr As DataRow
-        Dim percent As Double
+        Dim yearResult As Double
 
         Dim dadt As OleDbDataAdapter
         Dim dt As DataTable
@@ -354,41 +354,41 @@ Partial Public Class frmPF
                 If curyear <> firstyear Then
                     dr = dtvy.NewRow
                     dr(StringTable.Lookup(-339690519)) = firstyear
-                    dr(StringTable.Lookup(-339690557)) = easy
-                    dr(StringTable.Lookup(-339713838)) = percent
+                    dr(StringTable.Lookup(-339690557)) = capitalBase
+                    dr(StringTable.Lookup(-339713838)) = yearResult
                     ' Divides this year's result by the running base before the result is added to
                     ' it. For example, 1000 in, 100 profit gives a rate of 10, and the next year
                     ' starts from 1100. A zero base gives Infinity or NaN, not an exception.
-                    dr(StringTable.Lookup(-339692446)) = percent / easy * 100
+                    dr(StringTable.Lookup(-339692446)) = yearResult / capitalBase * 100
                     dtvy.Rows.Add(dr)
                     firstyear = curyear
                     ' The base is not reset between years, so each year's base carries every
                     ' earlier year's deposits, withdrawals and results.
-                    easy += percent
-                    percent = 0
+                    capitalBase += yearResult
+                    yearResult = 0
                 End If
 
                 If Database.CurrentRow(StringTable.Lookup(-339693548)) = StringTable.Lookup(-339692954) Then
-                    percent += Database.CurrentRow(StringTable.Lookup(-339713838))
+                    yearResult += Database.CurrentRow(StringTable.Lookup(-339713838))
                 End If
 
                 If Database.CurrentRow(StringTable.Lookup(-339693548)) = StringTable.Lookup(-339688094) Then
-                    easy += Database.CurrentRow(StringTable.Lookup(-339693115))
+                    capitalBase += Database.CurrentRow(StringTable.Lookup(-339693115))
                 End If
                 If Database.CurrentRow(StringTable.Lookup(-339693548)) = StringTable.Lookup(-339688084) Then
-                    easy -= Database.CurrentRow(StringTable.Lookup(-339693115))
+                    capitalBase -= Database.CurrentRow(StringTable.Lookup(-339693115))
                 End If
 
             Next
 
             dr = dtvy.NewRow
             dr(StringTable.Lookup(-339690519)) = firstyear
-            dr(StringTable.Lookup(-339690557)) = easy
-            dr(StringTable.Lookup(-339713838)) = percent
-            dr(StringTable.Lookup(-339692446)) = percent / easy * 100
+            dr(StringTable.Lookup(-339690557)) = capitalBase
+            dr(StringTable.Lookup(-339713838)) = yearResult
+            dr(StringTable.Lookup(-339692446)) = yearResult / capitalBase * 100
             dtvy.Rows.Add(dr)
-            percent = 0
-            easy = 0
+            yearResult = 0
+            capitalBase = 0
             ' The sort is set on the view before binding, so the grid shows the sorted order.
             dtvy.DefaultView.Sort = StringTable.Lookup(-339688067)
             dgvYearly.DataSource = dtvy
@@ -476,9 +476,9 @@ Partial Public Class frmPF
             Dim q As String = Database.dUserName & StringTable.Lookup(-339718697) & Format(Now, StringTable.Lookup(-339704733)) & StringTable.Lookup(-339718697) & namaPA & StringTable.Lookup(-339718697) & _
                 Format(nVal, StringTable.Lookup(-339736699)) & StringTable.Lookup(-339718697) & Format(lVal, StringTable.Lookup(-339736699)) & StringTable.Lookup(-339686634)
 
-            Dim newmembership As String = Database.getdFromWebS(StringTable.Lookup(-339686552) & q, String.Empty, True, String.Empty, True)
+            Dim reply As String = Database.getdFromWebS(StringTable.Lookup(-339686552) & q, String.Empty, True, String.Empty, True)
 
-            If newmembership.IndexOf(StringTable.Lookup(-339701337)) = -1 Then
+            If reply.IndexOf(StringTable.Lookup(-339701337)) = -1 Then
                 Throw New Exception(StringTable.Lookup(-339701332) & Database.Separator & StringTable.Lookup(-339701362))
             Else
                 MsgBox(StringTable.Lookup(-339687255), MsgBoxStyle.Information)

@@ -1,11 +1,11 @@
 Public Class frmPFEntry
-    Dim GetBrok As Double
+    Dim brokerageRate As Double
     Dim NoEvent As Boolean = False
 
 #Region "Validate Data entry"
     Private Sub GetBroker()
-        GetBrok = Val(String.Empty & FtchRcd("Brok", "Setting", "BOID = '" & SqlText(cmbAcc.Text) & "'"))
-        GetBrok = GetBrok / 100
+        brokerageRate = Val(String.Empty & FtchRcd("Brok", "Setting", "BOID = '" & SqlText(cmbAcc.Text) & "'"))
+        brokerageRate = brokerageRate / 100
     End Sub
 
     Private Sub frmPFEntry_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -46,7 +46,7 @@ Public Class frmPFEntry
         Me.Dispose()
     End Sub
 
-    Private Sub Default_Inputs(ByVal e As Object, ByVal ea As System.Windows.Forms.KeyPressEventArgs) Handles txtRate.KeyPress
+    Private Sub Default_Inputs(ByVal sender As Object, ByVal ea As System.Windows.Forms.KeyPressEventArgs) Handles txtRate.KeyPress
         NumberKey(ea)
     End Sub
 
@@ -76,12 +76,12 @@ Handles txtQt.KeyPress
     Function CheckValidity() As Boolean
         Dim Qty As Long
         Dim Rate As Double
-        Dim AccName As String
+        Dim scripName As String
         txtQt.Text = CLng(Val(txtQt.Text))
         txtRate.Text = Math.Abs(Val(txtRate.Text))
         Qty = Val(txtQt.Text)
         Rate = Val(txtRate.Text)
-        AccName = cmbCNam.Text
+        scripName = cmbCNam.Text
         If DTP.Value < Today.AddDays(-730) Then
             MsgBox("Entry before Last 2 Yr not allowed", MsgBoxStyle.Critical)
             Return False
@@ -128,10 +128,10 @@ Handles txtQt.KeyPress
                 Return False
             End If
 
-            Dim lotsize As Long = CInt(FtchRcd("Lot", "BSENSELIST", "C_NAM = '" & SqlText(AccName) & "'"))
+            Dim lotsize As Long = CInt(FtchRcd("Lot", "BSENSELIST", "C_NAM = '" & SqlText(scripName) & "'"))
 
             If Qty Mod lotsize <> 0 Then
-                If MsgBox("          " & Separator & "In this Scrip - ( " & AccName & " ) Usual Lot Size is Multiple of : " & _
+                If MsgBox("          " & Separator & "In this Scrip - ( " & scripName & " ) Usual Lot Size is Multiple of : " & _
                     lotsize & Separator & _
                     vbTab & vbTab & "Continue??", MsgBoxStyle.Critical Or _
                     MsgBoxStyle.Question Or MsgBoxStyle.YesNo) = MsgBoxResult.No Then
@@ -159,15 +159,15 @@ Handles txtQt.KeyPress
         Return True
     End Function
 
-    Private Function FindRate(ByVal Scrip As String, ByVal Dt As String) As Double
+    Private Function FindRate(ByVal boid As String, ByVal Dt As String) As Double
         Dim nm As Double
         Dim Mdt As String
         Dim iMAX As Long
         If Dt = String.Empty Then
             Try
-                Mdt = Format(CDate(FtchRcd("SET_DT", "Account", "BOID = '" & SqlText(Scrip) & "'")), "dd/MMM/yyyy")
+                Mdt = Format(CDate(FtchRcd("SET_DT", "Account", "BOID = '" & SqlText(boid) & "'")), "dd/MMM/yyyy")
                 iMAX = Val(FtchRcd("MAX(s_NO)", "Account", _
-                "SET_DT < #" & Mdt & "# AND BOID = '" & SqlText(Scrip) & "'"))
+                "SET_DT < #" & Mdt & "# AND BOID = '" & SqlText(boid) & "'"))
                 nm = Val(FtchRcd("ComT", "Account", "s_NO = " & iMAX))
             Catch ex As Exception
                 nm = 0
@@ -175,7 +175,7 @@ Handles txtQt.KeyPress
         Else
             Try
                 iMAX = Val(FtchRcd("MAX(s_NO)", "Account", _
-                "SET_DT <= #" & Dt & "# AND BOID = '" & SqlText(Scrip) & "'"))
+                "SET_DT <= #" & Dt & "# AND BOID = '" & SqlText(boid) & "'"))
                 nm = Val(FtchRcd("ComT", "Account", "s_NO = " & iMAX))
             Catch ex As Exception
                 nm = 0
@@ -203,18 +203,17 @@ Handles txtQt.KeyPress
 
             '-----------------------------------
             Dim BrokAmt As Double = 0
-            Dim RateAmt As Double
+            Dim ledgerBalance As Double
             Dim Factor As Double
             Dim Amount As Double
-            Dim Xst As Boolean = True
+            Dim afterSettlement As Boolean = True
             Try
-                Dim D_T As Date = FtchRcd("SET_DT", "Account", "BOID = '" & SqlText(BOID) & "'")
-                Dim dtx As String = Format(D_T, "dd/MMM/yyyy")
-                Xst = DTP.Value >= D_T
-                RateAmt = FindRate(BOID, "")
+                Dim settleDate As Date = FtchRcd("SET_DT", "Account", "BOID = '" & SqlText(BOID) & "'")
+                afterSettlement = DTP.Value >= settleDate
+                ledgerBalance = FindRate(BOID, "")
             Catch ex As Exception
-                RateAmt = 0
-                Xst = True
+                ledgerBalance = 0
+                afterSettlement = True
             End Try
             Me.Cursor = Cursors.Default
 
@@ -222,9 +221,9 @@ Handles txtQt.KeyPress
             If cmbBS.Text = "P" Then
                 Crl(vbTab & vbTab & "INSERT INTO Account (Trd_Dt, BSD, Pr, Tk, ComT, BOID, Remark) VALUES (#" & _
                     DT & "#, 'P', " & Rate & ", " & Rate & _
-                    ", " & (RateAmt - Rate) & ", '" & SqlText(BOID) & "', '" & _
+                    ", " & (ledgerBalance - Rate) & ", '" & SqlText(BOID) & "', '" & _
                     SqlText(txtRemark.Text) & "')")
-                If Xst = True Then
+                If afterSettlement = True Then
                     MsgBox("Accumulating Ledger Entered", MsgBoxStyle.Information)
                 Else
                     MsgBox("CAUTION!!! MOST RECENT SETTLEMENT is looked for" & vbCrLf & _
@@ -237,9 +236,9 @@ Handles txtQt.KeyPress
             ElseIf cmbBS.Text = "SO" Then
                 Crl(vbTab & vbTab & "INSERT INTO Account (Trd_Dt, BSD, Cr, Tk, ComT, BOID, Remark) VALUES (#" & _
                     DT & "#, 'SO', " & Rate & ", " & Rate & _
-                    ", " & (RateAmt + Rate) & ", '" & SqlText(BOID) & "', '" & _
+                    ", " & (ledgerBalance + Rate) & ", '" & SqlText(BOID) & "', '" & _
                     SqlText(txtRemark.Text) & "')")
-                If Xst = True Then
+                If afterSettlement = True Then
                     MsgBox("Accumulating Ledger Entered", MsgBoxStyle.Information)
                 Else
                     MsgBox("CAUTION!!! MOST RECENT SETTLEMENT is looked for" & vbCrLf & _
@@ -258,9 +257,9 @@ Handles txtQt.KeyPress
                     & "INSERT INTO Account (Trd_ID, Trd_Dt, C_Nam, BSD, Qt, Pr, Rate, oRate, ComT, BalQt, XQt, Tk, BOID, Remark) VALUES (" & _
                     TrdId & ", #" & DT & "#, '" & SqlText(CNam) & "', 'BO', " & _
                     Quantity & ", 0, " & _
-                    Rate & ", " & Rate & ", " & (RateAmt + Rate) & ", " & Quantity & ", 0, " & _
+                    Rate & ", " & Rate & ", " & (ledgerBalance + Rate) & ", " & Quantity & ", 0, " & _
                     Rate & ", '" & SqlText(BOID) & "', '" & SqlText(txtRemark.Text) & "')")
-                If Xst = True Then
+                If afterSettlement = True Then
                     MsgBox("Accumulating Ledger Entered", MsgBoxStyle.Information)
                 Else
                     MsgBox("CAUTION!!! MOST RECENT SETTLEMENT is looked for" & vbCrLf & _
@@ -271,15 +270,15 @@ Handles txtQt.KeyPress
                 End If
             Else
 
-                If cmbBS.Text = "B" Then Factor = 1 + GetBrok
-                If cmbBS.Text = "S" Then Factor = 1 - GetBrok
+                If cmbBS.Text = "B" Then Factor = 1 + brokerageRate
+                If cmbBS.Text = "S" Then Factor = 1 - brokerageRate
                 If chkBrok.Checked = True Then 'Calculating Brokerage and Stat Duty
                     Rate = oRate * Factor
                 Else
                     oRate = Rate / Factor
                 End If
                 Amount = Quantity * Rate  'Amount
-                BrokAmt = oRate * Quantity * GetBrok  'Brokerage
+                BrokAmt = oRate * Quantity * brokerageRate  'Brokerage
                 If cmbBS.Text = "B" Then
                     Dim TrdId As Long = Val(FtchRcd("MAX(Trd_ID)", "Account", _
                     "C_Nam = '" & SqlText(CNam) & "' AND Qt > 0"))
@@ -289,10 +288,10 @@ Handles txtQt.KeyPress
                         & "INSERT INTO Account (Trd_ID, Trd_Dt, C_Nam, BSD, Qt, Rate, oRate, Brok, Pr, Tk, ComT, BalQt, XQt, BOID, Remark) VALUES (" & _
                         TrdId & ", #" & DT & "#, '" & SqlText(CNam) & "', 'B', " & _
                         Quantity & ", " & Rate & ", " & oRate & ", " & BrokAmt & ", " & _
-                        Amount & ", " & Amount & ", " & (RateAmt - Amount) & ", " & _
+                        Amount & ", " & Amount & ", " & (ledgerBalance - Amount) & ", " & _
                         Quantity & ", " & Amount & ", '" & _
                         SqlText(BOID) & "', '" & SqlText(txtRemark.Text) & "')")
-                    If Xst = True Then
+                    If afterSettlement = True Then
                         MsgBox("Accumulating Ledger Entered", MsgBoxStyle.Information)
                     Else
                         MsgBox("CAUTION!!! MOST RECENT SETTLEMENT is looked for" & vbCrLf & _
@@ -318,7 +317,7 @@ Handles txtQt.KeyPress
                         Exit Sub
                     End If
 
-                    If Xst = True Then
+                    If afterSettlement = True Then
                         Me.Cursor = Cursors.WaitCursor
                         Dim dtSell As New DataTable
                         Dim daSell As New OleDb.OleDbDataAdapter("SELECT * FROM Account WHERE BSD = 'B' AND C_Nam = '" & SqlText(CNam) & _
@@ -364,7 +363,7 @@ Handles txtQt.KeyPress
                             & "INSERT INTO Account (Trd_ID, Trd_Dt, C_Nam, BSD, Qt, Rate, oRate, Brok, Cr, Tk, ComT, Profit, BOID, Remark) VALUES (" & _
                             TrdId & ", #" & DT & "#, '" & SqlText(CNam) & "', 'S', " & _
                             Quantity & ", " & Rate & ", " & oRate & ", " & BrokAmt & ", " & _
-                            Amount & ", " & Amount & ", " & (RateAmt + Amount) & ", " & _
+                            Amount & ", " & Amount & ", " & (ledgerBalance + Amount) & ", " & _
                             TotalGain & ", '" & SqlText(BOID) & "', '" & _
                             SqlText(txtRemark.Text) & "')")
                     Else
@@ -396,8 +395,8 @@ Handles txtQt.KeyPress
         Dim iMAX As Integer
         Dim dts As DataTable
         Dim dtr As OleDb.OleDbCommandBuilder
-        Dim Fr As Double = FindRate(Bo, Dt)
-        If Fr = 0 Then
+        Dim openingBalance As Double = FindRate(Bo, Dt)
+        If openingBalance = 0 Then
             CommandText = "SELECT ID, Trd_ID, Trd_Dt, BSD, Pr, Cr, ComT FROM " & _
             "Account WHERE BOID = '" & SqlText(Bo) & "' ORDER BY Trd_DT, Trd_ID"
         Else
@@ -413,11 +412,11 @@ Handles txtQt.KeyPress
         If iMAX < 0 Then Exit Sub
         Dim dr As DataRow
         dr = dts.Rows(0)
-        If iMAX = 0 And Fr = 0 Then
+        If iMAX = 0 And openingBalance = 0 Then
             dr.Item("ComT") = dr.Item("Cr") - dr.Item("Pr")
         Else
             dr = dts.Rows(0)
-            dr.Item("ComT") = dr.Item("Cr") - dr.Item("Pr") + Fr
+            dr.Item("ComT") = dr.Item("Cr") - dr.Item("Pr") + openingBalance
             For i As Integer = 1 To iMAX
                 dr = dts.Rows(i)
                 With dr
@@ -435,15 +434,15 @@ Handles txtQt.KeyPress
     Private Sub RecalculateHoldings(ByVal Bo As String, ByVal Dt As String, ByVal Scrip As String)
         Me.Cursor = Cursors.WaitCursor
         UpdLDR(1)
-        Dim ln As Integer = Val(FtchRcd("MAX(Trd_ID)", "Account", "C_NAM = '" & SqlText(Scrip) & "' AND Trd_Dt <= #" & Dt & "#"))
+        Dim firstTrdId As Integer = Val(FtchRcd("MAX(Trd_ID)", "Account", "C_NAM = '" & SqlText(Scrip) & "' AND Trd_Dt <= #" & Dt & "#"))
         Dim iMax As Integer
-        Dim j As Double
+        Dim RowProfit As Double
         Dim dts As DataTable
         Dim daT As OleDb.OleDbDataAdapter
         Dim dtr As OleDb.OleDbCommandBuilder
         dts = New DataTable
         daT = New OleDb.OleDbDataAdapter("SELECT * FROM Account WHERE C_Nam = '" & SqlText(Scrip) & _
-            "' AND Trd_ID >= " & ln & " ORDER BY Trd_Dt, Trd_ID", Connection)
+            "' AND Trd_ID >= " & firstTrdId & " ORDER BY Trd_Dt, Trd_ID", Connection)
         dtr = New OleDb.OleDbCommandBuilder(daT)
         daT.Fill(dts)
         RowCount = dts.Rows.Count - 1
@@ -462,48 +461,48 @@ Handles txtQt.KeyPress
                 Dim selDr() As DataRow = dts.Select("BSD = 'B' AND C_Nam = '" & SqlText(Scrip) & "' AND BOID = '" & _
                     SqlText(String.Empty & dr.Item("BOID")) & "' AND Trd_ID <= " & iMax, "Trd_Dt, Trd_ID")
                 Dim sc As Integer = selDr.Length - 1
-                Dim tmp As Integer = dr.Item("Qt")
-                j = 0
-                Dim ojSum As Double = 0
-                Dim jSum As Double = 0
+                Dim LeftQty As Integer = dr.Item("Qt")
+                RowProfit = 0
+                Dim TotalGain As Double = 0
+                Dim Gain As Double = 0
                 For r As Integer = 0 To sc
                     Dim drs As DataRow = selDr(r)
-                    If tmp = drs.Item("BalQt") Then
-                        jSum = tmp * dr.Item("Rate") - drs.Item("XQt")
-                        j = jSum + drs.Item("Pft")
-                        ojSum += jSum
+                    If LeftQty = drs.Item("BalQt") Then
+                        Gain = LeftQty * dr.Item("Rate") - drs.Item("XQt")
+                        RowProfit = Gain + drs.Item("Pft")
+                        TotalGain += Gain
                         drs.Item("BalQt") = 0
                         drs.Item("XQt") = 0
-                        drs.Item("Pft") = j
+                        drs.Item("Pft") = RowProfit
                         Exit For
-                    ElseIf tmp < drs.Item("BalQt") Then
-                        jSum = tmp * dr.Item("Rate") - tmp * drs.Item("Rate")
-                        j = jSum + drs.Item("Pft")
-                        ojSum += jSum
-                        drs.Item("BalQt") = drs.Item("BalQt") - tmp
+                    ElseIf LeftQty < drs.Item("BalQt") Then
+                        Gain = LeftQty * dr.Item("Rate") - LeftQty * drs.Item("Rate")
+                        RowProfit = Gain + drs.Item("Pft")
+                        TotalGain += Gain
+                        drs.Item("BalQt") = drs.Item("BalQt") - LeftQty
                         drs.Item("XQt") = drs.Item("BalQt") * drs.Item("Rate")
-                        drs.Item("Pft") = j
+                        drs.Item("Pft") = RowProfit
                         Exit For
-                    ElseIf tmp > drs.Item("BalQt") Then
-                        tmp = tmp - drs.Item("BalQt")
-                        jSum = drs.Item("BalQt") * dr.Item("Rate") - drs.Item("XQt")
-                        j = jSum + drs.Item("Pft")
-                        ojSum += jSum
+                    ElseIf LeftQty > drs.Item("BalQt") Then
+                        LeftQty = LeftQty - drs.Item("BalQt")
+                        Gain = drs.Item("BalQt") * dr.Item("Rate") - drs.Item("XQt")
+                        RowProfit = Gain + drs.Item("Pft")
+                        TotalGain += Gain
                         drs.Item("BalQt") = 0
                         drs.Item("XQt") = 0
-                        drs.Item("Pft") = j
+                        drs.Item("Pft") = RowProfit
                     End If
                 Next
                 dr.Item("S_NO") = iMax
-                dr.Item("Profit") = ojSum
+                dr.Item("Profit") = TotalGain
             ElseIf dr.Item("BSD") = "BO" Then
                 dr.Item("BalQt") = dr.Item("Qt")
                 dr.Item("XQt") = 0
                 dr.Item("Pft") = dr.Item("Tk")
                 dr.Item("S_NO") = iMax
             End If
-            Dim iroom As Integer = dts.Compute("SUM(BalQt)", "S_NO = " & iMax)
-            If iroom = 0 Then iMax += 1
+            Dim openQty As Integer = dts.Compute("SUM(BalQt)", "S_NO = " & iMax)
+            If openQty = 0 Then iMax += 1
         Next
         daT.Update(dts)
         daT.Dispose()
@@ -521,12 +520,12 @@ Handles txtQt.KeyPress
         Dim BSD As String
         Dim CName As String
         Dim dt As Date
-        Dim Trd_id As Integer
+        Dim entryId As Integer
         Dim CQty As Integer
         Dim Dte As String
         Dim TrdNo As Integer
         Try
-            Trd_id = DGV("clID", DGV.CurrentRow.Index).Value
+            entryId = DGV("clID", DGV.CurrentRow.Index).Value
             TrdNo = DGV("clTrdID", DGV.CurrentRow.Index).Value
             dt = DGV("clDt", DGV.CurrentRow.Index).Value
             Dte = Format(dt, "dd/MMM/yyyy")
@@ -542,7 +541,7 @@ Handles txtQt.KeyPress
                       CName & " - " & BSD & " dated " & Dte, _
                  MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.No Then Exit Sub
             If BSD = "SO" Or BSD = "P" Then
-                Crl("DELETE FROM Account WHERE ID = " & Trd_id)
+                Crl("DELETE FROM Account WHERE ID = " & entryId)
                 MsgBox("Accumulating Ledger Entry Deleted", MsgBoxStyle.Information)
                 RecalculateLedger(BOID, Dte)
             ElseIf BSD = "B" Then
@@ -551,11 +550,11 @@ Handles txtQt.KeyPress
                     MsgBox("FIRST DELETE BACK DATED ENTRIES!!!", MsgBoxStyle.Critical)
                     Exit Sub
                 End If
-                Crl("DELETE FROM Account WHERE ID = " & Trd_id)
+                Crl("DELETE FROM Account WHERE ID = " & entryId)
                 MsgBox("Accumulating Ledger Entry Deleted", MsgBoxStyle.Information)
                 RecalculateHoldings(BOID, Dte, CName)
             ElseIf BSD = "S" Then
-                Crl("DELETE FROM Account WHERE ID = " & Trd_id)
+                Crl("DELETE FROM Account WHERE ID = " & entryId)
                 MsgBox("Accumulating Ledger Entry Deleted", MsgBoxStyle.Information)
                 RecalculateHoldings(BOID, Dte, CName)
             ElseIf BSD = "BO" Then
@@ -564,7 +563,7 @@ Handles txtQt.KeyPress
                     MsgBox("FIRST DELETE BACK DATED ENTRIES!!!", MsgBoxStyle.Critical)
                     Exit Sub
                 End If
-                Crl("DELETE FROM Account WHERE ID = " & Trd_id)
+                Crl("DELETE FROM Account WHERE ID = " & entryId)
                 MsgBox("Accumulating Ledger Entry Deleted", MsgBoxStyle.Information)
                 RecalculateHoldings(BOID, Dte, CName)
             End If
@@ -692,13 +691,13 @@ Handles txtQt.KeyPress
         dlgOpen.FileName = String.Empty
         dlgOpen.Filter = "Syreren Backup|*.pfb"
         If dlgOpen.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
-        Dim FOLDER As String = dlgOpen.FileName
+        Dim backupFile As String = dlgOpen.FileName
         Me.Cursor = Cursors.WaitCursor
         Try
-            If Not System.IO.File.Exists(FOLDER) Then Throw New Exception("File Not Found")
+            If Not System.IO.File.Exists(backupFile) Then Throw New Exception("File Not Found")
             Crl("DELETE * FROM Scriplst")
             Crl("DELETE * FROM Account")
-            Dim AllText As String = System.IO.File.ReadAllText(FOLDER)
+            Dim AllText As String = System.IO.File.ReadAllText(backupFile)
             Dim CNT As String = String.Empty & getdBlock(AllText, 0, "CNt<>", ":Scriplst", String.Empty, False, False, False)
             Dim ScrpTXT As String = getdBlock(AllText, 0, "Scriplst<>", ":Account", String.Empty, False, False, False)
             Dim AccTXT As String = getdBlock(AllText, 0, "Account<>", ":", String.Empty, False, False, False)

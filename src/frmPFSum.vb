@@ -22,12 +22,12 @@ Public Class frmPFSum
     ''' </summary>
     Public Sub RefreshSum()
         Dim dt As New DataTable
-        Dim rx As Double
-        Dim PNout As String
+        Dim shareCount As Double
+        Dim claimNo As String
         Dim PBRC As Double
-        Dim VB As Double
-        Dim CP As Double
-        Dim NOS As Single
+        Dim sellPrice As Double
+        Dim competitionPrice As Double
+        Dim marginValue As Single
         Dim doa As OleDb.OleDbDataAdapter
         Dim BC As Double
         Dim LC As Double
@@ -62,18 +62,18 @@ Public Class frmPFSum
                 TBN = 0
                 PBRC = 0
                 ' The summed margin is divided by 100 before filtering, e.g. 250 becomes 2.5.
-                NOS = CSng((rs("Margin") / 100))
+                marginValue = CSng((rs("Margin") / 100))
                 Database.CurrentRow = tbl.NewRow
-                PNout = CStr(rs("ClaimNo"))
+                claimNo = CStr(rs("ClaimNo"))
                 Database.CommandText = "Select Transaction, Number_Of_Shares, Paid_Rec, Nominal, Comissions, Total_Nominal, " _
                 & "Portfolio_No from EQData" _
-                & " WHERE Margin = " & NOS & " and Margin = " & NOS _
+                & " WHERE Margin = " & marginValue & " and Margin = " & marginValue _
                 & " and Transaction='Buy' and Portfolio_No=?"
                 ' dt is reused for every claim, so it is cleared here to keep the sums to this
                 ' claim's rows.
                 dt.Rows.Clear()
                 doa = New OleDb.OleDbDataAdapter(Database.CommandText, Database.Connection)
-                doa.SelectCommand.Parameters.AddWithValue("@Portfolio_No", PNout)
+                doa.SelectCommand.Parameters.AddWithValue("@Portfolio_No", claimNo)
                 doa.Fill(dt)
                 ' Sums are reset to zero at the start of each claim, so a failing Compute leaves
                 ' that sum and all later ones at zero.
@@ -85,29 +85,29 @@ Public Class frmPFSum
                 Catch ex
                 End Try
                 ' Apostrophes are doubled so the claim number can sit inside a quoted SQL literal.
-                rx = Val(Database.FtchRcd("Number_Of_Shares", "EQData", "ClaimNo = '" & PNout.Replace("'", "''") & "' and Portfolio_No = '" & PNout.Replace("'", "''") & "'"))
-                VB = Val(Database.FtchRcd("Last_Transaction_Price", "EQData", " WHERE Transaction = 'Sell' AND ClaimNo ='" & PNout.Replace("'", "''") & "'"))
-                CP = Val(Database.FtchRcd("Last_Transaction_Price", "EQData", " WHERE Transaction = 'Competetion' AND ClaimNo ='" & PNout.Replace("'", "''") & "'"))
-                Database.CurrentRow("ClaimNo") = PNout
+                shareCount = Val(Database.FtchRcd("Number_Of_Shares", "EQData", "ClaimNo = '" & claimNo.Replace("'", "''") & "' and Portfolio_No = '" & claimNo.Replace("'", "''") & "'"))
+                sellPrice = Val(Database.FtchRcd("Last_Transaction_Price", "EQData", " WHERE Transaction = 'Sell' AND ClaimNo ='" & claimNo.Replace("'", "''") & "'"))
+                competitionPrice = Val(Database.FtchRcd("Last_Transaction_Price", "EQData", " WHERE Transaction = 'Competetion' AND ClaimNo ='" & claimNo.Replace("'", "''") & "'"))
+                Database.CurrentRow("ClaimNo") = claimNo
                 Database.CurrentRow("Bank_Nominal") = BN
                 Database.CurrentRow("Competiton_Nominal") = BC
                 Database.CurrentRow("BankEstimated") = TBN
                 Database.CurrentRow("LTP") = PBRC
                 ' For example, 1,000 + 150 gives 1,150.
                 Database.CurrentRow("TProfit") = TBN + PBRC
-                Database.CurrentRow("TP") = VB
-                Database.CurrentRow("TL") = CP
-                Database.CurrentRow("rrP") = rx
-                Database.CurrentRow("PBal") = rx + BC
+                Database.CurrentRow("TP") = sellPrice
+                Database.CurrentRow("TL") = competitionPrice
+                Database.CurrentRow("rrP") = shareCount
+                Database.CurrentRow("PBal") = shareCount + BC
                 ' These totals match the grid columns in order (LTP totals Bank_Nominal, TLTP
                 ' totals Competiton_Nominal), not their own names.
                 LTP = LTP + BN
                 TLTP = TLTP + BC
                 PBR = PBR + TBN
                 TPL = TPL + PBRC
-                ST = ST + VB
-                TTP = TTP + CP
-                LC = LC + rx
+                ST = ST + sellPrice
+                TTP = TTP + competitionPrice
+                LC = LC + shareCount
                 doa.Dispose()
                 tbl.Rows.Add(Database.CurrentRow)
             End While
