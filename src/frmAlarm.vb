@@ -3,7 +3,7 @@ Imports System.Data.OleDb
 
 Public Class frmAlarm
     Dim DTAAlarm As New DataTable
-    Dim DICAlarm As New Dictionary(Of String, Double)
+    Dim closePrices As New Dictionary(Of String, Double)
 
     Private Sub AlarmVariableReset(ByVal sender As Object, ByVal e As System.EventArgs) Handles AlarmTimer.Tick
         If AlarmGrid.RowCount = 0 Then
@@ -25,8 +25,8 @@ Public Class frmAlarm
         Try
             CurrentRow = DTAAlarm.NewRow()
             CurrentRow.Item("SCRIP") = ScripCombo.Text
-            If (DICAlarm.ContainsKey(ScripCombo.Text)) Then
-                CurrentRow.Item("CLOSE") = DICAlarm(ScripCombo.Text)
+            If (closePrices.ContainsKey(ScripCombo.Text)) Then
+                CurrentRow.Item("CLOSE") = closePrices(ScripCombo.Text)
             Else
                 CurrentRow.Item("CLOSE") = 0
             End If
@@ -65,19 +65,19 @@ Public Class frmAlarm
         Dim LNGRowCnt As Integer
         Try
 
-            DICAlarm.Clear()
+            closePrices.Clear()
             ' CLOSE is bracketed so it is read as a column name.
-            Dim DTAScrip As New OleDbDataAdapter("SELECT SCRIP,[CLOSE] FROM NSECM", Connection)
+            Dim scripAdapter As New OleDbDataAdapter("SELECT SCRIP,[CLOSE] FROM NSECM", Connection)
             Dim DTACommon As New DataTable
             DTACommon.Rows.Clear()
-            DTAScrip.Fill(DTACommon)
+            scripAdapter.Fill(DTACommon)
             For LNGRowCnt = 0 To DTACommon.Rows.Count - 1
                 ' Concatenating with String.Empty turns a null close into "", which Val reads as
                 ' 0.
-                DICAlarm.Add(DTACommon.Rows(LNGRowCnt)(0), Val(String.Empty & DTACommon.Rows(LNGRowCnt)(1)))
+                closePrices.Add(DTACommon.Rows(LNGRowCnt)(0), Val(String.Empty & DTACommon.Rows(LNGRowCnt)(1)))
 
             Next
-            DTAScrip.Dispose()
+            scripAdapter.Dispose()
             DTACommon.Dispose()
 
             DTAAlarm.Clear()
@@ -85,22 +85,22 @@ Public Class frmAlarm
             If File.Exists(AppPath & "alarm.dat") Then
 
                 Dim STRInput = File.ReadAllText(AppPath & "alarm.dat")
-                Dim tmpSpilt As String() = STRInput.Split(","c)
+                Dim fields As String() = STRInput.Split(","c)
 
                 ' Fields are read in threes. A short trailing triple, including the single empty
                 ' field of an empty file, or a repeated SCRIP fails inside the Try and is skipped.
-                For LNGRowCnt = 0 To tmpSpilt.Length - 1 Step 3
+                For LNGRowCnt = 0 To fields.Length - 1 Step 3
                     Try
                         CurrentRow = DTAAlarm.NewRow
-                        CurrentRow.Item(0) = tmpSpilt(LNGRowCnt)
+                        CurrentRow.Item(0) = fields(LNGRowCnt)
 
-                        If (DICAlarm.ContainsKey(tmpSpilt(LNGRowCnt))) Then
-                            CurrentRow.Item("CLOSE") = DICAlarm(tmpSpilt(LNGRowCnt))
+                        If (closePrices.ContainsKey(fields(LNGRowCnt))) Then
+                            CurrentRow.Item("CLOSE") = closePrices(fields(LNGRowCnt))
                         Else
                             CurrentRow.Item("CLOSE") = 0
                         End If
-                        CurrentRow.Item(2) = tmpSpilt(LNGRowCnt + 1)
-                        CurrentRow.Item(3) = tmpSpilt(LNGRowCnt + 2)
+                        CurrentRow.Item(2) = fields(LNGRowCnt + 1)
+                        CurrentRow.Item(3) = fields(LNGRowCnt + 2)
                         DTAAlarm.Rows.Add(CurrentRow)
                     Catch ex As Exception
                     End Try
@@ -162,7 +162,7 @@ Public Class frmAlarm
 
         AlarmGrid.DataSource = DTAAlarm
 
-        ' This raises SelectedIndexChanged, which reads DICAlarm, so it must run after LoadAlarm.
+        ' This raises SelectedIndexChanged, which reads closePrices, so it must run after LoadAlarm.
         ScripCombo.SelectedIndex = 0
 
     End Sub
@@ -190,8 +190,8 @@ Public Class frmAlarm
     End Sub
 
     Private Sub cmbScrip_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ScripCombo.SelectedIndexChanged
-        If (DICAlarm.ContainsKey(ScripCombo.Text)) Then
-            DltpLabel.Text = "Price : " & DICAlarm(ScripCombo.Text)
+        If (closePrices.ContainsKey(ScripCombo.Text)) Then
+            DltpLabel.Text = "Price : " & closePrices(ScripCombo.Text)
         Else
             DltpLabel.Text = "Price : "
         End If

@@ -1,7 +1,7 @@
 Imports System.Data.OleDb
 Public Class frmDown
 
-    Dim RT As Boolean = False
+    Dim isStopped As Boolean = False
     Dim cntD As Integer = 0
     Dim cntC As Integer = 0
     Dim IDty As String
@@ -49,14 +49,14 @@ Public Class frmDown
         If CheckInTime() = 0 Then
             Lst_Insert("Out Market Hours .")
             tmrMain.Enabled = False
-            RT = True
+            isStopped = True
             btnFUp.Enabled = False
         End If
     End Sub
 
     Private Sub btnStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
-        If RT = True Then
-            RT = False
+        If isStopped = True Then
+            isStopped = False
             btnStart.Text = " Start"
             btnStart.Image = ImageResources._14
             btnStart.ForeColor = Color.DarkGreen
@@ -115,7 +115,7 @@ Public Class frmDown
 
                 Catch ex As Exception
                     tmrMain.Enabled = False
-                    RT = True
+                    isStopped = True
                     dProcDone = False
                     Lst_Insert(ex.Message)
                     btnFUp.Enabled = False
@@ -213,12 +213,12 @@ Public Class frmDown
 
     Function CheckInTime() As Integer
         Dim DayNm As String
-        Dim frInstmno As Date
-        Dim ToInstmno As Date
-        frInstmno = TimeSerial(dtpFrom.Value.Hour, dtpFrom.Value.Minute, 0)
-        ToInstmno = TimeSerial(dtpTo.Value.Hour, dtpTo.Value.Minute, 0)
+        Dim fromTime As Date
+        Dim toTime As Date
+        fromTime = TimeSerial(dtpFrom.Value.Hour, dtpFrom.Value.Minute, 0)
+        toTime = TimeSerial(dtpTo.Value.Hour, dtpTo.Value.Minute, 0)
         Select Case TimeOfDay
-            Case frInstmno To ToInstmno
+            Case fromTime To toTime
                 CheckInTime = 1
             Case Else
                 CheckInTime = 0
@@ -238,13 +238,13 @@ Public Class frmDown
     End Sub
 
     Private Sub DO_DProc()
-        If RT = True Then Exit Sub
+        If isStopped = True Then Exit Sub
         Lst_Insert("Start Downloading .")
         If CheckInTime() = 0 Then
             Lst_Insert("Out Market Hours .")
             tmrMain.Enabled = False
             btnFUp.Enabled = False
-            RT = True
+            isStopped = True
             Exit Sub
         End If
         Dim ITime As String
@@ -341,17 +341,17 @@ Public Class frmDown
             End If
             WriteLog("( '" & ITime & "','" & Val(IntDBX(4)) & "','" & Vol & "' )")
 
-            Dim Omn As String = "NSE"
-            Dim SymX As String = "NIFTY"
+            Dim exchange As String = "NSE"
+            Dim symbol As String = "NIFTY"
 
-            crl("Update Tss_Intra_I_Data set Upd=1 where IDate=#" & IDt & "# and Itype='Open' and Exch='" & Omn & "'")
-            crl("Update Tss_Intra_I_Data set Upd=1 where IDate=#" & IDt & "# and Itype='Open' and Sym='" & SymX & "'")
-            crl("Update Tss_Intra_I_Data set Upd=1 where IDate=#" & IDt & "# and Itype='High' and Exch='" & Omn & "'")
-            crl("Update Tss_Intra_I_Data set Upd=1 where IDate=#" & IDt & "# and Itype='High' and Sym='" & SymX & "'")
-            crl("Update Tss_Intra_I_Data set Upd=1 where IDate=#" & IDt & "# and Itype='Low' and Exch='" & Omn & "'")
-            crl("Update Tss_Intra_I_Data set Upd=1 where IDate=#" & IDt & "# and Itype='Low' and Sym='" & SymX & "'")
-            crl("Update Tss_Intra_I_Data set Upd=1 where IDate=#" & IDt & "# and Itype='Close' and Exch='" & Omn & "'")
-            crl("Update Tss_Intra_I_Data set Upd=1 where IDate=#" & IDt & "# and Itype='Close' and Sym='" & SymX & "'")
+            crl("Update Tss_Intra_I_Data set Upd=1 where IDate=#" & IDt & "# and Itype='Open' and Exch='" & exchange & "'")
+            crl("Update Tss_Intra_I_Data set Upd=1 where IDate=#" & IDt & "# and Itype='Open' and Sym='" & symbol & "'")
+            crl("Update Tss_Intra_I_Data set Upd=1 where IDate=#" & IDt & "# and Itype='High' and Exch='" & exchange & "'")
+            crl("Update Tss_Intra_I_Data set Upd=1 where IDate=#" & IDt & "# and Itype='High' and Sym='" & symbol & "'")
+            crl("Update Tss_Intra_I_Data set Upd=1 where IDate=#" & IDt & "# and Itype='Low' and Exch='" & exchange & "'")
+            crl("Update Tss_Intra_I_Data set Upd=1 where IDate=#" & IDt & "# and Itype='Low' and Sym='" & symbol & "'")
+            crl("Update Tss_Intra_I_Data set Upd=1 where IDate=#" & IDt & "# and Itype='Close' and Exch='" & exchange & "'")
+            crl("Update Tss_Intra_I_Data set Upd=1 where IDate=#" & IDt & "# and Itype='Close' and Sym='" & symbol & "'")
             Lst_Insert("Updating Time  [ " + ITime)
             procDone()
 

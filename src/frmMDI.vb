@@ -4,15 +4,15 @@ Public Class frmMDI
     ''' While True, mnDataSrc_SelectedIndexChanged returns at once. Load sets it around its own
     ''' index change so that change closes no children and does not reconnect.
     ''' </summary>
-    Private mAllow As Boolean = False
+    Private mIgnoreSourceChange As Boolean = False
     Private mPrevIdx As Integer
     Private mCurIdx As Integer
     ''' <summary>
     ''' Most-recent window titles, newest at index 0. A title is inserted only when it differs from
     ''' the current head.
     ''' </summary>
-    Private mrt As New List(Of String)
-    Private mSVal1 As Point
+    Private mRecentTitles As New List(Of String)
+    Private mSplashCorner As Point
 
     ''' <summary>
     ''' A menu's shortcut key runs its item from here, outside the message loop that hands an
@@ -53,12 +53,12 @@ Public Class frmMDI
                 Exit For
             End If
         Next
-        ' Setting the index to 0 here raises SelectedIndexChanged, which mAllow suppresses. The
+        ' Setting the index to 0 here raises SelectedIndexChanged, which mIgnoreSourceChange suppresses. The
         ' offline toolbar and menu state is then applied directly.
-        mAllow = True
+        mIgnoreSourceChange = True
         mnDataSrc.SelectedIndex = 0
         settingDatasource(False)
-        mAllow = False
+        mIgnoreSourceChange = False
         Database.LoadSettings()
         Database.ShowDOSplit = CBool(Database.ReadSetting("showDOSplit", CStr(False)))
 
@@ -95,35 +95,35 @@ Public Class frmMDI
     End Sub
 
     ''' <summary>
-    ''' Two hotspots are measured from mSVal1 in screen coordinates (MousePosition): x from +0 to
+    ''' Two hotspots are measured from mSplashCorner in screen coordinates (MousePosition): x from +0 to
     ''' +320 with y from +240 to +290, then x to +300 with y from +360 to +400. Bounds are
     ''' exclusive. The MouseMove handler must use the same rectangles.
     ''' </summary>
     Private Sub frmMDI_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles mClient.MouseClick
-        If MousePosition.X > mSVal1.X And MousePosition.X < (mSVal1.X + 320) Then
-            If MousePosition.Y > (mSVal1.Y + 240) And MousePosition.Y < (mSVal1.Y + 290) Then
+        If MousePosition.X > mSplashCorner.X And MousePosition.X < (mSplashCorner.X + 320) Then
+            If MousePosition.Y > (mSplashCorner.Y + 240) And MousePosition.Y < (mSplashCorner.Y + 290) Then
                 Process.Start("http://forum.example/index.php?showforum=3")
                 Exit Sub
             End If
         End If
 
-        If MousePosition.X > mSVal1.X And MousePosition.X < (mSVal1.X + 300) Then
-            If MousePosition.Y > (mSVal1.Y + 360) And MousePosition.Y < (mSVal1.Y + 400) Then
+        If MousePosition.X > mSplashCorner.X And MousePosition.X < (mSplashCorner.X + 300) Then
+            If MousePosition.Y > (mSplashCorner.Y + 360) And MousePosition.Y < (mSplashCorner.Y + 400) Then
                 Process.Start("http://www.youtube.com/user/ExampleChannel")
             End If
         End If
     End Sub
 
     Private Sub frmMDI_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles mClient.MouseMove
-        If MousePosition.X > mSVal1.X And MousePosition.X < (mSVal1.X + 320) Then
-            If MousePosition.Y > (mSVal1.Y + 240) And MousePosition.Y < (mSVal1.Y + 290) Then
+        If MousePosition.X > mSplashCorner.X And MousePosition.X < (mSplashCorner.X + 320) Then
+            If MousePosition.Y > (mSplashCorner.Y + 240) And MousePosition.Y < (mSplashCorner.Y + 290) Then
                 Me.Cursor = System.Windows.Forms.Cursors.Hand
                 Exit Sub
             End If
         End If
 
-        If MousePosition.X > mSVal1.X And MousePosition.X < (mSVal1.X + 300) Then
-            If MousePosition.Y > (mSVal1.Y + 360) And MousePosition.Y < (mSVal1.Y + 400) Then
+        If MousePosition.X > mSplashCorner.X And MousePosition.X < (mSplashCorner.X + 300) Then
+            If MousePosition.Y > (mSplashCorner.Y + 360) And MousePosition.Y < (mSplashCorner.Y + 400) Then
                 Me.Cursor = System.Windows.Forms.Cursors.Hand
                 Exit Sub
             End If
@@ -220,37 +220,37 @@ Public Class frmMDI
             ToolbarSeparatorTen.Click, TechAnalysisTwoMenuItem.Click, mnTA3.Click, TechAnalysisFourMenuItem.Click, HomeOneMenuItem.Click, _
             HomeTwoMenuItem.Click, RemoteMenuItem.Click, PictureMenuItem.Click, mnPay.Click, mnForum.Click, mnArchive.Click, mnTATut.Click, _
             mnLHome.Click, MobileMenuItem.Click
-        Dim MobileLink As String = Nothing
+        Dim linkUrl As String = Nothing
         If sender Is ToolbarSeparatorTen Then
-            MobileLink = "http://www.youtube.com/user/ExampleChannel#p/search/2/example1"
+            linkUrl = "http://www.youtube.com/user/ExampleChannel#p/search/2/example1"
         ElseIf sender Is TechAnalysisTwoMenuItem Then
-            MobileLink = "http://www.youtube.com/user/ExampleChannel#p/search/3/example2"
+            linkUrl = "http://www.youtube.com/user/ExampleChannel#p/search/3/example2"
         ElseIf sender Is mnTA3 Then
-            MobileLink = "http://www.youtube.com/user/ExampleChannel#p/search/1/example3"
+            linkUrl = "http://www.youtube.com/user/ExampleChannel#p/search/1/example3"
         ElseIf sender Is TechAnalysisFourMenuItem Then
-            MobileLink = "http://www.youtube.com/user/ExampleChannel#p/search/4/example4"
+            linkUrl = "http://www.youtube.com/user/ExampleChannel#p/search/4/example4"
         ElseIf sender Is RemoteMenuItem Then
-            MobileLink = "http://www.youtube.com/watch?v=example5"
+            linkUrl = "http://www.youtube.com/watch?v=example5"
         ElseIf sender Is HomeOneMenuItem Then
-            MobileLink = "http://www.youtube.com/watch?v=example6#t=6m8s"
+            linkUrl = "http://www.youtube.com/watch?v=example6#t=6m8s"
         ElseIf sender Is HomeTwoMenuItem Then
-            MobileLink = "http://www.youtube.com/watch?v=example5#t=2m4s"
+            linkUrl = "http://www.youtube.com/watch?v=example5#t=2m4s"
         ElseIf sender Is mnVideo Then
-            MobileLink = "http://forum.example/index.php?showforum=3"
+            linkUrl = "http://forum.example/index.php?showforum=3"
         ElseIf sender Is mnFeature Then
-            MobileLink = "http://forum.example/index.php?showforum=3"
+            linkUrl = "http://forum.example/index.php?showforum=3"
         ElseIf sender Is PictureMenuItem Then
-            MobileLink = "http://forum.example/index.php?showforum=3"
+            linkUrl = "http://forum.example/index.php?showforum=3"
         ElseIf sender Is mnLHome Then
-            MobileLink = "http://www.site.example/"
+            linkUrl = "http://www.site.example/"
         ElseIf sender Is mnForum Then
-            MobileLink = "http://community.example/forum"
+            linkUrl = "http://community.example/forum"
         ElseIf sender Is mnArchive Then
-            MobileLink = "http://www.youtube.com/user/ExampleChannel#g/c/example7"
+            linkUrl = "http://www.youtube.com/user/ExampleChannel#g/c/example7"
         ElseIf sender Is mnTATut Then
-            MobileLink = "mailto:support@mail.example"
+            linkUrl = "mailto:support@mail.example"
         ElseIf sender Is MobileMenuItem Then
-            MobileLink = "http://www.youtube.com/user/ExampleChannel"
+            linkUrl = "http://www.youtube.com/user/ExampleChannel"
         ElseIf sender Is mnPay Then
             Try
                 Dim UHtml, MHtml, fContent As String
@@ -280,8 +280,8 @@ Public Class frmMDI
             Exit Sub
         End If
 
-        ' Every handled sender except mnPay sets MobileLink before this call.
-        Process.Start(MobileLink)
+        ' Every handled sender except mnPay sets linkUrl before this call.
+        Process.Start(linkUrl)
     End Sub
 
     Private Sub mnArchive_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TradeCalculatorMenuItem.Click
@@ -387,20 +387,20 @@ Public Class frmMDI
         frm.WindowState = FormWindowState.Normal
         frm.BringToFront()
 
-        ' mrt(0) throws while the list is empty, so the catch records the first title.
+        ' mRecentTitles(0) throws while the list is empty, so the catch records the first title.
         Try
-            If mrt(0) <> frm.Text Then
-                mrt.Insert(0, frm.Text)
+            If mRecentTitles(0) <> frm.Text Then
+                mRecentTitles.Insert(0, frm.Text)
             End If
         Catch ex As Exception
-            mrt.Insert(0, frm.Text)
+            mRecentTitles.Insert(0, frm.Text)
         End Try
 
     End Sub
 
     Private Sub mnDataSrc_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnDataSrc.SelectedIndexChanged
         ' Switching source closes every child window and reopens the shared connection.
-        If mAllow Then Exit Sub
+        If mIgnoreSourceChange Then Exit Sub
         For Each ch As Form In MdiChildren
             ch.Close()
         Next
@@ -459,25 +459,25 @@ Public Class frmMDI
     ''' True shows the online-only toolbar buttons and hides or disables the offline-only commands.
     ''' False does the reverse.
     ''' </summary>
-    Private Sub settingDatasource(ByVal Opt As Boolean)
-        tbAlarm.Visible = Opt
-        tbIData.Visible = Opt
-        tbINews.Visible = Opt
-        tbMChart.Visible = Opt
-        tbOffer.Visible = Opt
-        tbTicker.Visible = Opt
-        tbISEP1.Visible = Opt
-        tbISEP2.Visible = Opt
+    Private Sub settingDatasource(ByVal online As Boolean)
+        tbAlarm.Visible = online
+        tbIData.Visible = online
+        tbINews.Visible = online
+        tbMChart.Visible = online
+        tbOffer.Visible = online
+        tbTicker.Visible = online
+        tbISEP1.Visible = online
+        tbISEP2.Visible = online
 
-        UpdateToolButton.Visible = Not Opt
-        PortfolioEntryToolButton.Visible = Not Opt
-        UpdateMenuItem.Enabled = Not Opt
-        mnPFEntry.Enabled = Not Opt
-        mnPFSet.Enabled = Not Opt
-        MaintainMenuItem.Enabled = Not Opt
-        FutureValueMenuItem.Enabled = Not Opt
-        SpareMenuItemOne.Enabled = Not Opt
-        PasswordMenuItem.Enabled = Not Opt
+        UpdateToolButton.Visible = Not online
+        PortfolioEntryToolButton.Visible = Not online
+        UpdateMenuItem.Enabled = Not online
+        mnPFEntry.Enabled = Not online
+        mnPFSet.Enabled = Not online
+        MaintainMenuItem.Enabled = Not online
+        FutureValueMenuItem.Enabled = Not online
+        SpareMenuItemOne.Enabled = Not online
+        PasswordMenuItem.Enabled = Not online
     End Sub
 
     ''' <summary>
@@ -503,7 +503,7 @@ Public Class frmMDI
 
     Private Sub tlbBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ForwardToolButton.Click, tlbFor.Click, BackToolButton.Click
         Dim found As Boolean
-        ' Any exception, such as mrt holding fewer than two titles, is swallowed, and the click
+        ' Any exception, such as mRecentTitles holding fewer than two titles, is swallowed, and the click
         ' does nothing.
         Try
             If WindowMenuItem.DropDownItems.Count > 1 Then
@@ -529,8 +529,8 @@ Public Class frmMDI
                     WindowMenuItem.DropDownItems(mCurIdx).PerformClick()
                 ElseIf sender Is BackToolButton Then
                     ' When the top two history entries are equal, the previous-index window and
-                    ' then the active window are pushed, so mrt(1) names a different window.
-                    If mrt(0) = mrt(1) Then
+                    ' then the active window are pushed, so mRecentTitles(1) names a different window.
+                    If mRecentTitles(0) = mRecentTitles(1) Then
                         mCurIdx = getWindowIndex(String.Empty)
                         mPrevIdx = mCurIdx - 1
                         If mPrevIdx < 0 Then
@@ -538,17 +538,17 @@ Public Class frmMDI
                         End If
                         ' Window list captions carry a three-character prefix such as "&1 ", which
                         ' Substring(3) strips to match Form.Text.
-                        mrt.Insert(0, WindowMenuItem.DropDownItems(mPrevIdx).Text.Substring(3))
-                        mrt.Insert(0, WindowMenuItem.DropDownItems(mCurIdx).Text.Substring(3))
+                        mRecentTitles.Insert(0, WindowMenuItem.DropDownItems(mPrevIdx).Text.Substring(3))
+                        mRecentTitles.Insert(0, WindowMenuItem.DropDownItems(mCurIdx).Text.Substring(3))
                     End If
 
                     found = False
                     For Each frm As Form In MdiChildren
-                        If frm.Text = mrt(1) Then
+                        If frm.Text = mRecentTitles(1) Then
                             frm.BringToFront()
                             frm.Focus()
-                            If mrt(0) <> frm.Text Then
-                                mrt.Insert(0, frm.Text)
+                            If mRecentTitles(0) <> frm.Text Then
+                                mRecentTitles.Insert(0, frm.Text)
                             End If
                             found = True
                             Exit For
@@ -563,15 +563,15 @@ Public Class frmMDI
                         If mPrevIdx < 0 Then
                             mPrevIdx = MdiChildren.Length - 1
                         End If
-                        mrt.Insert(0, WindowMenuItem.DropDownItems(mPrevIdx).Text.Substring(3))
-                        mrt.Insert(0, WindowMenuItem.DropDownItems(mCurIdx).Text.Substring(3))
+                        mRecentTitles.Insert(0, WindowMenuItem.DropDownItems(mPrevIdx).Text.Substring(3))
+                        mRecentTitles.Insert(0, WindowMenuItem.DropDownItems(mCurIdx).Text.Substring(3))
 
                         For Each frm As Form In MdiChildren
-                            If frm.Text = mrt(1) Then
+                            If frm.Text = mRecentTitles(1) Then
                                 frm.BringToFront()
                                 frm.Focus()
-                                If mrt(0) <> frm.Text Then
-                                    mrt.Insert(0, frm.Text)
+                                If mRecentTitles(0) <> frm.Text Then
+                                    mRecentTitles.Insert(0, frm.Text)
                                 End If
                                 found = True
                                 Exit For
@@ -587,24 +587,24 @@ Public Class frmMDI
     Private Sub mnWindow_ClickItem(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles WindowMenuItem.DropDownItemClicked
         Try
             ' Keeps the history in step when a window is chosen from the Window menu.
-            If mrt(0) <> e.ClickedItem.Text.Substring(3) Then
-                mrt.Insert(0, e.ClickedItem.Text.Substring(3))
+            If mRecentTitles(0) <> e.ClickedItem.Text.Substring(3) Then
+                mRecentTitles.Insert(0, e.ClickedItem.Text.Substring(3))
             End If
         Catch ex As Exception
-            mrt.Insert(0, e.ClickedItem.Text.Substring(3))
+            mRecentTitles.Insert(0, e.ClickedItem.Text.Substring(3))
         End Try
     End Sub
 
     ''' <summary>
     ''' Paints the start picture in the middle of the empty MDI area and keeps its top-left corner,
-    ''' in screen coordinates, in mSVal1 for the two link hotspots. The picture is a blank
+    ''' in screen coordinates, in mSplashCorner for the two link hotspots. The picture is a blank
     ''' placeholder of the hotspots' extent.
     ''' </summary>
     Private Sub PaintSplash(ByVal g As Graphics)
         Dim picture As New Bitmap(320, 400)
         Dim corner As New Point((mClient.ClientSize.Width - picture.Width) \ 2, (mClient.ClientSize.Height - picture.Height) \ 2)
         g.DrawImage(picture, corner)
-        mSVal1 = mClient.PointToScreen(corner)
+        mSplashCorner = mClient.PointToScreen(corner)
     End Sub
 
 End Class

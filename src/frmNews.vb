@@ -1,6 +1,6 @@
 Public Class frmNews
 
-    Private i_m As String
+    Private newsData As String
 
     Private Sub Me_Load(ByVal s As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -12,13 +12,13 @@ Public Class frmNews
     Private Sub NewsWorker_DoWork(ByVal s As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles NewsWorker.DoWork
 
         ' clear all
-        Me.i_m = String.Empty
+        Me.newsData = String.Empty
 
         ' set class
         Dim m_p As New dProc.dProc
 
         ' do the work
-        Me.i_m = m_p.ReturnNews("1")
+        Me.newsData = m_p.ReturnNews("1")
 
         ' wait for the data to be populated
         Do
@@ -57,25 +57,25 @@ Public Class frmNews
 
             ' wait for background worker completed
             While Me.NewsWorker.IsBusy
-                ' i_m is written on the worker thread and is only read once IsBusy turns false.
+                ' newsData is written on the worker thread and is only read once IsBusy turns false.
                 Application.DoEvents()
             End While
 
             ' error during download
-            If Me.i_m.Length < 30 Then Throw New Exception("Error downloading Yahoo news.")
+            If Me.newsData.Length < 30 Then Throw New Exception("Error downloading Yahoo news.")
 
             System.IO.File.Delete(System.IO.Path.Combine(".", "news", "News" + Format(Today(), "yyyyMMdd") + ".txt"))
 
             ' call and pass news into database
-            Dim p() As String = Me.i_m.Split("|"c)
+            Dim pieces() As String = Me.newsData.Split("|"c)
             Dim enc As System.Text.Encoding = System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage)
-            Database.RowCount = p.Length - 1
+            Database.RowCount = pieces.Length - 1
             ' Pieces come in pairs. For example "a|b|c|d" gives RowCount 3, so i is 0 and 2 and
             ' the rows are (a,b) and (c,d).
             For Database.RowIndex = 0 To Database.RowCount Step 2
 
                 ' add records
-                System.IO.File.AppendAllText(System.IO.Path.Combine(".", "news", "News" + Format(Today(), "yyyyMMdd") + ".txt"), Format(Today(), "yyyyMMdd") + "|" + EscapeCmd(p(Database.RowIndex)) + "|" + EscapeCmd(p(Database.RowIndex + 1)) + vbCrLf, enc)
+                System.IO.File.AppendAllText(System.IO.Path.Combine(".", "news", "News" + Format(Today(), "yyyyMMdd") + ".txt"), Format(Today(), "yyyyMMdd") + "|" + EscapeCmd(pieces(Database.RowIndex)) + "|" + EscapeCmd(pieces(Database.RowIndex + 1)) + vbCrLf, enc)
 
             Next
 

@@ -38,27 +38,27 @@ Public Class frmOrder
     End Sub
     '--------------------------------------------------------------------------------------------------------------------
     Public Sub WriteOrder()
-        Dim t As String
+        Dim orderText As String
         For Each CurrentRow In dtOrder.Rows
             ' Only the first four fields go out, so Status is not saved and reloaded rows have it
             ' empty. ReadOrder depends on exactly four fields per row.
-            t = t & CurrentRow(0) & "," & CurrentRow(1) & "," & CurrentRow(2) & "," & CurrentRow(3) & ","
+            orderText = orderText & CurrentRow(0) & "," & CurrentRow(1) & "," & CurrentRow(2) & "," & CurrentRow(3) & ","
         Next
-        If t <> String.Empty Then
+        If orderText <> String.Empty Then
             ' Drop the final comma so that Split leaves no extra empty element after the last row.
-            t = t.Substring(0, t.Length - 1)
+            orderText = orderText.Substring(0, orderText.Length - 1)
         End If
-        File.WriteAllText("Order.txt", t)
+        File.WriteAllText("Order.txt", orderText)
     End Sub
     '--------------------------------------------------------------------------------------------------------------------
     Public Sub ReadOrder()
         Try
             If File.Exists("Order.txt") = False Then Exit Sub
             dtOrder.Clear()
-            Dim t As String
-            t = File.ReadAllText("Order.txt")
+            Dim orderText As String
+            orderText = File.ReadAllText("Order.txt")
             Dim spl() As String
-            spl = t.Split(",")
+            spl = orderText.Split(",")
             Dim m As Integer
             m = spl.Length - 1
             For k = 0 To m Step 4

@@ -20,7 +20,7 @@ Public Class frmSMS
 
         ' Prefixing "" turns Nothing into an empty string, so a null and an empty client code are
         ' both refused.
-        If CStr("" & Database.dUserName) = "" Then
+        If ("" & Database.dUserName) = "" Then
             MsgBox("Client Code not found! Please logout and login again.", MsgBoxStyle.Critical)
             Exit Sub
         End If
@@ -32,8 +32,8 @@ Public Class frmSMS
             ' The fields are pipe-separated in this fixed order: client, timestamp, scrip, max,
             ' min, direction, remark. Note that max comes before min. None of the fields may
             ' contain '|'.
-            Dim cmb1 As String = Database.dUserName & "|" & Format(Now, "dd-MMM-yyyy, HH:mm:ss") & "|" & CmbScrip.Text & "|" & TxtMax.Text & "|" & TxtMin.Text & "|" & CmbSe.Text & "|" & TxtRem.Text
-            Dim IfSuccess As String = Database.getdFromWebS("WUN" & cmb1, "", True, "", True)
+            Dim request As String = Database.dUserName & "|" & Format(Now, "dd-MMM-yyyy, HH:mm:ss") & "|" & CmbScrip.Text & "|" & TxtMax.Text & "|" & TxtMin.Text & "|" & CmbSe.Text & "|" & TxtRem.Text
+            Dim IfSuccess As String = Database.getdFromWebS("WUN" & request, "", True, "", True)
 
             ' Any reply that contains "OK" anywhere counts as success.
             If IfSuccess.IndexOf("OK") = -1 Then

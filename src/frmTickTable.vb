@@ -12,8 +12,8 @@ Public Class frmTickTable
     Private row0FontName As String
     Private row0FontSize As Integer
     Private numPriceLabels As Integer
-    Private numMagenta As Integer
-    Private cotadaIntra As Boolean = True
+    Private cellCount As Integer
+    Private showListA As Boolean = True
     Private tickPriceLabelString As String = "Ask"
 
     Sub New()
@@ -31,7 +31,7 @@ Public Class frmTickTable
             Me.Close()
         ElseIf e.KeyCode = Keys.F5 Then
             ' F5 switches between the 'A' and 'B' lists and reloads at once.
-            cotadaIntra = Not cotadaIntra
+            showListA = Not showListA
             RefreshTicks()
         End If
     End Sub
@@ -72,9 +72,9 @@ Public Class frmTickTable
 
         ' column base heights and body positions 
         col0PosV = 1
-        ' Name labels take Controls indices 0 to numMagenta-1, and price labels the next
-        ' numMagenta. RefreshTicks depends on this split.
-        numMagenta = NumColumns * numPriceLabels
+        ' Name labels take Controls indices 0 to cellCount-1, and price labels the next
+        ' cellCount. RefreshTicks depends on this split.
+        cellCount = NumColumns * numPriceLabels
 
         Dim cnt As Integer
         cnt = -1
@@ -145,7 +145,7 @@ Public Class frmTickTable
 
         Me.Cursor = Cursors.WaitCursor
 
-        If cotadaIntra Then
+        If showListA Then
             Database.CommandText = "select nome, ask, prev from acoes where cota = 'A' order by [rank]"
             tickPriceLabelString = "Ask"
         Else
@@ -171,7 +171,7 @@ Public Class frmTickTable
         Dim yy As Integer
 
         Try
-            Dim maximg As Image
+            Dim cellImage As Image
             upcnt = 0
             dncnt = 0
             eqcnt = 0
@@ -179,7 +179,7 @@ Public Class frmTickTable
 
             roof = table.Rows.Count
             ' Rows beyond the grid's capacity are not shown.
-            If roof > numMagenta Then roof = numMagenta
+            If roof > cellCount Then roof = cellCount
 
             ' The limit becomes inclusive for the loop. An empty table gives -1, and the loop is
             ' skipped.
@@ -189,36 +189,36 @@ Public Class frmTickTable
                 delta = Database.CurrentRow.Item("ask") - Database.CurrentRow.Item("prev")
                 If delta < 0 Then
                     dncnt += 1
-                    maximg = My.Resources.BGMioloRed
+                    cellImage = My.Resources.BGMioloRed
                 ElseIf delta > 0 Then
                     upcnt += 1
-                    maximg = My.Resources.BGMioloGreen
+                    cellImage = My.Resources.BGMioloGreen
                 ElseIf delta = 0 Then
                     eqcnt += 1
-                    maximg = My.Resources.BGMiolo2
+                    cellImage = My.Resources.BGMiolo2
                 End If
-                ' Index yy is the name cell, and yy + numMagenta is its price cell.
-                Me.Controls.Item(yy).BackgroundImage = maximg
-                Me.Controls.Item(yy + numMagenta).BackgroundImage = maximg
+                ' Index yy is the name cell, and yy + cellCount is its price cell.
+                Me.Controls.Item(yy).BackgroundImage = cellImage
+                Me.Controls.Item(yy + cellCount).BackgroundImage = cellImage
                 Me.Controls.Item(yy).Text = Database.CurrentRow.Item("nome")
-                Me.Controls.Item(yy + numMagenta).Text = Database.CurrentRow.Item("ask")
+                Me.Controls.Item(yy + cellCount).Text = Database.CurrentRow.Item("ask")
                 ' Refresh repaints each cell during the loop, so the board updates while the wait
                 ' cursor is showing.
                 Me.Controls.Item(yy).Refresh()
-                Me.Controls.Item(yy + numMagenta).Refresh()
+                Me.Controls.Item(yy + cellCount).Refresh()
             Next
 
             ' roof is now the number of filled cells. The cells after it are blanked so values
             ' from the previous list do not remain.
             roof += 1
-            If roof < numMagenta Then
-                For yy = roof To numMagenta - 1
+            If roof < cellCount Then
+                For yy = roof To cellCount - 1
                     Me.Controls.Item(yy).BackgroundImage = My.Resources.BGMiolo2
-                    Me.Controls.Item(yy + numMagenta).BackgroundImage = My.Resources.BGMiolo2
+                    Me.Controls.Item(yy + cellCount).BackgroundImage = My.Resources.BGMiolo2
                     Me.Controls.Item(yy).Text = String.Empty
-                    Me.Controls.Item(yy + numMagenta).Text = String.Empty
+                    Me.Controls.Item(yy + cellCount).Text = String.Empty
                     Me.Controls.Item(yy).Refresh()
-                    Me.Controls.Item(yy + numMagenta).Refresh()
+                    Me.Controls.Item(yy + cellCount).Refresh()
                 Next
             End If
 

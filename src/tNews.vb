@@ -5,13 +5,13 @@ Option Infer Off
 Imports System.Data.OleDb
 
 Public Class tNews
-    Dim d2 As DateTime
+    Dim oldestNewsDate As DateTime
 
     Private Sub tNews_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Dock = DockStyle.Fill
         Call FillComboBox(cmbComp, Connection, "SELECT * FROM Comp_List", True, False)
-        d2 = CType(FtchRcd("MIN(Add_Timestamp) AS d2", "News", String.Empty), Date)
-        Me.Text &= " data from " & Format(d2, "dd/MM/yyyy")
+        oldestNewsDate = CType(FtchRcd("MIN(Add_Timestamp) AS d2", "News", String.Empty), Date)
+        Me.Text &= " data from " & Format(oldestNewsDate, "dd/MM/yyyy")
     End Sub
 
     Private Sub btnFind_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnFind.Click
@@ -38,39 +38,39 @@ Public Class tNews
         If cmbType.Text = "All" Then
             dgvNews.DataSource = dt
         Else
-            Dim m_txt As String
+            Dim searchText As String
             Select Case cmbType.Text
-                Case "Informes - Reports" : m_txt = "Información:*"
-                Case "Servicios - Services" : m_txt = "Servicios de Clientes*"
-                Case "Encuestas - Public Opinion" : m_txt = "Encuestas - Public Opinion"
-                Case "Mapa del sitio - Site map" : m_txt = "Mapa del sitio - Site map"
-                Case "Simulaciones - Simulations" : m_txt = "Simulaciones *"
-                Case "Tensiometría(Download) - Tensiometry (Download)" : m_txt = "Tensiometría*"
-                Case "Noticias - 30 Days" : m_txt = "Noticia Nueva*"
-                Case "Calendarios - Calendars" : m_txt = "Calendarios*"
-                Case "Editorial Portada - Cover Editorial" : m_txt = "Editorial de Portada :*"
-                Case "Caudal Trafo Canal - Chanel Flow" : m_txt = "Caudal Trafo Canal*"
-                Case "Ambiente - Enviroment" : m_txt = "Ambientes*"
-                Case "Letras de Cambio - Exchange Bills" : m_txt = "Letras de Cambio - Exchange Bills"
-                Case "Glosario - Glossary" : m_txt = "Glosario - Glossary"
-                Case "Luminosidad - Luminosity" : m_txt = "Lumínicos*"
-                Case "CD Localization" : m_txt = "CD's Localization :*"
-                Case "Efemerides - Ephemerids" : m_txt = "Efemerides - Ephemerids"
-                Case "Noticias - 365 Days" : m_txt = "Noticia Nueva 365 Dias*"
-                Case "Porcentaje Aledaños - % of Aledaños Sharing" : m_txt = "Porcentaje Aledaños - % of Aledaños Sharing"
-                Case "Niveles Piscina - Pool Level" : m_txt = "Niveles Piscina*"
-                Case "Licitaciones - Tenders" : m_txt = "Licitación*"
+                Case "Informes - Reports" : searchText = "Información:*"
+                Case "Servicios - Services" : searchText = "Servicios de Clientes*"
+                Case "Encuestas - Public Opinion" : searchText = "Encuestas - Public Opinion"
+                Case "Mapa del sitio - Site map" : searchText = "Mapa del sitio - Site map"
+                Case "Simulaciones - Simulations" : searchText = "Simulaciones *"
+                Case "Tensiometría(Download) - Tensiometry (Download)" : searchText = "Tensiometría*"
+                Case "Noticias - 30 Days" : searchText = "Noticia Nueva*"
+                Case "Calendarios - Calendars" : searchText = "Calendarios*"
+                Case "Editorial Portada - Cover Editorial" : searchText = "Editorial de Portada :*"
+                Case "Caudal Trafo Canal - Chanel Flow" : searchText = "Caudal Trafo Canal*"
+                Case "Ambiente - Enviroment" : searchText = "Ambientes*"
+                Case "Letras de Cambio - Exchange Bills" : searchText = "Letras de Cambio - Exchange Bills"
+                Case "Glosario - Glossary" : searchText = "Glosario - Glossary"
+                Case "Luminosidad - Luminosity" : searchText = "Lumínicos*"
+                Case "CD Localization" : searchText = "CD's Localization :*"
+                Case "Efemerides - Ephemerids" : searchText = "Efemerides - Ephemerids"
+                Case "Noticias - 365 Days" : searchText = "Noticia Nueva 365 Dias*"
+                Case "Porcentaje Aledaños - % of Aledaños Sharing" : searchText = "Porcentaje Aledaños - % of Aledaños Sharing"
+                Case "Niveles Piscina - Pool Level" : searchText = "Niveles Piscina*"
+                Case "Licitaciones - Tenders" : searchText = "Licitación*"
                 ' Text typed into the topic box is used as the search text as it stands.
-                Case Else : m_txt = cmbType.Text
+                Case Else : searchText = cmbType.Text
             End Select
 
             ' Clone copies the schema but no rows. Only these three columns are copied, and any
             ' other columns stay empty.
             Dim dt3 As New DataTable : dt3 = dt.Clone
             For Each CurrentRow In dt.Rows
-                ' This is a case-insensitive substring match; rows whose News lacks m_txt are
+                ' This is a case-insensitive substring match; rows whose News lacks searchText are
                 ' dropped.
-                If InStr(CStr(CurrentRow("News")), m_txt.TrimEnd("*"c), vbTextCompare) <> 0 Then
+                If InStr(CStr(CurrentRow("News")), searchText.TrimEnd("*"c), vbTextCompare) <> 0 Then
                     Dim newRow As DataRow
                     newRow = dt3.NewRow
                     newRow("Add_Timestamp") = CurrentRow("Add_Timestamp")
