@@ -1,48 +1,48 @@
 Public Class frmDisplayCol
-    Dim ColName(40) As String
+    Dim Txt(40) As String
     Dim HaveChange As Boolean = False
 
     Private Sub frmDisplayCol_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
-            ColName(0) = "#"
-            ColName(1) = "Chasis"
-            ColName(2) = "Identificador"
-            ColName(3) = "Modelo"
-            ColName(4) = "Version"
-            ColName(5) = "Color"
-            ColName(6) = "Color"
-            ColName(7) = "Clave "
-            ColName(8) = "Tipo"
-            ColName(9) = "Segmento"
-            ColName(10) = "Incentivo"
-            ColName(11) = "Precio Compra"
-            ColName(12) = "Condicion"
-            ColName(13) = "Utilidad"
-            ColName(14) = "Descuento"
-            ColName(15) = "Estatus"
-            ColName(16) = "Años"
-            ColName(17) = "Edad"
-            ColName(18) = "Meses Sin Movimiento"
-            ColName(19) = "Meses Sin Mov. Ganancia"
-            ColName(20) = "Precio Adquisicion"
-            ColName(21) = "Precio Lista"
-            ColName(22) = "Precio Venta"
-            ColName(23) = "Minimo"
-            ColName(24) = "Ganancia"
-            ColName(25) = "Ganancia(Dias)"
-            ColName(26) = "Dias"
-            ColName(27) = "Fecha Recepcion"
-            ColName(28) = "Fecha Disponibilidad"
-            ColName(29) = "Fecha Entrega"
-            ColName(30) = "Fecha Inventario"
-            ColName(31) = "Fecha Compra"
-            ColName(32) = "Zona"
-            ColName(33) = "Sub Zona"
-            ColName(34) = "Dealer"
-            ColName(35) = "Alamacen"
-            ColName(36) = "Ubicacion"
-            ColName(37) = "Observaciones"
-            ColName(38) = "Serie"
+            Txt(0) = "#"
+            Txt(1) = "Chasis"
+            Txt(2) = "Identificador"
+            Txt(3) = "Modelo"
+            Txt(4) = "Version"
+            Txt(5) = "Color"
+            Txt(6) = "Color"
+            Txt(7) = "Clave "
+            Txt(8) = "Tipo"
+            Txt(9) = "Segmento"
+            Txt(10) = "Incentivo"
+            Txt(11) = "Precio Compra"
+            Txt(12) = "Condicion"
+            Txt(13) = "Utilidad"
+            Txt(14) = "Descuento"
+            Txt(15) = "Estatus"
+            Txt(16) = "Años"
+            Txt(17) = "Edad"
+            Txt(18) = "Meses Sin Movimiento"
+            Txt(19) = "Meses Sin Mov. Ganancia"
+            Txt(20) = "Precio Adquisicion"
+            Txt(21) = "Precio Lista"
+            Txt(22) = "Precio Venta"
+            Txt(23) = "Minimo"
+            Txt(24) = "Ganancia"
+            Txt(25) = "Ganancia(Dias)"
+            Txt(26) = "Dias"
+            Txt(27) = "Fecha Recepcion"
+            Txt(28) = "Fecha Disponibilidad"
+            Txt(29) = "Fecha Entrega"
+            Txt(30) = "Fecha Inventario"
+            Txt(31) = "Fecha Compra"
+            Txt(32) = "Zona"
+            Txt(33) = "Sub Zona"
+            Txt(34) = "Dealer"
+            Txt(35) = "Alamacen"
+            Txt(36) = "Ubicacion"
+            Txt(37) = "Observaciones"
+            Txt(38) = "Serie"
         Catch ex As Exception
         End Try
         Lst.Items.Clear()
@@ -58,9 +58,9 @@ Public Class frmDisplayCol
                 ' The sign is checked on the text, not the number, because CInt("-0") is 0, so a
                 ' hidden column 0 would otherwise show as checked.
                 If mArraySelect(RowCount).Substring(0, 1) = "-" Then
-                    Lst.Items.Add(CStr(colNo) & " - " & ColName(colNo), False)
+                    Lst.Items.Add(CStr(colNo) & " - " & Txt(colNo), False)
                 Else
-                    Lst.Items.Add(CStr(colNo) & " - " & ColName(colNo), True)
+                    Lst.Items.Add(CStr(colNo) & " - " & Txt(colNo), True)
                 End If
             Next
         Catch ex As Exception
@@ -70,9 +70,9 @@ Public Class frmDisplayCol
             For RowCount = 0 To 38
                 colNo = Math.Abs(CInt(mArraySelect(RowCount)))
                 If mArraySelect(RowCount).Substring(0, 1) = "-" Then
-                    Lst.Items.Add(CStr(colNo) & " - " & ColName(colNo), False)
+                    Lst.Items.Add(CStr(colNo) & " - " & Txt(colNo), False)
                 Else
-                    Lst.Items.Add(CStr(colNo) & " - " & ColName(colNo), True)
+                    Lst.Items.Add(CStr(colNo) & " - " & Txt(colNo), True)
                 End If
             Next
         End Try
@@ -141,7 +141,7 @@ Public Class frmDisplayCol
     Private Sub btnDefault_Click(sender As Object, e As EventArgs) Handles btnDefault.Click
         Lst.Items.Clear()
         For RowIndex = 0 To 38
-            Lst.Items.Add(CStr(RowIndex) & " - " & ColName(RowIndex), True)
+            Lst.Items.Add(CStr(RowIndex) & " - " & Txt(RowIndex), True)
         Next
         ' Resetting saves at once, which also clears HaveChange, so closing then does not prompt.
         btnSave.PerformClick()

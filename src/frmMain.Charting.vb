@@ -32,7 +32,7 @@ Partial Public Class frmMain
             'Create a FinanceChart object. 
             '--------------------------------------------------
 
-            Dim finChart As New ChartDirector.FinanceChart(_chartWidth)
+            Dim m As New ChartDirector.FinanceChart(_chartWidth)
             ShapeHolder.Width = _chartWidth
             ShapeHolder.Height = _chartHeight
 
@@ -104,21 +104,21 @@ Partial Public Class frmMain
             '--------------------------------------------------
             'Set the data arrays to the FinanceChart object.
             '--------------------------------------------------
-            finChart.setData(ChartDirector.Chart.arraySlice(_dates, startIndex, len), ary2, ary3, ary7, ary8, ary9, extraBars)
+            m.setData(ChartDirector.Chart.arraySlice(_dates, startIndex, len), ary2, ary3, ary7, ary8, ary9, extraBars)
             '--------------------------------------------------
             'Configure the overall plot area parameters of the chart
             '--------------------------------------------------
-            finChart.setPlotAreaStyle(&HFFFFF0, &HDDDDDD, &HDDDDDD, &HDDDDDD, &HDDDDDD)
-            finChart.setMargins(40, 0, 45, 20)
-            finChart.setPlotAreaBorder(0, 0)
+            m.setPlotAreaStyle(&HFFFFF0, &HDDDDDD, &HDDDDDD, &HDDDDDD, &HDDDDDD)
+            m.setMargins(40, 0, 45, 20)
+            m.setPlotAreaBorder(0, 0)
 
             If ThirdRadioButton.Checked = True Then
                 ' The title is placed near the centre. Example: width 800 puts it at x = 355.
-                finChart.addText(CInt(_chartWidth / 2 - 45), 15, StringTable.om(-339702985), StringTable.om(-339703022), (8), 255)
+                m.addText(CInt(_chartWidth / 2 - 45), 15, StringTable.om(-339702985), StringTable.om(-339703022), (8), 255)
             ElseIf SecondRadioButton.Checked = True Then
-                finChart.addText(CInt(_chartWidth / 2 - 45), 15, StringTable.om(-339702943) & cmbSector.Text, StringTable.om(-339703022), (8), 255)
+                m.addText(CInt(_chartWidth / 2 - 45), 15, StringTable.om(-339702943) & cmbSector.Text, StringTable.om(-339703022), (8), 255)
             ElseIf FirstRadioButton.Checked = True Then
-                finChart.addText(CInt(_chartWidth / 2 - 45), 15, StringTable.om(-339702943) & ReportName, StringTable.om(-339703022), (8), 255)
+                m.addText(CInt(_chartWidth / 2 - 45), 15, StringTable.om(-339702943) & ReportName, StringTable.om(-339703022), (8), 255)
             End If
 
 
@@ -150,9 +150,9 @@ Partial Public Class frmMain
                 ' Volume bars take 40% of the main chart height. Example: _chartHeight 500 gives a
                 ' main chart of 480 and volume bars of 192.
                 volBarHeight = CInt(mainChartHt * 0.4)
-                mainChart = finChart.addMainChart(mainChartHt)
-                finChart.addCloseLine((&H40))
-                finChart.addVolBars(volBarHeight, &H99FF99, &HFF9999, &HC0C0C0)
+                mainChart = m.addMainChart(mainChartHt)
+                m.addCloseLine((&H40))
+                m.addVolBars(volBarHeight, &H99FF99, &HFF9999, &HC0C0C0)
 
                 mainChart.yAxis.addMark(_avgValue, 255, _avgValue)
                 mainChart.yAxis.addMark(_minClose, 255, _minClose)
@@ -160,8 +160,8 @@ Partial Public Class frmMain
                 '------------------------------------------------------
                 'Assign the chart to the WinChartViewer
                 '--------------------------------------------------
-                chrtFin.Chart = finChart
-                chrtFin.ImageMap = finChart.getHTMLImageMap("", "", StringTable.om(-339702922) & finChart.getToolTipDateFormat() & StringTable.om(-339702976))
+                chrtFin.Chart = m
+                chrtFin.ImageMap = m.getHTMLImageMap("", "", StringTable.om(-339702922) & m.getToolTipDateFormat() & StringTable.om(-339702976))
                 ' _maxPrice receives the axis minimum and _maxValue the axis maximum.
                 _maxPrice = mainChart.yAxis.getMinValue()
                 _maxValue = mainChart.yAxis.getMaxValue()
@@ -185,7 +185,7 @@ Partial Public Class frmMain
             '----------------------------------------------------
             If (EighthSelectorBox.SelectedIndex > 0) And (intIndicatorsForMainChart = 0) Then
                 mainChartHt = _chartHeight - 20
-                mainChart = finChart.addMainChart(mainChartHt)
+                mainChart = m.addMainChart(mainChartHt)
                 blnMainChartPresent = True
                 '----------------------------------------------------
                 'ADD MAIN CHART ALONG WITH SUB-INDICATORS
@@ -214,7 +214,7 @@ Partial Public Class frmMain
                     indicatorHeight = _chartHeight - (mainChartHt + 20)
                 End If
 
-                mainChart = finChart.addMainChart(mainChartHt)
+                mainChart = m.addMainChart(mainChartHt)
                 blnMainChartPresent = True
                 blnIndicatorsPresent = True
 
@@ -243,52 +243,52 @@ Partial Public Class frmMain
             ' main chart exists.
             If blnMainChartPresent = True Then
                 If (firstAvgPeriod > 0) Then
-                    addMovingAvg(SixthSelectorBox, finChart, firstAvgPeriod, &HB31416)
+                    addMovingAvg(SixthSelectorBox, m, firstAvgPeriod, &HB31416)
                 End If
 
                 If (secondAvgPeriod > 0) Then
-                    addMovingAvg(SixthSelectorBox, finChart, secondAvgPeriod, &HF426A)
+                    addMovingAvg(SixthSelectorBox, m, secondAvgPeriod, &HF426A)
                 End If
 
                 If (thirdAvgPeriod > 0) Then
-                    addMovingAvg(SixthSelectorBox, finChart, thirdAvgPeriod, &H28B331)
+                    addMovingAvg(SixthSelectorBox, m, thirdAvgPeriod, &H28B331)
                 End If
 
                 ' In percentage mode both marks added at 287 are reassigned to this fixed value in
                 ' place of the price extremes.
                 If (chkPercent.Checked = True) Then
-                    finChart.setPercentageAxis()
+                    m.setPercentageAxis()
                     _bandLower = 50000
                     _bandUpper = 50000
                 End If
 
                 If (chkPara.Checked = True) Then
-                    finChart.addParabolicSAR(0.02, 0.02, 0.2, 2, 5, &H8800, &H0)
+                    m.addParabolicSAR(0.02, 0.02, 0.2, 2, 5, &H8800, &H0)
                 End If
 
                 Select Case EighthSelectorBox.SelectedIndex
                     Case 1, 2
-                        finChart.addCandleStick(&H33FF33, &HFF3333)
+                        m.addCandleStick(&H33FF33, &HFF3333)
                     Case 3
-                        finChart.addCloseLine(&H40)
+                        m.addCloseLine(&H40)
                     Case 4
-                        finChart.addMedianPrice((&H40))
+                        m.addMedianPrice((&H40))
                     Case 5
-                        finChart.addTypicalPrice((&H40))
+                        m.addTypicalPrice((&H40))
                     Case 6
-                        finChart.addWeightedClose((&H40))
+                        m.addWeightedClose((&H40))
                 End Select
 
                 Select Case SeventhSelectorBox.SelectedIndex
                     Case 1
-                        finChart.addBollingerBand(20, 2, &H9999FF, &HC06666FF)
+                        m.addBollingerBand(20, 2, &H9999FF, &HC06666FF)
                     Case 2
-                        finChart.addDonchianChannel(20, (&H9999FF), &HC06666FF)
+                        m.addDonchianChannel(20, (&H9999FF), &HC06666FF)
                     Case 3
-                        finChart.addEnvelop(20, 0.1, (&H9999FF), &HC06666FF)
+                        m.addEnvelop(20, 0.1, (&H9999FF), &HC06666FF)
                 End Select
                 volBarHeight = CInt(mainChartHt * 0.4)
-                finChart.addVolBars(volBarHeight, &H99FF99, &HFF9999, &HC0C0C0)
+                m.addVolBars(volBarHeight, &H99FF99, &HFF9999, &HC0C0C0)
 
                 ' These marks are placed at the visible-range extremes computed at 91, or both at
                 ' 50000 in percentage mode.
@@ -302,24 +302,24 @@ Partial Public Class frmMain
             ' other value, including 0, adds no indicator panel.
             If blnIndicatorsPresent = True Then
                 If chartype = -1 Then
-                    addIndicator(txtInd1, finChart, indicatorHeight)
-                    addIndicator(txtInd2, finChart, indicatorHeight)
-                    addIndicator(txtInd3, finChart, indicatorHeight)
-                    addIndicator(txtInd4, finChart, indicatorHeight)
-                    addIndicator(txtInd5, finChart, indicatorHeight)
+                    addIndicator(txtInd1, m, indicatorHeight)
+                    addIndicator(txtInd2, m, indicatorHeight)
+                    addIndicator(txtInd3, m, indicatorHeight)
+                    addIndicator(txtInd4, m, indicatorHeight)
+                    addIndicator(txtInd5, m, indicatorHeight)
                 ElseIf chartype = 1 Then
-                    addIndicator(txtInd1, finChart, indicatorHeight)
+                    addIndicator(txtInd1, m, indicatorHeight)
                 ElseIf chartype = 2 Then
-                    addIndicator(txtInd2, finChart, indicatorHeight)
+                    addIndicator(txtInd2, m, indicatorHeight)
                 ElseIf chartype = 3 Then
-                    addIndicator(txtInd3, finChart, indicatorHeight)
+                    addIndicator(txtInd3, m, indicatorHeight)
                 ElseIf chartype = 4 Then
-                    addIndicator(txtInd4, finChart, indicatorHeight)
+                    addIndicator(txtInd4, m, indicatorHeight)
                 ElseIf chartype = 5 Then
-                    addIndicator(txtInd5, finChart, indicatorHeight)
+                    addIndicator(txtInd5, m, indicatorHeight)
                 End If
             End If
-            chrtFin.Chart = finChart
+            chrtFin.Chart = m
 
             ' Without a main chart both stay 0 and _mainChartHeight keeps the 0 set at the start.
             _maxPrice = 0
@@ -347,19 +347,19 @@ Partial Public Class frmMain
     ''' <summary>
     ''' All three averages share one type selector. Index 0 or an unlisted index adds no line.
     ''' </summary>
-    Protected Sub addMovingAvg(ByVal cmbAvgs As ComboBox, ByVal finChart As ChartDirector.FinanceChart, ByVal avgPeriod As Integer, ByVal color As Integer)
+    Protected Sub addMovingAvg(ByVal cmbAvgs As ComboBox, ByVal m As ChartDirector.FinanceChart, ByVal avgPeriod As Integer, ByVal color As Integer)
         '--------------------------------------------------
         'This is a utility to add a moving average line to the chart.
         '--------------------------------------------------
         Select Case (cmbAvgs.SelectedIndex)
             Case 1
-                finChart.addSimpleMovingAvg(avgPeriod, color)
+                m.addSimpleMovingAvg(avgPeriod, color)
             Case 2
-                finChart.addExpMovingAvg(avgPeriod, color)
+                m.addExpMovingAvg(avgPeriod, color)
             Case 3
-                finChart.addTriMovingAvg(avgPeriod, color)
+                m.addTriMovingAvg(avgPeriod, color)
             Case 4
-                finChart.addWeightedMovingAvg(avgPeriod, color)
+                m.addWeightedMovingAvg(avgPeriod, color)
         End Select
     End Sub
 
@@ -390,7 +390,7 @@ Partial Public Class frmMain
     'The indicator's text holds its periods formatted as firstPeriod,secondPeriod,thirdPeriod.
     'The subroutine extracts them into mintfirstperiod, mintsecondperiod and mintthirdperiod.
     '------------------------------------------------------
-    Protected Sub addIndicator(ByVal txtInd As Object, ByVal finChart As ChartDirector.FinanceChart, ByVal height As Integer)
+    Protected Sub addIndicator(ByVal txtInd As Object, ByVal m As ChartDirector.FinanceChart, ByVal height As Integer)
 
         ' A non-numeric case makes CInt throw here. When called from RenderChart, that error ends
         ' up in its Catch message.
@@ -414,39 +414,39 @@ Partial Public Class frmMain
         'Determine which indicator case is selected
         '--------------------------
         Select Case intIndicatorCase
-            Case 1 : finChart.addAccDist(height, &HFF)
-            Case 2 : finChart.addAroonOsc(height, mintfirstperiod, &HFF)
-            Case 3 : finChart.addAroon(height, mintfirstperiod, &H339933, &H333399)
-            Case 4 : finChart.addADX(height, mintfirstperiod, &H8000, &H800000, &H80)
-            Case 5 : finChart.addATR(height, mintfirstperiod, &H808080, &HFF)
-            Case 6 : finChart.addBollingerWidth(height, mintfirstperiod, mintsecondperiod, &HFF)
-            Case 7 : finChart.addChaikinMoneyFlow(height, mintfirstperiod, &H8000)
-            Case 8 : finChart.addChaikinOscillator(height, &HFF)
-            Case 9 : finChart.addChaikinVolatility(height, mintfirstperiod, mintsecondperiod, &HFF)
-            Case 10 : finChart.addCLV(height, &HFF)
-            Case 11 : finChart.addCCI(height, mintfirstperiod, &H800080, 100, &HFF6666, &H6666FF)
-            Case 12 : finChart.addDPO(height, mintfirstperiod, &HFF)
-            Case 13 : finChart.addDonchianWidth(height, mintfirstperiod, &HFF)
-            Case 14 : finChart.addEaseOfMovement(height, mintfirstperiod, &H6060, &H606000)
-            Case 15 : finChart.addFastStochastic(height, mintfirstperiod, mintsecondperiod, &H6060, &H606000)
-            Case 16 : finChart.addMACD(height, mintfirstperiod, mintsecondperiod, mintthirdperiod, &HFF, &HFF00FF, &H8000)
-            Case 17 : finChart.addMassIndex(height, &H800080, &HFF6666, &H6666FF)
-            Case 18 : finChart.addMomentum(height, mintfirstperiod, &HFF)
-            Case 19 : finChart.addMFI(height, mintfirstperiod, &H800080, 30, &HFF6666, &H6666FF)
-            Case 20 : finChart.addNVI(height, mintfirstperiod, &HFF, &H883333)
-            Case 21 : finChart.addOBV(height, &HFF)
-            Case 22 : finChart.addPerformance(height, &HFF)
-            Case 23 : finChart.addPPO(height, mintfirstperiod, mintsecondperiod, mintthirdperiod, &HFF, &HFF00FF, &H8000)
-            Case 24 : finChart.addPVO(height, mintfirstperiod, mintsecondperiod, mintthirdperiod, &HFF, &HFF00FF, &H8000)
-            Case 25 : finChart.addPVI(height, mintfirstperiod, &HFF, &H883333)
-            Case 26 : finChart.addPVT(height, &HFF)
-            Case 27 : finChart.addROC(height, mintfirstperiod, &HFF)
-            Case 28 : finChart.addRSI(height, mintfirstperiod, &H800080, 20, &HFF6666, &H6666FF)
-            Case 29 : finChart.addSlowStochastic(height, mintfirstperiod, mintsecondperiod, &H6060, &H606000)
-            Case 30 : finChart.addStochRSI(height, mintfirstperiod, &H800080, 30, &HFF6666, &H6666FF)
-            Case 31 : finChart.addTRIX(height, mintfirstperiod, &HFF)
-            Case 32 : finChart.addUltimateOscillator(height, mintfirstperiod, mintsecondperiod, mintthirdperiod, &H800080, 20, &HFF6666, &H6666FF)
-            Case 33 : finChart.addWilliamR(height, mintfirstperiod, &H800080, 30, &HFF6666, &H6666FF)
+            Case 1 : m.addAccDist(height, &HFF)
+            Case 2 : m.addAroonOsc(height, mintfirstperiod, &HFF)
+            Case 3 : m.addAroon(height, mintfirstperiod, &H339933, &H333399)
+            Case 4 : m.addADX(height, mintfirstperiod, &H8000, &H800000, &H80)
+            Case 5 : m.addATR(height, mintfirstperiod, &H808080, &HFF)
+            Case 6 : m.addBollingerWidth(height, mintfirstperiod, mintsecondperiod, &HFF)
+            Case 7 : m.addChaikinMoneyFlow(height, mintfirstperiod, &H8000)
+            Case 8 : m.addChaikinOscillator(height, &HFF)
+            Case 9 : m.addChaikinVolatility(height, mintfirstperiod, mintsecondperiod, &HFF)
+            Case 10 : m.addCLV(height, &HFF)
+            Case 11 : m.addCCI(height, mintfirstperiod, &H800080, 100, &HFF6666, &H6666FF)
+            Case 12 : m.addDPO(height, mintfirstperiod, &HFF)
+            Case 13 : m.addDonchianWidth(height, mintfirstperiod, &HFF)
+            Case 14 : m.addEaseOfMovement(height, mintfirstperiod, &H6060, &H606000)
+            Case 15 : m.addFastStochastic(height, mintfirstperiod, mintsecondperiod, &H6060, &H606000)
+            Case 16 : m.addMACD(height, mintfirstperiod, mintsecondperiod, mintthirdperiod, &HFF, &HFF00FF, &H8000)
+            Case 17 : m.addMassIndex(height, &H800080, &HFF6666, &H6666FF)
+            Case 18 : m.addMomentum(height, mintfirstperiod, &HFF)
+            Case 19 : m.addMFI(height, mintfirstperiod, &H800080, 30, &HFF6666, &H6666FF)
+            Case 20 : m.addNVI(height, mintfirstperiod, &HFF, &H883333)
+            Case 21 : m.addOBV(height, &HFF)
+            Case 22 : m.addPerformance(height, &HFF)
+            Case 23 : m.addPPO(height, mintfirstperiod, mintsecondperiod, mintthirdperiod, &HFF, &HFF00FF, &H8000)
+            Case 24 : m.addPVO(height, mintfirstperiod, mintsecondperiod, mintthirdperiod, &HFF, &HFF00FF, &H8000)
+            Case 25 : m.addPVI(height, mintfirstperiod, &HFF, &H883333)
+            Case 26 : m.addPVT(height, &HFF)
+            Case 27 : m.addROC(height, mintfirstperiod, &HFF)
+            Case 28 : m.addRSI(height, mintfirstperiod, &H800080, 20, &HFF6666, &H6666FF)
+            Case 29 : m.addSlowStochastic(height, mintfirstperiod, mintsecondperiod, &H6060, &H606000)
+            Case 30 : m.addStochRSI(height, mintfirstperiod, &H800080, 30, &HFF6666, &H6666FF)
+            Case 31 : m.addTRIX(height, mintfirstperiod, &HFF)
+            Case 32 : m.addUltimateOscillator(height, mintfirstperiod, mintsecondperiod, mintthirdperiod, &H800080, 20, &HFF6666, &H6666FF)
+            Case 33 : m.addWilliamR(height, mintfirstperiod, &H800080, 30, &HFF6666, &H6666FF)
         End Select
     End Sub
 
