@@ -20,7 +20,7 @@ Public Class frmSMS
 
         ' Prefixing "" turns Nothing into an empty string, so a null and an empty client code are
         ' both refused.
-        If ("" & Database.dUserName) = "" Then
+        If CStr("" & Database.dUserName) = "" Then
             MsgBox("Client Code not found! Please logout and login again.", MsgBoxStyle.Critical)
             Exit Sub
         End If
