@@ -584,6 +584,7 @@ nextline:
             End With
         Else
             ' The watermark is drawn on a copy, so the image shown on screen is not altered.
+            If chrtFin.Image Is Nothing Then Exit Sub
             Dim myImage As Image = chrtFin.Image.Clone()
             Dim g As Graphics = Graphics.FromImage(myImage)
             Dim aFont As New System.Drawing.Font(StringTable.om(-339721907), 14, System.Drawing.FontStyle.Bold)

@@ -35,7 +35,7 @@ Partial Public Class frmMain
             ' back to the unfiltered view.
             _dataTable.DefaultView.RowFilter = String.Empty
 
-            MainResultsGrid.CurrentCell = MainResultsGrid(0, 0)
+            If MainResultsGrid.RowCount > 0 Then MainResultsGrid.CurrentCell = MainResultsGrid(0, 0)
 
             SelectRow(0)
         End Try
@@ -123,7 +123,7 @@ Partial Public Class frmMain
 
         ' Slot 5 is always filled. Val reads only the leading number: "150abc" gives 150, and
         ' blank text gives 0. So _filterFrom always gets at least this clause.
-        Oper(5) = StringTable.Decode(-339707602) + CStr(Val(txtPrice1.Text)) + StringTable.Decode(-339707585) + CStr(Val(txtPrice2.Text))
+        Oper(5) = StringTable.Decode(-339707602) + Str(Val(txtPrice1.Text)) + StringTable.Decode(-339707585) + Str(Val(txtPrice2.Text))
 
         ' Needs both a text other than the no-clause entry and a selected number. Both operands of
         ' And are evaluated either way.

@@ -329,11 +329,6 @@ Partial Public Class frmMain
                 While Database.Reader.Read
                     containerNewGroupSet &= c2 & Database.Reader.Item("GroupSet")
                 End While
-                Try
-                    Database.crl("delete * from tblGroups")
-                    Database.UpdLDR(1)
-                Catch cas As Exception
-                End Try
                 containerNewGroupSet = containerNewGroupSet.Substring(1)
                 ' Truncation keeps whole symbols. After cutting at 254, LastIndexOf(c2) cuts
                 ' back to the last separator, so a symbol split at position 254 is dropped. If
@@ -344,7 +339,15 @@ Partial Public Class frmMain
                     Database.RowIndex = containerNewGroupSet.LastIndexOf(c2)
                     containerNewGroupSet = containerNewGroupSet.Substring(0, Database.RowIndex)
                 End If
-                Database.crl("insert into tblGroups (GroupSet, [Group]) values('" & containerNewGroupSet & "', '')")
+                Try
+                    Database.crl("delete * from tblGroups")
+                    Database.UpdLDR(1)
+                Catch cas As Exception
+                End Try
+                Using cmd As New OleDb.OleDbCommand("insert into tblGroups (GroupSet, [Group]) values(?, '')", Database.Connection)
+                    cmd.Parameters.AddWithValue("?", containerNewGroupSet)
+                    cmd.ExecuteNonQuery()
+                End Using
                 Database.UpdLDR(1)
                 ReloadCatalog()
                 Try

@@ -23,7 +23,7 @@ Partial Public Class frmMain
 
         ' OleDb binds ? placeholders by position, not by name, so this single parameter fills the
         ' only placeholder.
-        Dim cmd2 As New OleDb.OleDbDataAdapter("SELECT date_time FROM " & ReportName & " WHERE date_time<?", Connection)
+        Dim cmd2 As New OleDb.OleDbDataAdapter("SELECT date_time FROM " & ReportName & " WHERE date_time>=?", Connection)
         cmd2.SelectCommand.Parameters.Add("date_time", OleDb.OleDbType.Date).Value = slicedTime(0).Date
 
         Dim dt As New DataTable

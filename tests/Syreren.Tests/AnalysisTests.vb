@@ -86,6 +86,32 @@ Public Class AnalysisTests
         Assert.Equal("[GroupSet]ABC|XYZ|DEF;[End]", File.ReadAllText(Database.DataFolder & Database.ExportName & ".txt"))
         Assert.Single(seen)
         Assert.True(f.portButton.Enabled)
+        ' A stock name with a quote merges as it is; a list with no separator in its first 254
+        ' characters stops the merge and leaves the groups as they were.
+        Fresh("tblGroups", "INSERT INTO tblGroups ([Group], GroupSet) VALUES ('Oils', 'O''NEIL|ABC')")
+        Assert.Empty(Answering(DialogResult.OK, Sub() f.syncButton.PerformClick()))
+        Assert.Equal("=O'NEIL|ABC", Groups())
+        Fresh("tblGroups", "INSERT INTO tblGroups ([Group], GroupSet) VALUES ('Long', '" & New String("A"c, 300) & "')")
+        Assert.Single(Answering(DialogResult.OK, Sub() f.syncButton.PerformClick()))
+        Assert.Equal("Long=" & New String("A"c, 300), Groups())
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub FiltersHoldOnAnEmptyGridAndWritePricesWithAPoint()
+        Dim f = OpenAnalysis()
+        ' Text that makes no filter on an empty grid falls back to the whole view.
+        f.FourthInputBox.Text = "x"
+        Assert.True(CBool(Field(f, "_isGridReady")))
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        f.txtPrice1.Text = "10000"
+        f.txtPrice2.Text = "30000.5"
+        f.MakeFilter()
+        Threading.Thread.CurrentThread.CurrentCulture = culture
+        ' The price range is the only clause; its separator is hidden, so the five characters cut
+        ' for it come off the first price.
+        Assert.Equal("0 30000.5", Field(f, "_filterFrom"))
         CloseAll()
     End Sub
 
@@ -322,6 +348,26 @@ Public Class AnalysisTests
         Assert.InRange(lo, 90, 100)
         Assert.InRange(hi, 106, 110)
         Assert.Equal(Field(f, "_mainChartHeight"), Run(f, "ValueToRowIndex", lo))
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub ACommentedDayOfTheShownChartGetsAMarker()
+        Database.crl("CREATE TEMP TABLE IF NOT EXISTS Notes (date_time DATETIME, comments TEXT)")
+        Fresh("Notes", "INSERT INTO Notes VALUES ('2024-01-02 00:00:00', 'Results')")
+        Dim f = Charted({{104, 100, 101, 103, 5}, {106, 101, 103, 105, 6}})
+        Run(f, "RenderChart", -1)
+        SetField(f, "ReportName", "Notes")
+        f.GetShowDetailsCheckBox.Checked = True
+        Assert.Single(CType(Field(f, "_markerNames"), List(Of String)))
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub PrintWithNoChartShownSavesNothing()
+        Dim f = OpenAnalysis()
+        Assert.Null(f.chrtFin.Image)
+        f.btnPrint.PerformClick()
         CloseAll()
     End Sub
 
