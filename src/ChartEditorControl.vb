@@ -97,7 +97,7 @@ Public Class ChartEditorControl
     End Sub
 
     Private Sub btnLay_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnLay.Click
-        dlgOpen.Filter = "ASLPQ files|*.aflPr*project|All files|*.*"
+        dlgOpen.Filter = "ASLPQ files|*.aflProject|All files|*.*"
         dlgOpen.FileName = txtLay.Text
         Dim rs As DialogResult = dlgOpen.ShowDialog
         If rs = Windows.Forms.DialogResult.Cancel Then
@@ -106,6 +106,7 @@ Public Class ChartEditorControl
             Exit Sub
         End If
         txtLay.Text = dlgOpen.FileName
+        SaveSourceText() : LoadSourceText() ' the chosen layout's own text and symbol offsets
     End Sub
 
     Private Sub btnAFL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAFL.Click

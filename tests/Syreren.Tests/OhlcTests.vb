@@ -100,6 +100,21 @@ Public Class OhlcTests
         IO.File.Delete(layout)
         Dim said = Answering(DialogResult.OK, Sub() later.RenderChart("ACME", -30))
         Assert.Contains(said, Function(m) m.Contains("Layout projet file not found"))
+        ' The dialog lists layout files; a symbol rendered after another is picked goes into that layout.
+        Dim other As String = IO.Path.Combine(IO.Path.GetTempPath(), "ohlc-other.aflProject")
+        IO.File.WriteAllText(other, String.Join(vbCrLf, {"<project>", "<symbol>", "OTHER", "</symbol>", "<chart>", "<pane>", "</project>"}))
+        Dim listed As New List(Of String)
+        WithDialog(Of Form)(Sub(d)
+                                Dim part = Function(name As String) GetType(FileDialog).GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(later.dlgOpen)
+                                listed.AddRange(CType(part("mwfFileView"), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+                                CType(part("fileNameComboBox"), ComboBox).Text = other
+                                CType(part("openSaveButton"), Button).PerformClick()
+                            End Sub, Sub() later.btnLay.PerformClick())
+        Assert.Contains("ohlc-other.aflProject", listed)
+        Record.Exception(Sub() later.RenderChart("NEW", -30))
+        Dim written = IO.File.ReadAllLines(other)
+        IO.File.Delete(other)
+        Assert.Equal({"NEW", "<pane>"}, {written(2), written(5)})
     End Sub
 
 End Class
