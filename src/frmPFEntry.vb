@@ -328,7 +328,7 @@ Handles txtQt.KeyPress
                         Dim TotalGain As Double = 0
                         Dim Gain As Double = 0
                         Dim RowProfit As Double = 0
-                        For RowIndex = 0 To RowCount
+                        For RowIndex = 0 To RowCount - 1
                             CurrentRow = dtSell.Rows(RowIndex)
                             If LeftQty = CurrentRow("BalQt") Then
                                 Gain = LeftQty * Rate - CurrentRow("XQt")

@@ -130,6 +130,8 @@ Public Class PortfolioTests
         Enter(f, "BO", "50", "500")
         Assert.Equal(50.0, Entries("BalQt", "BSD = 'BO' AND C_Nam = 'ACME'"))
         Assert.Equal(500.0, Entries("Tk", "BSD = 'BO'"))
+        ' A sale against the opening holding alone finds no buy lots to match.
+        Assert.Contains(Enter(f, "S", "30", "600"), Function(s) s.Contains("Sale Entered"))
         f.Close()
     End Sub
 
