@@ -47,7 +47,7 @@ CREATE TABLE DJ (NoFaktur TEXT, KodeBarang TEXT, Qty DOUBLE);
 CREATE TABLE J (NoFaktur TEXT PRIMARY KEY, TanggalTransaksi DATETIME);
 CREATE TABLE CSP (KodeBarang TEXT, StockAwal DOUBLE);
 CREATE TABLE BM (KodeBarang TEXT, Qty DOUBLE);
-CREATE TABLE P (JenisPromosi TEXT, KodeBarang TEXT, ProgramPromosi TEXT, Tanggal DATETIME);
+CREATE TABLE P (JenisPromosi TEXT, KodeBarang TEXT, ProgramPromosi TEXT, Tanggal DATETIME, HS DOUBLE);
 -- Scan window: Month Gaps (sales, their agents and cost values, net sales)
 CREATE TABLE Sales (LabelName TEXT, Code TEXT, [Date] DATETIME, Cost DOUBLE);
 CREATE TABLE NetSales (LabelName TEXT, Code TEXT, [Date] DATETIME, Cost DOUBLE);

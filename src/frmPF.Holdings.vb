@@ -25,6 +25,7 @@ Partial Public Class frmPF
                         ",L.HargaJual as [Harga Jual] " & _
                         ",L.Satuan as [Satuan] " & _
                         ",Sum(DJ.Qty) as [Jual] " & _
+                        ",Min(J.TanggalTransaksi) as [Tanggal Transaksi] " & _
                         ",if(" & Val(txtPTarget.Text) & "-(IfNul(CSP.StockAwal,0)+Sum(IfNul(BM.Qty,0))-Sum(IfNul(DJ.Qty,0))" & _
                         ")>0," & _commissionRate & "-(IfNul(CSP.StockAwal,0)+Sum(IfNul(BM.Qty,0))-Sum(IfNul(DJ.Qty,0))" & _
                         "),0) as [Pesan] " & _
@@ -51,6 +52,7 @@ Partial Public Class frmPF
                         ",L.HargaJual as [Harga Jual] " & _
                         ",L.Satuan as [Satuan] " & _
                         ",Sum(DJ.Qty) as [Jual] " & _
+                        ",Min(J.TanggalTransaksi) as [Tanggal Transaksi] " & _
                         ",if(" & Val(txtPTarget.Text) & "-(IfNul(CSP.StockAwal,0)+Sum(IfNul(BM.Qty,0))-Sum(IfNul(DJ.Qty,0))" & _
                         ")>0," & _commissionRate & "-(IfNul(CSP.StockAwal,0)+Sum(IfNul(BM.Qty,0))-Sum(IfNul(DJ.Qty,0))" & _
                         "),0) as [Pesan] " & _
@@ -190,7 +192,7 @@ Partial Public Class frmPF
         ' would fail here.
         If _rowIdList = String.Empty Then
             For Each Database.CurrentRow In table.Rows
-                _rowIdList = _rowIdList & "," & Database.CurrentRow("Kode Barang") & "'"
+                _rowIdList = _rowIdList & ",'" & Database.CurrentRow("Kode Barang") & "'"
             Next
             _rowIdList = _rowIdList.Substring(1)
         End If
@@ -323,7 +325,7 @@ Partial Public Class frmPF
         Dim qty As Double
         Dim Dtb As DataTable
 
-        query = "SELECT P.Tanggal FROM P WHERE P.JenisPromosi='HQP' and P.Tanggal>=#" & _
+        query = "SELECT P.Tanggal, P.KodeBarang, P.HS FROM P WHERE P.JenisPromosi='HQP' and P.Tanggal>=#" & _
             _periodStart & "# and P.Tanggal<=#" & _endDate & "#"
 
         Ad = New OleDb.OleDbDataAdapter(query, Database.Connection)
