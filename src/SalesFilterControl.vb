@@ -244,18 +244,18 @@ Public NotInheritable Class SalesFilterControl
         ' A gain that parses to 0, including "0" or an empty box, adds no condition. A zero
         ' threshold therefore never filters.
         If Me.Comp1Combo.SelectedIndex > 0 And Val(String.Empty & Me.Gain1Combo.Text) <> 0 Then
-            ' Gives, for example, "FP1>+10". The gain boxes accept typed text, so the value goes
-            ' into the filter as typed.
-            temp(0) = "FP1" & Me.Comp1Combo.Text & Me.Gain1Combo.Text
+            ' Gives, for example, "FP1> 10". The gain boxes accept typed text, so the filter takes
+            ' the number that Val reads from it, as the check above does.
+            temp(0) = "FP1" & Me.Comp1Combo.Text & Str(Val(Me.Gain1Combo.Text))
         End If
         If Me.Comp2Combo.SelectedIndex > 0 And Val(String.Empty & Me.Gain2Combo.Text) <> 0 Then
-            temp(1) = "FP2" & Me.Comp2Combo.Text & Me.Gain2Combo.Text
+            temp(1) = "FP2" & Me.Comp2Combo.Text & Str(Val(Me.Gain2Combo.Text))
         End If
         If Me.Comp3Combo.SelectedIndex > 0 And Val(String.Empty & Me.Gain3Combo.Text) <> 0 Then
-            temp(2) = "FP3" & Me.Comp3Combo.Text & Me.Gain3Combo.Text
+            temp(2) = "FP3" & Me.Comp3Combo.Text & Str(Val(Me.Gain3Combo.Text))
         End If
         If Me.Comp4Combo.SelectedIndex > 0 And Val(String.Empty & Me.Gain4Combo.Text) <> 0 Then
-            temp(3) = "Score" & Me.Comp4Combo.Text & Me.Gain4Combo.Text
+            temp(3) = "Score" & Me.Comp4Combo.Text & Str(Val(Me.Gain4Combo.Text))
         End If
         For Database.RowIndex = 0 To 3
             If temp(Database.RowIndex) <> String.Empty Then gainFilter = gainFilter & " AND " & temp(Database.RowIndex)

@@ -112,6 +112,10 @@ Public Class ScanTests
         f.MonthGapView.FindButton.PerformClick()
         Assert.Equal({"ALPHA"}, Cells(f.MonthGapView.ResultsGrid, "Name"))
         Assert.Equal({"100"}, Cells(f.MonthGapView.ResultsGrid, "clFP1"))
+        ' A gain typed with trailing text filters by its number.
+        f.MonthGapView.Gain1Combo.Text = "10%"
+        f.MonthGapView.FindButton.PerformClick()
+        Assert.Equal({"ALPHA"}, Cells(f.MonthGapView.ResultsGrid, "Name"))
         f.Close()
     End Sub
 
