@@ -19,7 +19,13 @@ Public Class frmOrder
         CurrentRow("Qty") = Val(QuantityTextBox.Text)
         CurrentRow("Status") = "In Queue"
 
-        dtOrder.Rows.Add(CurrentRow)
+        ' One order per scrip: a second order for a scrip already in the table is refused.
+        Try
+            dtOrder.Rows.Add(CurrentRow)
+        Catch ex As ConstraintException
+            MsgBox(ex.Message, , "frmOrder | SubmitButton_Click()")
+            Exit Sub
+        End Try
 
         Call WriteOrder()
     End Sub

@@ -158,7 +158,7 @@ Public Class frmSMS
 
             strLocation = Database.getdBlock(strSummary, 0, "|", "", "", False, False, False)
 
-            iLastIndex = strData.Length - 1
+            iLastIndex = If(strRecords = "", -1, strData.Length - 1)
             'Each record holds 10 fields
             For Database.RowIndex = 0 To iLastIndex Step 10
                 Database.CurrentRow = dtAlarm.NewRow

@@ -266,6 +266,10 @@ Public Class OnlineTests
         f.cmbScrip2.SelectedItem = "BETA" : f.OrderPriceTextBox.Text = "20" : f.QuantityTextBox.Text = "50"
         f.SubmitButton.PerformClick()
         Assert.Equal("ACME,BUY,12.5,100,BETA,BUY,20,50", File.ReadAllText("Order.txt"))
+        ' A second order for a scrip that has one is refused, and the kept orders stay.
+        f.cmbScrip2.SelectedItem = "ACME"
+        Assert.Single(Answering(DialogResult.OK, Sub() f.SubmitButton.PerformClick()))
+        Assert.Equal("ACME,BUY,12.5,100,BETA,BUY,20,50", File.ReadAllText("Order.txt"))
         f.ExitButton.PerformClick()
         mdi.OrderMenuItem.PerformClick()
         f = Global.Syreren.My.MyProject.Forms.frmOrder
@@ -301,6 +305,7 @@ Public Class OnlineTests
         Dim said = Answering(DialogResult.Yes, Sub() f.BtnRem.PerformClick())
         Assert.Contains(said, Function(m) m.Contains("Selected update successfully removed!"))
         Assert.Equal(0, Rows(f.DgvSms))
+        Assert.Equal("Update Completed Successfully.", f.lblStatus.Text)
         Answering(DialogResult.OK, Sub() f.BtnAdd.PerformClick())
         Answering(DialogResult.OK, Sub() f.BtnAdd.PerformClick())
         Assert.Equal(2, Rows(f.DgvSms))
