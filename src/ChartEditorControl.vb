@@ -39,8 +39,9 @@ Public Class ChartEditorControl
         If Database.crrConDialog(False, False) = 9 Then Exit Sub
         If CurrentPath <> symbol Then
 
-            ' symbolStart and symbolEnd are set by LoadSourceText, so it must run before the first render; the
-            ' symbol replaces the text between them.
+            ' symbolStart and symbolEnd are set by LoadSourceText, which runs here when the file was not
+            ' there at load; the symbol replaces the text between them.
+            If layoutText Is Nothing Then LoadSourceText()
             Dim n As String = layoutText.Substring(0, symbolStart) & symbol & layoutText.Substring(symbolEnd)
 
             System.IO.File.WriteAllText(txtLay.Text, n)

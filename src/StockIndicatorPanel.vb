@@ -349,6 +349,7 @@ Public NotInheritable Class StockIndicatorPanel
                         Dim dVol As Integer
                         Dim dClsd As Double = Database.CurrentRow.Item("Close")
                         row.Item("Dates") = Database.CurrentRow.Item("Dates")
+                        row.Item("Open") = Database.CurrentRow.Item("Open")
                         dHigh = Database.CurrentRow.Item("Close")
                         dLow = Database.CurrentRow.Item("Close")
                         dVol = Database.CurrentRow.Item("Volume")

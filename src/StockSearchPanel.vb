@@ -52,15 +52,18 @@ Public NotInheritable Class StockSearchPanel
         ElseIf cmbCrit.SelectedIndex = 3 Then
             csOrd = " ORDER BY [day] DESC; " : highlightColumn = 4
         End If
-        ' The date text, in the dd-MMM-yy form from ReloadDates, goes inside a #...# date literal.
+        ' The date text, in the dd-MMM-yy form from ReloadDates, goes month first inside a #...# date literal.
         Database.CommandText = "Select * from webA WHERE ((MID(mE,1,1)='" & exchangeLetter & "') or (MID(mE,2,1)='" & exchangeLetter & "')) and " &
-            "(mar > " & cOrd & ") " & " AND bot = #" & cmbDate.Text & "# " & csExcl & csOrd
-        Dim da As New OleDb.OleDbDataAdapter(Database.CommandText, Database.Connection)
-        Dim dt As New DataTable : da.Fill(dt)
-        Me.DGA.DataSource = dt
-        lblstat.Text = "# items: " & Me.DGA.RowCount & " from "
-        Me.Cursor = Cursors.Default
-        btnFind.Enabled = True
+            "(mar > " & cOrd & ") " & " AND bot = #" & Format(CDate(cmbDate.Text), "MM\/dd\/yyyy") & "# " & csExcl & csOrd
+        Try
+            Dim da As New OleDb.OleDbDataAdapter(Database.CommandText, Database.Connection)
+            Dim dt As New DataTable : da.Fill(dt)
+            Me.DGA.DataSource = dt
+            lblstat.Text = "# items: " & Me.DGA.RowCount & " from "
+        Finally
+            Me.Cursor = Cursors.Default
+            btnFind.Enabled = True
+        End Try
     End Sub
 
     Private Sub CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGA.CellEnter

@@ -54,6 +54,7 @@ Public Class OhlcTests
         Assert.True(p.IndicatorCombo.Visible)
         Assert.Equal({13.0, 14}, Series(p, 0, 0))
         Assert.Equal({9.0, 14}, Series(p, 0, 1))
+        Assert.Equal({10.0, 14}, Series(p, 0, 2))
         Assert.Equal({13.0, 14}, Series(p, 0, 3))
         Assert.Equal(Format(Today.AddDays(-35), "yyyy-MM-dd"), MainPane(p).xAxis().getFormattedLabel(1, "yyyy-mm-dd"))
         Dim volume = Enumerable.Range(0, 3).Select(Function(k) Series(p, 2, k)).ToList()
@@ -90,16 +91,20 @@ Public Class OhlcTests
     <Fact>
     Public Sub ChartControlKeepsItsLayoutFile()
         Dim layout As String = IO.Path.Combine(IO.Path.GetTempPath(), "ohlc-test.aflProject")
-        IO.File.WriteAllText(layout, String.Join(vbCrLf, {"<project>", "<symbol>", "OLD", "</symbol>", "<chart>", "</project>"}))
+        IO.File.Delete(layout)
         Dim c As New ChartEditorControl()
         c.txtLay.Text = layout
         c.SaveSourceText()
         Dim later As New ChartEditorControl()
         later.LoadSourceText()
         Assert.Equal(layout, later.txtLay.Text)
-        IO.File.Delete(layout)
         Dim said = Answering(DialogResult.OK, Sub() later.RenderChart("ACME", -30))
         Assert.Contains(said, Function(m) m.Contains("Layout projet file not found"))
+        ' A layout that is there only after the load is read at the render.
+        IO.File.WriteAllText(layout, String.Join(vbCrLf, {"<project>", "<symbol>", "OLD", "</symbol>", "<chart>", "</project>"}))
+        Record.Exception(Sub() later.RenderChart("ACME", -30))
+        Assert.Equal("ACME", IO.File.ReadAllLines(layout)(2))
+        IO.File.Delete(layout)
         ' The dialog lists layout files; a symbol rendered after another is picked goes into that layout.
         Dim other As String = IO.Path.Combine(IO.Path.GetTempPath(), "ohlc-other.aflProject")
         IO.File.WriteAllText(other, String.Join(vbCrLf, {"<project>", "<symbol>", "OTHER", "</symbol>", "<chart>", "<pane>", "</project>"}))
