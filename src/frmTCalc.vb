@@ -55,9 +55,9 @@ Public Class frmTCalc
                 LotSize = 50
             End If
 
-            ' \ rounds both Doubles to whole numbers before it divides. For example, 10000 \ 95.5
-            ' becomes 10000 \ 96, which gives 104 shares.
-            NoOfShares = AmntInv \ LTP
+            ' Int drops the fraction after the division. For example, 10000 / 95.5 is 104.7,
+            ' which gives 104 shares.
+            NoOfShares = Int(AmntInv / LTP)
 
             If NoOfShares > 0 Then
                 ' Rounds the share count down to whole lots. With a lot of 50, 104 \ 50 * 50 gives

@@ -14,6 +14,11 @@ Public Class CalculatorTests
         Assert.Equal("1782.00", f.SellTotalBox.Text)
         Assert.Equal("115.50", f.ProfitBox.Text)
         Assert.Equal(3, f.TradesGrid.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+        f.CommissionBox.Text = "0" : f.LotBox.Text = "1" : f.InvestmentBox.Text = "10000" : f.LastTradePriceBox.Text = "95.4"
+        Assert.Equal("104", f.LastQuantityBox.Text)
+        Assert.Equal("78.00", f.LastBalanceBox.Text)
+        f.LastTradePriceBox.Text = "0.25"
+        Assert.Equal("40000", f.LastQuantityBox.Text)
         f.Close()
     End Sub
 
