@@ -44,10 +44,14 @@ Public Class frmFVC
     Private Sub ScripComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScripComboBox.SelectedIndexChanged
         ' Ignores selection changes raised while Load is filling the lists.
         If goLoadInProgress = True Then Exit Sub
-        Reader = dy(CS1 & msql & "Select FV From PFV Where Scrip_Name=('" & SqlText(ScripComboBox.Text) & "')" & CS2)
-        Reader.Read()
-        CurrentFileValueBox.Text = 100
-        MonthlyLimitBox.Text = Reader("FV")
+        Reader = dy(CS1 & msql & "Select FV, ML From PFV Where Scrip_Name=('" & SqlText(ScripComboBox.Text) & "')" & CS2)
+        If Reader.Read() Then
+            CurrentFileValueBox.Text = Reader("FV")
+            MonthlyLimitBox.Text = Reader("ML")
+        Else
+            CurrentFileValueBox.Text = String.Empty
+            MonthlyLimitBox.Text = String.Empty
+        End If
 
         Reader.Close()
     End Sub
@@ -185,7 +189,7 @@ Public Class frmFVC
                 Dim cRow As DataRow = PldTable.Rows(RowCount)  'current
                 Dim nRow As DataRow = PldTable.Rows(RowCount + 1)  'next
 
-                If (nRow("Close") / cRow("Close")) > Mul Then
+                If (cRow("Close") / nRow("Close")) > Mul Then
 
                     ' The date taken is the earlier row of the pair.
                     EntryDatePicker.Value = cRow("Pdate")
