@@ -27,7 +27,7 @@ Partial Public Class frmPF
                         ",Sum(DJ.Qty) as [Jual] " & _
                         ",Min(J.TanggalTransaksi) as [Tanggal Transaksi] " & _
                         ",if(" & Val(txtPTarget.Text) & "-(IfNul(CSP.StockAwal,0)+Sum(IfNul(BM.Qty,0))-Sum(IfNul(DJ.Qty,0))" & _
-                        ")>0," & _commissionRate & "-(IfNul(CSP.StockAwal,0)+Sum(IfNul(BM.Qty,0))-Sum(IfNul(DJ.Qty,0))" & _
+                        ")>0," & Val(txtPTarget.Text) & "-(IfNul(CSP.StockAwal,0)+Sum(IfNul(BM.Qty,0))-Sum(IfNul(DJ.Qty,0))" & _
                         "),0) as [Pesan] " & _
                         "FROM L " & _
                         "INNER JOIN DJ on L.KodeBarang=DJ.KodeBarang " & _
@@ -54,7 +54,7 @@ Partial Public Class frmPF
                         ",Sum(DJ.Qty) as [Jual] " & _
                         ",Min(J.TanggalTransaksi) as [Tanggal Transaksi] " & _
                         ",if(" & Val(txtPTarget.Text) & "-(IfNul(CSP.StockAwal,0)+Sum(IfNul(BM.Qty,0))-Sum(IfNul(DJ.Qty,0))" & _
-                        ")>0," & _commissionRate & "-(IfNul(CSP.StockAwal,0)+Sum(IfNul(BM.Qty,0))-Sum(IfNul(DJ.Qty,0))" & _
+                        ")>0," & Val(txtPTarget.Text) & "-(IfNul(CSP.StockAwal,0)+Sum(IfNul(BM.Qty,0))-Sum(IfNul(DJ.Qty,0))" & _
                         "),0) as [Pesan] " & _
                         "FROM L " & _
                         "INNER JOIN DJ on L.KodeBarang=DJ.KodeBarang " & _
@@ -268,7 +268,7 @@ Partial Public Class frmPF
             currentDay = Today.AddDays(-Database.RowIndex)
             text = WeekdayName(Weekday(currentDay, FirstDayOfWeek.Sunday), True, FirstDayOfWeek.Sunday)
             If text = "Sab" Or _
-                text = "Sun" Then
+                text = "Sun" Or text = "Sat" Or text = "Min" Then
 
                 ' A promotion date that also falls on a weekend is already a key, so the duplicate
                 ' Add fails here and is skipped.
@@ -326,7 +326,7 @@ Partial Public Class frmPF
         Dim Dtb As DataTable
 
         query = "SELECT P.Tanggal, P.KodeBarang, P.HS FROM P WHERE P.JenisPromosi='HQP' and P.Tanggal>=#" & _
-            _periodStart & "# and P.Tanggal<=#" & _endDate & "#"
+            _endDate & "# and P.Tanggal<=#" & _periodStart & "#"
 
         Ad = New OleDb.OleDbDataAdapter(query, Database.Connection)
 

@@ -67,12 +67,15 @@ Public Class frmPFSum
                 claimNo = CStr(rs("ClaimNo"))
                 Database.CommandText = "Select Transaction, Number_Of_Shares, Paid_Rec, Nominal, Comissions, Total_Nominal, " _
                 & "Portfolio_No from EQData" _
-                & " WHERE Margin = " & marginValue & " and Margin = " & marginValue _
+                & " WHERE Margin = ? and Margin = ?" _
                 & " and Transaction='Buy' and Portfolio_No=?"
                 ' dt is reused for every claim, so it is cleared here to keep the sums to this
                 ' claim's rows.
                 dt.Rows.Clear()
                 doa = New OleDb.OleDbDataAdapter(Database.CommandText, Database.Connection)
+                ' CStr keeps the Single's shown digits, so a margin of 0.05 matches a row's 0.05.
+                doa.SelectCommand.Parameters.AddWithValue("@Margin", CDbl(CStr(marginValue)))
+                doa.SelectCommand.Parameters.AddWithValue("@Margin", CDbl(CStr(marginValue)))
                 doa.SelectCommand.Parameters.AddWithValue("@Portfolio_No", claimNo)
                 doa.Fill(dt)
                 ' Sums are reset to zero at the start of each claim, so a failing Compute leaves

@@ -293,6 +293,19 @@ Public Class PortfolioTests
         Assert.Equal({"1,500.00", "15.00", "1,515.00", "70.00", "1,585.00", "12.00", "13.00", "140.00", "155.00"},
                      {f.BuyPriceBox, f.CostPriceBox, f.RealizedProfitBox, f.UnrealizedProfitBox, f.ResultBox, f.TotalProfitBox, f.TotalLossBox, f.BalanceBox, f.AssetBox}.Select(Function(b) b.Text))
         f.Close()
+        ' A claim's margin of 5 finds its buy row's 0.05 where a decimal comma is written.
+        Fresh("EQData",
+              "INSERT INTO EQData VALUES ('C4', 'C4', 'Buy', 0.05, 0, 10, 50, 1000, 10, 1010, 11)",
+              "INSERT INTO EQData VALUES ('C4', 'C4', 'Sell', 5, 1, 0, 0, 0, 0, 0, 12)")
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Assert.Empty(Answering(DialogResult.OK, Sub() f = Opened(Of frmPFSum)()))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        Assert.Equal(1000D, CDec(f.SummaryGrid.Rows(0).Cells(f.SalesColumn.Index).Value))
+        f.Close()
     End Sub
 
     <Fact>
@@ -311,6 +324,9 @@ Public Class PortfolioTests
     Public Sub PortfolioPushesTheSelectedHoldingIntoTheTradeCalculator()
         Fresh("P")
         Dim f = PortfolioWindow()
+        ' The holdings' period leaves out both days of the last weekend.
+        Dim days = CType(GetType(frmPF).GetField("_dailyValues", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f), Dictionary(Of Date, Double))
+        Assert.Equal(2, days.Keys.Where(Function(d) d > Today.AddDays(-7)).Count())
         f.btnTradeCheck.PerformClick()
         Assert.True(Global.Syreren.My.MyProject.Forms.frmTCalc.Visible)
         ' The holdings query is not valid SQL (see the report), so the row is put in the grid here.
