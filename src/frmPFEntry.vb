@@ -448,8 +448,10 @@ Handles txtQt.KeyPress
         RowCount = dts.Rows.Count - 1
         iMax = Val(FtchRcd("MAX(Trd_ID)", "Account", "")) + 1
         Dim dr As DataRow
-        dr = dts.Rows(0)
-        Dt = Format(dr.Item("Trd_Dt"), "dd/MM/yyyy")
+        If RowCount >= 0 Then
+            dr = dts.Rows(0)
+            Dt = Format(dr.Item("Trd_Dt"), "dd/MMM/yyyy")
+        End If
         For RowIndex = 0 To RowCount
             dr = dts.Rows(RowIndex)
             If dr.Item("BSD") = "B" Then
@@ -728,7 +730,7 @@ Handles txtQt.KeyPress
                 For RowIndex = 0 To AccPart.Length - 1 Step 2
                     If AccPart(RowIndex + 0) <> "Trd_Dt" Then
                         CommandText = "INSERT INTO Account ([Trd_Dt], [Trd_ID]) " & _
-                            "VALUES (#" & SqlText(AccPart(RowIndex + 0)) & "#, " & Val(AccPart(RowIndex + 1)) & ")"
+                            "VALUES (#" & Format(CDate(AccPart(RowIndex + 0)), "dd/MMM/yyyy") & "#, " & Val(AccPart(RowIndex + 1)) & ")"
                         Crl(CommandText)
                     End If
                 Next

@@ -147,6 +147,12 @@ Public Class PortfolioTests
         Assert.Equal(0.0, Entries("COUNT(*)", "BSD = 'P'"))
         Assert.Equal(1000.0, Entries("ComT", "Cr = 1000"))
         Assert.Equal(1200.0, Entries("ComT", "Cr = 200"))
+        ' Deleting the only buy of a scrip still recalculates the balance.
+        Enter(f, "B", "10", "10", 2)
+        Enter(f, "SO", "", "500")
+        f.DGV.CurrentCell = f.DGV("clRate", 1)
+        Answering(DialogResult.Yes, Sub() f.btnDel.PerformClick())
+        Assert.Equal(1700.0, Entries("ComT", "Cr = 500"))
         f.Close()
     End Sub
 
@@ -161,6 +167,17 @@ Public Class PortfolioTests
         Assert.Equal(0.0, Entries("COUNT(*)", "BSD = 'S'"))
         Assert.Equal(200.0, Entries("SUM(BalQt)", "BSD = 'B'"))
         Assert.Equal(2200.0, Entries("SUM(XQt)", "BSD = 'B'"))
+        ' The balance is recalculated from the first buy left, dated the 2nd of January.
+        Dim jan As String = "'" & (Today.Year - 1) & "-01-0"
+        Fresh("Account", "INSERT INTO Account (Trd_Dt, BSD, Cr, ComT, S_NO, SET_DT, BOID) VALUES (" & jan & "1 00:00:00', 'SO', 1000, 1000, 1, " & jan & "1 00:00:00', 'ACC1')",
+              "INSERT INTO Account (Trd_Dt, Trd_ID, C_Nam, BSD, Qt, Pr, BalQt, BOID) VALUES (" & jan & "2 00:00:00', 1, 'ACME', 'B', 10, 100, 10, 'ACC1')",
+              "INSERT INTO Account (Trd_Dt, Trd_ID, C_Nam, BSD, Qt, Pr, BalQt, BOID) VALUES (" & jan & "3 00:00:00', 1, 'ACME', 'B', 5, 50, 5, 'ACC1')",
+              "INSERT INTO Account (Trd_Dt, BSD, Cr, ComT, BOID) VALUES (" & jan & "9 00:00:00', 'SO', 500, 1350, 'ACC1')")
+        f.Close()
+        f = Opened(Of frmPFEntry)()
+        f.DGV.CurrentCell = f.DGV("clRate", 2)
+        Answering(DialogResult.Yes, Sub() f.btnDel.PerformClick())
+        Assert.Equal(1400.0, Entries("ComT", "Cr = 500"))
         f.Close()
     End Sub
 
@@ -187,6 +204,15 @@ Public Class PortfolioTests
         Assert.Equal("Metals", Database.FtchRcd("F3", "Scriplst", "C_Nam = 'ACME' AND ID = 7 AND F4 = 95 AND F16 = 'A'"))
         Assert.Equal(#3/5/2024#, CDate(Database.FtchRcd("F1", "Scriplst", "")))
         Assert.Equal(Today.AddDays(-3), CDate(Database.FtchRcd("Trd_Dt", "Account", "")))
+        ' Where the day comes first, a trade of the 2nd of January is restored as such.
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Database.crl("UPDATE Account SET Trd_Dt = '2025-01-02 00:00:00'")
+        IO.Directory.Delete(folder, True) : IO.Directory.CreateDirectory(folder)
+        Answering(DialogResult.OK, Sub() Choosing(folder, Sub() f.btnExport.PerformClick()))
+        Answering(DialogResult.Yes, Sub() Choosing(IO.Directory.GetFiles(folder, "*.pfb").Single(), Sub() f.btnImport.PerformClick()))
+        Threading.Thread.CurrentThread.CurrentCulture = culture
+        Assert.Equal(#1/2/2025#, CDate(Database.FtchRcd("Trd_Dt", "Account", "")))
         f.Close()
     End Sub
 
