@@ -98,6 +98,9 @@ Partial Public Class frmMain
       favTree.EndUpdate()
 
     Catch ex As Exception
+      Reader.Close()
+      favTree.EndUpdate()
+      MsgBox(ex.Message, MsgBoxStyle.Critical)
     End Try
 
     cmbFav.SelectedIndex = 0
@@ -532,7 +535,7 @@ Partial Public Class frmMain
       Dim fdgLen As Integer = fDataG.Length - 1
       ' History values come in groups of seven, one group per row. For example, 21 values give
       ' rows at fx = 0, 7 and 14. A partial last group goes out of range, and the Catch runs
-      ' before DGVInt is rebound.
+      ' instead of the binding below and shows both grids empty.
       For fx As Integer = 0 To fdgLen Step 7
 
         CurrentRow = DT.NewRow
@@ -554,6 +557,9 @@ Partial Public Class frmMain
     Catch ex As Exception
       DtFinData.Rows.Clear()
       DT.Rows.Clear()
+      DGVFin.DataSource = DtFinData
+      DGVInt.DataSource = DT
+      MsgBox(ex.Message, MsgBoxStyle.Critical)
     End Try
 
   End Sub

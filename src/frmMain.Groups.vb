@@ -447,6 +447,9 @@ Partial Public Class frmMain
             Database.SetCaption(Me.portButton, "Create" & Database.Separator & "Group")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Me.Cursor = Cursors.Default
+            Me.portButton.Enabled = True
+            Database.SetCaption(Me.portButton, "Create" & Database.Separator & "Group")
         End Try
     End Sub
 

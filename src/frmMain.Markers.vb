@@ -15,6 +15,12 @@ Partial Public Class frmMain
         If GetShowDetailsCheckBox.Checked = False Then
             Exit Sub
         End If
+        ' The squares and label of the previous call go first, so only one set stays.
+        For Each dh In _markerNames
+            If ShapeHolder.Shapes.ContainsKey(dh) Then ShapeHolder.Shapes.RemoveAt(ShapeHolder.Shapes.IndexOfKey(dh))
+        Next
+        _markerNames.Clear()
+        chrtFin.Controls.RemoveByKey("lblCColor")
 
         ' Cuts the full series down to the points on screen, so index 0 is the first visible day
         ' and indexes match chart x positions.

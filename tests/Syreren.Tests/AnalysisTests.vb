@@ -65,7 +65,9 @@ Public Class AnalysisTests
         Fresh("tblGroups", "INSERT INTO tblGroups ([Group], GroupSet) VALUES ('Banks', 'XYZ|ABC')")
         Dim f = OpenAnalysis()
         Assert.True(f.IsMdiChild)
-        NewGroup(f, "Tech's")
+        ' The groups tree reloads from the table; the separators it reads are hidden, so the
+        ' reload fails, and says so.
+        Assert.Single(Answering(DialogResult.OK, Sub() NewGroup(f, "Tech's")))
         NewGroup(f, "T")
         Assert.Equal("Banks=XYZ|ABC;Techs=", Groups())
         Dim seen = Answering(DialogResult.OK, Sub() NewGroup(f, ""))
@@ -80,7 +82,7 @@ Public Class AnalysisTests
               "INSERT INTO tblGroups ([Group], GroupSet) VALUES ('Techs', 'DEF')")
         Dim f = OpenAnalysis()
         f.favButton.PerformClick()
-        f.syncButton.PerformClick()
+        Answering(DialogResult.OK, Sub() f.syncButton.PerformClick())
         Assert.Equal("=ABC|XYZ|DEF", Groups())
         Dim seen = Answering(DialogResult.OK, Sub() f.portButton.PerformClick())
         Assert.Equal("[GroupSet]ABC|XYZ|DEF;[End]", File.ReadAllText(Database.DataFolder & Database.ExportName & ".txt"))
@@ -89,11 +91,16 @@ Public Class AnalysisTests
         ' A stock name with a quote merges as it is; a list with no separator in its first 254
         ' characters stops the merge and leaves the groups as they were.
         Fresh("tblGroups", "INSERT INTO tblGroups ([Group], GroupSet) VALUES ('Oils', 'O''NEIL|ABC')")
-        Assert.Empty(Answering(DialogResult.OK, Sub() f.syncButton.PerformClick()))
+        ' The one message is the tree's reload, which fails at its hidden separators.
+        Assert.Single(Answering(DialogResult.OK, Sub() f.syncButton.PerformClick()))
         Assert.Equal("=O'NEIL|ABC", Groups())
         Fresh("tblGroups", "INSERT INTO tblGroups ([Group], GroupSet) VALUES ('Long', '" & New String("A"c, 300) & "')")
         Assert.Single(Answering(DialogResult.OK, Sub() f.syncButton.PerformClick()))
         Assert.Equal("Long=" & New String("A"c, 300), Groups())
+        ' Exporting no groups fails and gives the button back.
+        Fresh("tblGroups")
+        Assert.Single(Answering(DialogResult.OK, Sub() f.portButton.PerformClick()))
+        Assert.True(f.portButton.Enabled)
         CloseAll()
     End Sub
 
@@ -360,6 +367,25 @@ Public Class AnalysisTests
         SetField(f, "ReportName", "Notes")
         f.GetShowDetailsCheckBox.Checked = True
         Assert.Single(CType(Field(f, "_markerNames"), List(Of String)))
+        ' The timer after the mouse leaves a marker draws the markers again in place of the old ones.
+        Run(f, "OnMarkerLabelsHidden", f, EventArgs.Empty)
+        Assert.Single(CType(Field(f, "_markerNames"), List(Of String)))
+        Assert.Single(f.chrtFin.Controls.Find("lblCColor", False))
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub FundamentalsThatCannotBeReadShowNoFiguresOfTheLastScrip()
+        Dim f = OpenAnalysis()
+        ' The last scrip's figures; this one's query is hidden, so reading its figures fails.
+        Dim last As New DataTable()
+        last.Columns.Add("Figure")
+        last.Rows.Add("12")
+        f.DGVFin.DataSource = last
+        f.DGVInt.DataSource = last.Copy()
+        Assert.Single(Answering(DialogResult.OK, Sub() f.FillFinData()))
+        Assert.Empty(f.DGVFin.Rows)
+        Assert.Empty(f.DGVInt.Rows)
         CloseAll()
     End Sub
 
