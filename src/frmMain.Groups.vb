@@ -127,6 +127,7 @@ Partial Public Class frmMain
             ' MdiChildren returns a new array, so closing forms inside this loop does not
             ' change the collection being iterated.
             For Each frm In My.Forms.frmMDI.MdiChildren
+                If frm Is Me Then Continue For ' already closing; Close here would raise FormClosing again
                 If frm.Name = "novA" Or frm.Name = "dvA" Or frm.Name = "omv" Or _
                 frm.Name = "piva" Or frm.Name = "zlJs" Then
                     frm.Close()
