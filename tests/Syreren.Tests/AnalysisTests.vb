@@ -110,12 +110,9 @@ Public Class AnalysisTests
         ' Text that makes no filter on an empty grid falls back to the whole view.
         f.FourthInputBox.Text = "x"
         Assert.True(CBool(Field(f, "_isGridReady")))
-        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
         f.txtPrice1.Text = "10000"
         f.txtPrice2.Text = "30000.5"
-        f.MakeFilter()
-        Threading.Thread.CurrentThread.CurrentCulture = culture
+        UnderCulture("de-DE", Sub() f.MakeFilter())
         ' The price range is the only clause; its separator is hidden, so the five characters cut
         ' for it come off the first price.
         Assert.Equal("0 30000.5", Field(f, "_filterFrom"))

@@ -205,13 +205,12 @@ Public Class PortfolioTests
         Assert.Equal(#3/5/2024#, CDate(Database.FtchRcd("F1", "Scriplst", "")))
         Assert.Equal(Today.AddDays(-3), CDate(Database.FtchRcd("Trd_Dt", "Account", "")))
         ' Where the day comes first, a trade of the 2nd of January is restored as such.
-        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
         Database.crl("UPDATE Account SET Trd_Dt = '2025-01-02 00:00:00'")
         IO.Directory.Delete(folder, True) : IO.Directory.CreateDirectory(folder)
-        Answering(DialogResult.OK, Sub() Choosing(folder, Sub() f.btnExport.PerformClick()))
-        Answering(DialogResult.Yes, Sub() Choosing(IO.Directory.GetFiles(folder, "*.pfb").Single(), Sub() f.btnImport.PerformClick()))
-        Threading.Thread.CurrentThread.CurrentCulture = culture
+        UnderCulture("en-GB", Sub()
+                                  Answering(DialogResult.OK, Sub() Choosing(folder, Sub() f.btnExport.PerformClick()))
+                                  Answering(DialogResult.Yes, Sub() Choosing(IO.Directory.GetFiles(folder, "*.pfb").Single(), Sub() f.btnImport.PerformClick()))
+                              End Sub)
         Assert.Equal(#1/2/2025#, CDate(Database.FtchRcd("Trd_Dt", "Account", "")))
         f.Close()
     End Sub
@@ -323,13 +322,7 @@ Public Class PortfolioTests
         Fresh("EQData",
               "INSERT INTO EQData VALUES ('C4', 'C4', 'Buy', 0.05, 0, 10, 50, 1000, 10, 1010, 11)",
               "INSERT INTO EQData VALUES ('C4', 'C4', 'Sell', 5, 1, 0, 0, 0, 0, 0, 12)")
-        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
-        Try
-            Assert.Empty(Answering(DialogResult.OK, Sub() f = Opened(Of frmPFSum)()))
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = culture
-        End Try
+        UnderCulture("de-DE", Sub() Assert.Empty(Answering(DialogResult.OK, Sub() f = Opened(Of frmPFSum)())))
         Assert.Equal(1000D, CDec(f.SummaryGrid.Rows(0).Cells(f.SalesColumn.Index).Value))
         f.Close()
     End Sub

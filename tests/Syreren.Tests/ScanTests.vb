@@ -142,14 +142,10 @@ Public Class ScanTests
         Assert.Equal("CC%", picked.Last())
         ' Under an Indonesian culture the day reads 05-Mei-26, and the search still finds it.
         Fresh("webA", "INSERT INTO webA (code, mE, bot, [day], feb, mar, v, t) VALUES ('MMM', 'CM', #05/05/2026#, 1, 2, 300, 100, 0)")
-        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("id-ID")
-        Try
-            f.TopView.ReloadDates()
-            f.TopView.btnFind.PerformClick()
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = culture
-        End Try
+        UnderCulture("id-ID", Sub()
+                                  f.TopView.ReloadDates()
+                                  f.TopView.btnFind.PerformClick()
+                              End Sub)
         Assert.Equal({"MMM"}, Cells(f.TopView.DGA, "clmnCNam"))
         f.Close()
     End Sub

@@ -69,6 +69,19 @@ Public Module TestSupport
     End Function
 
     ''' <summary>
+    ''' Runs the action under the named culture, then puts the thread's culture back.
+    ''' </summary>
+    Public Sub UnderCulture(ByVal name As String, ByVal action As Action)
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(name)
+        Try
+            action()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Runs the action while a timer hands each dialog of the type shown to step, once.
     ''' </summary>
     Public Sub WithDialog(Of T As Form)(ByVal stepOnIt As Action(Of T), ByVal action As Action)
